@@ -1,4 +1,3 @@
-Namespace PosBeData
 
 Public Class	LocalItemTotal
 
@@ -356,4 +355,3 @@ Public Class	LocalItemTotal
 
 End	Class
 
-End	Namespace
