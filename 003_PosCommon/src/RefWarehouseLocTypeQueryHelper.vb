@@ -1,0 +1,21 @@
+''' <summary>
+''' Query helper for the warehouse location types.
+''' Each SetWhere_ method adds at most one criterion to the inherited m_DataQuery.
+''' </summary>
+Public Class RefWarehouseLocTypeQueryHelper
+    Inherits GalriVik.BaseQueryHelper
+
+    ''' <summary>
+    ''' SetWhere_Activ_YN_Equals
+    ''' </summary>
+    ''' <param name="value"></param>
+    Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
+
+        ' Null or blank text adds no criterion; other text is matched as given.
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
+
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
+        End If
+    End Sub
+
+End Class
