@@ -17,11 +17,10 @@ Public Class NpgsqlQueryGenerator
     Public Overrides Function GetCommand(dq As DataQuery) As DbCommand
         Dim ret As DbCommand
         ret = MyBase.GetCommand(dq)
-        ' Zero or a negative MaxRecords leaves the query unlimited. Otherwise the whole query
-        ' becomes subquery t, filtered on rownum below MaxRecords + 1, so 50 gives "rownum < 51".
+        ' Zero or a negative MaxRecords leaves the query unlimited. Otherwise the query ends in
+        ' a limit, so 50 gives "limit 50".
         If dq.MaxRecords > 0 Then
-            ' best available way in a view
-            ret.CommandText = "Select * from (" & ret.CommandText & ") t where rownum < " & CStr(dq.MaxRecords + 1)
+            ret.CommandText = ret.CommandText & " limit " & CStr(dq.MaxRecords)
         End If
         Return ret
     End Function
@@ -77,7 +76,7 @@ Public Class NpgsqlQueryGenerator
         ' parameter.
         If dq.TruncDate Then
             ' use between clause to allow us to get rid of time
-            m_QueryString &= " " & dq.GetFullColumnName & " between trunc(" & m_ParamPrefix & paramnumber.ToString & ") and to_date(trunc(" & m_ParamPrefix & CStr(paramnumber + 1) & ")) + .99999 "
+            m_QueryString &= " cast(" & dq.GetFullColumnName & " as date) between " & m_ParamPrefix & paramnumber.ToString & " and " & m_ParamPrefix & CStr(paramnumber + 1) & " "
             AddParam(paramnumber, dq.value, SqlDbType.DateTime)
             ' This assumes m_ParamNumber equals paramnumber on entry. After the increment it names
             ' the :n+1 placeholder, and the next criterion starts past it.
@@ -89,12 +88,12 @@ Public Class NpgsqlQueryGenerator
     End Sub
 
     ''' <summary>
-    ''' The parameter is cut to the start of its day, so any time on that day qualifies.
+    ''' Both sides are compared by day, so any time on that day qualifies.
     ''' </summary>
     Protected Overrides Sub AddGreaterThanOrEqualToCondition(dq As DataQueryCriteria, paramnumber As Integer)
         If dq.TruncDate Then
             ' use between clause to allow us to get rid of time
-            m_QueryString &= " " & dq.GetFullColumnName & " >= trunc(" & m_ParamPrefix & paramnumber.ToString & ")"
+            m_QueryString &= " cast(" & dq.GetFullColumnName & " as date) >= " & m_ParamPrefix & paramnumber.ToString
             AddParam(paramnumber, dq.value, SqlDbType.DateTime)
         Else
             MyBase.AddGreaterThanOrEqualToCondition(dq, paramnumber)
@@ -108,7 +107,7 @@ Public Class NpgsqlQueryGenerator
     Protected Overrides Sub AddGreaterThanCondition(dq As DataQueryCriteria, paramnumber As Integer)
         If dq.TruncDate Then
             ' use between clause to allow us to get rid of time
-            m_QueryString &= " " & dq.GetFullColumnName & " > to_date(trunc(" & m_ParamPrefix & paramnumber.ToString & ")) + .99999"
+            m_QueryString &= " cast(" & dq.GetFullColumnName & " as date) > " & m_ParamPrefix & paramnumber.ToString
             AddParam(paramnumber, dq.value, SqlDbType.DateTime)
         Else
             MyBase.AddGreaterThanCondition(dq, paramnumber)
@@ -128,7 +127,7 @@ Public Class NpgsqlQueryGenerator
         ' m_ParamNumber advances by one.
         If dq.TruncDate Then
             ' use between clause to allow us to get rid of time
-            m_QueryString &= " " & dq.GetFullColumnName & " Not between trunc(" & m_ParamPrefix & paramnumber.ToString & ") and to_date(trunc(" & m_ParamPrefix & CStr(paramnumber + 1) & ")) + .99999 "
+            m_QueryString &= " cast(" & dq.GetFullColumnName & " as date) Not between " & m_ParamPrefix & paramnumber.ToString & " and " & m_ParamPrefix & CStr(paramnumber + 1) & " "
             AddParam(paramnumber, dq.value, SqlDbType.DateTime)
             m_ParamNumber += 1
             AddParam(m_ParamNumber, dq.value, SqlDbType.DateTime)
@@ -146,7 +145,7 @@ Public Class NpgsqlQueryGenerator
         ' to the end of Endvalue's day.
         If dq.TruncDate Then
             ' use between clause to allow us to get rid of time
-            m_QueryString &= " " & dq.GetFullColumnName & " between trunc(" & m_ParamPrefix & paramnumber.ToString & ") and to_date(trunc(" & m_ParamPrefix & CStr(paramnumber + 1) & ")) + .99999 "
+            m_QueryString &= " cast(" & dq.GetFullColumnName & " as date) between " & m_ParamPrefix & paramnumber.ToString & " and " & m_ParamPrefix & CStr(paramnumber + 1) & " "
             AddParam(paramnumber, dq.value, SqlDbType.DateTime)
             m_ParamNumber += 1
             AddParam(m_ParamNumber, dq.Endvalue, SqlDbType.DateTime)
@@ -161,7 +160,7 @@ Public Class NpgsqlQueryGenerator
     Protected Overrides Sub AddLessThanCondition(dq As DataQueryCriteria, paramnumber As Integer)
         If dq.TruncDate Then
             ' use between clause to allow us to get rid of time
-            m_QueryString &= " " & dq.GetFullColumnName & " < trunc(" & m_ParamPrefix & paramnumber.ToString & ")"
+            m_QueryString &= " cast(" & dq.GetFullColumnName & " as date) < " & m_ParamPrefix & paramnumber.ToString
             AddParam(paramnumber, dq.value, SqlDbType.DateTime)
         Else
             MyBase.AddLessThanCondition(dq, paramnumber)
@@ -174,7 +173,7 @@ Public Class NpgsqlQueryGenerator
     Protected Overrides Sub AddLessThanOrEqualToCondition(dq As DataQueryCriteria, paramnumber As Integer)
         If dq.TruncDate Then
             ' use between clause to allow us to get rid of time
-            m_QueryString &= " " & dq.GetFullColumnName & " <= to_date(trunc(" & m_ParamPrefix & paramnumber.ToString & ")) + .99999"
+            m_QueryString &= " cast(" & dq.GetFullColumnName & " as date) <= " & m_ParamPrefix & paramnumber.ToString
             AddParam(paramnumber, dq.value, SqlDbType.DateTime)
         Else
             MyBase.AddLessThanOrEqualToCondition(dq, paramnumber)

@@ -19,12 +19,12 @@ Public Class SqliteQueryGenerator
     Public Overrides Function GetCommand(ByVal dq As DataQuery) As DbCommand
         Dim result = MyBase.GetCommand(dq)
 
-        ' The row limit is inserted only when the text begins with exactly "Select", case
-        ' included. For example, "Select a from t" with MaxRecords 10 becomes "Select Top 10
-        ' a from t". Otherwise the text is left unchanged.
+        ' The row limit is added only when the text begins with exactly "Select", case
+        ' included. For example, "Select a from t" with MaxRecords 10 becomes "Select a from t
+        ' limit 10". Otherwise the text is left unchanged.
         If dq.MaxRecords > 0 Then
             If result.CommandText.Length > 6 AndAlso result.CommandText.Substring(0, 6) = "Select" Then
-                result.CommandText = result.CommandText.Substring(0, 6) + " Top " + dq.MaxRecords.ToString + " " + result.CommandText.Substring(6)
+                result.CommandText = result.CommandText + " limit " + dq.MaxRecords.ToString
             End If
 
         End If
@@ -46,7 +46,7 @@ Public Class SqliteQueryGenerator
     End Sub
 
     Protected Overrides Sub AddParam(paramNumber As Integer, Value As Object, t As SqlDbType)
-        Dim param = New SQLiteParameter(m_ParamPrefix + paramNumber.ToString, t)
+        Dim param = New SQLiteParameter(m_ParamPrefix + paramNumber.ToString)
         param.Value = Value
         m_Cmd.Parameters.Add(param)
     End Sub
@@ -64,13 +64,13 @@ Public Class SqliteQueryGenerator
     End Sub
 
     Protected Overrides Sub AddEqualsCondition(dq As DataQueryCriteria, paramnumber As Integer)
-        ' Both bounds come from the same value, so the range spans one day. Floor drops the
-        ' fraction of a day, and adding .99999 reaches 86399.136 seconds into that day. The
-        ' SQL names paramnumber+1 while the second parameter is named from m_ParamNumber after
-        ' the increment. The two match only if m_ParamNumber equals paramnumber on entry.
+        ' Both bounds come from the same value, so the range spans one day: date() drops the
+        ' time of day. The SQL names paramnumber+1 while the second parameter is named from
+        ' m_ParamNumber after the increment. The two match only if m_ParamNumber equals
+        ' paramnumber on entry.
         If dq.TruncDate Then
-            m_QueryString += " " + dq.GetFullColumnName + " between cast(floor(cast(" + m_ParamPrefix + paramnumber.ToString + " as float)) as datetime) and cast(floor(cast(" + _
-               m_ParamPrefix + CStr(paramnumber + 1) + " as float)) as datetime) + .99999 "
+            m_QueryString += " date(" + dq.GetFullColumnName + ") between date(" + m_ParamPrefix + paramnumber.ToString + ") and date(" + _
+               m_ParamPrefix + CStr(paramnumber + 1) + ") "
             AddParam(paramnumber, dq.value, SqlDbType.DateTime)
             m_ParamNumber += 1
             AddParam(m_ParamNumber, dq.value, SqlDbType.DateTime)
@@ -81,7 +81,7 @@ Public Class SqliteQueryGenerator
     Protected Overrides Sub AddGreaterThanOrEqualToCondition(dq As DataQueryCriteria, paramnumber As Integer)
         ' Starts at the beginning of the value's day, so any time on that day qualifies.
         If dq.TruncDate Then
-            m_QueryString += " " + dq.GetFullColumnName + " >= cast(floor(cast(" + m_ParamPrefix + paramnumber.ToString + " as float)) as datetime)"
+            m_QueryString += " date(" + dq.GetFullColumnName + ") >= date(" + m_ParamPrefix + paramnumber.ToString + ")"
             AddParam(paramnumber, dq.value, SqlDbType.DateTime)
         Else : MyBase.AddGreaterThanOrEqualToCondition(dq, paramnumber)
         End If
@@ -90,7 +90,7 @@ Public Class SqliteQueryGenerator
     Protected Overrides Sub AddGreaterThanCondition(dq As DataQueryCriteria, paramnumber As Integer)
         ' Strictly after the end of the value's day, so later days only.
         If dq.TruncDate Then
-            m_QueryString += " " + dq.GetFullColumnName + " > cast(floor(cast(" + m_ParamPrefix + paramnumber.ToString + " as float)) as datetime) + .99999"
+            m_QueryString += " date(" + dq.GetFullColumnName + ") > date(" + m_ParamPrefix + paramnumber.ToString + ")"
             AddParam(paramnumber, dq.value, SqlDbType.DateTime)
         Else : MyBase.AddGreaterThanCondition(dq, paramnumber)
         End If
@@ -100,8 +100,8 @@ Public Class SqliteQueryGenerator
         ' Uses the same one-day range as equals, negated, with the same parameter-numbering
         ' rule.
         If dq.TruncDate Then
-            m_QueryString += " " + dq.GetFullColumnName + " not between cast(floor(cast(" + m_ParamPrefix + paramnumber.ToString + " as float)) as datetime) and cast(floor(cast(" + _
-                m_ParamPrefix + CStr(paramnumber + 1) + " as float)) as datetime) + .99999 "
+            m_QueryString += " date(" + dq.GetFullColumnName + ") not between date(" + m_ParamPrefix + paramnumber.ToString + ") and date(" + _
+                m_ParamPrefix + CStr(paramnumber + 1) + ") "
             AddParam(paramnumber, dq.value, SqlDbType.DateTime)
             m_ParamNumber += 1
             AddParam(m_ParamNumber, dq.value, SqlDbType.DateTime)
@@ -113,8 +113,8 @@ Public Class SqliteQueryGenerator
         ' Runs from the start of value's day through the end of Endvalue's day, so both end
         ' days are included whole.
         If dq.TruncDate Then
-            m_QueryString += " " + dq.GetFullColumnName + " between cast(floor(cast(" + m_ParamPrefix + paramnumber.ToString + " as float)) as datetime) and cast(floor(cast(" + _
-            m_ParamPrefix + CStr(paramnumber + 1) + " as float)) as datetime) + .99999 "
+            m_QueryString += " date(" + dq.GetFullColumnName + ") between date(" + m_ParamPrefix + paramnumber.ToString + ") and date(" + _
+            m_ParamPrefix + CStr(paramnumber + 1) + ") "
             AddParam(paramnumber, dq.value, SqlDbType.DateTime)
             m_ParamNumber += 1
             AddParam(m_ParamNumber, dq.Endvalue, SqlDbType.DateTime)
@@ -125,7 +125,7 @@ Public Class SqliteQueryGenerator
     Protected Overrides Sub AddLessThanCondition(dq As DataQueryCriteria, paramnumber As Integer)
         ' Strictly before the start of the value's day, so that day is excluded.
         If dq.TruncDate Then
-            m_QueryString += " " + dq.GetFullColumnName + " < cast(floor(cast(" + m_ParamPrefix + paramnumber.ToString + " as float)) as datetime)"
+            m_QueryString += " date(" + dq.GetFullColumnName + ") < date(" + m_ParamPrefix + paramnumber.ToString + ")"
             AddParam(paramnumber, dq.value, SqlDbType.DateTime)
         Else : MyBase.AddLessThanCondition(dq, paramnumber)
         End If
@@ -134,7 +134,7 @@ Public Class SqliteQueryGenerator
     Protected Overrides Sub AddLessThanOrEqualToCondition(dq As DataQueryCriteria, paramnumber As Integer)
         ' Runs up to the end of the value's day, so that whole day is included.
         If dq.TruncDate Then
-            m_QueryString += " " + dq.GetFullColumnName + " <= cast(floor(cast(" + m_ParamPrefix + paramnumber.ToString + " as float)) as datetime) + .99999"
+            m_QueryString += " date(" + dq.GetFullColumnName + ") <= date(" + m_ParamPrefix + paramnumber.ToString + ")"
             AddParam(paramnumber, dq.value, SqlDbType.DateTime)
         Else : MyBase.AddLessThanOrEqualToCondition(dq, paramnumber)
         End If
