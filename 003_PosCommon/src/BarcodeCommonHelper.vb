@@ -31,7 +31,7 @@ Public Class BarcodeCommonHelper
 			bc.BarcodeType = 0
 			Return bc
 		End If
-		Dim barCodeTypeUpdated As IPosBarcode = bc
+		Dim barCodeTypeUpdated As IPosBarcode = Nothing
 		'Check if Barcode Diagram covers the current Barcode
 		If barcodeDiagrams IsNot Nothing AndAlso barcodeDiagrams.Count > 0 Then
 			Try
