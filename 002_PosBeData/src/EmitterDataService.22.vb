@@ -2,7 +2,6 @@ Imports PosCommon
 Imports GalriVik
 Imports Newtonsoft.Json
 Imports FileHelpers
-Imports System.Xml
 Imports System.Xml.Serialization
 Imports StoreLive.XChange
 

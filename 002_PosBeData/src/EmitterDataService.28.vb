@@ -1,7 +1,6 @@
 Imports System
 Imports System.Collections.Generic
 Imports System.Data.SQLite
-Imports System.Xml
 Imports Newtonsoft.Json
 Imports GalriVik
 Imports PosCommon
