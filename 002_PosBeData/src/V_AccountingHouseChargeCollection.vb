@@ -107,7 +107,7 @@ Public Class V_AccountingHouseChargeCollection
 
         ' The EmitterDataService is used when present; otherwise the remote client is closed after
         ' this one call.
-        Dim datasvc As Emitter.EmitterDataService = m_DataManager.EmitterDataService
+        Dim datasvc As EmitterDataService = m_DataManager.EmitterDataService
         If datasvc IsNot Nothing Then
             dtoList = datasvc.GetV_AccountingHouseCharges(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
@@ -134,7 +134,7 @@ Public Class V_AccountingHouseChargeCollection
 
         Dim dtolist_out() As PosCommon.dtoV_AccountingHouseCharge
 
-        Dim datasvc As Emitter.EmitterDataService = m_DataManager.EmitterDataService
+        Dim datasvc As EmitterDataService = m_DataManager.EmitterDataService
         If datasvc IsNot Nothing Then
             dtolist_out = datasvc.UpdateV_AccountingHouseCharges(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else

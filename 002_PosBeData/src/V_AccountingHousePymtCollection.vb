@@ -107,7 +107,7 @@ Public Class V_AccountingHousePymtCollection
 
         ' The EmitterDataService is used when present; otherwise the remote client is closed after
         ' this one call.
-        Dim datasvc As Emitter.EmitterDataService = m_DataManager.EmitterDataService
+        Dim datasvc As EmitterDataService = m_DataManager.EmitterDataService
         If datasvc IsNot Nothing Then
             dtoList = datasvc.GetV_AccountingHousePymts(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
@@ -134,7 +134,7 @@ Public Class V_AccountingHousePymtCollection
 
         Dim dtolist_out() As PosCommon.dtoV_AccountingHousePymt
 
-        Dim datasvc As Emitter.EmitterDataService = m_DataManager.EmitterDataService
+        Dim datasvc As EmitterDataService = m_DataManager.EmitterDataService
         If datasvc IsNot Nothing Then
             dtolist_out = datasvc.UpdateV_AccountingHousePymts(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else

@@ -108,7 +108,7 @@ Public Class V_AccountingInventoryAdjustCollection
 
         ' The EmitterDataService is used when present; otherwise the remote client is closed after
         ' this one call.
-        Dim datasvc As Emitter.EmitterDataService = m_DataManager.EmitterDataService
+        Dim datasvc As EmitterDataService = m_DataManager.EmitterDataService
         If datasvc IsNot Nothing Then
             dtoList = datasvc.GetV_AccountingInventoryAdjusts(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
@@ -135,7 +135,7 @@ Public Class V_AccountingInventoryAdjustCollection
 
         Dim dtolist_out() As PosCommon.dtoV_AccountingInventoryAdjust
 
-        Dim datasvc As Emitter.EmitterDataService = m_DataManager.EmitterDataService
+        Dim datasvc As EmitterDataService = m_DataManager.EmitterDataService
         If datasvc IsNot Nothing Then
             dtolist_out = datasvc.UpdateV_AccountingInventoryAdjusts(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else

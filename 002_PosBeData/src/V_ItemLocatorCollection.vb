@@ -72,7 +72,7 @@ Public Class V_ItemLocatorCollection
 
       ' Loading replaces the current contents instead of appending to them.
       Me.ClearItems()
-      Dim EmitterDataSrvc As Emitter.EmitterDataService = m_DataManager.EmitterDataService
+      Dim EmitterDataSrvc As EmitterDataService = m_DataManager.EmitterDataService
       Dim dtoList As PosCommon.dtoV_ItemLocator()
       If EmitterDataSrvc IsNot Nothing Then
          dtoList = EmitterDataSrvc.GetV_ItemLocators(Query.DataQuery, m_DataManager.UserAuth).ToArray
@@ -89,7 +89,7 @@ Public Class V_ItemLocatorCollection
    Public Overrides Sub LoadDataWithDetails(ByVal Id As Decimal)
 
       Me.ClearItems()
-      Dim EmitterDataSrvc As Emitter.EmitterDataService = m_DataManager.EmitterDataService
+      Dim EmitterDataSrvc As EmitterDataService = m_DataManager.EmitterDataService
       Dim DtoList As PosCommon.dtoV_ItemLocator()
       If EmitterDataSrvc IsNot Nothing Then
          DtoList = EmitterDataSrvc.GetV_ItemLocatorWithDetails(Id, m_DataManager.UserAuth).ToArray
@@ -110,7 +110,7 @@ Public Class V_ItemLocatorCollection
       ' out.
       DtoList.AddRange((From s In Me Where s.HasChanges Or s.IsInserted Select s.GetDto))
       DtoList.AddRange(From dBo In Me.DeletedItems Select dBo.GetDto)
-      Dim EmitterDataSrvc As Emitter.EmitterDataService = m_DataManager.EmitterDataService
+      Dim EmitterDataSrvc As EmitterDataService = m_DataManager.EmitterDataService
       Dim dtoList1 As PosCommon.dtoV_ItemLocator()
       If EmitterDataSrvc IsNot Nothing Then
          dtoList1 = EmitterDataSrvc.UpdateV_ItemLocators(DtoList.ToArray, m_DataManager.UserAuth).ToArray

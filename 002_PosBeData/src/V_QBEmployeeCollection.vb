@@ -77,7 +77,7 @@ Public Class V_QBEmployeeCollection
   Public Sub LoadDataUsingQuery()
     Me.ClearItems()
 
-    Dim m_DataService As Emitter.EmitterDataService = m_DataManager.EmitterDataService
+    Dim m_DataService As EmitterDataService = m_DataManager.EmitterDataService
     If Not m_DataService Is Nothing Then
       For Each s In m_DataService.GetV_QBEmployees(Query.DataQuery, m_DataManager.UserAuth).ToArray()
         NewV_QBEmployee(False).LoadDataFromDto(s)
@@ -98,7 +98,7 @@ Public Class V_QBEmployeeCollection
   ''' </summary>
   Public Overrides Sub LoadDataWithDetails(ByVal Id As Decimal)
     Me.ClearItems()
-    Dim m_DataService As Emitter.EmitterDataService = m_DataManager.EmitterDataService
+    Dim m_DataService As EmitterDataService = m_DataManager.EmitterDataService
     If Not m_DataService Is Nothing Then
       For Each s In m_DataService.GetV_QBEmployeeWithDetails(Id, m_DataManager.UserAuth).ToArray
         NewV_QBEmployee(False).LoadDataFromDto(s)
@@ -122,7 +122,7 @@ Public Class V_QBEmployeeCollection
     dtos.AddRange((From dBo In Me.DeletedItems Select dBo.GetDto()))
     Dim dtoArray As dtoV_QBEmployee()
 
-    Dim m_DataService As Emitter.EmitterDataService = m_DataManager.EmitterDataService
+    Dim m_DataService As EmitterDataService = m_DataManager.EmitterDataService
     If Not m_DataService Is Nothing Then
       dtoArray = m_DataService.UpdateV_QBEmployees(dtos.ToArray(), m_DataManager.UserAuth).ToArray()
     Else

@@ -77,7 +77,7 @@ Public Class V_RefLocBinCollection
   Public Sub LoadDataUsingQuery()
     Me.ClearItems()
 
-    Dim m_DataService As Emitter.EmitterDataService = m_DataManager.EmitterDataService
+    Dim m_DataService As EmitterDataService = m_DataManager.EmitterDataService
     If Not m_DataService Is Nothing Then
       For Each s In m_DataService.GetV_RefLocBins(Query.DataQuery, m_DataManager.UserAuth).ToArray()
         NewV_RefLocBin(False).LoadDataFromDto(s)
@@ -97,7 +97,7 @@ Public Class V_RefLocBinCollection
   ''' </summary>
   Public Overrides Sub LoadDataWithDetails(ByVal Id As Decimal)
     Me.ClearItems()
-    Dim m_DataService As Emitter.EmitterDataService = m_DataManager.EmitterDataService
+    Dim m_DataService As EmitterDataService = m_DataManager.EmitterDataService
     If Not m_DataService Is Nothing Then
       For Each s In m_DataService.GetV_RefLocBinWithDetails(Id, m_DataManager.UserAuth).ToArray
         NewV_RefLocBin(False).LoadDataFromDto(s)
@@ -121,7 +121,7 @@ Public Class V_RefLocBinCollection
     dtos.AddRange((From dBo In Me.DeletedItems Select dBo.GetDto()))
     Dim dtoArray As dtoV_RefLocBin()
 
-    Dim m_DataService As Emitter.EmitterDataService = m_DataManager.EmitterDataService
+    Dim m_DataService As EmitterDataService = m_DataManager.EmitterDataService
     If Not m_DataService Is Nothing Then
       dtoArray = m_DataService.UpdateV_RefLocBins(dtos.ToArray(), m_DataManager.UserAuth).ToArray()
     Else
