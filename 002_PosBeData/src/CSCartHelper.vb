@@ -88,7 +88,7 @@ Public Class CSCartHelper
 	''' a shipment from being posted twice.
 	''' </summary>
 	Public Sub UploadTrackingNumbers()
-		If m_Datamanager.Settings(m_WebIntegration) <> String.Empty Then
+		If m_Datamanager.Settings.WebCartUrl(m_WebIntegration) <> String.Empty Then
 			Dim shipmentList As New ShipmentsCollection(m_Datamanager)
 			shipmentList.Query.SetWhere_Web_Link_ID_IsNull()
 			shipmentList.Query.SetWhere_Activ_YN_Equals("Y")
@@ -130,7 +130,7 @@ Public Class CSCartHelper
 						json &= ",""products"":" & ProductJSON & "}"
 
 						Dim data As Byte() = Encoding.Default.GetBytes(json)
-						Dim reply() As Byte = client.UploadData(m_Datamanager.Settings(Nothing) & "/stores/1/shipments", "POST", data)
+						Dim reply() As Byte = client.UploadData(m_Datamanager.Settings.WebCartUrl(Nothing) & "/stores/1/shipments", "POST", data)
 						Dim uploadReply As String
 						uploadReply = (New UTF8Encoding).GetString(reply)
 						If uploadReply.IndexOf("{""shipment_id"":") >= 0 Then
@@ -154,12 +154,12 @@ Public Class CSCartHelper
 	''' </summary>
 	Public Sub UploadOrderStatuses()
 
-		If m_Datamanager.Settings(m_WebIntegration) <> String.Empty Then
+		If m_Datamanager.Settings.WebCartUrl(m_WebIntegration) <> String.Empty Then
 			Dim client As New WebClient()
 			client.Headers.Add("Authorization", "Basic " & Convert.ToBase64String(Encoding.ASCII.GetBytes(authInfo)))
 			Dim returned As String = String.Empty
 			Try
-				returned = client.DownloadString(m_Datamanager.Settings(Nothing) & "/stores/1/orders")
+				returned = client.DownloadString(m_Datamanager.Settings.WebCartUrl(Nothing) & "/stores/1/orders")
 			Catch ex As Exception
 				If ex.Message.IndexOf("404") >= 0 Then
 					returned = False
@@ -189,7 +189,7 @@ Public Class CSCartHelper
 							Dim json As String = "{""status"":""" & Invoices(0).Web_Status_CD.ToUpper & """}"
 							Dim data As Byte() = Encoding.Default.GetBytes(json)
 							client.Headers.Add("Content-Type", "application/json")
-							Dim reply() As Byte = client.UploadData(m_Datamanager.Settings(m_WebIntegration) & "/stores/1/orders/" & CSOrder.order_id, "PUT", data)
+							Dim reply() As Byte = client.UploadData(m_Datamanager.Settings.WebCartUrl(m_WebIntegration) & "/stores/1/orders/" & CSOrder.order_id, "PUT", data)
 							Dim uploadReply As String
 							uploadReply = (New UTF8Encoding).GetString(reply)
 						End If
@@ -201,12 +201,12 @@ Public Class CSCartHelper
 	End Sub
 
 	Public Sub DownloadWebsiteCustomers()
-		If m_Datamanager.Settings(m_WebIntegration) <> String.Empty Then
+		If m_Datamanager.Settings.WebCartUrl(m_WebIntegration) <> String.Empty Then
 			Dim client As New WebClient()
 			client.Headers.Add("Authorization", "Basic " & Convert.ToBase64String(Encoding.ASCII.GetBytes(authInfo)))
 			Dim returned As String = String.Empty
 			Try
-				returned = client.DownloadString(m_Datamanager.Settings(m_WebIntegration) & "/stores/1/users")
+				returned = client.DownloadString(m_Datamanager.Settings.WebCartUrl(m_WebIntegration) & "/stores/1/users")
 			Catch ex As Exception
 				If ex.Message.IndexOf("404") >= 0 Then
 					returned = False
@@ -249,12 +249,12 @@ Public Class CSCartHelper
 	''' invoices that existed at the start.
 	''' </summary>
 	Public Sub DownloadWebsiteOrders()
-		If m_Datamanager.Settings(Nothing) <> String.Empty Then
+		If m_Datamanager.Settings.WebCartUrl(Nothing) <> String.Empty Then
 			Dim client As New WebClient()
 			client.Headers.Add("Authorization", "Basic " & Convert.ToBase64String(Encoding.ASCII.GetBytes(authInfo)))
 			Dim returned As String = String.Empty
 			Try
-				returned = client.DownloadString(m_Datamanager.Settings(m_WebIntegration) & "/stores/1/orders")
+				returned = client.DownloadString(m_Datamanager.Settings.WebCartUrl(m_WebIntegration) & "/stores/1/orders")
 			Catch ex As Exception
 				If ex.Message.IndexOf("404") >= 0 Then
 					returned = False
@@ -299,7 +299,7 @@ Public Class CSCartHelper
 		client.Headers.Add("Authorization", "Basic " & Convert.ToBase64String(Encoding.ASCII.GetBytes(authInfo)))
 		Dim returned As String = String.Empty
 		Try
-			returned = client.DownloadString(m_Datamanager.Settings(m_WebIntegration) & "/stores/1/orders/" & Order_ID)
+			returned = client.DownloadString(m_Datamanager.Settings.WebCartUrl(m_WebIntegration) & "/stores/1/orders/" & Order_ID)
 		Catch ex As Exception
 			If ex.Message.IndexOf("404") >= 0 Then
 				returned = False
@@ -513,13 +513,13 @@ Public Class CSCartHelper
 	''' from the shop.
 	''' </summary>
 	Private Function ItemExsist(ItemNum As String) As Boolean
-		If m_Datamanager.Settings(m_WebIntegration) <> String.Empty Then
+		If m_Datamanager.Settings.WebCartUrl(m_WebIntegration) <> String.Empty Then
 			Dim client As New WebClient()
 			client.Headers.Add("Authorization", "Basic " & Convert.ToBase64String(Encoding.ASCII.GetBytes(authInfo)))
 
 			Dim returned As String = String.Empty
 			Try
-				returned = client.DownloadString(m_Datamanager.Settings(m_WebIntegration) & "/stores/1/products?pcode=" & ItemNum)
+				returned = client.DownloadString(m_Datamanager.Settings.WebCartUrl(m_WebIntegration) & "/stores/1/products?pcode=" & ItemNum)
 			Catch ex As Exception
 				If ex.Message.IndexOf("404") >= 0 Then
 					returned = False
@@ -577,7 +577,7 @@ Public Class CSCartHelper
 			' delete the items without an image reference first
 			If FullItems(i).IndexOf("image_id") < 0 Then
 				If items.Count > notdeleted + 1 Then
-					Dim reply() As Byte = client.UploadData(m_Datamanager.Settings(m_WebIntegration) & "/stores/1/products/" & items(i).product_id, "DELETE", data)
+					Dim reply() As Byte = client.UploadData(m_Datamanager.Settings.WebCartUrl(m_WebIntegration) & "/stores/1/products/" & items(i).product_id, "DELETE", data)
 					Dim uploadReply As String
 					uploadReply = (New UTF8Encoding).GetString(reply)
 					notdeleted += 1
@@ -591,7 +591,7 @@ Public Class CSCartHelper
 		If items.Count > notdeleted + 1 Then
 			For i As Integer = 0 To items.Count - 1
 				If items.Count > notdeleted + 1 Then
-					Dim reply() As Byte = client.UploadData(m_Datamanager.Settings(m_WebIntegration) & "/stores/1/products/" & items(i).product_id, "DELETE", data)
+					Dim reply() As Byte = client.UploadData(m_Datamanager.Settings.WebCartUrl(m_WebIntegration) & "/stores/1/products/" & items(i).product_id, "DELETE", data)
 					Dim uploadReply As String
 					uploadReply = (New UTF8Encoding).GetString(reply)
 					notdeleted += 1
@@ -605,12 +605,12 @@ Public Class CSCartHelper
 	''' Returns the shop product_id of the first exact product_code match, or 0 when none matches.
 	''' </summary>
 	Private Function GetItemID(ItemNum As String) As Integer
-		If m_Datamanager.Settings(m_WebIntegration) <> String.Empty Then
+		If m_Datamanager.Settings.WebCartUrl(m_WebIntegration) <> String.Empty Then
 			Dim client As New WebClient()
 			client.Headers.Add("Authorization", "Basic " & Convert.ToBase64String(Encoding.ASCII.GetBytes(authInfo)))
 			Dim returned As String = String.Empty
 			Try
-				returned = client.DownloadString(m_Datamanager.Settings(m_WebIntegration) & "/stores/1/products?pcode=" & ItemNum)
+				returned = client.DownloadString(m_Datamanager.Settings.WebCartUrl(m_WebIntegration) & "/stores/1/products?pcode=" & ItemNum)
 			Catch ex As Exception
 			End Try
 			Dim Itm_ID As Integer = 0
@@ -641,7 +641,7 @@ Public Class CSCartHelper
 	''' Creates the shop product using the back office Item_ID as product_id.
 	''' </summary>
 	Private Function InsertItemDatatoCSCart(Item As V_ItemLocator) As String
-		If m_Datamanager.Settings(m_WebIntegration) <> String.Empty Then
+		If m_Datamanager.Settings.WebCartUrl(m_WebIntegration) <> String.Empty Then
 			Dim client As New WebClient()
 			client.Headers.Add("Authorization", "Basic " & Convert.ToBase64String(Encoding.ASCII.GetBytes(authInfo)))
 			client.Headers.Add("Content-Type", "application/json")
@@ -665,7 +665,7 @@ Public Class CSCartHelper
 
 			Dim json As String = JsonConvert.SerializeObject(ToServer)
 			Dim data As Byte() = Encoding.Default.GetBytes(json)
-			Dim reply() As Byte = client.UploadData(m_Datamanager.Settings(m_WebIntegration) & "/stores/1/products", "POST", data)
+			Dim reply() As Byte = client.UploadData(m_Datamanager.Settings.WebCartUrl(m_WebIntegration) & "/stores/1/products", "POST", data)
 			Dim uploadReply As String
 			uploadReply = (New UTF8Encoding).GetString(reply)
 			Return uploadReply
@@ -679,7 +679,7 @@ Public Class CSCartHelper
 	''' Updates the shop product with the id found by GetItemID.
 	''' </summary>
 	Private Function UpdateItemDatatoCSCart(Item As V_ItemLocator, Item_ID As Integer) As String
-		If m_Datamanager.Settings(m_WebIntegration) <> String.Empty Then
+		If m_Datamanager.Settings.WebCartUrl(m_WebIntegration) <> String.Empty Then
 			Dim client As New WebClient()
 			client.Headers.Add("Authorization", "Basic " & Convert.ToBase64String(Encoding.ASCII.GetBytes(authInfo)))
 			client.Headers.Add("Content-Type", "application/json")
@@ -704,7 +704,7 @@ Public Class CSCartHelper
 
 			Dim json As String = JsonConvert.SerializeObject(ToServer)
 			Dim data As Byte() = Encoding.Default.GetBytes(json)
-			Dim reply() As Byte = client.UploadData(m_Datamanager.Settings(m_WebIntegration) & "/stores/1/products/" & Item_ID, "PUT", data)
+			Dim reply() As Byte = client.UploadData(m_Datamanager.Settings.WebCartUrl(m_WebIntegration) & "/stores/1/products/" & Item_ID, "PUT", data)
 			Dim uploadReply As String
 			uploadReply = (New UTF8Encoding).GetString(reply)
 			Return uploadReply

@@ -77,7 +77,7 @@ Public Class GetHomeSomeHelper
                     AddHandler xchange.LogMessage, AddressOf WriteLogMessage
                     WriteLogMessage("Uploading CSV file...")
                     Dim csvFileName As String = getCSVFileName(store.Value)
-                    xchange.CreateAndUploadCSVFile(csvContents, filepath, csvFileName, m_DataManager.Settings(m_WebIntegration), SFTPport, m_DataManager.Settings.WebCartUser(m_WebIntegration), m_DataManager.Settings.WebCartAPIKey(m_WebIntegration))
+                    xchange.CreateAndUploadCSVFile(csvContents, filepath, csvFileName, m_DataManager.Settings.WebCartUrl(m_WebIntegration), SFTPport, m_DataManager.Settings.WebCartUser(m_WebIntegration), m_DataManager.Settings.WebCartAPIKey(m_WebIntegration))
                     ' The dictionary is keyed by file name. Two stores whose names clean to the
                     ' same file name make Add throw. The catch then logs the error and the
                     ' remaining stores are skipped.
@@ -108,7 +108,7 @@ Public Class GetHomeSomeHelper
                 xchange.CreateCSVFile(csvContents, filepath, csvFileName)
             Else
                 WriteLogMessage("Uploading CSV file...")
-                xchange.CreateAndUploadCSVFile(csvContents, filepath, csvFileName, m_DataManager.Settings(m_WebIntegration), SFTPport, m_DataManager.Settings.WebCartUser(m_WebIntegration), m_DataManager.Settings.WebCartAPIKey(m_WebIntegration))
+                xchange.CreateAndUploadCSVFile(csvContents, filepath, csvFileName, m_DataManager.Settings.WebCartUrl(m_WebIntegration), SFTPport, m_DataManager.Settings.WebCartUser(m_WebIntegration), m_DataManager.Settings.WebCartAPIKey(m_WebIntegration))
             End If
         End If
     End Sub

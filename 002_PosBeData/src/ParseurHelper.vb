@@ -58,7 +58,7 @@ Public Class ParseurHelper
         End If
 
         'Get the system settings.
-        Dim URL As String = m_DataManager.Settings(m_WebIntegration)
+        Dim URL As String = m_DataManager.Settings.WebCartUrl(m_WebIntegration)
         ' A missing global setting throws from GetSetting. It is swallowed here, so Parseur is
         ' built with an empty value rather than the constructor failing.
         If String.IsNullOrEmpty(URL) Then

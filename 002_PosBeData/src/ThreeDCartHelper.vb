@@ -52,9 +52,9 @@ Public Class ThreeDCartHelper
     Public Sub DownloadWebsiteCustomers()
         ' An empty shop setting for this integration means nothing is configured, and the
         ' method does nothing.
-        If m_Datamanager.Settings(m_WebIntegration) <> String.Empty Then
+        If m_Datamanager.Settings.WebCartUrl(m_WebIntegration) <> String.Empty Then
             Logging.WriteMessage("Sync Customer Step #2", m_Datamanager)
-            Dim threeDCart As New ThreeDCart(m_Datamanager.Settings(m_WebIntegration),
+            Dim threeDCart As New ThreeDCart(m_Datamanager.Settings.WebCartUrl(m_WebIntegration),
                                                 m_Datamanager.Settings.WebCartUser(m_WebIntegration),
                                                 m_Datamanager.Settings.WebCartAPIKey(m_WebIntegration))
 
@@ -120,13 +120,13 @@ Public Class ThreeDCartHelper
     End Sub
 
     Public Sub DownloadWebsiteOrders()
-        If m_Datamanager.Settings(m_WebIntegration) <> String.Empty Then
+        If m_Datamanager.Settings.WebCartUrl(m_WebIntegration) <> String.Empty Then
             Dim LastUpdate As DateTime
             ' The stamp is taken before the download, so an order placed while this run is
             ' working is requested again next time rather than falling into a gap.
             LastUpdate = Now
 
-            Dim threeDCart As New ThreeDCart(m_Datamanager.Settings(m_WebIntegration), m_Datamanager.Settings.WebCartUser(m_WebIntegration), m_Datamanager.Settings.WebCartAPIKey(m_WebIntegration))
+            Dim threeDCart As New ThreeDCart(m_Datamanager.Settings.WebCartUrl(m_WebIntegration), m_Datamanager.Settings.WebCartUser(m_WebIntegration), m_Datamanager.Settings.WebCartAPIKey(m_WebIntegration))
             AddHandler threeDCart.WriteLogMessage, AddressOf WriteLog
             Dim Syncs As New SyncCollection(m_Datamanager)
             ' Each integration keeps its own sync row, named "WebSyncOrders" plus its ID, so
