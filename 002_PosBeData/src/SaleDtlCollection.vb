@@ -209,7 +209,7 @@ Public Class SaleDtlCollection
         ' The clone shares m_DataManager. Items are added with Add rather than the factory, so
         ' this code sets no ParentList on them.
         Dim NewCollection As New SaleDtlCollection(m_DataManager)
-        For Each item In Me
+        For Each item As SaleDtl In Me
             NewCollection.Add(item.GetClone)
         Next
 
