@@ -5,59 +5,6 @@ Imports System.Net.Http
 Partial Public Class CostChange
     Inherits BaseBizDataObject
 
-#Region "Fields"
-
-	''' <summary>
-	''' Holds the DTO last loaded or last built. LoadDataFromDto stores a reference to the caller's
-	''' DTO. GetDto replaces it with a new instance on every call.
-	''' </summary>
-	Private m_Dto As dtoCostChange
-
-	''' <summary>
-	''' Each m_Org field holds a value separate from the live property of the same name. Setting a
-	''' live property does not touch these fields, and GetDto and GetClone do not copy them.
-	''' </summary>
-	Private m_OrgWrapped_Tare_Wght_NR As Decimal?
-	Private m_OrgUnwrapped_Tare_Wght_NR As Decimal?
-	Private m_OrgIngredients_TX As String
-	Private m_OrgIngredients_ID As Decimal?
-	Private m_OrgShelf_Life_TX As String
-	Private m_OrgDept_Num_ID As Decimal?
-	Private m_OrgProduct_Life_TX As String
-	Private m_OrgTarget_Margin_NR As Decimal?
-	Private m_OrgExtra_Cost_NR As Decimal?
-	Private m_OrgFreight_Cost_NR As Decimal?
-	Private m_OrgReg_Price_NR As Decimal?
-	Private m_OrgAmnt_NR As Decimal?
-	Private m_OrgAverage_Margin_Cost_NR As Decimal?
-	Private m_OrgCatalog_Margin_Cost_NR As Decimal?
-	Private m_OrgInventory_Qty_NR As Decimal?
-	Private m_OrgCost_Discount_NR As Decimal?
-	Private m_OrgSugg_Price_NR As Decimal?
-	Private m_OrgSugg_Margin_NR As Decimal?
-	Private m_OrgUpdate_Base_Case_Costs_YN As String
-	Private m_OrgAuto_Update_Cost_YN As String
-	Private m_OrgBase_Item_ID As Decimal?
-	Private m_OrgBase_Item_No As String
-	Private m_OrgBase_Price_Nr As Decimal?
-	Private m_OrgBase_Item_Name_TX As String
-	Private m_OrgBase_Target_Margin_NR As Decimal?
-	Private m_OrgNewBasePrice As Decimal?
-	Private m_OrgCase_Qty_NR As Decimal?
-	Private m_OrgStore_ID As Decimal?
-	Private m_OrgLast_Price_Change_DT As Date?
-	Private m_OrgMin_Max_ID As Decimal?
-	Private m_OrgWarehouse_ID As Decimal?
-	Private m_OrgOrder_Min_Qty_NR As Decimal?
-	Private m_OrgOrder_Max_Qty_NR As Decimal?
-	Private m_OrgPrimary_Item_Location_ID As Decimal?
-	Private m_OrgPrimary_Item_Location_Name_Tx As String
-	Private m_OrgSecondary_Item_Location_ID As Decimal?
-	Private m_OrgSecondary_Item_Location_Name_TX As String
-	Private m_OrgParent_Item_ID As Decimal?
-
-#End Region
-
 #Region "Original Values"
 
 	''' <summary>
