@@ -75,7 +75,7 @@ Public Class RefAdjustStsCollection : Inherits GalriVik.BindingListView(Of RefAd
         If Not (s Is Nothing) Then
             l = s.GetRefAdjustStss(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
-            Dim ws As PosBeService.PosBeServiceClient = m_DataManager.DataService
+            Dim ws As PosBeServiceClient = m_DataManager.DataService
             l = ws.GetRefAdjustStss(Me.Query.DataQuery, m_DataManager.UserAuth)
             ws.Close()
         End If
@@ -85,7 +85,7 @@ Public Class RefAdjustStsCollection : Inherits GalriVik.BindingListView(Of RefAd
     End Sub
     Public Overrides Sub LoadDataWithDetails(ByVal Id As String)
         Me.ClearItems()
-        Dim ws As PosBeService.PosBeServiceClient = m_DataManager.DataService
+        Dim ws As PosBeServiceClient = m_DataManager.DataService
         ' CType turns the String Id into an Integer and throws when Id is not numeric. For
         ' example, "12" works but "12a" fails.
         Dim l() As dtoRefAdjustSts = ws.GetRefAdjustStsWithDetails(CType(Id, Integer), m_DataManager.UserAuth)
@@ -109,7 +109,7 @@ Public Class RefAdjustStsCollection : Inherits GalriVik.BindingListView(Of RefAd
         If Not (es Is Nothing) Then
             dtoArr = es.UpdateRefAdjustStss(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
-            Dim ws As PosBeService.PosBeServiceClient = m_DataManager.DataService
+            Dim ws As PosBeServiceClient = m_DataManager.DataService
             dtoArr = ws.UpdateRefAdjustStss(dtoList.ToArray, m_DataManager.UserAuth)
             ws.Close()
         End If
@@ -228,7 +228,7 @@ Public Class RefArchiveDBCollection : Inherits GalriVik.BindingListView(Of RefAr
         If Not (s Is Nothing) Then
             l = s.GetRefArchiveDBs(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
-            Dim ws As PosBeService.PosBeServiceClient = m_DataManager.DataService
+            Dim ws As PosBeServiceClient = m_DataManager.DataService
             l = ws.GetRefArchiveDBs(Me.Query.DataQuery, m_DataManager.UserAuth)
             ws.Close()
         End If
@@ -246,7 +246,7 @@ Public Class RefArchiveDBCollection : Inherits GalriVik.BindingListView(Of RefAr
         If Not (s Is Nothing) Then
             l = s.GetRefArchiveDBWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
-            Dim ws As PosBeService.PosBeServiceClient = m_DataManager.DataService
+            Dim ws As PosBeServiceClient = m_DataManager.DataService
             ' The web path converts with CInt, which rounds half to even: 2.5 becomes 2 and 3.5
             ' becomes 4. The local path passes the Decimal unchanged.
             l = ws.GetRefArchiveDBWithDetails(CInt(Id), m_DataManager.UserAuth)
@@ -268,7 +268,7 @@ Public Class RefArchiveDBCollection : Inherits GalriVik.BindingListView(Of RefAr
         If Not (es Is Nothing) Then
             dtoArr = es.UpdateRefArchiveDBs(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
-            Dim ws As PosBeService.PosBeServiceClient = m_DataManager.DataService
+            Dim ws As PosBeServiceClient = m_DataManager.DataService
             dtoArr = ws.UpdateRefArchiveDBs(dtoList.ToArray, m_DataManager.UserAuth)
             ws.Close()
         End If
@@ -378,7 +378,7 @@ Public Class RefCardCoCollection
         If Not (s Is Nothing) Then
             l = s.GetRefCardCos(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
-            Dim ws As PosBeService.PosBeServiceClient = m_DataManager.DataService
+            Dim ws As PosBeServiceClient = m_DataManager.DataService
             l = ws.GetRefCardCos(Me.Query.DataQuery, m_DataManager.UserAuth)
             ws.Close()
         End If

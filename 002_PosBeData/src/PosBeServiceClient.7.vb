@@ -1,7 +1,7 @@
 
 Partial Public Class PosBeServiceClient
-    Inherits System.ServiceModel.ClientBase(Of PosBeData.PosBeService)
-    Implements PosBeData.PosBeService
+    Inherits System.ServiceModel.ClientBase(Of PosBeService)
+    Implements PosBeService
     
     ''' <summary>
     ''' Each member of this client forwards one call to the service channel and returns the
@@ -10,7 +10,7 @@ Partial Public Class PosBeServiceClient
     ''' them. List reads like this one send the DataQuery untouched, and all filtering is done
     ''' by the service.
     ''' </summary>
-    Public Function GetV_PunchDatess(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_PunchDates() Implements PosBeData.PosBeService.GetV_PunchDatess
+    Public Function GetV_PunchDatess(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_PunchDates() Implements PosBeService.GetV_PunchDatess
         ' The first use of MyBase.Channel opens the channel if it is not open yet. If any call
         ' leaves the channel faulted, every later call on this same instance throws until the
         ' client is aborted and replaced. A failure in one method therefore stops all the
@@ -23,7 +23,7 @@ Partial Public Class PosBeServiceClient
     ''' and should handle both an empty array and Nothing, since the reply is passed back
     ''' without change.
     ''' </summary>
-    Public Function GetV_PunchDatesWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_PunchDates() Implements PosBeData.PosBeService.GetV_PunchDatesWithDetails
+    Public Function GetV_PunchDatesWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_PunchDates() Implements PosBeService.GetV_PunchDatesWithDetails
         Return MyBase.Channel.GetV_PunchDatesWithDetails(Id, ua)
     End Function
     
@@ -33,43 +33,43 @@ Partial Public Class PosBeServiceClient
     ''' objects. The objects passed in are never updated, and callers must continue with the
     ''' returned array.
     ''' </summary>
-    Public Function UpdateV_PunchDatess(ByVal dto() As PosCommon.dtoV_PunchDates, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_PunchDates() Implements PosBeData.PosBeService.UpdateV_PunchDatess
+    Public Function UpdateV_PunchDatess(ByVal dto() As PosCommon.dtoV_PunchDates, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_PunchDates() Implements PosBeService.UpdateV_PunchDatess
         Return MyBase.Channel.UpdateV_PunchDatess(dto, ua)
     End Function
     
-    Public Function GetV_OptionValues(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_OptionValue() Implements PosBeData.PosBeService.GetV_OptionValues
+    Public Function GetV_OptionValues(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_OptionValue() Implements PosBeService.GetV_OptionValues
         Return MyBase.Channel.GetV_OptionValues(dq, ua)
     End Function
     
-    Public Function GetV_OptionValueWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_OptionValue() Implements PosBeData.PosBeService.GetV_OptionValueWithDetails
+    Public Function GetV_OptionValueWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_OptionValue() Implements PosBeService.GetV_OptionValueWithDetails
         Return MyBase.Channel.GetV_OptionValueWithDetails(Id, ua)
     End Function
     
-    Public Function UpdateV_OptionValues(ByVal dto() As PosCommon.dtoV_OptionValue, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_OptionValue() Implements PosBeData.PosBeService.UpdateV_OptionValues
+    Public Function UpdateV_OptionValues(ByVal dto() As PosCommon.dtoV_OptionValue, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_OptionValue() Implements PosBeService.UpdateV_OptionValues
         Return MyBase.Channel.UpdateV_OptionValues(dto, ua)
     End Function
     
-    Public Function GetManagerSessions(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoManagerSession() Implements PosBeData.PosBeService.GetManagerSessions
+    Public Function GetManagerSessions(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoManagerSession() Implements PosBeService.GetManagerSessions
         Return MyBase.Channel.GetManagerSessions(dq, ua)
     End Function
     
-    Public Function GetManagerSessionWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoManagerSession() Implements PosBeData.PosBeService.GetManagerSessionWithDetails
+    Public Function GetManagerSessionWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoManagerSession() Implements PosBeService.GetManagerSessionWithDetails
         Return MyBase.Channel.GetManagerSessionWithDetails(Id, ua)
     End Function
     
-    Public Function UpdateManagerSessions(ByVal dto() As PosCommon.dtoManagerSession, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoManagerSession() Implements PosBeData.PosBeService.UpdateManagerSessions
+    Public Function UpdateManagerSessions(ByVal dto() As PosCommon.dtoManagerSession, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoManagerSession() Implements PosBeService.UpdateManagerSessions
         Return MyBase.Channel.UpdateManagerSessions(dto, ua)
     End Function
     
-    Public Function GetV_User_Contacts(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_User_Contact() Implements PosBeData.PosBeService.GetV_User_Contacts
+    Public Function GetV_User_Contacts(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_User_Contact() Implements PosBeService.GetV_User_Contacts
         Return MyBase.Channel.GetV_User_Contacts(dq, ua)
     End Function
     
-    Public Function GetV_User_ContactWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_User_Contact() Implements PosBeData.PosBeService.GetV_User_ContactWithDetails
+    Public Function GetV_User_ContactWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_User_Contact() Implements PosBeService.GetV_User_ContactWithDetails
         Return MyBase.Channel.GetV_User_ContactWithDetails(Id, ua)
     End Function
     
-    Public Function UpdateV_User_Contacts(ByVal dto() As PosCommon.dtoV_User_Contact, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_User_Contact() Implements PosBeData.PosBeService.UpdateV_User_Contacts
+    Public Function UpdateV_User_Contacts(ByVal dto() As PosCommon.dtoV_User_Contact, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_User_Contact() Implements PosBeService.UpdateV_User_Contacts
         Return MyBase.Channel.UpdateV_User_Contacts(dto, ua)
     End Function
     
@@ -78,39 +78,39 @@ Partial Public Class PosBeServiceClient
     ''' its casing and spelling. Renaming it here alone will not compile, because Channel is
     ''' typed as PosBeService.
     ''' </summary>
-    Public Function GetrefCustomUserDropdown13s(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtorefCustomUserDropdown13() Implements PosBeData.PosBeService.GetrefCustomUserDropdown13s
+    Public Function GetrefCustomUserDropdown13s(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtorefCustomUserDropdown13() Implements PosBeService.GetrefCustomUserDropdown13s
         Return MyBase.Channel.GetrefCustomUserDropdown13s(dq, ua)
     End Function
     
-    Public Function GetrefCustomUserDropdown13WithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtorefCustomUserDropdown13() Implements PosBeData.PosBeService.GetrefCustomUserDropdown13WithDetails
+    Public Function GetrefCustomUserDropdown13WithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtorefCustomUserDropdown13() Implements PosBeService.GetrefCustomUserDropdown13WithDetails
         Return MyBase.Channel.GetrefCustomUserDropdown13WithDetails(Id, ua)
     End Function
     
-    Public Function UpdaterefCustomUserDropdown13s(ByVal dto() As PosCommon.dtorefCustomUserDropdown13, ByVal ua As PosCommon.UserAuth) As PosCommon.dtorefCustomUserDropdown13() Implements PosBeData.PosBeService.UpdaterefCustomUserDropdown13s
+    Public Function UpdaterefCustomUserDropdown13s(ByVal dto() As PosCommon.dtorefCustomUserDropdown13, ByVal ua As PosCommon.UserAuth) As PosCommon.dtorefCustomUserDropdown13() Implements PosBeService.UpdaterefCustomUserDropdown13s
         Return MyBase.Channel.UpdaterefCustomUserDropdown13s(dto, ua)
     End Function
     
-    Public Function GetrefCustomUserDropdown14s(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtorefCustomUserDropdown14() Implements PosBeData.PosBeService.GetrefCustomUserDropdown14s
+    Public Function GetrefCustomUserDropdown14s(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtorefCustomUserDropdown14() Implements PosBeService.GetrefCustomUserDropdown14s
         Return MyBase.Channel.GetrefCustomUserDropdown14s(dq, ua)
     End Function
     
-    Public Function GetrefCustomUserDropdown14WithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtorefCustomUserDropdown14() Implements PosBeData.PosBeService.GetrefCustomUserDropdown14WithDetails
+    Public Function GetrefCustomUserDropdown14WithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtorefCustomUserDropdown14() Implements PosBeService.GetrefCustomUserDropdown14WithDetails
         Return MyBase.Channel.GetrefCustomUserDropdown14WithDetails(Id, ua)
     End Function
     
-    Public Function UpdaterefCustomUserDropdown14s(ByVal dto() As PosCommon.dtorefCustomUserDropdown14, ByVal ua As PosCommon.UserAuth) As PosCommon.dtorefCustomUserDropdown14() Implements PosBeData.PosBeService.UpdaterefCustomUserDropdown14s
+    Public Function UpdaterefCustomUserDropdown14s(ByVal dto() As PosCommon.dtorefCustomUserDropdown14, ByVal ua As PosCommon.UserAuth) As PosCommon.dtorefCustomUserDropdown14() Implements PosBeService.UpdaterefCustomUserDropdown14s
         Return MyBase.Channel.UpdaterefCustomUserDropdown14s(dto, ua)
     End Function
     
-    Public Function GetrefCustomUserDropdown17s(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtorefCustomUserDropdown17() Implements PosBeData.PosBeService.GetrefCustomUserDropdown17s
+    Public Function GetrefCustomUserDropdown17s(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtorefCustomUserDropdown17() Implements PosBeService.GetrefCustomUserDropdown17s
         Return MyBase.Channel.GetrefCustomUserDropdown17s(dq, ua)
     End Function
     
-    Public Function GetrefCustomUserDropdown17WithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtorefCustomUserDropdown17() Implements PosBeData.PosBeService.GetrefCustomUserDropdown17WithDetails
+    Public Function GetrefCustomUserDropdown17WithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtorefCustomUserDropdown17() Implements PosBeService.GetrefCustomUserDropdown17WithDetails
         Return MyBase.Channel.GetrefCustomUserDropdown17WithDetails(Id, ua)
     End Function
     
-    Public Function UpdaterefCustomUserDropdown17s(ByVal dto() As PosCommon.dtorefCustomUserDropdown17, ByVal ua As PosCommon.UserAuth) As PosCommon.dtorefCustomUserDropdown17() Implements PosBeData.PosBeService.UpdaterefCustomUserDropdown17s
+    Public Function UpdaterefCustomUserDropdown17s(ByVal dto() As PosCommon.dtorefCustomUserDropdown17, ByVal ua As PosCommon.UserAuth) As PosCommon.dtorefCustomUserDropdown17() Implements PosBeService.UpdaterefCustomUserDropdown17s
         Return MyBase.Channel.UpdaterefCustomUserDropdown17s(dto, ua)
     End Function
     
@@ -119,51 +119,51 @@ Partial Public Class PosBeServiceClient
     ''' lower-case r. Both must keep matching the contract, so leave the casing as it is unless
     ''' the contract changes too.
     ''' </summary>
-    Public Function GetRefCustomUserDropdown27s(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoRefCustomUserDropdown27() Implements PosBeData.PosBeService.GetRefCustomUserDropdown27s
+    Public Function GetRefCustomUserDropdown27s(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoRefCustomUserDropdown27() Implements PosBeService.GetRefCustomUserDropdown27s
         Return MyBase.Channel.GetRefCustomUserDropdown27s(dq, ua)
     End Function
     
-    Public Function GetRefCustomUserDropdown27WithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoRefCustomUserDropdown27() Implements PosBeData.PosBeService.GetRefCustomUserDropdown27WithDetails
+    Public Function GetRefCustomUserDropdown27WithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoRefCustomUserDropdown27() Implements PosBeService.GetRefCustomUserDropdown27WithDetails
         Return MyBase.Channel.GetRefCustomUserDropdown27WithDetails(Id, ua)
     End Function
     
-    Public Function UpdateRefCustomUserDropdown27s(ByVal dto() As PosCommon.dtoRefCustomUserDropdown27, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoRefCustomUserDropdown27() Implements PosBeData.PosBeService.UpdateRefCustomUserDropdown27s
+    Public Function UpdateRefCustomUserDropdown27s(ByVal dto() As PosCommon.dtoRefCustomUserDropdown27, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoRefCustomUserDropdown27() Implements PosBeService.UpdateRefCustomUserDropdown27s
         Return MyBase.Channel.UpdateRefCustomUserDropdown27s(dto, ua)
     End Function
     
-    Public Function GetrefCustomUserDropdown28s(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtorefCustomUserDropdown28() Implements PosBeData.PosBeService.GetrefCustomUserDropdown28s
+    Public Function GetrefCustomUserDropdown28s(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtorefCustomUserDropdown28() Implements PosBeService.GetrefCustomUserDropdown28s
         Return MyBase.Channel.GetrefCustomUserDropdown28s(dq, ua)
     End Function
     
-    Public Function GetrefCustomUserDropdown28WithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtorefCustomUserDropdown28() Implements PosBeData.PosBeService.GetrefCustomUserDropdown28WithDetails
+    Public Function GetrefCustomUserDropdown28WithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtorefCustomUserDropdown28() Implements PosBeService.GetrefCustomUserDropdown28WithDetails
         Return MyBase.Channel.GetrefCustomUserDropdown28WithDetails(Id, ua)
     End Function
     
-    Public Function UpdaterefCustomUserDropdown28s(ByVal dto() As PosCommon.dtorefCustomUserDropdown28, ByVal ua As PosCommon.UserAuth) As PosCommon.dtorefCustomUserDropdown28() Implements PosBeData.PosBeService.UpdaterefCustomUserDropdown28s
+    Public Function UpdaterefCustomUserDropdown28s(ByVal dto() As PosCommon.dtorefCustomUserDropdown28, ByVal ua As PosCommon.UserAuth) As PosCommon.dtorefCustomUserDropdown28() Implements PosBeService.UpdaterefCustomUserDropdown28s
         Return MyBase.Channel.UpdaterefCustomUserDropdown28s(dto, ua)
     End Function
     
-    Public Function GetRefPunchs(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoRefPunch() Implements PosBeData.PosBeService.GetRefPunchs
+    Public Function GetRefPunchs(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoRefPunch() Implements PosBeService.GetRefPunchs
         Return MyBase.Channel.GetRefPunchs(dq, ua)
     End Function
     
-    Public Function GetRefPunchWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoRefPunch() Implements PosBeData.PosBeService.GetRefPunchWithDetails
+    Public Function GetRefPunchWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoRefPunch() Implements PosBeService.GetRefPunchWithDetails
         Return MyBase.Channel.GetRefPunchWithDetails(Id, ua)
     End Function
     
-    Public Function UpdateRefPunchs(ByVal dto() As PosCommon.dtoRefPunch, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoRefPunch() Implements PosBeData.PosBeService.UpdateRefPunchs
+    Public Function UpdateRefPunchs(ByVal dto() As PosCommon.dtoRefPunch, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoRefPunch() Implements PosBeService.UpdateRefPunchs
         Return MyBase.Channel.UpdateRefPunchs(dto, ua)
     End Function
     
-    Public Function GetV_CustomLabelNames(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_CustomLabelName() Implements PosBeData.PosBeService.GetV_CustomLabelNames
+    Public Function GetV_CustomLabelNames(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_CustomLabelName() Implements PosBeService.GetV_CustomLabelNames
         Return MyBase.Channel.GetV_CustomLabelNames(dq, ua)
     End Function
     
-    Public Function GetV_WarehouseChangeWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_WarehouseChange() Implements PosBeData.PosBeService.GetV_WarehouseChangeWithDetails
+    Public Function GetV_WarehouseChangeWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_WarehouseChange() Implements PosBeService.GetV_WarehouseChangeWithDetails
         Return MyBase.Channel.GetV_WarehouseChangeWithDetails(Id, ua)
     End Function
     
-    Public Function UpdateV_WarehouseChanges(ByVal dto() As PosCommon.dtoV_WarehouseChange, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_WarehouseChange() Implements PosBeData.PosBeService.UpdateV_WarehouseChanges
+    Public Function UpdateV_WarehouseChanges(ByVal dto() As PosCommon.dtoV_WarehouseChange, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_WarehouseChange() Implements PosBeService.UpdateV_WarehouseChanges
         Return MyBase.Channel.UpdateV_WarehouseChanges(dto, ua)
     End Function
     
@@ -172,23 +172,23 @@ Partial Public Class PosBeServiceClient
     ''' all five periods takes five calls, and sales recorded between those calls can make the
     ''' figures reflect slightly different moments.
     ''' </summary>
-    Public Function GetThisWeekInvenSales(ByVal WarehouseID As Integer, ByVal ItemID As Integer, ByVal ua As PosCommon.UserAuth) As Integer Implements PosBeData.PosBeService.GetThisWeekInvenSales
+    Public Function GetThisWeekInvenSales(ByVal WarehouseID As Integer, ByVal ItemID As Integer, ByVal ua As PosCommon.UserAuth) As Integer Implements PosBeService.GetThisWeekInvenSales
         Return MyBase.Channel.GetThisWeekInvenSales(WarehouseID, ItemID, ua)
     End Function
     
-    Public Function GetLastWeekInvenSales(ByVal WarehouseID As Integer, ByVal ItemID As Integer, ByVal ua As PosCommon.UserAuth) As Integer Implements PosBeData.PosBeService.GetLastWeekInvenSales
+    Public Function GetLastWeekInvenSales(ByVal WarehouseID As Integer, ByVal ItemID As Integer, ByVal ua As PosCommon.UserAuth) As Integer Implements PosBeService.GetLastWeekInvenSales
         Return MyBase.Channel.GetLastWeekInvenSales(WarehouseID, ItemID, ua)
     End Function
     
-    Public Function GetTwoWeeksAgoWeekInvenSales(ByVal WarehouseID As Integer, ByVal ItemID As Integer, ByVal ua As PosCommon.UserAuth) As Integer Implements PosBeData.PosBeService.GetTwoWeeksAgoWeekInvenSales
+    Public Function GetTwoWeeksAgoWeekInvenSales(ByVal WarehouseID As Integer, ByVal ItemID As Integer, ByVal ua As PosCommon.UserAuth) As Integer Implements PosBeService.GetTwoWeeksAgoWeekInvenSales
         Return MyBase.Channel.GetTwoWeeksAgoWeekInvenSales(WarehouseID, ItemID, ua)
     End Function
     
-    Public Function GetLastMonthInvenSales(ByVal WarehouseID As Integer, ByVal ItemID As Integer, ByVal ua As PosCommon.UserAuth) As Integer Implements PosBeData.PosBeService.GetLastMonthInvenSales
+    Public Function GetLastMonthInvenSales(ByVal WarehouseID As Integer, ByVal ItemID As Integer, ByVal ua As PosCommon.UserAuth) As Integer Implements PosBeService.GetLastMonthInvenSales
         Return MyBase.Channel.GetLastMonthInvenSales(WarehouseID, ItemID, ua)
     End Function
     
-    Public Function GetLastYearMonthInvenSales(ByVal WarehouseID As Integer, ByVal ItemID As Integer, ByVal ua As PosCommon.UserAuth) As Integer Implements PosBeData.PosBeService.GetLastYearMonthInvenSales
+    Public Function GetLastYearMonthInvenSales(ByVal WarehouseID As Integer, ByVal ItemID As Integer, ByVal ua As PosCommon.UserAuth) As Integer Implements PosBeService.GetLastYearMonthInvenSales
         Return MyBase.Channel.GetLastYearMonthInvenSales(WarehouseID, ItemID, ua)
     End Function
     
@@ -198,7 +198,7 @@ Partial Public Class PosBeServiceClient
     ''' counts, so it can carry a fraction. Round it explicitly if a whole-unit quantity is
     ''' needed.
     ''' </summary>
-    Public Function GetSuggestedOrderQty(ByVal WarehouseID As Integer, ByVal ItemID As Integer, ByVal DaysToShip As Integer, ByVal DaysToNextorder As Integer, ByVal ua As PosCommon.UserAuth) As Decimal Implements PosBeData.PosBeService.GetSuggestedOrderQty
+    Public Function GetSuggestedOrderQty(ByVal WarehouseID As Integer, ByVal ItemID As Integer, ByVal DaysToShip As Integer, ByVal DaysToNextorder As Integer, ByVal ua As PosCommon.UserAuth) As Decimal Implements PosBeService.GetSuggestedOrderQty
         Return MyBase.Channel.GetSuggestedOrderQty(WarehouseID, ItemID, DaysToShip, DaysToNextorder, ua)
     End Function
     
@@ -206,19 +206,19 @@ Partial Public Class PosBeServiceClient
     ''' This returns no value. The caller cannot see which locations were set without reading
     ''' the invoice's records again afterwards.
     ''' </summary>
-    Public Sub InvoiceAutoSetLocations(ByVal InvoiceId As Integer, ByVal ua As PosCommon.UserAuth) Implements PosBeData.PosBeService.InvoiceAutoSetLocations
+    Public Sub InvoiceAutoSetLocations(ByVal InvoiceId As Integer, ByVal ua As PosCommon.UserAuth) Implements PosBeService.InvoiceAutoSetLocations
         MyBase.Channel.InvoiceAutoSetLocations(InvoiceId, ua)
     End Sub
     
-    Public Function GetV_InventoryLocationAmounts(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_InventoryLocationAmount() Implements PosBeData.PosBeService.GetV_InventoryLocationAmounts
+    Public Function GetV_InventoryLocationAmounts(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_InventoryLocationAmount() Implements PosBeService.GetV_InventoryLocationAmounts
         Return MyBase.Channel.GetV_InventoryLocationAmounts(dq, ua)
     End Function
     
-    Public Function GetV_InventoryLocationAmountWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_InventoryLocationAmount() Implements PosBeData.PosBeService.GetV_InventoryLocationAmountWithDetails
+    Public Function GetV_InventoryLocationAmountWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_InventoryLocationAmount() Implements PosBeService.GetV_InventoryLocationAmountWithDetails
         Return MyBase.Channel.GetV_InventoryLocationAmountWithDetails(Id, ua)
     End Function
     
-    Public Function UpdateV_InventoryLocationAmounts(ByVal dto() As PosCommon.dtoV_InventoryLocationAmount, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_InventoryLocationAmount() Implements PosBeData.PosBeService.UpdateV_InventoryLocationAmounts
+    Public Function UpdateV_InventoryLocationAmounts(ByVal dto() As PosCommon.dtoV_InventoryLocationAmount, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_InventoryLocationAmount() Implements PosBeService.UpdateV_InventoryLocationAmounts
         Return MyBase.Channel.UpdateV_InventoryLocationAmounts(dto, ua)
     End Function
     
@@ -228,7 +228,7 @@ Partial Public Class PosBeServiceClient
     ''' ids. Qty and TotalCost are passed as they are, with no check that they are positive or
     ''' consistent with each other.
     ''' </summary>
-    Public Function ReceiveUnprocessedInventory(ByVal VendorID As Integer, ByVal Qty As Decimal, ByVal TotalCost As Decimal, ByVal MfgID As Integer, ByVal CategoryID As Integer, ByVal LocationID As Integer, ByVal WarehouseID As Integer, ByVal ua As PosCommon.UserAuth) As Integer Implements PosBeData.PosBeService.ReceiveUnprocessedInventory
+    Public Function ReceiveUnprocessedInventory(ByVal VendorID As Integer, ByVal Qty As Decimal, ByVal TotalCost As Decimal, ByVal MfgID As Integer, ByVal CategoryID As Integer, ByVal LocationID As Integer, ByVal WarehouseID As Integer, ByVal ua As PosCommon.UserAuth) As Integer Implements PosBeService.ReceiveUnprocessedInventory
         Return MyBase.Channel.ReceiveUnprocessedInventory(VendorID, Qty, TotalCost, MfgID, CategoryID, LocationID, WarehouseID, ua)
     End Function
     
@@ -237,15 +237,15 @@ Partial Public Class PosBeServiceClient
     ''' NoOfUnprocessedBoxes is Decimal, so a fractional box count passes through unchecked.
     ''' SessionId is sent as given, including Nothing or an empty string.
     ''' </summary>
-    Public Function TransferUnprocessedToProcessedInventory(ByVal LocationId As Integer, ByVal LotId As Integer, ByVal NoOfUnprocessedBoxes As Decimal, ByVal SessionId As String, ByVal ua As PosCommon.UserAuth) As Integer Implements PosBeData.PosBeService.TransferUnprocessedToProcessedInventory
+    Public Function TransferUnprocessedToProcessedInventory(ByVal LocationId As Integer, ByVal LotId As Integer, ByVal NoOfUnprocessedBoxes As Decimal, ByVal SessionId As String, ByVal ua As PosCommon.UserAuth) As Integer Implements PosBeService.TransferUnprocessedToProcessedInventory
         Return MyBase.Channel.TransferUnprocessedToProcessedInventory(LocationId, LotId, NoOfUnprocessedBoxes, SessionId, ua)
     End Function
     
-    Public Function GetV_WarehouseLocations(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_WarehouseLocation() Implements PosBeData.PosBeService.GetV_WarehouseLocations
+    Public Function GetV_WarehouseLocations(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_WarehouseLocation() Implements PosBeService.GetV_WarehouseLocations
         Return MyBase.Channel.GetV_WarehouseLocations(dq, ua)
     End Function
     
-    Public Function GetV_WarehouseLocationWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_WarehouseLocation() Implements PosBeData.PosBeService.GetV_WarehouseLocationWithDetails
+    Public Function GetV_WarehouseLocationWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_WarehouseLocation() Implements PosBeService.GetV_WarehouseLocationWithDetails
         Return MyBase.Channel.GetV_WarehouseLocationWithDetails(Id, ua)
     End Function
     
@@ -254,31 +254,31 @@ Partial Public Class PosBeServiceClient
     ''' caller gets none of the returned objects back, even for elements the service may already
     ''' have handled.
     ''' </summary>
-    Public Function UpdateV_WarehouseLocations(ByVal dto() As PosCommon.dtoV_WarehouseLocation, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_WarehouseLocation() Implements PosBeData.PosBeService.UpdateV_WarehouseLocations
+    Public Function UpdateV_WarehouseLocations(ByVal dto() As PosCommon.dtoV_WarehouseLocation, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_WarehouseLocation() Implements PosBeService.UpdateV_WarehouseLocations
         Return MyBase.Channel.UpdateV_WarehouseLocations(dto, ua)
     End Function
     
-    Public Function GetV_RefLocBins(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_RefLocBin() Implements PosBeData.PosBeService.GetV_RefLocBins
+    Public Function GetV_RefLocBins(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_RefLocBin() Implements PosBeService.GetV_RefLocBins
         Return MyBase.Channel.GetV_RefLocBins(dq, ua)
     End Function
     
-    Public Function GetV_RefLocBinWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_RefLocBin() Implements PosBeData.PosBeService.GetV_RefLocBinWithDetails
+    Public Function GetV_RefLocBinWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_RefLocBin() Implements PosBeService.GetV_RefLocBinWithDetails
         Return MyBase.Channel.GetV_RefLocBinWithDetails(Id, ua)
     End Function
     
-    Public Function UpdateV_RefLocBins(ByVal dto() As PosCommon.dtoV_RefLocBin, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_RefLocBin() Implements PosBeData.PosBeService.UpdateV_RefLocBins
+    Public Function UpdateV_RefLocBins(ByVal dto() As PosCommon.dtoV_RefLocBin, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_RefLocBin() Implements PosBeService.UpdateV_RefLocBins
         Return MyBase.Channel.UpdateV_RefLocBins(dto, ua)
     End Function
     
-    Public Function GetRefWarehouseLocTypes(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoRefWarehouseLocType() Implements PosBeData.PosBeService.GetRefWarehouseLocTypes
+    Public Function GetRefWarehouseLocTypes(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoRefWarehouseLocType() Implements PosBeService.GetRefWarehouseLocTypes
         Return MyBase.Channel.GetRefWarehouseLocTypes(dq, ua)
     End Function
     
-    Public Function GetRefWarehouseLocTypeWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoRefWarehouseLocType() Implements PosBeData.PosBeService.GetRefWarehouseLocTypeWithDetails
+    Public Function GetRefWarehouseLocTypeWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoRefWarehouseLocType() Implements PosBeService.GetRefWarehouseLocTypeWithDetails
         Return MyBase.Channel.GetRefWarehouseLocTypeWithDetails(Id, ua)
     End Function
     
-    Public Function UpdateRefWarehouseLocTypes(ByVal dto() As PosCommon.dtoRefWarehouseLocType, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoRefWarehouseLocType() Implements PosBeData.PosBeService.UpdateRefWarehouseLocTypes
+    Public Function UpdateRefWarehouseLocTypes(ByVal dto() As PosCommon.dtoRefWarehouseLocType, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoRefWarehouseLocType() Implements PosBeService.UpdateRefWarehouseLocTypes
         Return MyBase.Channel.UpdateRefWarehouseLocTypes(dto, ua)
     End Function
     
@@ -287,7 +287,7 @@ Partial Public Class PosBeServiceClient
     ''' The caller's array is never refreshed, so read the data again if values set by the
     ''' service are needed.
     ''' </summary>
-    Public Sub UpdatePurchaseTool(ByVal dto() As PosCommon.dtoV_ItemLocator, ByVal ua As PosCommon.UserAuth) Implements PosBeData.PosBeService.UpdatePurchaseTool
+    Public Sub UpdatePurchaseTool(ByVal dto() As PosCommon.dtoV_ItemLocator, ByVal ua As PosCommon.UserAuth) Implements PosBeService.UpdatePurchaseTool
         MyBase.Channel.UpdatePurchaseTool(dto, ua)
     End Sub
     
@@ -296,51 +296,51 @@ Partial Public Class PosBeServiceClient
     ''' than the binding's maximum received message size, the call fails with an exception
     ''' rather than returning a shorter array. Narrow the query when many rows may match.
     ''' </summary>
-    Public Function GetV_InventoryItemsByLocations(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_InventoryItemsByLocation() Implements PosBeData.PosBeService.GetV_InventoryItemsByLocations
+    Public Function GetV_InventoryItemsByLocations(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_InventoryItemsByLocation() Implements PosBeService.GetV_InventoryItemsByLocations
         Return MyBase.Channel.GetV_InventoryItemsByLocations(dq, ua)
     End Function
     
-    Public Function GetV_InventoryItemsByLocationWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_InventoryItemsByLocation() Implements PosBeData.PosBeService.GetV_InventoryItemsByLocationWithDetails
+    Public Function GetV_InventoryItemsByLocationWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_InventoryItemsByLocation() Implements PosBeService.GetV_InventoryItemsByLocationWithDetails
         Return MyBase.Channel.GetV_InventoryItemsByLocationWithDetails(Id, ua)
     End Function
     
-    Public Function UpdateV_InventoryItemsByLocations(ByVal dto() As PosCommon.dtoV_InventoryItemsByLocation, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_InventoryItemsByLocation() Implements PosBeData.PosBeService.UpdateV_InventoryItemsByLocations
+    Public Function UpdateV_InventoryItemsByLocations(ByVal dto() As PosCommon.dtoV_InventoryItemsByLocation, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_InventoryItemsByLocation() Implements PosBeService.UpdateV_InventoryItemsByLocations
         Return MyBase.Channel.UpdateV_InventoryItemsByLocations(dto, ua)
     End Function
     
-    Public Function GetCustGroups(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoCustGroup() Implements PosBeData.PosBeService.GetCustGroups
+    Public Function GetCustGroups(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoCustGroup() Implements PosBeService.GetCustGroups
         Return MyBase.Channel.GetCustGroups(dq, ua)
     End Function
     
-    Public Function GetCustGroupWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoCustGroup() Implements PosBeData.PosBeService.GetCustGroupWithDetails
+    Public Function GetCustGroupWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoCustGroup() Implements PosBeService.GetCustGroupWithDetails
         Return MyBase.Channel.GetCustGroupWithDetails(Id, ua)
     End Function
     
-    Public Function UpdateCustGroups(ByVal dto() As PosCommon.dtoCustGroup, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoCustGroup() Implements PosBeData.PosBeService.UpdateCustGroups
+    Public Function UpdateCustGroups(ByVal dto() As PosCommon.dtoCustGroup, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoCustGroup() Implements PosBeService.UpdateCustGroups
         Return MyBase.Channel.UpdateCustGroups(dto, ua)
     End Function
     
-    Public Function GetRefCustGroups(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoRefCustGroup() Implements PosBeData.PosBeService.GetRefCustGroups
+    Public Function GetRefCustGroups(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoRefCustGroup() Implements PosBeService.GetRefCustGroups
         Return MyBase.Channel.GetRefCustGroups(dq, ua)
     End Function
     
-    Public Function GetRefCustGroupWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoRefCustGroup() Implements PosBeData.PosBeService.GetRefCustGroupWithDetails
+    Public Function GetRefCustGroupWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoRefCustGroup() Implements PosBeService.GetRefCustGroupWithDetails
         Return MyBase.Channel.GetRefCustGroupWithDetails(Id, ua)
     End Function
     
-    Public Function UpdateRefCustGroups(ByVal dto() As PosCommon.dtoRefCustGroup, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoRefCustGroup() Implements PosBeData.PosBeService.UpdateRefCustGroups
+    Public Function UpdateRefCustGroups(ByVal dto() As PosCommon.dtoRefCustGroup, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoRefCustGroup() Implements PosBeService.UpdateRefCustGroups
         Return MyBase.Channel.UpdateRefCustGroups(dto, ua)
     End Function
     
-    Public Function GetV_Warehouse_Inventorys(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_Warehouse_Inventory() Implements PosBeData.PosBeService.GetV_Warehouse_Inventorys
+    Public Function GetV_Warehouse_Inventorys(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_Warehouse_Inventory() Implements PosBeService.GetV_Warehouse_Inventorys
         Return MyBase.Channel.GetV_Warehouse_Inventorys(dq, ua)
     End Function
     
-    Public Function GetV_Warehouse_InventoryWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_Warehouse_Inventory() Implements PosBeData.PosBeService.GetV_Warehouse_InventoryWithDetails
+    Public Function GetV_Warehouse_InventoryWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_Warehouse_Inventory() Implements PosBeService.GetV_Warehouse_InventoryWithDetails
         Return MyBase.Channel.GetV_Warehouse_InventoryWithDetails(Id, ua)
     End Function
     
-    Public Function UpdateV_Warehouse_Inventorys(ByVal dto() As PosCommon.dtoV_Warehouse_Inventory, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_Warehouse_Inventory() Implements PosBeData.PosBeService.UpdateV_Warehouse_Inventorys
+    Public Function UpdateV_Warehouse_Inventorys(ByVal dto() As PosCommon.dtoV_Warehouse_Inventory, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_Warehouse_Inventory() Implements PosBeService.UpdateV_Warehouse_Inventorys
         Return MyBase.Channel.UpdateV_Warehouse_Inventorys(dto, ua)
     End Function
     
@@ -348,7 +348,7 @@ Partial Public Class PosBeServiceClient
     ''' As with the invoice version, no value comes back. The outcome can only be seen by
     ''' reading the transfer's records again.
     ''' </summary>
-    Public Sub TransferAutoSetLocations(ByVal TransferId As Integer, ByVal ua As PosCommon.UserAuth) Implements PosBeData.PosBeService.TransferAutoSetLocations
+    Public Sub TransferAutoSetLocations(ByVal TransferId As Integer, ByVal ua As PosCommon.UserAuth) Implements PosBeService.TransferAutoSetLocations
         MyBase.Channel.TransferAutoSetLocations(TransferId, ua)
     End Sub
     
@@ -357,11 +357,11 @@ Partial Public Class PosBeServiceClient
     ''' client, with a list read, a read by Id and an array update. The update result has to
     ''' replace the caller's copies.
     ''' </summary>
-    Public Function GetTabletPurchaseOrders(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletPurchaseOrder() Implements PosBeData.PosBeService.GetTabletPurchaseOrders
+    Public Function GetTabletPurchaseOrders(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletPurchaseOrder() Implements PosBeService.GetTabletPurchaseOrders
         Return MyBase.Channel.GetTabletPurchaseOrders(dq, ua)
     End Function
     
-    Public Function GetTabletPurchaseOrderWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletPurchaseOrder() Implements PosBeData.PosBeService.GetTabletPurchaseOrderWithDetails
+    Public Function GetTabletPurchaseOrderWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletPurchaseOrder() Implements PosBeService.GetTabletPurchaseOrderWithDetails
         Return MyBase.Channel.GetTabletPurchaseOrderWithDetails(Id, ua)
     End Function
     
@@ -370,151 +370,151 @@ Partial Public Class PosBeServiceClient
     ''' both. If the second call fails after the first succeeds, the two sets can be left out of
     ''' step on the service side unless the caller compensates.
     ''' </summary>
-    Public Function UpdateTabletPurchaseOrders(ByVal dto() As PosCommon.dtoTabletPurchaseOrder, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletPurchaseOrder() Implements PosBeData.PosBeService.UpdateTabletPurchaseOrders
+    Public Function UpdateTabletPurchaseOrders(ByVal dto() As PosCommon.dtoTabletPurchaseOrder, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletPurchaseOrder() Implements PosBeService.UpdateTabletPurchaseOrders
         Return MyBase.Channel.UpdateTabletPurchaseOrders(dto, ua)
     End Function
     
-    Public Function GetTabletPurchaseOrderDtls(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletPurchaseOrderDtl() Implements PosBeData.PosBeService.GetTabletPurchaseOrderDtls
+    Public Function GetTabletPurchaseOrderDtls(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletPurchaseOrderDtl() Implements PosBeService.GetTabletPurchaseOrderDtls
         Return MyBase.Channel.GetTabletPurchaseOrderDtls(dq, ua)
     End Function
     
-    Public Function GetTabletPurchaseOrderDtlWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletPurchaseOrderDtl() Implements PosBeData.PosBeService.GetTabletPurchaseOrderDtlWithDetails
+    Public Function GetTabletPurchaseOrderDtlWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletPurchaseOrderDtl() Implements PosBeService.GetTabletPurchaseOrderDtlWithDetails
         Return MyBase.Channel.GetTabletPurchaseOrderDtlWithDetails(Id, ua)
     End Function
     
-    Public Function UpdateTabletPurchaseOrderDtls(ByVal dto() As PosCommon.dtoTabletPurchaseOrderDtl, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletPurchaseOrderDtl() Implements PosBeData.PosBeService.UpdateTabletPurchaseOrderDtls
+    Public Function UpdateTabletPurchaseOrderDtls(ByVal dto() As PosCommon.dtoTabletPurchaseOrderDtl, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletPurchaseOrderDtl() Implements PosBeService.UpdateTabletPurchaseOrderDtls
         Return MyBase.Channel.UpdateTabletPurchaseOrderDtls(dto, ua)
     End Function
     
-    Public Function GetTabletPrices(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletPrice() Implements PosBeData.PosBeService.GetTabletPrices
+    Public Function GetTabletPrices(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletPrice() Implements PosBeService.GetTabletPrices
         Return MyBase.Channel.GetTabletPrices(dq, ua)
     End Function
     
-    Public Function GetTabletPriceWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletPrice() Implements PosBeData.PosBeService.GetTabletPriceWithDetails
+    Public Function GetTabletPriceWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletPrice() Implements PosBeService.GetTabletPriceWithDetails
         Return MyBase.Channel.GetTabletPriceWithDetails(Id, ua)
     End Function
     
-    Public Function UpdateTabletPrices(ByVal dto() As PosCommon.dtoTabletPrice, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletPrice() Implements PosBeData.PosBeService.UpdateTabletPrices
+    Public Function UpdateTabletPrices(ByVal dto() As PosCommon.dtoTabletPrice, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletPrice() Implements PosBeService.UpdateTabletPrices
         Return MyBase.Channel.UpdateTabletPrices(dto, ua)
     End Function
     
-    Public Function GetTabletUPCs(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletUPC() Implements PosBeData.PosBeService.GetTabletUPCs
+    Public Function GetTabletUPCs(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletUPC() Implements PosBeService.GetTabletUPCs
         Return MyBase.Channel.GetTabletUPCs(dq, ua)
     End Function
     
-    Public Function GetTabletUPCWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletUPC() Implements PosBeData.PosBeService.GetTabletUPCWithDetails
+    Public Function GetTabletUPCWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletUPC() Implements PosBeService.GetTabletUPCWithDetails
         Return MyBase.Channel.GetTabletUPCWithDetails(Id, ua)
     End Function
     
-    Public Function UpdateTabletUPCs(ByVal dto() As PosCommon.dtoTabletUPC, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletUPC() Implements PosBeData.PosBeService.UpdateTabletUPCs
+    Public Function UpdateTabletUPCs(ByVal dto() As PosCommon.dtoTabletUPC, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletUPC() Implements PosBeService.UpdateTabletUPCs
         Return MyBase.Channel.UpdateTabletUPCs(dto, ua)
     End Function
     
-    Public Function GetTabletItems(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletItem() Implements PosBeData.PosBeService.GetTabletItems
+    Public Function GetTabletItems(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletItem() Implements PosBeService.GetTabletItems
         Return MyBase.Channel.GetTabletItems(dq, ua)
     End Function
     
-    Public Function GetTabletItemWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletItem() Implements PosBeData.PosBeService.GetTabletItemWithDetails
+    Public Function GetTabletItemWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletItem() Implements PosBeService.GetTabletItemWithDetails
         Return MyBase.Channel.GetTabletItemWithDetails(Id, ua)
     End Function
     
-    Public Function UpdateTabletItems(ByVal dto() As PosCommon.dtoTabletItem, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletItem() Implements PosBeData.PosBeService.UpdateTabletItems
+    Public Function UpdateTabletItems(ByVal dto() As PosCommon.dtoTabletItem, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletItem() Implements PosBeService.UpdateTabletItems
         Return MyBase.Channel.UpdateTabletItems(dto, ua)
     End Function
     
-    Public Function GetTabletVendorPartNos(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletVendorPartNo() Implements PosBeData.PosBeService.GetTabletVendorPartNos
+    Public Function GetTabletVendorPartNos(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletVendorPartNo() Implements PosBeService.GetTabletVendorPartNos
         Return MyBase.Channel.GetTabletVendorPartNos(dq, ua)
     End Function
     
-    Public Function GetTabletVendorPartNoWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletVendorPartNo() Implements PosBeData.PosBeService.GetTabletVendorPartNoWithDetails
+    Public Function GetTabletVendorPartNoWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletVendorPartNo() Implements PosBeService.GetTabletVendorPartNoWithDetails
         Return MyBase.Channel.GetTabletVendorPartNoWithDetails(Id, ua)
     End Function
     
-    Public Function UpdateTabletVendorPartNos(ByVal dto() As PosCommon.dtoTabletVendorPartNo, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletVendorPartNo() Implements PosBeData.PosBeService.UpdateTabletVendorPartNos
+    Public Function UpdateTabletVendorPartNos(ByVal dto() As PosCommon.dtoTabletVendorPartNo, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletVendorPartNo() Implements PosBeService.UpdateTabletVendorPartNos
         Return MyBase.Channel.UpdateTabletVendorPartNos(dto, ua)
     End Function
     
-    Public Function GetTabletVendorss(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletVendors() Implements PosBeData.PosBeService.GetTabletVendorss
+    Public Function GetTabletVendorss(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletVendors() Implements PosBeService.GetTabletVendorss
         Return MyBase.Channel.GetTabletVendorss(dq, ua)
     End Function
     
-    Public Function GetTabletVendorsWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletVendors() Implements PosBeData.PosBeService.GetTabletVendorsWithDetails
+    Public Function GetTabletVendorsWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletVendors() Implements PosBeService.GetTabletVendorsWithDetails
         Return MyBase.Channel.GetTabletVendorsWithDetails(Id, ua)
     End Function
     
-    Public Function UpdateTabletVendorss(ByVal dto() As PosCommon.dtoTabletVendors, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletVendors() Implements PosBeData.PosBeService.UpdateTabletVendorss
+    Public Function UpdateTabletVendorss(ByVal dto() As PosCommon.dtoTabletVendors, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletVendors() Implements PosBeService.UpdateTabletVendorss
         Return MyBase.Channel.UpdateTabletVendorss(dto, ua)
     End Function
     
-    Public Function GetTabletAddresss(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletAddress() Implements PosBeData.PosBeService.GetTabletAddresss
+    Public Function GetTabletAddresss(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletAddress() Implements PosBeService.GetTabletAddresss
         Return MyBase.Channel.GetTabletAddresss(dq, ua)
     End Function
     
-    Public Function GetTabletAddressWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletAddress() Implements PosBeData.PosBeService.GetTabletAddressWithDetails
+    Public Function GetTabletAddressWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletAddress() Implements PosBeService.GetTabletAddressWithDetails
         Return MyBase.Channel.GetTabletAddressWithDetails(Id, ua)
     End Function
     
-    Public Function UpdateTabletAddresss(ByVal dto() As PosCommon.dtoTabletAddress, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletAddress() Implements PosBeData.PosBeService.UpdateTabletAddresss
+    Public Function UpdateTabletAddresss(ByVal dto() As PosCommon.dtoTabletAddress, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletAddress() Implements PosBeService.UpdateTabletAddresss
         Return MyBase.Channel.UpdateTabletAddresss(dto, ua)
     End Function
     
-    Public Function GetTabletWarehouses(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletWarehouse() Implements PosBeData.PosBeService.GetTabletWarehouses
+    Public Function GetTabletWarehouses(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletWarehouse() Implements PosBeService.GetTabletWarehouses
         Return MyBase.Channel.GetTabletWarehouses(dq, ua)
     End Function
     
-    Public Function GetTabletWarehouseWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletWarehouse() Implements PosBeData.PosBeService.GetTabletWarehouseWithDetails
+    Public Function GetTabletWarehouseWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletWarehouse() Implements PosBeService.GetTabletWarehouseWithDetails
         Return MyBase.Channel.GetTabletWarehouseWithDetails(Id, ua)
     End Function
     
-    Public Function UpdateTabletWarehouses(ByVal dto() As PosCommon.dtoTabletWarehouse, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletWarehouse() Implements PosBeData.PosBeService.UpdateTabletWarehouses
+    Public Function UpdateTabletWarehouses(ByVal dto() As PosCommon.dtoTabletWarehouse, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletWarehouse() Implements PosBeService.UpdateTabletWarehouses
         Return MyBase.Channel.UpdateTabletWarehouses(dto, ua)
     End Function
     
-    Public Function GetRefNutritionFactss(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoRefNutritionFacts() Implements PosBeData.PosBeService.GetRefNutritionFactss
+    Public Function GetRefNutritionFactss(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoRefNutritionFacts() Implements PosBeService.GetRefNutritionFactss
         Return MyBase.Channel.GetRefNutritionFactss(dq, ua)
     End Function
     
-    Public Function GetRefNutritionFactsWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoRefNutritionFacts() Implements PosBeData.PosBeService.GetRefNutritionFactsWithDetails
+    Public Function GetRefNutritionFactsWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoRefNutritionFacts() Implements PosBeService.GetRefNutritionFactsWithDetails
         Return MyBase.Channel.GetRefNutritionFactsWithDetails(Id, ua)
     End Function
     
-    Public Function UpdateRefNutritionFactss(ByVal dto() As PosCommon.dtoRefNutritionFacts, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoRefNutritionFacts() Implements PosBeData.PosBeService.UpdateRefNutritionFactss
+    Public Function UpdateRefNutritionFactss(ByVal dto() As PosCommon.dtoRefNutritionFacts, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoRefNutritionFacts() Implements PosBeService.UpdateRefNutritionFactss
         Return MyBase.Channel.UpdateRefNutritionFactss(dto, ua)
     End Function
     
-    Public Function GetV_NutritionFacts(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_NutritionFact() Implements PosBeData.PosBeService.GetV_NutritionFacts
+    Public Function GetV_NutritionFacts(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_NutritionFact() Implements PosBeService.GetV_NutritionFacts
         Return MyBase.Channel.GetV_NutritionFacts(dq, ua)
     End Function
     
-    Public Function GetV_NutritionFactWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_NutritionFact() Implements PosBeData.PosBeService.GetV_NutritionFactWithDetails
+    Public Function GetV_NutritionFactWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_NutritionFact() Implements PosBeService.GetV_NutritionFactWithDetails
         Return MyBase.Channel.GetV_NutritionFactWithDetails(Id, ua)
     End Function
     
-    Public Function UpdateV_NutritionFacts(ByVal dto() As PosCommon.dtoV_NutritionFact, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_NutritionFact() Implements PosBeData.PosBeService.UpdateV_NutritionFacts
+    Public Function UpdateV_NutritionFacts(ByVal dto() As PosCommon.dtoV_NutritionFact, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_NutritionFact() Implements PosBeService.UpdateV_NutritionFacts
         Return MyBase.Channel.UpdateV_NutritionFacts(dto, ua)
     End Function
     
-    Public Function GetV_TabletItemTotals(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_TabletItemTotal() Implements PosBeData.PosBeService.GetV_TabletItemTotals
+    Public Function GetV_TabletItemTotals(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_TabletItemTotal() Implements PosBeService.GetV_TabletItemTotals
         Return MyBase.Channel.GetV_TabletItemTotals(dq, ua)
     End Function
     
-    Public Function GetV_TabletItemTotalWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_TabletItemTotal() Implements PosBeData.PosBeService.GetV_TabletItemTotalWithDetails
+    Public Function GetV_TabletItemTotalWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_TabletItemTotal() Implements PosBeService.GetV_TabletItemTotalWithDetails
         Return MyBase.Channel.GetV_TabletItemTotalWithDetails(Id, ua)
     End Function
     
-    Public Function UpdateV_TabletItemTotals(ByVal dto() As PosCommon.dtoV_TabletItemTotal, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_TabletItemTotal() Implements PosBeData.PosBeService.UpdateV_TabletItemTotals
+    Public Function UpdateV_TabletItemTotals(ByVal dto() As PosCommon.dtoV_TabletItemTotal, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_TabletItemTotal() Implements PosBeService.UpdateV_TabletItemTotals
         Return MyBase.Channel.UpdateV_TabletItemTotals(dto, ua)
     End Function
     
-    Public Function GetVendorCatalogNutritionFacts(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoVendorCatalogNutritionFact() Implements PosBeData.PosBeService.GetVendorCatalogNutritionFacts
+    Public Function GetVendorCatalogNutritionFacts(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoVendorCatalogNutritionFact() Implements PosBeService.GetVendorCatalogNutritionFacts
         Return MyBase.Channel.GetVendorCatalogNutritionFacts(dq, ua)
     End Function
     
-    Public Function GetVendorCatalogNutritionFactWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoVendorCatalogNutritionFact() Implements PosBeData.PosBeService.GetVendorCatalogNutritionFactWithDetails
+    Public Function GetVendorCatalogNutritionFactWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoVendorCatalogNutritionFact() Implements PosBeService.GetVendorCatalogNutritionFactWithDetails
         Return MyBase.Channel.GetVendorCatalogNutritionFactWithDetails(Id, ua)
     End Function
     
-    Public Function UpdateVendorCatalogNutritionFacts(ByVal dto() As PosCommon.dtoVendorCatalogNutritionFact, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoVendorCatalogNutritionFact() Implements PosBeData.PosBeService.UpdateVendorCatalogNutritionFacts
+    Public Function UpdateVendorCatalogNutritionFacts(ByVal dto() As PosCommon.dtoVendorCatalogNutritionFact, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoVendorCatalogNutritionFact() Implements PosBeService.UpdateVendorCatalogNutritionFacts
         Return MyBase.Channel.UpdateVendorCatalogNutritionFacts(dto, ua)
     End Function
     
@@ -523,11 +523,11 @@ Partial Public Class PosBeServiceClient
     ''' carried whole in one reply, selecting many rows makes the message-size limit easy to
     ''' reach.
     ''' </summary>
-    Public Function GetItemImages(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoItemImage() Implements PosBeData.PosBeService.GetItemImages
+    Public Function GetItemImages(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoItemImage() Implements PosBeService.GetItemImages
         Return MyBase.Channel.GetItemImages(dq, ua)
     End Function
     
-    Public Function GetItemImageWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoItemImage() Implements PosBeData.PosBeService.GetItemImageWithDetails
+    Public Function GetItemImageWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoItemImage() Implements PosBeService.GetItemImageWithDetails
         Return MyBase.Channel.GetItemImageWithDetails(Id, ua)
     End Function
     
@@ -535,31 +535,31 @@ Partial Public Class PosBeServiceClient
     ''' The whole record array goes out in one message and comes back in another, so large
     ''' arrays count against the size limits in both directions.
     ''' </summary>
-    Public Function UpdateItemImages(ByVal dto() As PosCommon.dtoItemImage, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoItemImage() Implements PosBeData.PosBeService.UpdateItemImages
+    Public Function UpdateItemImages(ByVal dto() As PosCommon.dtoItemImage, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoItemImage() Implements PosBeService.UpdateItemImages
         Return MyBase.Channel.UpdateItemImages(dto, ua)
     End Function
     
-    Public Function GetV_PickListGetItems(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_PickListGetItem() Implements PosBeData.PosBeService.GetV_PickListGetItems
+    Public Function GetV_PickListGetItems(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_PickListGetItem() Implements PosBeService.GetV_PickListGetItems
         Return MyBase.Channel.GetV_PickListGetItems(dq, ua)
     End Function
     
-    Public Function GetV_PickListGetItemWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_PickListGetItem() Implements PosBeData.PosBeService.GetV_PickListGetItemWithDetails
+    Public Function GetV_PickListGetItemWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_PickListGetItem() Implements PosBeService.GetV_PickListGetItemWithDetails
         Return MyBase.Channel.GetV_PickListGetItemWithDetails(Id, ua)
     End Function
     
-    Public Function UpdateV_PickListGetItems(ByVal dto() As PosCommon.dtoV_PickListGetItem, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_PickListGetItem() Implements PosBeData.PosBeService.UpdateV_PickListGetItems
+    Public Function UpdateV_PickListGetItems(ByVal dto() As PosCommon.dtoV_PickListGetItem, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_PickListGetItem() Implements PosBeService.UpdateV_PickListGetItems
         Return MyBase.Channel.UpdateV_PickListGetItems(dto, ua)
     End Function
     
-    Public Function GetTabletInventoryCountDtls(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletInventoryCountDtl() Implements PosBeData.PosBeService.GetTabletInventoryCountDtls
+    Public Function GetTabletInventoryCountDtls(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletInventoryCountDtl() Implements PosBeService.GetTabletInventoryCountDtls
         Return MyBase.Channel.GetTabletInventoryCountDtls(dq, ua)
     End Function
     
-    Public Function GetTabletInventoryCountDtlWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletInventoryCountDtl() Implements PosBeData.PosBeService.GetTabletInventoryCountDtlWithDetails
+    Public Function GetTabletInventoryCountDtlWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletInventoryCountDtl() Implements PosBeService.GetTabletInventoryCountDtlWithDetails
         Return MyBase.Channel.GetTabletInventoryCountDtlWithDetails(Id, ua)
     End Function
     
-    Public Function UpdateTabletInventoryCountDtls(ByVal dto() As PosCommon.dtoTabletInventoryCountDtl, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletInventoryCountDtl() Implements PosBeData.PosBeService.UpdateTabletInventoryCountDtls
+    Public Function UpdateTabletInventoryCountDtls(ByVal dto() As PosCommon.dtoTabletInventoryCountDtl, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoTabletInventoryCountDtl() Implements PosBeService.UpdateTabletInventoryCountDtls
         Return MyBase.Channel.UpdateTabletInventoryCountDtls(dto, ua)
     End Function
     
@@ -567,55 +567,55 @@ Partial Public Class PosBeServiceClient
     ''' The accounting members are pass-throughs like the others. Any totals or balances in the
     ''' returned objects come from the service, and nothing here recomputes or checks them.
     ''' </summary>
-    Public Function UpdateV_AccountingTransfers(ByVal dto() As PosCommon.dtoV_AccountingTransfer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_AccountingTransfer() Implements PosBeData.PosBeService.UpdateV_AccountingTransfers
+    Public Function UpdateV_AccountingTransfers(ByVal dto() As PosCommon.dtoV_AccountingTransfer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_AccountingTransfer() Implements PosBeService.UpdateV_AccountingTransfers
         Return MyBase.Channel.UpdateV_AccountingTransfers(dto, ua)
     End Function
     
-    Public Function GetV_AccountingInventoryAdjusts(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_AccountingInventoryAdjust() Implements PosBeData.PosBeService.GetV_AccountingInventoryAdjusts
+    Public Function GetV_AccountingInventoryAdjusts(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_AccountingInventoryAdjust() Implements PosBeService.GetV_AccountingInventoryAdjusts
         Return MyBase.Channel.GetV_AccountingInventoryAdjusts(dq, ua)
     End Function
     
-    Public Function GetV_AccountingInventoryAdjustWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_AccountingInventoryAdjust() Implements PosBeData.PosBeService.GetV_AccountingInventoryAdjustWithDetails
+    Public Function GetV_AccountingInventoryAdjustWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_AccountingInventoryAdjust() Implements PosBeService.GetV_AccountingInventoryAdjustWithDetails
         Return MyBase.Channel.GetV_AccountingInventoryAdjustWithDetails(Id, ua)
     End Function
     
-    Public Function UpdateV_AccountingInventoryAdjusts(ByVal dto() As PosCommon.dtoV_AccountingInventoryAdjust, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_AccountingInventoryAdjust() Implements PosBeData.PosBeService.UpdateV_AccountingInventoryAdjusts
+    Public Function UpdateV_AccountingInventoryAdjusts(ByVal dto() As PosCommon.dtoV_AccountingInventoryAdjust, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_AccountingInventoryAdjust() Implements PosBeService.UpdateV_AccountingInventoryAdjusts
         Return MyBase.Channel.UpdateV_AccountingInventoryAdjusts(dto, ua)
     End Function
     
-    Public Function GetV_AccountingInventoryCounts(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_AccountingInventoryCount() Implements PosBeData.PosBeService.GetV_AccountingInventoryCounts
+    Public Function GetV_AccountingInventoryCounts(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_AccountingInventoryCount() Implements PosBeService.GetV_AccountingInventoryCounts
         Return MyBase.Channel.GetV_AccountingInventoryCounts(dq, ua)
     End Function
     
-    Public Function GetV_AccountingInventoryCountWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_AccountingInventoryCount() Implements PosBeData.PosBeService.GetV_AccountingInventoryCountWithDetails
+    Public Function GetV_AccountingInventoryCountWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_AccountingInventoryCount() Implements PosBeService.GetV_AccountingInventoryCountWithDetails
         Return MyBase.Channel.GetV_AccountingInventoryCountWithDetails(Id, ua)
     End Function
     
-    Public Function UpdateV_AccountingInventoryCounts(ByVal dto() As PosCommon.dtoV_AccountingInventoryCount, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_AccountingInventoryCount() Implements PosBeData.PosBeService.UpdateV_AccountingInventoryCounts
+    Public Function UpdateV_AccountingInventoryCounts(ByVal dto() As PosCommon.dtoV_AccountingInventoryCount, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_AccountingInventoryCount() Implements PosBeService.UpdateV_AccountingInventoryCounts
         Return MyBase.Channel.UpdateV_AccountingInventoryCounts(dto, ua)
     End Function
     
-    Public Function GetV_AccountingHouseCharges(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_AccountingHouseCharge() Implements PosBeData.PosBeService.GetV_AccountingHouseCharges
+    Public Function GetV_AccountingHouseCharges(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_AccountingHouseCharge() Implements PosBeService.GetV_AccountingHouseCharges
         Return MyBase.Channel.GetV_AccountingHouseCharges(dq, ua)
     End Function
     
-    Public Function GetV_AccountingHouseChargeWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_AccountingHouseCharge() Implements PosBeData.PosBeService.GetV_AccountingHouseChargeWithDetails
+    Public Function GetV_AccountingHouseChargeWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_AccountingHouseCharge() Implements PosBeService.GetV_AccountingHouseChargeWithDetails
         Return MyBase.Channel.GetV_AccountingHouseChargeWithDetails(Id, ua)
     End Function
     
-    Public Function UpdateV_AccountingHouseCharges(ByVal dto() As PosCommon.dtoV_AccountingHouseCharge, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_AccountingHouseCharge() Implements PosBeData.PosBeService.UpdateV_AccountingHouseCharges
+    Public Function UpdateV_AccountingHouseCharges(ByVal dto() As PosCommon.dtoV_AccountingHouseCharge, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_AccountingHouseCharge() Implements PosBeService.UpdateV_AccountingHouseCharges
         Return MyBase.Channel.UpdateV_AccountingHouseCharges(dto, ua)
     End Function
     
-    Public Function GetV_AccountingHousePymts(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_AccountingHousePymt() Implements PosBeData.PosBeService.GetV_AccountingHousePymts
+    Public Function GetV_AccountingHousePymts(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_AccountingHousePymt() Implements PosBeService.GetV_AccountingHousePymts
         Return MyBase.Channel.GetV_AccountingHousePymts(dq, ua)
     End Function
     
-    Public Function GetV_AccountingHousePymtWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_AccountingHousePymt() Implements PosBeData.PosBeService.GetV_AccountingHousePymtWithDetails
+    Public Function GetV_AccountingHousePymtWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_AccountingHousePymt() Implements PosBeService.GetV_AccountingHousePymtWithDetails
         Return MyBase.Channel.GetV_AccountingHousePymtWithDetails(Id, ua)
     End Function
     
-    Public Function UpdateV_AccountingHousePymts(ByVal dto() As PosCommon.dtoV_AccountingHousePymt, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_AccountingHousePymt() Implements PosBeData.PosBeService.UpdateV_AccountingHousePymts
+    Public Function UpdateV_AccountingHousePymts(ByVal dto() As PosCommon.dtoV_AccountingHousePymt, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_AccountingHousePymt() Implements PosBeService.UpdateV_AccountingHousePymts
         Return MyBase.Channel.UpdateV_AccountingHousePymts(dto, ua)
     End Function
     
@@ -624,15 +624,15 @@ Partial Public Class PosBeServiceClient
     ''' it again after one of the accounting updates above is the only way to see the effect of
     ''' that update.
     ''' </summary>
-    Public Function GetV_AccountingRegBalSummarys(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_AccountingRegBalSummary() Implements PosBeData.PosBeService.GetV_AccountingRegBalSummarys
+    Public Function GetV_AccountingRegBalSummarys(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_AccountingRegBalSummary() Implements PosBeService.GetV_AccountingRegBalSummarys
         Return MyBase.Channel.GetV_AccountingRegBalSummarys(dq, ua)
     End Function
     
-    Public Function GetV_AccountingRegBalSummaryWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_AccountingRegBalSummary() Implements PosBeData.PosBeService.GetV_AccountingRegBalSummaryWithDetails
+    Public Function GetV_AccountingRegBalSummaryWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_AccountingRegBalSummary() Implements PosBeService.GetV_AccountingRegBalSummaryWithDetails
         Return MyBase.Channel.GetV_AccountingRegBalSummaryWithDetails(Id, ua)
     End Function
     
-    Public Function UpdateV_AccountingRegBalSummarys(ByVal dto() As PosCommon.dtoV_AccountingRegBalSummary, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_AccountingRegBalSummary() Implements PosBeData.PosBeService.UpdateV_AccountingRegBalSummarys
+    Public Function UpdateV_AccountingRegBalSummarys(ByVal dto() As PosCommon.dtoV_AccountingRegBalSummary, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_AccountingRegBalSummary() Implements PosBeService.UpdateV_AccountingRegBalSummarys
         Return MyBase.Channel.UpdateV_AccountingRegBalSummarys(dto, ua)
     End Function
     

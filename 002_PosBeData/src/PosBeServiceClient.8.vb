@@ -1,6 +1,6 @@
 Partial Public Class PosBeServiceClient
-    Inherits System.ServiceModel.ClientBase(Of PosBeData.PosBeService)
-    Implements PosBeData.PosBeService
+    Inherits System.ServiceModel.ClientBase(Of PosBeService)
+    Implements PosBeService
     ''' <summary>
     ''' Every member forwards its arguments unchanged to MyBase.Channel, which ClientBase creates
     ''' and opens on first use. No member adds a check, retry, cache or translation of its own. A

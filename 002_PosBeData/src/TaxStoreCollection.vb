@@ -72,7 +72,7 @@ Public Class TaxStoreCollection
 		' the list is emptied first, so each load replaces the contents rather than adding to
 		' them.
 		Me.ClearItems()
-		Dim svc As PosBeService.PosBeServiceClient = m_DataManager.DataService
+		Dim svc As PosBeServiceClient = m_DataManager.DataService
 
         Dim rspObjs() As PosCommon.dtoTaxStore
 		rspObjs = svc.GetTaxStores(Query.DataQuery, m_DataManager.UserAuth)
@@ -90,7 +90,7 @@ Public Class TaxStoreCollection
 		dtoList.AddRange(From s In Me Where (s.HasChanges Or s.IsInserted) Select s.GetDto)
 		dtoList.AddRange(From dBo In DeletedItems Select dBo.GetDto())
 		' send the updates to the server
-		Dim svc As PosBeService.PosBeServiceClient = m_DataManager.DataService
+		Dim svc As PosBeServiceClient = m_DataManager.DataService
 		Dim updDtos() As PosCommon.dtoTaxStore = svc.UpdateTaxStores(dtoList.ToArray, m_DataManager.UserAuth)
 		svc.Close()
 		MergeDtos(updDtos)

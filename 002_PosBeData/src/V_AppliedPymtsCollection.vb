@@ -74,7 +74,7 @@ Public Class V_AppliedPymtsCollection
     Public Sub LoadDataUsingQuery()
 		' clears the list before the call, so a reload never keeps earlier rows.
 		Me.ClearItems()
-		Dim svc As PosBeService.PosBeServiceClient = m_DataManager.DataService
+		Dim svc As PosBeServiceClient = m_DataManager.DataService
 
         Dim rspObjs() As PosCommon.dtoV_AppliedPymts
 		rspObjs = svc.GetV_AppliedPymtss(Query.DataQuery, m_DataManager.UserAuth)
@@ -91,7 +91,7 @@ Public Class V_AppliedPymtsCollection
 		' deleted rows are sent along with the changed and inserted ones in a single call.
 		dtoList.AddRange(From dBo In DeletedItems Select dBo.GetDto())
 		' send the updates to the server
-		Dim svc As PosBeService.PosBeServiceClient = m_DataManager.DataService
+		Dim svc As PosBeServiceClient = m_DataManager.DataService
 		Dim updDtos() As PosCommon.dtoV_AppliedPymts = svc.UpdateV_AppliedPymtss(dtoList.ToArray, m_DataManager.UserAuth)
 		svc.Close()
 		MergeDtos(updDtos)

@@ -75,7 +75,7 @@ Public Class V_HQPriceComparisonReportCollection
     Public Sub LoadDataUsingQuery()
 		' removes the current rows first, so the result holds only what this query returns.
 		Me.ClearItems()
-		Dim svc As PosBeService.PosBeServiceClient = m_DataManager.DataService
+		Dim svc As PosBeServiceClient = m_DataManager.DataService
 
         Dim rspObjs() As PosCommon.dtoV_HQPriceComparisonReport
 		rspObjs = svc.GetV_HQPriceComparisonReports(Query.DataQuery, m_DataManager.UserAuth)
@@ -92,7 +92,7 @@ Public Class V_HQPriceComparisonReportCollection
 		' both changed or inserted rows and deleted rows go to the service in this one call.
 		dtoList.AddRange(From dBo In DeletedItems Select dBo.GetDto())
 		' send the updates to the server
-		Dim svc As PosBeService.PosBeServiceClient = m_DataManager.DataService
+		Dim svc As PosBeServiceClient = m_DataManager.DataService
 		Dim updDtos() As PosCommon.dtoV_HQPriceComparisonReport = svc.UpdateV_HQPriceComparisonReports(dtoList.ToArray, m_DataManager.UserAuth)
 		svc.Close()
 		MergeDtos(updDtos)
