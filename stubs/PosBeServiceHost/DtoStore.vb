@@ -1,0 +1,275 @@
+' Stands in for the remote PosBeService server (the service behind PosBeData's PosBeServiceClient),
+' which is not part of these libraries: the storage behind it, an SQLite file holding only what
+' callers sent.
+
+''' <summary>
+''' Keeps DTOs in SQLite: one table per DTO type, named as the type and made on first use, with a
+''' column per public property of a simple type. Child arrays (dtoDept.Categories) are kept in their
+''' own type's table, joined to the parent by the parent's key column.
+''' </summary>
+Public Class DtoStore
+
+#Region "Fields"
+
+    Private m_ConnectionString As String
+    Private m_Tables As New HashSet(Of Type)
+
+#End Region
+
+    Public Sub New(ByVal databasePath As String)
+        m_ConnectionString = "Data Source=" & databasePath & ";Version=3"
+    End Sub
+
+#Region "Operations"
+
+    ''' <summary>
+    ''' The stored rows of dtoType that dq selects, in its OrderBy, as GalriVik's SqliteQueryGenerator
+    ''' writes the query.
+    ''' </summary>
+    Public Function [Select](ByVal dtoType As Type, ByVal dq As GalriVik.DataQuery) As Array
+        Using conn As SQLiteConnection = Open()
+            Return Read(conn, dtoType, dq)
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' The stored row whose key is id, its child arrays filled from their tables.
+    ''' </summary>
+    Public Function SelectWithDetails(ByVal dtoType As Type, ByVal id As Integer) As Array
+        Using conn As SQLiteConnection = Open()
+            Dim rows As Array = ReadByColumn(conn, dtoType, RequireKey(dtoType).Name, id)
+            For Each dto As Object In rows
+                FillChildren(conn, dto)
+            Next
+            Return rows
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Removes the IsDeleted ones, stores the others (an empty key takes the next one), with their
+    ''' child arrays, and returns the same DTOs with IsInserted and HasChanges cleared.
+    ''' </summary>
+    Public Function Save(ByVal dtoType As Type, ByVal dtos As Array) As Array
+        If dtos Is Nothing Then Return Array.CreateInstance(dtoType, 0)
+        Using conn As SQLiteConnection = Open()
+            Using tx As SQLiteTransaction = conn.BeginTransaction()
+                SaveRows(conn, dtoType, dtos)
+                tx.Commit()
+            End Using
+        End Using
+        Return dtos
+    End Function
+
+#End Region
+
+#Region "Reading"
+
+    Private Function Read(ByVal conn As SQLiteConnection, ByVal dtoType As Type, ByVal dq As GalriVik.DataQuery) As Array
+        EnsureTable(conn, dtoType)
+        If dq Is Nothing Then dq = New GalriVik.DataQuery()
+        dq.SelectStr = "Select * from " & dtoType.Name
+        Dim cmd As Common.DbCommand = New GalriVik.SqliteQueryGenerator().GetCommand(dq)
+        cmd.Connection = conn
+        Dim rows As New ArrayList()
+        Using reader As Common.DbDataReader = cmd.ExecuteReader()
+            While reader.Read()
+                Dim dto As Object = Activator.CreateInstance(dtoType)
+                For i As Integer = 0 To reader.FieldCount - 1
+                    Dim prop As PropertyInfo = dtoType.GetProperty(reader.GetName(i))
+                    If prop Is Nothing OrElse reader.IsDBNull(i) Then Continue For
+                    prop.SetValue(dto, ToPropertyValue(reader.GetValue(i), prop.PropertyType))
+                Next
+                rows.Add(dto)
+            End While
+        End Using
+        Return rows.ToArray(dtoType)
+    End Function
+
+    Private Function ReadByColumn(ByVal conn As SQLiteConnection, ByVal dtoType As Type, ByVal column As String, ByVal value As Object) As Array
+        Dim dq As New GalriVik.DataQuery()
+        dq.AddCriteria(column, value, GalriVik.DataqueryOps._Equals)
+        Dim key As PropertyInfo = KeyColumn(dtoType)
+        If key IsNot Nothing Then dq.OrderBy = key.Name
+        Return Read(conn, dtoType, dq)
+    End Function
+
+    ''' <summary>
+    ''' Each child array whose type holds the parent's key column gets the rows of that key, and
+    ''' their own children in turn.
+    ''' </summary>
+    Private Sub FillChildren(ByVal conn As SQLiteConnection, ByVal dto As Object)
+        Dim key As PropertyInfo = KeyColumn(dto.GetType())
+        If key Is Nothing OrElse key.GetValue(dto) Is Nothing Then Return
+        For Each child As PropertyInfo In ChildArrays(dto.GetType())
+            Dim childType As Type = child.PropertyType.GetElementType()
+            If childType.GetProperty(key.Name) Is Nothing Then Continue For
+            Dim rows As Array = ReadByColumn(conn, childType, key.Name, key.GetValue(dto))
+            For Each row As Object In rows
+                FillChildren(conn, row)
+            Next
+            child.SetValue(dto, rows)
+        Next
+    End Sub
+
+#End Region
+
+#Region "Writing"
+
+    Private Sub SaveRows(ByVal conn As SQLiteConnection, ByVal dtoType As Type, ByVal dtos As Array)
+        EnsureTable(conn, dtoType)
+        Dim key As PropertyInfo = RequireKey(dtoType)
+        Dim cols As PropertyInfo() = Columns(dtoType)
+        Dim deleteSql As String = "delete from [" & dtoType.Name & "] where [" & key.Name & "] = @p0"
+        Dim insertSql As String = "insert into [" & dtoType.Name & "] (" & String.Join(", ", cols.Select(Function(c) "[" & c.Name & "]")) & _
+            ") values (" & String.Join(", ", cols.Select(Function(c, i) "@p" & i)) & ")"
+        For Each dto As Object In dtos
+            If dto Is Nothing Then Continue For
+            If GetFlag(dto, "IsDeleted") Then
+                Execute(conn, deleteSql, key.GetValue(dto))
+                Continue For
+            End If
+            If IsEmptyKey(key.GetValue(dto)) Then
+                Dim nextKey As Object = New SQLiteCommand("select coalesce(max([" & key.Name & "]), 0) + 1 from [" & dtoType.Name & "]", conn).ExecuteScalar()
+                key.SetValue(dto, ToPropertyValue(nextKey, key.PropertyType))
+            End If
+            SetFlag(dto, "IsInserted", False)
+            SetFlag(dto, "HasChanges", False)
+            Execute(conn, deleteSql, key.GetValue(dto))
+            Execute(conn, insertSql, cols.Select(Function(c) c.GetValue(dto)).ToArray())
+            For Each child As PropertyInfo In ChildArrays(dtoType)
+                Dim rows As Array = child.GetValue(dto)
+                If rows Is Nothing Then Continue For
+                Dim parentKey As PropertyInfo = child.PropertyType.GetElementType().GetProperty(key.Name)
+                For Each row As Object In rows
+                    If parentKey IsNot Nothing AndAlso row IsNot Nothing AndAlso IsEmptyKey(parentKey.GetValue(row)) Then
+                        parentKey.SetValue(row, ToPropertyValue(key.GetValue(dto), parentKey.PropertyType))
+                    End If
+                Next
+                SaveRows(conn, child.PropertyType.GetElementType(), rows)
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Runs sql with its values bound as @p0, @p1...
+    ''' </summary>
+    Private Shared Sub Execute(ByVal conn As SQLiteConnection, ByVal sql As String, ParamArray values As Object())
+        Using cmd As New SQLiteCommand(sql, conn)
+            For i As Integer = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, ToDbValue(values(i)))
+            Next
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+#End Region
+
+#Region "Shape of a DTO"
+
+    ''' <summary>
+    ''' The key column: the property named as the type (Dept_ID for dtoDept, underscores aside), else
+    ''' the first numeric property, in declaration order, whose name ends in ID.
+    ''' </summary>
+    Public Shared Function KeyColumn(ByVal dtoType As Type) As PropertyInfo
+        Dim name As String = dtoType.Name.Replace("_", "")
+        If name.StartsWith("dto", StringComparison.OrdinalIgnoreCase) Then name = name.Substring(3)
+        Dim numbers As PropertyInfo() = Columns(dtoType).Where(Function(p) ColumnType(p.PropertyType) = "NUMERIC" AndAlso Not IsBoolean(p.PropertyType)).ToArray()
+        Dim key As PropertyInfo = numbers.FirstOrDefault(Function(p) String.Equals(p.Name.Replace("_", ""), name & "ID", StringComparison.OrdinalIgnoreCase))
+        If key Is Nothing Then key = numbers.FirstOrDefault(Function(p) p.Name.EndsWith("ID", StringComparison.OrdinalIgnoreCase))
+        Return key
+    End Function
+
+    Private Shared Function RequireKey(ByVal dtoType As Type) As PropertyInfo
+        Dim key As PropertyInfo = KeyColumn(dtoType)
+        If key Is Nothing Then Throw New FaultException("The PosBeService stand-in finds no key column in " & dtoType.Name & ".")
+        Return key
+    End Function
+
+    ''' <summary>
+    ''' Public read/write properties of a simple type, in declaration order.
+    ''' </summary>
+    Private Shared Function Columns(ByVal dtoType As Type) As PropertyInfo()
+        Return (From p In dtoType.GetProperties() Where p.CanRead AndAlso p.CanWrite AndAlso p.GetIndexParameters().Length = 0 _
+                AndAlso ColumnType(p.PropertyType) IsNot Nothing Order By p.MetadataToken Select p).ToArray()
+    End Function
+
+    ''' <summary>
+    ''' Public read/write properties holding an array of DTOs.
+    ''' </summary>
+    Private Shared Function ChildArrays(ByVal dtoType As Type) As PropertyInfo()
+        Return (From p In dtoType.GetProperties() Where p.CanRead AndAlso p.CanWrite AndAlso p.PropertyType.IsArray _
+                AndAlso p.PropertyType.GetElementType().IsClass AndAlso ColumnType(p.PropertyType.GetElementType()) Is Nothing Select p).ToArray()
+    End Function
+
+    ''' <summary>
+    ''' The SQLite column type of a property type, Nothing when it is not a simple type.
+    ''' </summary>
+    Private Shared Function ColumnType(ByVal t As Type) As String
+        t = If(Nullable.GetUnderlyingType(t), t)
+        If t Is GetType(Guid) Then Return "TEXT"
+        If t.IsEnum Then Return "INTEGER"
+        Select Case Type.GetTypeCode(t)
+            Case TypeCode.String, TypeCode.Char
+                Return "TEXT"
+            Case TypeCode.DateTime
+                Return "DATETIME"
+            Case TypeCode.Double, TypeCode.Single
+                Return "REAL"
+            Case TypeCode.Boolean, TypeCode.Byte, TypeCode.SByte, TypeCode.Int16, TypeCode.UInt16, TypeCode.Int32, TypeCode.UInt32, TypeCode.Int64, TypeCode.UInt64, TypeCode.Decimal
+                Return "NUMERIC"
+        End Select
+        Return Nothing
+    End Function
+
+    Private Shared Function IsBoolean(ByVal t As Type) As Boolean
+        Return If(Nullable.GetUnderlyingType(t), t) Is GetType(Boolean)
+    End Function
+
+    Private Shared Function IsEmptyKey(ByVal value As Object) As Boolean
+        Return value Is Nothing OrElse Convert.ToDecimal(value) = 0
+    End Function
+
+    Private Shared Function GetFlag(ByVal dto As Object, ByVal name As String) As Boolean
+        Dim prop As PropertyInfo = dto.GetType().GetProperty(name)
+        Return prop IsNot Nothing AndAlso CBool(prop.GetValue(dto))
+    End Function
+
+    Private Shared Sub SetFlag(ByVal dto As Object, ByVal name As String, ByVal value As Boolean)
+        Dim prop As PropertyInfo = dto.GetType().GetProperty(name)
+        If prop IsNot Nothing Then prop.SetValue(dto, value)
+    End Sub
+
+#End Region
+
+#Region "Database"
+
+    Private Function Open() As SQLiteConnection
+        Dim conn As New SQLiteConnection(m_ConnectionString)
+        conn.Open()
+        Return conn
+    End Function
+
+    Private Sub EnsureTable(ByVal conn As SQLiteConnection, ByVal dtoType As Type)
+        If m_Tables.Contains(dtoType) Then Return
+        Dim cols As String = String.Join(", ", Columns(dtoType).Select(Function(c) "[" & c.Name & "] " & ColumnType(c.PropertyType)))
+        Execute(conn, "create table if not exists [" & dtoType.Name & "] (" & cols & ")")
+        m_Tables.Add(dtoType)
+    End Sub
+
+    Private Shared Function ToDbValue(ByVal value As Object) As Object
+        If value Is Nothing Then Return DBNull.Value
+        If TypeOf value Is Guid Then Return value.ToString()
+        If value.GetType().IsEnum Then Return Convert.ToInt64(value)
+        Return value
+    End Function
+
+    Private Shared Function ToPropertyValue(ByVal value As Object, ByVal t As Type) As Object
+        t = If(Nullable.GetUnderlyingType(t), t)
+        If t Is GetType(Guid) Then Return New Guid(value.ToString())
+        If t.IsEnum Then Return [Enum].ToObject(t, Convert.ToInt64(value))
+        Return Convert.ChangeType(value, t, Globalization.CultureInfo.InvariantCulture)
+    End Function
+
+#End Region
+
+End Class
