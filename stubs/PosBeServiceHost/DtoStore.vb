@@ -46,7 +46,7 @@ Public Class DtoStore
     End Function
 
     ''' <summary>
-    ''' Removes the IsDeleted ones, stores the others (an empty key takes the next one), with their
+    ''' Removes the IsDeleted ones, stores the others (an empty number key takes the next one), with their
     ''' child arrays, and returns the same DTOs with IsInserted and HasChanges cleared.
     ''' </summary>
     Public Function Save(ByVal dtoType As Type, ByVal dtos As Array) As Array
@@ -128,7 +128,7 @@ Public Class DtoStore
                 Execute(conn, deleteSql, key.GetValue(dto))
                 Continue For
             End If
-            If IsEmptyKey(key.GetValue(dto)) Then
+            If IsEmptyKey(key.GetValue(dto)) AndAlso IsNumber(key.PropertyType) Then
                 Dim nextKey As Object = New SQLiteCommand("select coalesce(max([" & key.Name & "]), 0) + 1 from [" & dtoType.Name & "]", conn).ExecuteScalar()
                 key.SetValue(dto, ToPropertyValue(nextKey, key.PropertyType))
             End If
@@ -167,15 +167,18 @@ Public Class DtoStore
 #Region "Shape of a DTO"
 
     ''' <summary>
-    ''' The key column: the property named as the type (Dept_ID for dtoDept, underscores aside), else
-    ''' the first numeric property, in declaration order, whose name ends in ID.
+    ''' The key column: the property named as the type with ID or CD after it (Dept_ID for dtoDept,
+    ''' Ref_Item_CD for dtoRefItem, underscores aside), else the first numeric property, in declaration
+    ''' order, whose name ends in ID, else the first whose name ends in _CD.
     ''' </summary>
     Public Shared Function KeyColumn(ByVal dtoType As Type) As PropertyInfo
         Dim name As String = dtoType.Name.Replace("_", "")
         If name.StartsWith("dto", StringComparison.OrdinalIgnoreCase) Then name = name.Substring(3)
-        Dim numbers As PropertyInfo() = Columns(dtoType).Where(Function(p) ColumnType(p.PropertyType) = "NUMERIC" AndAlso Not IsBoolean(p.PropertyType)).ToArray()
-        Dim key As PropertyInfo = numbers.FirstOrDefault(Function(p) String.Equals(p.Name.Replace("_", ""), name & "ID", StringComparison.OrdinalIgnoreCase))
-        If key Is Nothing Then key = numbers.FirstOrDefault(Function(p) p.Name.EndsWith("ID", StringComparison.OrdinalIgnoreCase))
+        Dim cols As PropertyInfo() = Columns(dtoType)
+        Dim key As PropertyInfo = cols.FirstOrDefault(Function(p) String.Equals(p.Name.Replace("_", ""), name & "ID", StringComparison.OrdinalIgnoreCase) _
+                                                          OrElse String.Equals(p.Name.Replace("_", ""), name & "CD", StringComparison.OrdinalIgnoreCase))
+        If key Is Nothing Then key = cols.FirstOrDefault(Function(p) IsNumber(p.PropertyType) AndAlso p.Name.EndsWith("ID", StringComparison.OrdinalIgnoreCase))
+        If key Is Nothing Then key = cols.FirstOrDefault(Function(p) p.Name.EndsWith("_CD", StringComparison.OrdinalIgnoreCase))
         Return key
     End Function
 
@@ -221,12 +224,16 @@ Public Class DtoStore
         Return Nothing
     End Function
 
-    Private Shared Function IsBoolean(ByVal t As Type) As Boolean
-        Return If(Nullable.GetUnderlyingType(t), t) Is GetType(Boolean)
+    Private Shared Function IsNumber(ByVal t As Type) As Boolean
+        Return ColumnType(t) = "NUMERIC" AndAlso If(Nullable.GetUnderlyingType(t), t) IsNot GetType(Boolean)
     End Function
 
+    ''' <summary>
+    ''' Nothing, a blank code or a zero number.
+    ''' </summary>
     Private Shared Function IsEmptyKey(ByVal value As Object) As Boolean
-        Return value Is Nothing OrElse Convert.ToDecimal(value) = 0
+        If value Is Nothing OrElse TypeOf value Is String Then Return String.IsNullOrEmpty(value)
+        Return Convert.ToDecimal(value) = 0
     End Function
 
     Private Shared Function GetFlag(ByVal dto As Object, ByVal name As String) As Boolean

@@ -101,9 +101,7 @@ Public Class PosBeServer
         If result Is Nothing Then
             Throw New FaultException("The PosBeService stand-in does not serve the operation " & op.Name & ".")
         End If
-        Dim reply As Message = Message.CreateMessage(request.Version, ReplyAction(op), New ResultWriter(OperationName(op), m_Namespace, rt, result))
-        reply.Headers.RelatesTo = request.Headers.MessageId
-        Return reply
+        Return Message.CreateMessage(request.Version, ReplyAction(op), New ResultWriter(OperationName(op), m_Namespace, rt, result))
     End Function
 
     ''' <summary>
