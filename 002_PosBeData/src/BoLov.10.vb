@@ -38,7 +38,7 @@ Partial Public Class BoLov
 			If UpdateSpecLov.Count > 0 Then
 				For Each g As RefDiscountLevel In UpdateSpecLov
 					Dim item = g
-					Dim row = (From s In SpecLov Where s.Ref_Discount_Level_CD = item.Ref_Discount_Level_CD Select s)
+					Dim row = (From s In SpecLov Where s.Ref_Discount_Level_ID = item.Ref_Discount_Level_ID Select s)
 					If (Not row Is Nothing) AndAlso (row.Count > 0) Then
 						Dim r = row(0)
 						Dim idx As Integer = 0
@@ -94,7 +94,7 @@ Partial Public Class BoLov
 #Region "Get ReportNames"
 
 	''' <summary>
-	''' Uses the same delta merge as discount levels, keyed by Report_Name_ID.
+	''' Uses the same delta merge as discount levels, keyed by Report_ID.
 	''' </summary>
 	Public Sub ReloadReportNames()
 
@@ -106,7 +106,7 @@ Partial Public Class BoLov
 			If UpdateSpecLov.Count > 0 Then
 				For Each g As ReportName In UpdateSpecLov
 					Dim item = g
-					Dim row = (From s In SpecLov Where s.Report_Name_ID = item.Report_Name_ID Select s)
+					Dim row = (From s In SpecLov Where s.Report_ID = item.Report_ID Select s)
 					If (Not row Is Nothing) AndAlso (row.Count > 0) Then
 						Dim r = row(0)
 						Dim idx As Integer = 0
@@ -382,7 +382,7 @@ Partial Public Class BoLov
 #Region "Get refCustomUserDropdown1s"
 
 	''' <summary>
-	''' Uses the same delta merge as discount levels, keyed by Custom_User_Dropdown1_ID.
+	''' Uses the same delta merge as discount levels, keyed by Ref_Custom_User_Dropdown_1_CD.
 	''' </summary>
 	Public Sub ReloadrefCustomUserDropdown1s()
 		If Not m_refCustomUserDropdown1s Is Nothing Then
@@ -393,7 +393,7 @@ Partial Public Class BoLov
 			If UpdateSpecLov.Count > 0 Then
 				For Each g As RefCustomUserDropdown1 In UpdateSpecLov
 					Dim item = g
-					Dim row = (From s In SpecLov Where s.Custom_User_Dropdown1_ID = item.Custom_User_Dropdown1_ID Select s)
+					Dim row = (From s In SpecLov Where s.Ref_Custom_User_Dropdown_1_CD = item.Ref_Custom_User_Dropdown_1_CD Select s)
 					If (Not row Is Nothing) AndAlso (row.Count > 0) Then
 						Dim r = row(0)
 						Dim idx As Integer = 0

@@ -465,7 +465,7 @@ Partial Public Class BoLov
     End SyncLock
   End Function
   ''' <summary>
-  ''' Same merge and pointer swap, keyed on Ref_Location_Type_CD.
+  ''' Same merge and pointer swap, keyed on Scale_Location_Type_CD.
   ''' </summary>
   Public Sub ReloadRefScaleLocationTypes()
     If m_RefScaleLocationTypes IsNot Nothing Then
@@ -481,7 +481,7 @@ Partial Public Class BoLov
           Dim foundItem As RefScaleLocationType = Nothing
           ' Lets look to see if we already have it
           Dim query = From s In cloneCollection _
-          Where s.Ref_Location_Type_CD = item.Ref_Location_Type_CD _
+          Where s.Scale_Location_Type_CD = item.Scale_Location_Type_CD _
           Select s
           If query IsNot Nothing AndAlso query.Count > 0 Then
             foundItem = query(0)

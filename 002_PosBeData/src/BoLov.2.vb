@@ -265,7 +265,7 @@ Partial Public Class BoLov
 
                     Dim delList As V_Mfg_Lov = Nothing
                     Dim existing As IEnumerable(Of V_Mfg_Lov) = (From s As V_Mfg_Lov In dbList _
-                                                            Where s.Mfg_ID = tempmfg.Mfg_ID Select s)
+                                                            Where s.Vendor_ID = tempmfg.Vendor_ID Select s)
                     If existing IsNot Nothing AndAlso existing.Count > 0 Then
 
                         delList = existing(0)
@@ -399,7 +399,7 @@ Partial Public Class BoLov
 
                     Dim delList As RefUnit = Nothing
                     Dim existing As IEnumerable(Of RefUnit) = (From s As RefUnit In dbList _
-                                                            Where s.Unit_CD = templglovUnittypes.Unit_CD Select s)
+                                                            Where s.Unit_ID = templglovUnittypes.Unit_ID Select s)
                     If existing IsNot Nothing AndAlso existing.Count > 0 Then
 
                         delList = existing(0)

@@ -31,11 +31,11 @@ Partial Public Class BoLov
                     ' below. The match must therefore be read before RemoveAt takes it out.
                     ' Copying the loop variable to oIRefC keeps the lambda from capturing the
                     ' iteration variable.
-                    Dim oSelectedItems = From s In oCustoms Where s.Cust_ID = oIRefC.Cust_ID Select s
+                    Dim oSelectedItems = From s In oCustoms Where s.Ref_Custom_ID = oIRefC.Ref_Custom_ID Select s
                     Dim oItem As RefCustom = Nothing
                     If oSelectedItems IsNot Nothing AndAlso oSelectedItems.Count > 0 Then
-                        ' Only the first cached record with this Cust_ID is replaced or dropped.
-                        ' Any later record with the same Cust_ID stays as it was.
+                        ' Only the first cached record with this Ref_Custom_ID is replaced or dropped.
+                        ' Any later record with the same Ref_Custom_ID stays as it was.
                         oItem = oSelectedItems(0)
                         Dim nIndex As Integer = 0
                         nIndex = oCustoms.IndexOf(oItem)
@@ -70,7 +70,7 @@ Partial Public Class BoLov
     End Sub
 
     ''' <summary>
-    ''' Same clone, merge and swap as ReloadCustoms, matched on Mfg_Type_Cd and guarded by
+    ''' Same clone, merge and swap as ReloadCustoms, matched on Mfg_Type_ID and guarded by
     ''' m_LockMfgTypes.
     ''' </summary>
     Public Sub ReloadRefMfgTypes()
@@ -86,7 +86,7 @@ Partial Public Class BoLov
 
                 For Each oRefMfgTyp As RefMfgType In oCol
                     Dim oIRefT As RefMfgType = oRefMfgTyp
-                    Dim oSelectedItems = From s In oMfgTypes Where s.Mfg_Type_Cd = oIRefT.Mfg_Type_Cd Select s
+                    Dim oSelectedItems = From s In oMfgTypes Where s.Mfg_Type_ID = oIRefT.Mfg_Type_ID Select s
                     Dim oItem As RefMfgType = Nothing
                     If oSelectedItems IsNot Nothing AndAlso oSelectedItems.Count > 0 Then
                         oItem = oSelectedItems(0)
@@ -117,7 +117,7 @@ Partial Public Class BoLov
     End Sub
 
     ''' <summary>
-    ''' Same clone, merge and swap as ReloadCustoms, matched on Nutr_No and guarded by
+    ''' Same clone, merge and swap as ReloadCustoms, matched on Ref_Nutrition_Facts_ID and guarded by
     ''' m_LockNutriFacts.
     ''' </summary>
     Public Sub ReloadRefNutritionFacts()
@@ -133,7 +133,7 @@ Partial Public Class BoLov
 
                 For Each oNutrifact As RefNutritionFacts In oCol
                     Dim oINutrifact As RefNutritionFacts = oNutrifact
-                    Dim oSelectedItems = From s In oNutritionFacts Where s.Nutr_No = oINutrifact.Nutr_No Select s
+                    Dim oSelectedItems = From s In oNutritionFacts Where s.Ref_Nutrition_Facts_ID = oINutrifact.Ref_Nutrition_Facts_ID Select s
 
                     Dim oItem As RefNutritionFacts = Nothing
                     If oSelectedItems IsNot Nothing AndAlso oSelectedItems.Count > 0 Then
@@ -167,7 +167,7 @@ Partial Public Class BoLov
     End Sub
 
     ''' <summary>
-    ''' Same clone, merge and swap as ReloadCustoms, matched on Item_Type_Cd and guarded by
+    ''' Same clone, merge and swap as ReloadCustoms, matched on Ref_Item_CD and guarded by
     ''' m_LockItemTypes.
     ''' </summary>
     Public Sub ReloadItemTypes()
@@ -183,7 +183,7 @@ Partial Public Class BoLov
 
                 For Each oITempType As RefItem In oCol
                     Dim oIItemType As RefItem = oITempType
-                    Dim oSelectedItems = From s In oItemTypes Where s.Item_Type_Cd = oIItemType.Item_Type_Cd Select s
+                    Dim oSelectedItems = From s In oItemTypes Where s.Ref_Item_CD = oIItemType.Ref_Item_CD Select s
                     Dim oItem As RefItem = Nothing
                     If oSelectedItems IsNot Nothing AndAlso oSelectedItems.Count > 0 Then
                         oItem = oSelectedItems(0)
@@ -212,7 +212,7 @@ Partial Public Class BoLov
     End Sub
 
     ''' <summary>
-    ''' Same clone, merge and swap as ReloadCustoms, matched on Cust_Grp_No and guarded by
+    ''' Same clone, merge and swap as ReloadCustoms, matched on Ref_Cust_Group_ID and guarded by
     ''' m_LockRefCustGroups.
     ''' </summary>
     Public Sub ReloadRefCustGroups()
@@ -228,7 +228,7 @@ Partial Public Class BoLov
 
                 For Each oCustGroup As RefCustGroup In oCol
                     Dim oIRefC As RefCustGroup = oCustGroup
-                    Dim oSelectedItems = From s In oRefCustGroups Where s.Cust_Grp_No = oIRefC.Cust_Grp_No Select s
+                    Dim oSelectedItems = From s In oRefCustGroups Where s.Ref_Cust_Group_ID = oIRefC.Ref_Cust_Group_ID Select s
 
                     Dim oItem As RefCustGroup = Nothing
                     If oSelectedItems IsNot Nothing AndAlso oSelectedItems.Count > 0 Then
@@ -258,7 +258,7 @@ Partial Public Class BoLov
     End Sub
 
     ''' <summary>
-    ''' Same clone, merge and swap as ReloadCustoms, matched on Scale_Dept_No and guarded by
+    ''' Same clone, merge and swap as ReloadCustoms, matched on Ref_Scale_Dept_ID and guarded by
     ''' m_LockRefScaleDept.
     ''' </summary>
     Public Sub ReloadRefScaleDepts()
@@ -274,7 +274,7 @@ Partial Public Class BoLov
 
                 For Each oScaleDept As RefScaleDept In oCol
                     Dim oIScaleDept As RefScaleDept = oScaleDept
-                    Dim oSelectedItems = From s In oRefScaleDepts Where s.Scale_Dept_No = oIScaleDept.Scale_Dept_No Select s
+                    Dim oSelectedItems = From s In oRefScaleDepts Where s.Ref_Scale_Dept_ID = oIScaleDept.Ref_Scale_Dept_ID Select s
 
                     Dim oItem As RefScaleDept = Nothing
                     If oSelectedItems IsNot Nothing AndAlso oSelectedItems.Count > 0 Then
@@ -355,7 +355,7 @@ Partial Public Class BoLov
     End Sub
 
     ''' <summary>
-    ''' Same clone, merge and swap as ReloadCustoms, matched on Zone_No and guarded by
+    ''' Same clone, merge and swap as ReloadCustoms, matched on Ref_Zone_ID and guarded by
     ''' m_LockRefZones.
     ''' </summary>
     Public Sub ReloadRefZones()
@@ -371,7 +371,7 @@ Partial Public Class BoLov
 
                 For Each oZone As RefZone In oCol
                     Dim oIZone As RefZone = oZone
-                    Dim oSelectedItems = From s In oRefZones Where s.Zone_No = oIZone.Zone_No Select s
+                    Dim oSelectedItems = From s In oRefZones Where s.Ref_Zone_ID = oIZone.Ref_Zone_ID Select s
 
                     Dim oItem As RefZone = Nothing
                     If oSelectedItems IsNot Nothing AndAlso oSelectedItems.Count > 0 Then
@@ -401,7 +401,7 @@ Partial Public Class BoLov
     End Sub
 
     ''' <summary>
-    ''' Same clone, merge and swap as ReloadCustoms, matched on UPC_Type and guarded by
+    ''' Same clone, merge and swap as ReloadCustoms, matched on Ref_UPC_CD and guarded by
     ''' m_LockRefUPCs.
     ''' </summary>
     Public Sub ReloadRefUPCs()
@@ -417,7 +417,7 @@ Partial Public Class BoLov
 
                 For Each oUPCs As RefUPC In oCol
                     Dim oIUPCs As RefUPC = oUPCs
-                    Dim oSelectedItems = From s In oRefUPCs Where s.UPC_Type = oIUPCs.UPC_Type Select s
+                    Dim oSelectedItems = From s In oRefUPCs Where s.Ref_UPC_CD = oIUPCs.Ref_UPC_CD Select s
 
                     Dim oItem As RefUPC = Nothing
                     If oSelectedItems IsNot Nothing AndAlso oSelectedItems.Count > 0 Then

@@ -27,10 +27,10 @@ Partial Public Class BoLov
                 For Each RefPrice As RefPrice In refPriceCollectionMods
                     Dim webCat = RefPrice
                     Dim webCatInDictionary As RefPrice = Nothing
-                    ' Only the first row with this Ref_Pricing_ID is replaced. A second cached row
+                    ' Only the first row with this Ref_Price_CD is replaced. A second cached row
                     ' with the same ID stays.
                     Dim webCatSearch = From s As RefPrice In refPriceCollectionNew
-                                      Where s.Ref_Pricing_ID = webCat.Ref_Pricing_ID
+                                      Where s.Ref_Price_CD = webCat.Ref_Price_CD
                                       Select s
                     If webCatSearch IsNot Nothing AndAlso webCatSearch.Count > 0 Then
                         webCatInDictionary = webCatSearch(0)
@@ -213,7 +213,7 @@ Partial Public Class BoLov
 #Region "OptionCategories"
 
     ''' <summary>
-    ''' Same merge as ReloadRefPrices, keyed on Item_Option_Cat_ID.
+    ''' Same merge as ReloadRefPrices, keyed on Options_Category_ID.
     ''' </summary>
     Public Sub ReloadOptionCategories()
         Dim optionCategoryNew As OptionsCategoryCollection
@@ -231,7 +231,7 @@ Partial Public Class BoLov
                     Dim o = OptionsCategory
                     Dim oInDictionary As OptionsCategory = Nothing
                     Dim oSearch = From s As OptionsCategory In optionCategoryNew
-                                      Where s.Item_Option_Cat_ID = o.Item_Option_Cat_ID
+                                      Where s.Options_Category_ID = o.Options_Category_ID
                                       Select s
                     If oSearch IsNot Nothing AndAlso oSearch.Count > 0 Then
                         oInDictionary = oSearch(0)
@@ -263,7 +263,7 @@ Partial Public Class BoLov
 #Region "OptionValue"
 
     ''' <summary>
-    ''' Same merge as ReloadRefPrices, keyed on Ref_Option_Value_ID.
+    ''' Same merge as ReloadRefPrices, keyed on Options_Value_ID.
     ''' </summary>
     Public Sub ReloadOptionValues()
         Dim optionValueNew As V_OptionValueCollection
@@ -281,7 +281,7 @@ Partial Public Class BoLov
                     Dim o = OptionValue
                     Dim oInDictionary As V_OptionValue = Nothing
                     Dim oSearch = From s As V_OptionValue In optionValueNew
-                                      Where s.Ref_Option_Value_ID = o.Ref_Option_Value_ID
+                                      Where s.Options_Value_ID = o.Options_Value_ID
                                       Select s
                     If oSearch IsNot Nothing AndAlso oSearch.Count > 0 Then
                         oInDictionary = oSearch(0)
@@ -313,7 +313,7 @@ Partial Public Class BoLov
 #Region "Invoice Statuses"
 
     ''' <summary>
-    ''' Same merge as ReloadRefPrices, keyed on Ref_Invoice_Sts_ID.
+    ''' Same merge as ReloadRefPrices, keyed on Ref_Invoice_Sts_CD.
     ''' </summary>
     Public Sub ReloadRefInvoiceStatuses()
         Dim refInvoiceStatusNew As RefInvoiceStsCollection
@@ -331,7 +331,7 @@ Partial Public Class BoLov
                     Dim r = RefInvoiceSts
                     Dim rInDictionary As RefInvoiceSts = Nothing
                     Dim rSearch = From s As RefInvoiceSts In refInvoiceStatusNew
-                                      Where s.Ref_Invoice_Sts_ID = r.Ref_Invoice_Sts_ID
+                                      Where s.Ref_Invoice_Sts_CD = r.Ref_Invoice_Sts_CD
                                       Select s
                     If rSearch IsNot Nothing AndAlso rSearch.Count > 0 Then
                         rInDictionary = rSearch(0)

@@ -80,7 +80,7 @@ Partial Public Class BoLov
     ''' </summary>
     Private Sub LoadMfgTypes()
         Dim qof As New RefMfgTypeCollection(Me.m_Datamanager)
-        qof.Query.DataQuery.OrderBy = RefMfgType.ColumnNames.Name_TX
+        qof.Query.DataQuery.OrderBy = "Name_TX"
         qof.LoadDataUsingQuery()
         m_MfgTypes = qof
     End Sub
@@ -121,7 +121,7 @@ Partial Public Class BoLov
     ''' </summary>
     Public Function GetLots() As V_LotCollection
         Dim rwc As New V_LotCollection(Me.m_DataManager)
-        rwc.Query.DataQuery.OrderBy = V_Lot.ColumnNames.Lot_Name_TX
+        rwc.Query.DataQuery.OrderBy = "Lot_Name_TX"
         rwc.Query.SetWhere_Activ_YN_Equals("Y")
         rwc.LoadDataUsingQuery()
 
@@ -136,7 +136,7 @@ Partial Public Class BoLov
     End Function
     Public Function GetLotsNoAll() As V_LotCollection
         Dim rwc As New V_LotCollection(Me.m_DataManager)
-        rwc.Query.DataQuery.OrderBy = V_Lot.ColumnNames.Lot_Name_TX
+        rwc.Query.DataQuery.OrderBy = "Lot_Name_TX"
         rwc.Query.SetWhere_Activ_YN_Equals("Y")
         rwc.LoadDataUsingQuery()
 
@@ -147,7 +147,7 @@ Partial Public Class BoLov
 
     Public Function GetCustomersNoAll() As V_CustomerCollection
         Dim rwc As New V_CustomerCollection(Me.m_DataManager)
-        rwc.Query.DataQuery.OrderBy = V_Customer.ColumnNames.FullName
+        rwc.Query.DataQuery.OrderBy = "FullName"
         rwc.Query.SetWhere_Activ_YN_Equals("Y")
         rwc.LoadDataUsingQuery()
         Return rwc
@@ -187,7 +187,7 @@ Partial Public Class BoLov
     ''' </summary>
     Public Function GetRefPOStatuses() As RefPOStsCollection
         Dim qof As New RefPOStsCollection(Me.m_DataManager)
-        qof.Query.DataQuery.OrderBy = RefPOSts.ColumnNames.Name_TX
+        qof.Query.DataQuery.OrderBy = "Name_TX"
         qof.Query.SetWhere_Activ_YN_Equals("Y")
         qof.LoadDataUsingQuery()
         Dim bao As New RefPOSts()
@@ -200,7 +200,7 @@ Partial Public Class BoLov
     End Function
     Public Function GetRefPOStatusesNoAll() As RefPOStsCollection
         Dim qof As New RefPOStsCollection(Me.m_DataManager)
-        qof.Query.DataQuery.OrderBy = RefPOSts.ColumnNames.Name_TX
+        qof.Query.DataQuery.OrderBy = "Name_TX"
         qof.Query.SetWhere_Activ_YN_Equals("Y")
         qof.LoadDataUsingQuery()
 
@@ -208,7 +208,7 @@ Partial Public Class BoLov
     End Function
     Public Function GetRefReceiveStatuses() As RefReceiveStsCollection
         Dim qof As New RefReceiveStsCollection(Me.m_DataManager)
-        qof.Query.DataQuery.OrderBy = RefReceiveSts.ColumnNames.Name_TX
+        qof.Query.DataQuery.OrderBy = "Name_TX"
         qof.Query.SetWhere_Activ_YN_Equals("Y")
         qof.LoadDataUsingQuery()
         Dim bao As New RefReceiveSts()
@@ -226,7 +226,7 @@ Partial Public Class BoLov
     ''' </summary>
     Public Function GetRefReceiveStatusesWithOpenAndProcessing() As RefReceiveStsCollection
         Dim qof As New RefReceiveStsCollection(Me.m_DataManager)
-        qof.Query.DataQuery.OrderBy = RefReceiveSts.ColumnNames.Name_TX
+        qof.Query.DataQuery.OrderBy = "Name_TX"
         qof.Query.SetWhere_Activ_YN_Equals("Y")
         qof.LoadDataUsingQuery()
         Dim bao As New RefReceiveSts()
@@ -246,7 +246,7 @@ Partial Public Class BoLov
     End Function
     Public Function GetRefReceiveStatusesNoAll() As RefReceiveStsCollection
         Dim qof As New RefReceiveStsCollection(Me.m_DataManager)
-        qof.Query.DataQuery.OrderBy = RefReceiveSts.ColumnNames.Name_TX
+        qof.Query.DataQuery.OrderBy = "Name_TX"
         qof.Query.SetWhere_Activ_YN_Equals("Y")
         qof.LoadDataUsingQuery()
 
@@ -254,7 +254,7 @@ Partial Public Class BoLov
     End Function
     Public Function GetRefTransferStatuses() As RefTransferStsCollection
         Dim qof As New RefTransferStsCollection(Me.m_DataManager)
-        qof.Query.DataQuery.OrderBy = RefTransferSts.ColumnNames.Name_TX
+        qof.Query.DataQuery.OrderBy = "Name_TX"
         qof.Query.SetWhere_Activ_YN_Equals("Y")
         qof.LoadDataUsingQuery()
         Dim bao As New RefTransferSts()
@@ -271,9 +271,9 @@ Partial Public Class BoLov
     ''' </summary>
     Public Function GetRefTransferStatusesNoAll(ByVal IncludeClose As Boolean) As RefTransferStsCollection
         Dim qof As New RefTransferStsCollection(Me.m_DataManager)
-        qof.Query.DataQuery.OrderBy = RefTransferSts.ColumnNames.Name_TX
+        qof.Query.DataQuery.OrderBy = "Name_TX"
         If IncludeClose = False Then
-            qof.Query.DataQuery.AddCriteria(RefTransferSts.ColumnNames.Ref_Transfer_Sts_CD, "CLOSED", GalriVik.DataqueryOps.NotEqual)
+            qof.Query.DataQuery.AddCriteria("Ref_Transfer_Sts_CD", "CLOSED", GalriVik.DataqueryOps.NotEqual)
         End If
         qof.Query.SetWhere_Activ_YN_Equals("Y")
         qof.LoadDataUsingQuery()
@@ -284,7 +284,7 @@ Partial Public Class BoLov
 
     Public Function GetRefMfgWorkOrderStatuses() As RefMfgOrderStsCollection
         Dim qof As New RefMfgOrderStsCollection(Me.m_DataManager)
-        qof.Query.DataQuery.OrderBy = RefMfgOrderSts.ColumnNames.Name_TX
+        qof.Query.DataQuery.OrderBy = "Name_TX"
         qof.Query.SetWhere_Activ_YN_Equals("Y")
         qof.LoadDataUsingQuery()
         Dim bao As New RefMfgOrderSts()
@@ -297,7 +297,7 @@ Partial Public Class BoLov
     End Function
     Public Function GetRefMfgWorkOrderStatusesNoAll() As RefMfgOrderStsCollection
         Dim qof As New RefMfgOrderStsCollection(Me.m_DataManager)
-        qof.Query.DataQuery.OrderBy = RefMfgOrderSts.ColumnNames.Name_TX
+        qof.Query.DataQuery.OrderBy = "Name_TX"
         qof.Query.SetWhere_Activ_YN_Equals("Y")
         qof.LoadDataUsingQuery()
         Return qof
@@ -308,10 +308,10 @@ Partial Public Class BoLov
     ''' </summary>
     Public Function GetRefMfgWorkOrderStatusesNoAll(ByVal IncludeClose As Boolean) As RefMfgOrderStsCollection
         Dim qof As New RefMfgOrderStsCollection(Me.m_DataManager)
-        qof.Query.DataQuery.OrderBy = RefMfgOrderSts.ColumnNames.Name_TX
+        qof.Query.DataQuery.OrderBy = "Name_TX"
         qof.Query.SetWhere_Activ_YN_Equals("Y")
         If IncludeClose = False Then
-            qof.Query.DataQuery.AddCriteria(RefMfgOrderSts.ColumnNames.Ref_Mfg_Order_Sts_CD, "CLOSED", GalriVik.DataqueryOps.NotEqual)
+            qof.Query.DataQuery.AddCriteria("Ref_Mfg_Order_Sts_CD", "CLOSED", GalriVik.DataqueryOps.NotEqual)
         End If
         qof.LoadDataUsingQuery()
         Return qof
@@ -319,7 +319,7 @@ Partial Public Class BoLov
 
     Public Function GetRefAdjustStatuses() As RefAdjustStsCollection
         Dim qof As New RefAdjustStsCollection(Me.m_DataManager)
-        qof.Query.DataQuery.OrderBy = RefAdjustSts.ColumnNames.Name_TX
+        qof.Query.DataQuery.OrderBy = "Name_TX"
         qof.Query.SetWhere_Activ_YN_Equals("Y")
         qof.LoadDataUsingQuery()
         Dim bao As New RefAdjustSts()
@@ -332,10 +332,10 @@ Partial Public Class BoLov
     End Function
     Public Function GetRefAdjustStatusesNoAll(ByVal IncludeClose As Boolean) As RefAdjustStsCollection
         Dim qof As New RefAdjustStsCollection(Me.m_DataManager)
-        qof.Query.DataQuery.OrderBy = RefAdjustSts.ColumnNames.Name_TX
+        qof.Query.DataQuery.OrderBy = "Name_TX"
         qof.Query.SetWhere_Activ_YN_Equals("Y")
         If IncludeClose = False Then
-            qof.Query.DataQuery.AddCriteria(RefAdjustSts.ColumnNames.Ref_Adjust_Sts_CD, "CLOSED", GalriVik.DataqueryOps.NotEqual)
+            qof.Query.DataQuery.AddCriteria("Ref_Adjust_Sts_CD", "CLOSED", GalriVik.DataqueryOps.NotEqual)
         End If
         qof.LoadDataUsingQuery()
         Return qof
@@ -343,7 +343,7 @@ Partial Public Class BoLov
 
     Public Function GetRefCountStatuses() As RefCountStsCollection
         Dim qof As New RefCountStsCollection(Me.m_DataManager)
-        qof.Query.DataQuery.OrderBy = RefCountSts.ColumnNames.Name_TX
+        qof.Query.DataQuery.OrderBy = "Name_TX"
         qof.Query.SetWhere_Activ_YN_Equals("Y")
         qof.LoadDataUsingQuery()
         Dim bao As New RefCountSts()
@@ -356,9 +356,9 @@ Partial Public Class BoLov
     End Function
     Public Function GetRefCountStatusesNoAll(ByVal IncludeClose As Boolean) As RefCountStsCollection
         Dim qof As New RefCountStsCollection(Me.m_DataManager)
-        qof.Query.DataQuery.OrderBy = RefCountSts.ColumnNames.Name_TX
+        qof.Query.DataQuery.OrderBy = "Name_TX"
         If IncludeClose = False Then
-            qof.Query.DataQuery.AddCriteria(RefCountSts.ColumnNames.Ref_Count_Sts_CD, "CLOSED", GalriVik.DataqueryOps.NotEqual)
+            qof.Query.DataQuery.AddCriteria("Ref_Count_Sts_CD", "CLOSED", GalriVik.DataqueryOps.NotEqual)
         End If
         qof.Query.SetWhere_Activ_YN_Equals("Y")
         qof.LoadDataUsingQuery()
@@ -463,11 +463,11 @@ Partial Public Class BoLov
     ''' </summary>
     Public Function GetRefLotStatusesNoAll(ByVal IncludeClose As Boolean) As RefLotStsCollection
         Dim qof As New RefLotStsCollection(Me.m_DataManager)
-        qof.Query.DataQuery.OrderBy = RefLotSts.ColumnNames.Name_TX
+        qof.Query.DataQuery.OrderBy = "Name_TX"
         qof.Query.SetWhere_Activ_YN_Equals("Y")
 
         If IncludeClose = False Then
-            qof.Query.DataQuery.AddCriteria(RefLotSts.ColumnNames.Ref_Lot_Sts_CD, "CLOSED", GalriVik.DataqueryOps.NotEqual)
+            qof.Query.DataQuery.AddCriteria("Ref_Lot_Sts_CD", "CLOSED", GalriVik.DataqueryOps.NotEqual)
         End If
         qof.LoadDataUsingQuery()
         Return qof
@@ -475,7 +475,7 @@ Partial Public Class BoLov
 
     Public Function GetRefVendorInvoiceStatuses() As RefVendorInvoiceStsCollection
         Dim qof As New RefVendorInvoiceStsCollection(Me.m_DataManager)
-        qof.Query.DataQuery.OrderBy = RefVendorInvoiceSts.ColumnNames.Name_TX
+        qof.Query.DataQuery.OrderBy = "Name_TX"
         qof.Query.SetWhere_Activ_YN_Equals("Y")
         qof.LoadDataUsingQuery()
         Dim bao As New RefVendorInvoiceSts()
@@ -492,9 +492,9 @@ Partial Public Class BoLov
     ''' </summary>
     Public Function GetRefVendorInvoiceStatusesNoAll(ByVal IncludeClose As Boolean) As RefVendorInvoiceStsCollection
         Dim qof As New RefVendorInvoiceStsCollection(Me.m_DataManager)
-        qof.Query.DataQuery.OrderBy = RefVendorInvoiceSts.ColumnNames.Name_TX
+        qof.Query.DataQuery.OrderBy = "Name_TX"
         If IncludeClose = False Then
-            qof.Query.DataQuery.AddCriteria(RefVendorInvoiceSts.ColumnNames.Ref_Vendor_Invoice_Sts_CD, "CLOSED", GalriVik.DataqueryOps.NotEqual)
+            qof.Query.DataQuery.AddCriteria("Ref_Vendor_Invoice_Sts_CD", "CLOSED", GalriVik.DataqueryOps.NotEqual)
         End If
         qof.Query.SetWhere_Activ_YN_Equals("Y")
         qof.LoadDataUsingQuery()
@@ -503,7 +503,7 @@ Partial Public Class BoLov
 
     Public Function GetRefVendorInvoiceExpenses() As RefVendorInvoiceExpenseCollection
         Dim qof As New RefVendorInvoiceExpenseCollection(Me.m_DataManager)
-        qof.Query.DataQuery.OrderBy = RefVendorInvoiceExpense.ColumnNames.Name_TX
+        qof.Query.DataQuery.OrderBy = "Name_TX"
         qof.Query.SetWhere_Activ_YN_Equals("Y")
         qof.LoadDataUsingQuery()
         Dim bao As New RefVendorInvoiceExpense()
@@ -516,7 +516,7 @@ Partial Public Class BoLov
     End Function
     Public Function GetRefVendorInvoiceExpensesNoAll() As RefVendorInvoiceExpenseCollection
         Dim qof As New RefVendorInvoiceExpenseCollection(Me.m_DataManager)
-        qof.Query.DataQuery.OrderBy = RefVendorInvoiceExpense.ColumnNames.Name_TX
+        qof.Query.DataQuery.OrderBy = "Name_TX"
         qof.Query.SetWhere_Activ_YN_Equals("Y")
         qof.LoadDataUsingQuery()
         Return qof
@@ -530,7 +530,7 @@ Partial Public Class BoLov
     Public Function GetOrderItems(ByVal Item_ID As Integer) As OrderKitCollection
         Dim qof As New OrderKitCollection(Me.m_DataManager)
         If Item_ID > 0 Then
-            qof.Query.DataQuery.OrderBy = OrderKit.ColumnNames.Item_Name_TX
+            qof.Query.DataQuery.OrderBy = "Item_Name_TX"
             qof.Query.SetWhere_Activ_YN_Equals("Y")
             ' The item id is passed to the criteria as text.
             qof.Query.SetWhere_Kit_Item_ID_Equals(CStr(Item_ID))
@@ -549,7 +549,7 @@ Partial Public Class BoLov
     Public Function GetImportLayouts() As ImportCollection
 
         Dim qi As New ImportCollection(Me.m_DataManager)
-        qi.Query.DataQuery.OrderBy = Import.ColumnNames.Name_TX
+        qi.Query.DataQuery.OrderBy = "Name_TX"
         qi.Query.SetWhere_Activ_YN_Equals("Y")
         qi.LoadDataUsingQuery()
 
@@ -568,7 +568,7 @@ Partial Public Class BoLov
     Public Function GetImportLayoutsNone() As ImportCollection
 
         Dim qi As New ImportCollection(Me.m_DataManager)
-        qi.Query.DataQuery.OrderBy = Import.ColumnNames.Name_TX
+        qi.Query.DataQuery.OrderBy = "Name_TX"
         qi.Query.SetWhere_Activ_YN_Equals("Y")
         qi.LoadDataUsingQuery()
 
@@ -582,7 +582,7 @@ Partial Public Class BoLov
     End Function
     Public Function GetImportLayoutsNoAll() As ImportCollection
         Dim qi As New ImportCollection(Me.m_DataManager)
-        qi.Query.DataQuery.OrderBy = Import.ColumnNames.Name_TX
+        qi.Query.DataQuery.OrderBy = "Name_TX"
         qi.Query.SetWhere_Activ_YN_Equals("Y")
         qi.LoadDataUsingQuery()
 
@@ -591,7 +591,7 @@ Partial Public Class BoLov
     Public Function GetRefImportTypes() As RefImportTypeCollection
 
         Dim qof As New RefImportTypeCollection(Me.m_DataManager)
-        qof.Query.DataQuery.OrderBy = RefImportType.ColumnNames.Name_TX
+        qof.Query.DataQuery.OrderBy = "Name_TX"
         qof.Query.SetWhere_Activ_YN_Equals("Y")
         qof.LoadDataUsingQuery()
         Dim bao As New RefImportType()
@@ -604,7 +604,7 @@ Partial Public Class BoLov
     End Function
     Public Function GetRefImportTypesNoAll() As RefImportTypeCollection
         Dim qof As New RefImportTypeCollection(Me.m_DataManager)
-        qof.Query.DataQuery.OrderBy = RefImportType.ColumnNames.Name_TX
+        qof.Query.DataQuery.OrderBy = "Name_TX"
         qof.Query.SetWhere_Activ_YN_Equals("Y")
         qof.LoadDataUsingQuery()
         Return qof
@@ -618,7 +618,7 @@ Partial Public Class BoLov
     Public Function GetRefAddressTypes() As RefAddressCollection
 
         Dim qof As New RefAddressCollection(Me.m_DataManager)
-        qof.Query.DataQuery.OrderBy = RefAddress.ColumnNames.Name_TX
+        qof.Query.DataQuery.OrderBy = "Name_TX"
         qof.Query.SetWhere_Activ_YN_Equals("Y")
         qof.LoadDataUsingQuery()
         Dim bao As New RefAddress()
@@ -635,8 +635,8 @@ Partial Public Class BoLov
     ''' </summary>
     Public Function GetRefAddressTypesNoAll(ByVal Vendor As Boolean) As RefAddressCollection
         Dim qof As New RefAddressCollection(Me.m_DataManager)
-        qof.Query.DataQuery.OrderBy = RefAddress.ColumnNames.Name_TX
-        qof.Query.DataQuery.AddCriteria(RefAddress.ColumnNames.Ref_Address_CD, "PRIMARY", GalriVik.DataqueryOps.NotEqual)
+        qof.Query.DataQuery.OrderBy = "Name_TX"
+        qof.Query.DataQuery.AddCriteria("Ref_Address_CD", "PRIMARY", GalriVik.DataqueryOps.NotEqual)
         If Vendor = True Then
             qof.Query.SetWhere_Vendor_Address_Type_YN_Equals("Y")
         Else
@@ -656,7 +656,7 @@ Partial Public Class BoLov
     Public Function GetAccountSets() As AccountSetCollection
 
         Dim qof As New AccountSetCollection(Me.m_DataManager)
-        qof.Query.DataQuery.OrderBy = AccountSet.ColumnNames.Name_TX
+        qof.Query.DataQuery.OrderBy = "Name_TX"
         qof.Query.SetWhere_Activ_YN_Equals("Y")
         qof.LoadDataUsingQuery()
         Dim bao As New AccountSet()
@@ -669,7 +669,7 @@ Partial Public Class BoLov
     End Function
     Public Function GetAccountSetsNoAll() As AccountSetCollection
         Dim qof As New AccountSetCollection(Me.m_DataManager)
-        qof.Query.DataQuery.OrderBy = AccountSet.ColumnNames.Name_TX
+        qof.Query.DataQuery.OrderBy = "Name_TX"
         qof.Query.SetWhere_Activ_YN_Equals("Y")
         qof.LoadDataUsingQuery()
         Return qof
@@ -679,7 +679,7 @@ Partial Public Class BoLov
     Public Function GetAccountItems() As AccountingItemCollection
 
         Dim qof As New AccountingItemCollection(Me.m_DataManager)
-        qof.Query.DataQuery.OrderBy = AccountingItem.ColumnNames.Name_TX
+        qof.Query.DataQuery.OrderBy = "Name_TX"
         qof.Query.SetWhere_Activ_YN_Equals("Y")
         qof.LoadDataUsingQuery()
         Dim bao As New AccountingItem()
@@ -697,7 +697,7 @@ Partial Public Class BoLov
     Public Function GetAccountItemsNone() As AccountingItemCollection
 
         Dim qof As New AccountingItemCollection(Me.m_DataManager)
-        qof.Query.DataQuery.OrderBy = AccountingItem.ColumnNames.Name_TX
+        qof.Query.DataQuery.OrderBy = "Name_TX"
         qof.Query.SetWhere_Activ_YN_Equals("Y")
         qof.LoadDataUsingQuery()
         Dim bao As New AccountingItem()
@@ -711,7 +711,7 @@ Partial Public Class BoLov
 
     Public Function GetAccountItemsNoAll() As AccountingItemCollection
         Dim qof As New AccountingItemCollection(Me.m_DataManager)
-        qof.Query.DataQuery.OrderBy = AccountingItem.ColumnNames.Name_TX
+        qof.Query.DataQuery.OrderBy = "Name_TX"
         qof.Query.SetWhere_Activ_YN_Equals("Y")
         qof.LoadDataUsingQuery()
         Return qof

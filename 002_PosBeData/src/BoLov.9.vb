@@ -19,7 +19,7 @@ Partial Public Class BoLov
     Dim lovColl As New Accounting_AccountCollection(Me.m_Datamanager)
 
     ' Load Query 
-    lovColl.Query.DataQuery.OrderBy = Accounting_Account.ColumnNames.Name_TX
+    lovColl.Query.DataQuery.OrderBy = "Name_TX"
     lovColl.Query.SetWhere_Activ_YN_Equals("Y")
 
     ' Load data in collection
@@ -46,7 +46,7 @@ Partial Public Class BoLov
     Dim lovColl As New Accounting_AccountCollection(Me.m_Datamanager)
 
     ' Load Query 
-    lovColl.Query.DataQuery.OrderBy = Accounting_Account.ColumnNames.Name_TX
+    lovColl.Query.DataQuery.OrderBy = "Name_TX"
     lovColl.Query.SetWhere_Activ_YN_Equals("Y")
 
     ' Load data in collection
@@ -77,7 +77,7 @@ Partial Public Class BoLov
 
     ' Load Query
     With lovColl
-      .Query.DataQuery.OrderBy = Accounting_Account.ColumnNames.Name_TX
+      .Query.DataQuery.OrderBy = "Name_TX"
 
       .Query.SetWhere_Activ_YN_Equals("Y")
 
@@ -97,7 +97,7 @@ Partial Public Class BoLov
     Dim lovColl As New AccountingDeptCollection(Me.m_Datamanager)
 
     ' Load Query 
-    lovColl.Query.DataQuery.OrderBy = AccountingDept.ColumnNames.Accounting_Dept_Name_TX
+    lovColl.Query.DataQuery.OrderBy = "Accounting_Dept_Name_TX"
     lovColl.Query.SetWhere_Activ_YN_Equals("Y")
 
     ' Load data in collection
@@ -122,7 +122,7 @@ Partial Public Class BoLov
     Dim lovColl As New AccountingDeptCollection(Me.m_Datamanager)
 
     ' Load Query 
-    lovColl.Query.DataQuery.OrderBy = AccountingDept.ColumnNames.Accounting_Dept_Name_TX
+    lovColl.Query.DataQuery.OrderBy = "Accounting_Dept_Name_TX"
     lovColl.Query.SetWhere_Activ_YN_Equals("Y")
 
     ' Load data in collection
@@ -150,7 +150,7 @@ Partial Public Class BoLov
 
     ' Load Query
     With lovColl
-      .Query.DataQuery.OrderBy = AccountingDept.ColumnNames.Accounting_Dept_Name_TX
+      .Query.DataQuery.OrderBy = "Accounting_Dept_Name_TX"
 
       .Query.SetWhere_Activ_YN_Equals("Y")
 
@@ -170,7 +170,7 @@ Partial Public Class BoLov
     Dim lovColl As New AccountingBatchCollection(Me.m_Datamanager)
 
     ' Load Query 
-    lovColl.Query.DataQuery.OrderBy = AccountingBatch.ColumnNames.Batch_Name_TX
+    lovColl.Query.DataQuery.OrderBy = "Batch_Name_TX"
     lovColl.Query.SetWhere_Activ_YN_Equals("Y")
 
     ' Load data in collection
@@ -197,7 +197,7 @@ Partial Public Class BoLov
     Dim lovColl As New Ref_Button_SizesCollection(Me.m_Datamanager)
 
     ' Load Query
-    lovColl.Query.DataQuery.OrderBy = Ref_Button_Sizes.ColumnNames.Height_NR
+    lovColl.Query.DataQuery.OrderBy = "Height_NR"
     lovColl.LoadDataUsingQuery()
 
     Return lovColl
@@ -207,7 +207,7 @@ Partial Public Class BoLov
     Dim lovColl As New RefDiscountLevelCollection(Me.m_Datamanager)
 
     ' Load Query 
-    lovColl.Query.DataQuery.OrderBy = RefDiscountLevel.ColumnNames.Ref_Discount_Level_ID
+    lovColl.Query.DataQuery.OrderBy = "Ref_Discount_Level_ID"
     lovColl.Query.SetWhere_Activ_YN_Equals("Y")
 
     ' Load data in collection
@@ -252,8 +252,8 @@ Partial Public Class BoLov
     Dim lovColl As New RefMixMatchCriteriaCollection(Me.m_Datamanager)
 
     ' Load Query
-    lovColl.Query.DataQuery.AddCriteria(RefMixMatchCriteria.ColumnNames.Ref_Mix_Match_Criteria_CD, "DOL", DataqueryOps.NotEqual)
-    lovColl.Query.DataQuery.OrderBy = RefMixMatchCriteria.ColumnNames.Ref_Mix_Match_Criteria_CD
+    lovColl.Query.DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", "DOL", DataqueryOps.NotEqual)
+    lovColl.Query.DataQuery.OrderBy = "Ref_Mix_Match_Criteria_CD"
     lovColl.Query.SetWhere_Activ_YN_Equals("Y")
     lovColl.LoadDataUsingQuery()
 
@@ -266,7 +266,7 @@ Partial Public Class BoLov
     Dim lovColl As New RefMixMatchCriteriaCollection(Me.m_Datamanager)
 
     ' Load Query
-    lovColl.Query.DataQuery.OrderBy = RefMixMatchCriteria.ColumnNames.Ref_Mix_Match_Criteria_CD
+    lovColl.Query.DataQuery.OrderBy = "Ref_Mix_Match_Criteria_CD"
     lovColl.Query.SetWhere_Activ_YN_Equals("Y")
     lovColl.LoadDataUsingQuery()
 
@@ -279,7 +279,7 @@ Partial Public Class BoLov
     Dim lovColl As New RefDiscountTypeCollection(Me.m_Datamanager)
 
     ' Load Query
-    lovColl.Query.DataQuery.OrderBy = RefDiscountType.ColumnNames.Ref_Discount_Type_CD
+    lovColl.Query.DataQuery.OrderBy = "Ref_Discount_Type_CD"
     lovColl.Query.SetWhere_Activ_YN_Equals("Y")
 
     ' Load data in collection
@@ -301,7 +301,7 @@ Partial Public Class BoLov
     Dim lovColl As New RefDiscountTypeCollection(Me.m_Datamanager)
 
     ' Load Query
-    lovColl.Query.DataQuery.OrderBy = RefDiscountType.ColumnNames.Ref_Discount_Type_CD
+    lovColl.Query.DataQuery.OrderBy = "Ref_Discount_Type_CD"
     lovColl.Query.SetWhere_Activ_YN_Equals("Y")
 
     ' Load data in collection
@@ -315,7 +315,7 @@ Partial Public Class BoLov
     Dim lovColl As New RefCustomerCollection(Me.m_Datamanager)
 
     ' Load Query 
-    lovColl.Query.DataQuery.OrderBy = RefCustomer.ColumnNames.Ref_Customer_CD
+    lovColl.Query.DataQuery.OrderBy = "Ref_Customer_CD"
     lovColl.Query.SetWhere_Activ_YN_Equals("Y")
 
     ' Load data in collection
@@ -335,7 +335,7 @@ Partial Public Class BoLov
     Dim lovColl As New RefCustomerCollection(Me.m_Datamanager)
 
     ' Load Query 
-    lovColl.Query.DataQuery.OrderBy = RefCustomer.ColumnNames.Ref_Customer_CD
+    lovColl.Query.DataQuery.OrderBy = "Ref_Customer_CD"
     lovColl.Query.SetWhere_Activ_YN_Equals("Y")
 
     ' Load data in collection
@@ -356,7 +356,7 @@ Partial Public Class BoLov
     Dim lovColl As New RefLocRowCollection(Me.m_Datamanager)
 
     ' Load Query
-    lovColl.Query.DataQuery.OrderBy = RefLocRow.ColumnNames.Name_TX
+    lovColl.Query.DataQuery.OrderBy = "Name_TX"
     lovColl.Query.SetWhere_Activ_YN_Equals("Y")
     lovColl.LoadDataUsingQuery()
     Dim row As New RefLocRow
@@ -376,7 +376,7 @@ Partial Public Class BoLov
     Dim lovColl As New RefLocLevelCollection(Me.m_Datamanager)
 
     ' Load Query
-    lovColl.Query.DataQuery.OrderBy = RefLocLevel.ColumnNames.Name_TX
+    lovColl.Query.DataQuery.OrderBy = "Name_TX"
     lovColl.Query.SetWhere_Activ_YN_Equals("Y")
     lovColl.LoadDataUsingQuery()
     Dim row As New RefLocLevel
@@ -394,7 +394,7 @@ Partial Public Class BoLov
     Dim lovColl As New RefLocBinCollection(Me.m_Datamanager)
 
     ' Load Query
-    lovColl.Query.DataQuery.OrderBy = RefLocBin.ColumnNames.Name_TX
+    lovColl.Query.DataQuery.OrderBy = "Name_TX"
     lovColl.Query.SetWhere_Activ_YN_Equals("Y")
     lovColl.LoadDataUsingQuery()
     Dim row As New RefLocBin
@@ -420,7 +420,7 @@ Partial Public Class BoLov
 
     ' Load Query
     With lovColl
-      .Query.DataQuery.OrderBy = RefLocBin.ColumnNames.Name_TX
+      .Query.DataQuery.OrderBy = "Name_TX"
 
       .Query.SetWhere_Activ_YN_Equals("Y")
 
@@ -453,7 +453,7 @@ Partial Public Class BoLov
 
     ' Load Query
     With lovColl
-      .Query.DataQuery.OrderBy = RefLocLevel.ColumnNames.Name_TX
+      .Query.DataQuery.OrderBy = "Name_TX"
 
       .Query.SetWhere_Activ_YN_Equals("Y")
 
@@ -484,7 +484,7 @@ Partial Public Class BoLov
 
     ' Load Query
     With lovColl
-      .Query.DataQuery.OrderBy = RefLocRow.ColumnNames.Name_TX
+      .Query.DataQuery.OrderBy = "Name_TX"
 
       .Query.SetWhere_Activ_YN_Equals("Y")
 
@@ -514,7 +514,7 @@ Partial Public Class BoLov
     Dim lovColl As New RefWarehouseLocTypeCollection(Me.m_Datamanager)
 
     ' Load Query
-    lovColl.Query.DataQuery.OrderBy = RefWarehouseLocType.ColumnNames.Name_TX
+    lovColl.Query.DataQuery.OrderBy = "Name_TX"
     lovColl.Query.SetWhere_Activ_YN_Equals("Y")
 
     ' Load data in collection
@@ -534,7 +534,7 @@ Partial Public Class BoLov
     Dim lovColl As New RefWebTagsCollection(Me.m_Datamanager)
 
     'Load Query
-    lovColl.Query.DataQuery.OrderBy = RefWebTags.ColumnNames.Name_TX
+    lovColl.Query.DataQuery.OrderBy = "Name_TX"
     lovColl.Query.SetWhere_Activ_YN_Equals("Y")
 
     'Load data in collection
@@ -576,7 +576,7 @@ Partial Public Class BoLov
     Dim lovColl As New RefVariantTypesCollection(Me.m_Datamanager)
 
     ' Load Query
-    lovColl.Query.DataQuery.OrderBy = RefVariantTypes.ColumnNames.Name_TX
+    lovColl.Query.DataQuery.OrderBy = "Name_TX"
     ' Nothing and an empty list both mean no exclusion. Otherwise one not-equal condition is set
     ' per code in the list.
     If TypesToNotGet IsNot Nothing AndAlso TypesToNotGet.Count > 0 Then
@@ -633,8 +633,8 @@ Partial Public Class BoLov
   Public Function GetRefWebTypesNoAll() As RefWebTypeCollection
     Dim lovColl As New RefWebTypeCollection(Me.m_Datamanager)
     lovColl.Query.SetWhere_Activ_YN_Equals("Y")
-    lovColl.Query.OrderBy = RefWebType.ColumnNames.Type_Name_TX
-    lovColl.Query.DataQuery.OrderBy = RefWebType.ColumnNames.Type_Name_TX
+    lovColl.Query.OrderBy = "Type_Name_TX"
+    lovColl.Query.DataQuery.OrderBy = "Type_Name_TX"
 
     lovColl.LoadDataUsingQuery()
     Return lovColl
@@ -726,7 +726,7 @@ Partial Public Class BoLov
     Dim ref As New RefShipTypeCollection(Me.m_Datamanager)
 
     ref.Query.SetWhere_Activ_YN_Equals("Y")
-    ref.Query.DataQuery.OrderBy = RefShipType.ColumnNames.Name_TX
+    ref.Query.DataQuery.OrderBy = "Name_TX"
 
     ref.LoadDataUsingQuery()
 
@@ -801,7 +801,7 @@ Partial Public Class BoLov
 
 #Region " Ref Terms "
   ''' <summary>
-  ''' Same merge as ReloadRefShipTypes, keyed on Ref_Terms_CD. A changed term keeps its index, an
+  ''' Same merge as ReloadRefShipTypes, keyed on Terms_ID. A changed term keeps its index, an
   ''' inactive one is dropped, and a new one is appended.
   ''' </summary>
   Public Sub ReloadRefTerms()
@@ -817,9 +817,9 @@ Partial Public Class BoLov
 
       If tempRefTerms.Count > 0 Then
         For Each RefTerm As RefTerm In tempRefTerms
-          Dim tempId As String = RefTerm.Ref_Terms_CD
+          Dim tempId As String = RefTerm.Terms_ID
           Dim Lsv As RefTerm = Nothing
-          Dim lvQuery = From s In output Where s.Ref_Terms_CD = tempId
+          Dim lvQuery = From s In output Where s.Terms_ID = tempId
                               Select s
 
           If Not lvQuery Is Nothing AndAlso lvQuery.Count > 0 Then
@@ -854,7 +854,7 @@ Partial Public Class BoLov
     Dim ref As New RefTermCollection(Me.m_Datamanager)
 
     ref.Query.SetWhere_Activ_YN_Equals("Y")
-    ref.Query.DataQuery.OrderBy = RefTerm.ColumnNames.Name_TX
+    ref.Query.DataQuery.OrderBy = "Name_TX"
 
     ref.LoadDataUsingQuery()
 
@@ -891,7 +891,7 @@ Partial Public Class BoLov
 
   ''' <summary>
   ''' Same merge as the other reloads, except the delta is selected by Change_Dt and rows are
-  ''' matched on the Decimal User_ID.
+  ''' matched on the Decimal UserId.
   ''' </summary>
   Public Sub ReloadV_Users()
     Dim output As V_UserCollection
@@ -907,9 +907,9 @@ Partial Public Class BoLov
 
       If temp_UsersColl.Count > 0 Then
         For Each vUser As V_User In temp_UsersColl
-          Dim tempId As Decimal = vUser.User_ID
+          Dim tempId As Decimal = vUser.UserId
           Dim vuser1 As V_User = Nothing
-          Dim freightcodeQuery = From s In output Where s.User_ID = tempId
+          Dim freightcodeQuery = From s In output Where s.UserId = tempId
                                 Select s
 
           If Not freightcodeQuery Is Nothing AndAlso freightcodeQuery.Count > 0 Then
@@ -946,7 +946,7 @@ Partial Public Class BoLov
     Dim ref As New V_UserCollection(Me.m_Datamanager)
 
     ref.Query.SetWhere_Activ_YN_Equals("Y")
-    ref.Query.DataQuery.OrderBy = V_User.ColumnNames.Name
+    ref.Query.DataQuery.OrderBy = "Name"
 
     ref.LoadDataUsingQuery()
 
