@@ -139,7 +139,7 @@ Public Class POS_Ref_PymtCollection
 
   Public Function GetClone() As POS_Ref_PymtCollection
     Dim coll As New POS_Ref_PymtCollection(m_DataManager)
-    For Each item In Me
+    For Each item As POS_Ref_Pymt In Me
       coll.Add(item.GetClone)
     Next
     Return coll

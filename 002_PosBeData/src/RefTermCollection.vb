@@ -207,7 +207,7 @@ Partial Public Class RefTermCollection
         ' The clone shares the DataManager but starts with its own query helper, order field and
         ' deleted items.
         Dim lColl As New RefTermCollection(m_DataManager)
-        For Each item In Me
+        For Each item As RefTerm In Me
             lColl.Add(item.GetClone)
         Next
 		Return lColl

@@ -200,7 +200,7 @@ Partial Public Class RefTicketTypeCollection
 
 	Public Function GetClone() As RefTicketTypeCollection
         Dim lColl As New RefTicketTypeCollection(m_DataManager)
-        For Each item In Me
+        For Each item As RefTicketType In Me
             lColl.Add(item.GetClone)
         Next
 		Return lColl

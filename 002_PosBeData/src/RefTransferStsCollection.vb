@@ -203,7 +203,7 @@ Partial Public Class RefTransferStsCollection
     ''' </summary>
     Public Function GetClone() As RefTransferStsCollection
         Dim lColl As New RefTransferStsCollection(m_DataManager)
-        For Each item In Me
+        For Each item As RefTransferSts In Me
             lColl.Add(item.GetClone)
         Next
         Return lColl

@@ -135,7 +135,7 @@ Inherits BindingListView(Of RefVendorInvoiceExpense)
 	Public Function GetClone() As RefVendorInvoiceExpenseCollection
 		' Items are cloned and the DataManager shared; query and OrderbyField start fresh.
 		Dim result As New RefVendorInvoiceExpenseCollection(m_DataManager)
-		For Each item In Me
+		For Each item As RefVendorInvoiceExpense In Me
 			result.Add(item.GetClone)
 		Next
 		Return result

@@ -136,7 +136,7 @@ Inherits BindingListView(Of RefVendorInvoiceSts)
 	Public Function GetClone() As RefVendorInvoiceStsCollection
 		' Items are cloned and the DataManager shared; query and OrderbyField start fresh.
 		Dim result As New RefVendorInvoiceStsCollection(m_DataManager)
-		For Each item In Me
+		For Each item As RefVendorInvoiceSts In Me
 			result.Add(item.GetClone)
 		Next
 		Return result

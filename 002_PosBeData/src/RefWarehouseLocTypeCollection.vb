@@ -136,7 +136,7 @@ Inherits BindingListView(Of RefWarehouseLocType)
 	Public Function GetClone() As RefWarehouseLocTypeCollection
 		' Items are cloned and the DataManager shared; query and OrderbyField start fresh.
 		Dim result As New RefWarehouseLocTypeCollection(m_DataManager)
-		For Each item In Me
+		For Each item As RefWarehouseLocType In Me
 			result.Add(item.GetClone)
 		Next
 		Return result

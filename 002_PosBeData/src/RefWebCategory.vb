@@ -241,7 +241,7 @@ Public Class RefWebCategory
             If Not m_Creat_DT.HasValue Then
                 Return Nothing
             Else
-                Return CType(m_Creat_DT.Value, [Date])
+                Return CType(m_Creat_DT.Value, Date)
             End If
         End Get
         Set(ByVal Value As Nullable(Of Date))
@@ -287,7 +287,7 @@ Public Class RefWebCategory
             If Not m_Mod_DT.HasValue Then
                 Return Nothing
             Else
-                Return CType(m_Mod_DT.Value, [Date])
+                Return CType(m_Mod_DT.Value, Date)
             End If
         End Get
         Set(ByVal Value As Nullable(Of Date))

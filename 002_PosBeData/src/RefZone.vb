@@ -204,7 +204,7 @@ Public Class RefZone
             If Not m_Creat_DT.HasValue Then
                 Return Nothing
             Else
-                Return CType(m_Creat_DT.Value, [Date])
+                Return CType(m_Creat_DT.Value, Date)
             End If
         End Get
         Set(ByVal Value As Nullable(Of Date))
@@ -250,7 +250,7 @@ Public Class RefZone
             If Not m_Mod_DT.HasValue Then
                 Return Nothing
             Else
-                Return CType(m_Mod_DT.Value, [Date])
+                Return CType(m_Mod_DT.Value, Date)
             End If
         End Get
         Set(ByVal Value As Nullable(Of Date))

@@ -143,7 +143,7 @@ Public Class Ref_Button_SizesCollection
   ''' </summary>
   Public Function GetClone() As Ref_Button_SizesCollection
     Dim coll As New Ref_Button_SizesCollection(m_DataManager)
-    For Each item In Me
+    For Each item As Ref_Button_Sizes In Me
       coll.Add(item.GetClone)
     Next
     Return coll

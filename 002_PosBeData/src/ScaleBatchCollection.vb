@@ -192,7 +192,7 @@ Public Class ScaleBatchCollection
         ' The clone shares m_DataManager. Items go in through Add, not the factory, so this code
         ' does not set ParentList on them.
         Dim NewCollection As New ScaleBatchCollection(m_DataManager)
-        For Each item In Me
+        For Each item As ScaleBatch In Me
             NewCollection.Add(item.GetClone)
         Next
 

@@ -85,7 +85,7 @@ Public Class SubMenuHeaderCollection
         If cds IsNot Nothing Then
             dtoList = cds.GetSubMenuHeaders(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
-            Dim sds As PosCommon.PosBeServiceClient = m_DataManager.DataService
+            Dim sds As PosBeServiceClient = m_DataManager.DataService
             dtoList = sds.GetSubMenuHeaders(Query.DataQuery, m_DataManager.UserAuth)
             sds.Close()
         End If
@@ -102,7 +102,7 @@ Public Class SubMenuHeaderCollection
         If cds IsNot Nothing Then
             dtoList = cds.GetSubMenuHeaderWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
-            Dim sds As PosCommon.PosBeServiceClient = m_DataManager.DataService
+            Dim sds As PosBeServiceClient = m_DataManager.DataService
             ' The remote call takes an Int32. Convert.ToInt32 rounds halves to even (2.5 becomes
             ' 2) and throws OverflowException outside the Int32 range.
             dtoList = sds.GetSubMenuHeaderWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
@@ -130,7 +130,7 @@ Public Class SubMenuHeaderCollection
         If cds IsNot Nothing Then
             dataList = cds.UpdateSubMenuHeaders(dataListToSave.ToArray, m_DataManager.UserAuth).ToArray
         Else
-            Dim sds As PosCommon.PosBeServiceClient = m_DataManager.DataService
+            Dim sds As PosBeServiceClient = m_DataManager.DataService
             dataList = sds.UpdateSubMenuHeaders(dataListToSave.ToArray, m_DataManager.UserAuth)
             sds.Close()
         End If

@@ -182,7 +182,7 @@ Public Class V_BatchTotalCollection
     Public Function GetClone() As V_BatchTotalCollection
         'create a object to hold the requirements and clone from the root
         Dim reqcoll As New V_BatchTotalCollection(m_DataManager)
-        For Each item In Me
+        For Each item As V_BatchTotal In Me
             reqcoll.Add(item.GetClone)
         Next
         'return the clone collection

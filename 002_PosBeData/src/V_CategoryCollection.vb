@@ -185,7 +185,7 @@ Public Class V_CategoryCollection
     Public Function GetClone() As V_CategoryCollection
         'create a object to hold the requirements and clone from the root
         Dim reqcoll As New V_CategoryCollection(m_DataManager)
-        For Each item In Me
+        For Each item As V_Category In Me
             reqcoll.Add(item.GetClone)
         Next
         'return the clone collection

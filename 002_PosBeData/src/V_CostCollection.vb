@@ -166,7 +166,7 @@ Public Class V_CostCollection
     ''' </summary>
     Public Function GetClone() As V_CostCollection
         Dim tmp = New V_CostCollection(m_DataManager)
-        For Each item In Me
+        For Each item As V_Cost In Me
             tmp.Add(item.GetClone)
         Next
         Return tmp

@@ -146,7 +146,7 @@ End If
     ''' </summary>
     Public Function GetClone() As V_CurrentSpecialPricesReportCollection
         Dim tmp = New V_CurrentSpecialPricesReportCollection(m_DataManager)
-        For Each item In Me
+        For Each item As V_CurrentSpecialPricesReport In Me
             tmp.Add(item.GetClone)
         Next
         Return tmp

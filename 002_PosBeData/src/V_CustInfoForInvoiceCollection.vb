@@ -133,7 +133,7 @@ proxy.Close()
     ''' </summary>
     Public Function GetClone() As V_CustInfoForInvoiceCollection
         Dim tmp = New V_CustInfoForInvoiceCollection(m_DataManager)
-        For Each item In Me
+        For Each item As V_CustInfoForInvoice In Me
             tmp.Add(item.GetClone)
         Next
         Return tmp

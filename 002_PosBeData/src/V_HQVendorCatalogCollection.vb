@@ -131,7 +131,7 @@ Public Class V_HQVendorCatalogCollection
         ' The copy shares the DataManager but not DeletedItems, so pending deletes are not carried
         ' over.
         Dim ul As New V_HQVendorCatalogCollection(m_DataManager)
-        For Each item In Me
+        For Each item As V_HQVendorCatalog In Me
             ul.Add(item.GetClone)
         Next
         Return ul

@@ -75,7 +75,7 @@ Public Class V_InventoryCountReportCollection
         End If
         For Each dto In dtoList
             Dim newV_InventoryCountReport As V_InventoryCountReport
-            newV_InventoryCountReport = NewV_InventoryCountReport(False)
+            newV_InventoryCountReport = Me.NewV_InventoryCountReport(False)
             newV_InventoryCountReport.LoadDataFromDto(dto)
         Next dto
 
@@ -99,7 +99,7 @@ Public Class V_InventoryCountReportCollection
         End If
         For Each dto In dtoList
             Dim newV_InventoryCountReport As V_InventoryCountReport
-            newV_InventoryCountReport = NewV_InventoryCountReport(False)
+            newV_InventoryCountReport = Me.NewV_InventoryCountReport(False)
             newV_InventoryCountReport.LoadDataFromDto(dto)
         Next dto
     End Sub

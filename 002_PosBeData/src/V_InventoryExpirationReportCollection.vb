@@ -72,7 +72,7 @@ Public Class V_InventoryExpirationReportCollection
         End If
         For Each dto In dtoList
             Dim newV_InventoryExpirationReport As V_InventoryExpirationReport
-            newV_InventoryExpirationReport = NewV_InventoryExpirationReport(False)
+            newV_InventoryExpirationReport = Me.NewV_InventoryExpirationReport(False)
             newV_InventoryExpirationReport.LoadDataFromDto(dto)
         Next dto
 

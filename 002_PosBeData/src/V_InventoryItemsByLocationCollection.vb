@@ -72,7 +72,7 @@ Public Class V_InventoryItemsByLocationCollection
         End If
         For Each dto In dtoList
             Dim newV_InventoryItemsByLocation As V_InventoryItemsByLocation
-            newV_InventoryItemsByLocation = NewV_InventoryItemsByLocation(False)
+            newV_InventoryItemsByLocation = Me.NewV_InventoryItemsByLocation(False)
             newV_InventoryItemsByLocation.LoadDataFromDto(dto)
         Next dto
 

@@ -161,7 +161,7 @@ Partial Public Class V_InventoryLocatorWarehouseCollection
     Private Sub RemoveDeletedItemFromCollectionByGUID(g As Guid)
         ' Scans from the end and stops at the first match, so at most one deleted entry is removed
         ' per GUID.
-        Dim index As [Integer] = DeletedItems.Count - 1
+        Dim index As Integer = DeletedItems.Count - 1
         While index >= 0
             If DeletedItems(index).DtoGUID = g Then
                 DeletedItems.RemoveAt(index)

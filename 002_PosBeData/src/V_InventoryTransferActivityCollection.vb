@@ -175,7 +175,7 @@ Public Class V_InventoryTransferActivityCollection
   ''' </summary>
   Public Function GetClone() As V_InventoryTransferActivityCollection
     Dim clone As New V_InventoryTransferActivityCollection(m_DataManager)
-    For Each item In Me
+    For Each item As V_InventoryTransferActivity In Me
       clone.Add(item.GetClone)
     Next
     Return clone

@@ -152,7 +152,7 @@ Public Class V_InventoryTurnsByCategoryReportCollection
   ''' </summary>
   Public Function GetClone() As V_InventoryTurnsByCategoryReportCollection
     Dim clone As New V_InventoryTurnsByCategoryReportCollection(m_DataManager)
-    For Each item In Me
+    For Each item As V_InventoryTurnsByCategoryReport In Me
       clone.Add(item.GetClone)
     Next
     Return clone

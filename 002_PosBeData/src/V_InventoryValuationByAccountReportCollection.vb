@@ -154,7 +154,7 @@ Public Class V_InventoryValuationByAccountReportCollection
     ''' </summary>
     Public Function GetClone() As V_InventoryValuationByAccountReportCollection
         Dim clone As V_InventoryValuationByAccountReportCollection = New V_InventoryValuationByAccountReportCollection(m_DataManager)
-        For Each item In Me
+        For Each item As V_InventoryValuationByAccountReport In Me
             clone.Add(item.GetClone())
         Next
         Return clone

@@ -152,7 +152,7 @@ Public Class V_InventoryValuationByItemReportCollection
     ''' </summary>
     Public Function GetClone() As V_InventoryValuationByItemReportCollection
         Dim clone As V_InventoryValuationByItemReportCollection = New V_InventoryValuationByItemReportCollection(m_DataManager)
-        For Each item In Me
+        For Each item As V_InventoryValuationByItemReport In Me
             clone.Add(item.GetClone())
         Next
         Return clone

@@ -60,14 +60,14 @@ Public Class V_InventoryValueByWarehouseReportCollection
 
         ' A local emitter service is used when present. Otherwise a remote channel is opened for
         ' this one call and closed after it.
-        Dim ds = GetEmitterDataService()
+        Dim ds = m_DataManager.EmitterDataService
         Dim dtos() As PosCommon.dtoV_InventoryValueByWarehouseReport
         If ds IsNot Nothing Then
             dtos = ds.GetV_InventoryValueByWarehouseReports(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
-            Dim client = Factory.CreateChannel(True)
+            Dim client = m_DataManager.DataService
             dtos = client.GetV_InventoryValueByWarehouseReports(Query.DataQuery, m_DataManager.UserAuth)
-            Factory.CloseConnection(client)
+            client.Close()
         End If
         For Each x In dtos
             Me.NewV_InventoryValueByWarehouseReport(False).LoadDataFromDto(x)

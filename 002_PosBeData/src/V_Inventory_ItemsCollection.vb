@@ -57,14 +57,14 @@ Public Class V_Inventory_ItemsCollection
         ' Clearing comes first, so if the service call fails the list stays empty.
         Me.ClearItems()
 
-        Dim ds = GetEmitterDataService()
+        Dim ds = m_DataManager.EmitterDataService
         Dim dtos() As PosCommon.dtoV_Inventory_Items
         If ds IsNot Nothing Then
             dtos = ds.GetV_Inventory_Itemss(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
-            Dim client = Factory.CreateChannel(True)
+            Dim client = m_DataManager.DataService
             dtos = client.GetV_Inventory_Itemss(Query.DataQuery, m_DataManager.UserAuth)
-            Factory.CloseConnection(client)
+            client.Close()
         End If
         For Each x In dtos
             Me.NewV_Inventory_Items(False).LoadDataFromDto(x)

@@ -95,7 +95,7 @@ Public Class V_Mfg_LovCollection
         If m_DataManager.EmitterDataService IsNot Nothing Then
             arr = m_DataManager.EmitterDataService.GetV_Mfg_Lovs(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray()
         Else
-            Dim clt As PosCommon.PosBeServiceClient = m_DataManager.DataService
+            Dim clt As PosBeServiceClient = m_DataManager.DataService
             arr = clt.GetV_Mfg_Lovs(Me.Query.DataQuery, m_DataManager.UserAuth)
             clt.Close()
         End If
@@ -110,7 +110,7 @@ Public Class V_Mfg_LovCollection
         If m_DataManager.EmitterDataService IsNot Nothing Then
             arr = m_DataManager.EmitterDataService.GetV_Mfg_LovWithDetails(Id, m_DataManager.UserAuth).ToArray()
         Else
-            Dim clt As PosCommon.PosBeServiceClient = m_DataManager.DataService
+            Dim clt As PosBeServiceClient = m_DataManager.DataService
             arr = clt.GetV_Mfg_LovWithDetails(Id, m_DataManager.UserAuth)
             clt.Close()
         End If
@@ -128,7 +128,7 @@ Public Class V_Mfg_LovCollection
         If m_DataManager.EmitterDataService IsNot Nothing Then
             arrResult = m_DataManager.EmitterDataService.UpdateV_Mfg_Lovs(arrDto.ToArray(), m_DataManager.UserAuth).ToArray()
         Else
-            Dim clt As PosCommon.PosBeServiceClient = m_DataManager.DataService
+            Dim clt As PosBeServiceClient = m_DataManager.DataService
             arrResult = clt.UpdateV_Mfg_Lovs(arrDto.ToArray(), m_DataManager.UserAuth)
             clt.Close()
         End If

@@ -95,7 +95,7 @@ Public Class V_MinMaxMassChangeCollection
         If m_DataManager.EmitterDataService IsNot Nothing Then
             arr = m_DataManager.EmitterDataService.GetV_MinMaxMassChanges(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray()
         Else
-            Dim clt As PosCommon.PosBeServiceClient = m_DataManager.DataService
+            Dim clt As PosBeServiceClient = m_DataManager.DataService
             arr = clt.GetV_MinMaxMassChanges(Me.Query.DataQuery, m_DataManager.UserAuth)
             clt.Close()
         End If
@@ -111,7 +111,7 @@ Public Class V_MinMaxMassChangeCollection
         If m_DataManager.EmitterDataService IsNot Nothing Then
             arr = m_DataManager.EmitterDataService.GetV_MinMaxMassChangeWithDetails(Id, m_DataManager.UserAuth).ToArray()
         Else
-            Dim clt As PosCommon.PosBeServiceClient = m_DataManager.DataService
+            Dim clt As PosBeServiceClient = m_DataManager.DataService
             arr = clt.GetV_MinMaxMassChangeWithDetails(Id, m_DataManager.UserAuth)
             clt.Close()
         End If
@@ -130,7 +130,7 @@ Public Class V_MinMaxMassChangeCollection
         If m_DataManager.EmitterDataService IsNot Nothing Then
             arrResult = m_DataManager.EmitterDataService.UpdateV_MinMaxMassChanges(arrDto.ToArray(), m_DataManager.UserAuth).ToArray()
         Else
-            Dim clt As PosCommon.PosBeServiceClient = m_DataManager.DataService
+            Dim clt As PosBeServiceClient = m_DataManager.DataService
             arrResult = clt.UpdateV_MinMaxMassChanges(arrDto.ToArray(), m_DataManager.UserAuth)
             clt.Close()
         End If

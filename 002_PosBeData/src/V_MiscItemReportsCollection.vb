@@ -95,7 +95,7 @@ Public Class V_MiscItemReportsCollection
         If m_DataManager.EmitterDataService IsNot Nothing Then
             arr = m_DataManager.EmitterDataService.GetV_MiscItemReportss(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray()
         Else
-            Dim clt As PosCommon.PosBeServiceClient = m_DataManager.DataService
+            Dim clt As PosBeServiceClient = m_DataManager.DataService
             arr = clt.GetV_MiscItemReportss(Me.Query.DataQuery, m_DataManager.UserAuth)
             clt.Close()
         End If
@@ -113,7 +113,7 @@ Public Class V_MiscItemReportsCollection
         If m_DataManager.EmitterDataService IsNot Nothing Then
             arrResult = m_DataManager.EmitterDataService.UpdateV_MiscItemReportss(arrDto.ToArray(), m_DataManager.UserAuth).ToArray()
         Else
-            Dim clt As PosCommon.PosBeServiceClient = m_DataManager.DataService
+            Dim clt As PosBeServiceClient = m_DataManager.DataService
             arrResult = clt.UpdateV_MiscItemReportss(arrDto.ToArray(), m_DataManager.UserAuth)
             clt.Close()
         End If

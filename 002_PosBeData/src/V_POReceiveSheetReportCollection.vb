@@ -188,7 +188,7 @@ Public Class V_POReceiveSheetReportCollection
     ''' </summary>
     Public Function GetClone() As V_POReceiveSheetReportCollection
         Dim rVal As New V_POReceiveSheetReportCollection(m_DataManager)
-        For Each item In Me
+        For Each item As V_POReceiveSheetReport In Me
             rVal.Add(item.GetClone)
         Next
 

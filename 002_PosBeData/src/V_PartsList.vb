@@ -775,7 +775,7 @@ Public Class V_PartsList
     ''' For example, a dto Name_TX of "" over a current Nothing leaves Nothing.
     ''' </summary>
     Public Sub LoadDataFromDto(dto As dtoV_PartsList, Accept As Boolean)
-        ' The setter calls sit between StartDataLoad and EndDataLoad(False) so the base class can
+        ' The setter calls sit between StartDataLoad and EndDataLoad so the base class can
         ' handle them as one load.
         MyBase.StartDataLoad()
         m_Dto = dto
@@ -799,7 +799,7 @@ Public Class V_PartsList
         Category = dto.Category
         Sub_Category = dto.Sub_Category
         Product_Exp_DT = dto.Product_Exp_DT
-        MyBase.EndDataLoad(False)
+        MyBase.EndDataLoad()
         ' When Accept is True, the loaded values become the Original* baseline. When it is False,
         ' the previous originals stay, so the object can still compare the loaded data against
         ' them.

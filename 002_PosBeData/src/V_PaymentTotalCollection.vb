@@ -151,7 +151,7 @@ Partial Public Class V_PaymentTotalCollection
     ''' </summary>
     Public Function GetClone() As V_PaymentTotalCollection
         Dim Result As New V_PaymentTotalCollection(m_DataManager)
-        For Each Item In Me
+        For Each Item As V_PaymentTotal In Me
             Result.Add(Item.GetClone)
         Next
         Return Result

@@ -151,7 +151,7 @@ Partial Public Class V_PaymentsReportCollection
     ''' </summary>
     Public Function GetClone() As V_PaymentsReportCollection
         Dim Result As New V_PaymentsReportCollection(m_DataManager)
-        For Each Item In Me
+        For Each Item As V_PaymentsReport In Me
             Result.Add(Item.GetClone)
         Next
         Return Result

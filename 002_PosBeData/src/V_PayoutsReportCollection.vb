@@ -150,7 +150,7 @@ Partial Public Class V_PayoutsReportCollection
     ''' </summary>
     Public Function GetClone() As V_PayoutsReportCollection
         Dim Result As New V_PayoutsReportCollection(m_DataManager)
-        For Each Item In Me
+        For Each Item As V_PayoutsReport In Me
             Result.Add(Item.GetClone)
         Next
         Return Result

@@ -149,7 +149,7 @@ Public Class V_PosJournalDetailLocatorCollection
     ''' </summary>
     Public Function GetClone() As V_PosJournalDetailLocatorCollection
         Dim rVal As New V_PosJournalDetailLocatorCollection(m_DataManager)
-        For Each item In Me
+        For Each item As V_PosJournalDetailLocator In Me
             rVal.Add(item.GetClone)
         Next
 

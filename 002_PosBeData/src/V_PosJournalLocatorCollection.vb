@@ -163,7 +163,7 @@ Public Class V_PosJournalLocatorCollection
     ''' </summary>
     Public Function GetClone() As V_PosJournalLocatorCollection
         Dim rVal As New V_PosJournalLocatorCollection(m_DataManager)
-        For Each item In Me
+        For Each item As V_PosJournalLocator In Me
             rVal.Add(item.GetClone)
         Next
 

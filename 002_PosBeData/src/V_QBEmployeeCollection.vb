@@ -179,7 +179,7 @@ Public Class V_QBEmployeeCollection
   ''' </summary>
   Public Function GetClone() As V_QBEmployeeCollection
     Dim result As New V_QBEmployeeCollection(m_DataManager)
-    For Each item In Me
+    For Each item As V_QBEmployee In Me
       result.Add(item.GetClone())
     Next
     Return result

@@ -139,7 +139,7 @@ Public Class V_ReadyForProductionReportCollection
   ''' </summary>
   Public Function GetClone() As V_ReadyForProductionReportCollection
     Dim result As New V_ReadyForProductionReportCollection(m_DataManager)
-    For Each item In Me
+    For Each item As V_ReadyForProductionReport In Me
       result.Add(item.GetClone())
     Next
     Return result

@@ -177,7 +177,7 @@ Public Class V_RefLocBinCollection
   ''' </summary>
   Public Function GetClone() As V_RefLocBinCollection
     Dim result As New V_RefLocBinCollection(m_DataManager)
-    For Each item In Me
+    For Each item As V_RefLocBin In Me
       result.Add(item.GetClone())
     Next
     Return result

@@ -158,7 +158,7 @@ Public Class V_RegCollection
         Dim result = (From s In Me Where s.DtoGUID = g Select s)
 
         If result IsNot Nothing AndAlso result.Count > 0 Then
-            aBo = result.Item(0)
+            aBo = result(0)
         Else
             aBo = NewV_Reg(False)
         End If

@@ -121,7 +121,7 @@ Public Class V_ReportInventoryValueByItemCollection
         Dim result = (From s In Me Where s.DtoGUID = g Select s)
 
         If result IsNot Nothing AndAlso result.Count > 0 Then
-            aBo = result.Item(0)
+            aBo = result(0)
         Else
             aBo = NewV_ReportInventoryValueByItem(False)
         End If

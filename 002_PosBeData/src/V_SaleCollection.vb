@@ -152,7 +152,7 @@ Public Class V_SaleCollection
         Dim result = (From s In Me Where s.DtoGUID = g Select s)
 
         If result IsNot Nothing AndAlso result.Count > 0 Then
-            aBo = result.Item(0)
+            aBo = result(0)
         Else
             aBo = NewV_Sale(False)
         End If

@@ -218,7 +218,7 @@ Public Class V_Sale_SuspendCollection
     Public Function GetClone() As V_Sale_SuspendCollection
         Dim newV_Sale_SuspendCollection As New V_Sale_SuspendCollection(Me.m_DataManager)
 
-        For Each item In Me
+        For Each item As V_Sale_Suspend In Me
             newV_Sale_SuspendCollection.Add(item.GetClone)
         Next
 

@@ -214,7 +214,7 @@ Public Class V_ScaleBatchCollection
     Public Function GetClone() As V_ScaleBatchCollection
         Dim newV_ScaleBatchCollection As New V_ScaleBatchCollection(Me.m_DataManager)
 
-        For Each item In Me
+        For Each item As V_ScaleBatch In Me
             newV_ScaleBatchCollection.Add(item.GetClone)
         Next
 

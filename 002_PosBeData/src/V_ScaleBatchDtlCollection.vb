@@ -229,7 +229,7 @@ Public Class V_ScaleBatchDtlCollection
         ' has no data manager to fall back on. Pending deletions are not copied.
         Dim newV_ScaleBatchDtlCollection As New V_ScaleBatchDtlCollection(Me.m_DataManager)
 
-        For Each item In Me
+        For Each item As V_ScaleBatchDtl In Me
             newV_ScaleBatchDtlCollection.Add(item.GetClone)
         Next
 

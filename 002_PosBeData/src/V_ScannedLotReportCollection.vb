@@ -197,7 +197,7 @@ Public Class V_ScannedLotReportCollection
         Dim itemList As New V_ScannedLotReportCollection(m_DataManager)
 
         ' Copy each item from this collection into the new one
-        For Each Item In Me
+        For Each Item As V_ScannedLotReport In Me
             ' Only the current rows are cloned. DeletedItems, the query settings and OrderbyField
             ' are not carried over to the copy.
             itemList.Add(Item.GetClone)

@@ -196,7 +196,7 @@ Public Class V_SecurityLogCollection
         Dim itemList As New V_SecurityLogCollection(m_DataManager)
 
         ' Copy each item from this collection into the new one
-        For Each Item In Me
+        For Each Item As V_SecurityLog In Me
             ' Only current rows are copied. DeletedItems, query settings and OrderbyField start
             ' fresh in the clone.
             itemList.Add(Item.GetClone)

@@ -193,7 +193,7 @@ Public Class V_SettingCollection
         Dim itemList As New V_SettingCollection(m_DataManager)
 
         ' Copy each item from this collection into the new one
-        For Each Item In Me
+        For Each Item As V_Setting In Me
             ' Only current rows are copied. DeletedItems, query settings and OrderbyField are not
             ' carried over.
             itemList.Add(Item.GetClone)

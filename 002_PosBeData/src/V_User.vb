@@ -104,7 +104,7 @@ Public Class V_User
             Try
                ' just want to see if current value can be decrypted
                ' if it fails then encrypt
-               Dim t As String = ds.DecryptData(Email_Password_TX)
+               Dim t As System.Security.SecureString = ds.DecryptData(Email_Password_TX)
             Catch ex As Exception
                Dim pwd As String = Email_Password_TX
                ' The field is written directly, bypassing the setter, so no

@@ -337,14 +337,9 @@ Public Class V_UsersActiveReport
 	End Sub
 	Public Sub LoadDataFromDto(dto as dtoV_UsersActiveReport, ByVal Accept as Boolean)
 		'
-		' Starting Sub - if StartDataLoad cannot be 
-		' executed we have re-entered ourself and we 
-		' leave immediately. This is important for 
-		' Parent/Child procedures
+		' Starting Sub
 		'
-		If Not MyBase.StartDataLoad() Then
-			Return
-		End If
+		MyBase.StartDataLoad()
 		'
 		' Save Dto Values
 		'

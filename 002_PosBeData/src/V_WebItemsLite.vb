@@ -469,7 +469,7 @@ Public Class V_WebItemsLite
         Me.Mod_BY = dto.Mod_BY
         Me.Mod_DT = dto.Mod_DT
         MyBase.EndDataLoad()
-        If Accept AndAlso Not Me.IsNew Then
+        If Accept AndAlso Not Me.IsInserted Then
             Me.AcceptChanges()
         End If
         Me.LoadDataInChildDtos()
