@@ -2116,6 +2116,9 @@ Public Interface PosBeService
     Function GetV_ItemMonthSaleWithDetails(ByVal Id As Integer, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_ItemMonthSale()
 
     <System.ServiceModel.OperationContract()> _
+    Function UpdateV_ItemMonthSales(ByVal dto() As PosCommon.dtoV_ItemMonthSale, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_ItemMonthSale()
+
+    <System.ServiceModel.OperationContract()> _
     Function GetV_ItemOptionsLites(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_ItemOptionsLite()
 
     <System.ServiceModel.OperationContract()> _

@@ -615,4 +615,8 @@ Partial Public Class PosBeServiceClient
         Return MyBase.Channel.GetV_ItemMonthSaleWithDetails(Id, ua)
     End Function
     
+    Public Function UpdateV_ItemMonthSales(ByVal dto() As PosCommon.dtoV_ItemMonthSale, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_ItemMonthSale() Implements PosBeService.UpdateV_ItemMonthSales
+        Return MyBase.Channel.UpdateV_ItemMonthSales(dto, ua)
+    End Function
+    
 End Class
