@@ -28,6 +28,10 @@ Public Class PosBeServer
     Private m_Store As DtoStore
     Private m_Namespace As String
     ''' <summary>
+    ''' Namespace and contract name, the start of every default action (http://tempuri.org/PosBeService/).
+    ''' </summary>
+    Private m_ActionBase As String
+    ''' <summary>
     ''' Contract method by request action.
     ''' </summary>
     Private m_Operations As New Dictionary(Of String, MethodInfo)
@@ -67,11 +71,11 @@ Public Class PosBeServer
         Dim contract As Type = GetType(PosBeService)
         Dim sc = contract.GetCustomAttribute(Of ServiceContractAttribute)()
         m_Namespace = If(sc.Namespace, "http://tempuri.org/")
-        Dim contractName As String = If(sc.Name, contract.Name)
+        m_ActionBase = m_Namespace & If(sc.Name, contract.Name) & "/"
         For Each op As MethodInfo In contract.GetMethods()
             Dim oc = op.GetCustomAttribute(Of OperationContractAttribute)()
             If oc Is Nothing Then Continue For
-            m_Operations(If(oc.Action, m_Namespace & contractName & "/" & OperationName(op))) = op
+            m_Operations(If(oc.Action, m_ActionBase & OperationName(op))) = op
         Next
     End Sub
 
@@ -134,7 +138,7 @@ Public Class PosBeServer
     Private Function ReplyAction(ByVal op As MethodInfo) As String
         Dim oc = op.GetCustomAttribute(Of OperationContractAttribute)()
         If oc.ReplyAction IsNot Nothing Then Return oc.ReplyAction
-        Return m_Operations.First(Function(kv) kv.Value Is op).Key & "Response"
+        Return m_ActionBase & OperationName(op) & "Response"
     End Function
 
 #End Region
