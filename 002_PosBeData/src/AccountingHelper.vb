@@ -49,7 +49,7 @@ Public Class AccountingHelper
 
             Dim itemCol As New AccountingItemCollection(m_DataManager)
             itemCol.Query.SetWhere_Accounting_Item_ID_In(itemIds)
-            itemCol.Query.SetWhere_Activ_YN_Equals(PosCommon.DbYnHelper.ToYN(True))
+            itemCol.Query.SetWhere_Activ_YN_Equals(DbYnHelper.ToYN(True))
             itemCol.LoadDataUsingQuery()
 
             Return itemCol
@@ -78,7 +78,7 @@ Public Class AccountingHelper
 
             Dim itemCol As New AccountingItemCollection(m_DataManager)
             itemCol.Query.SetWhere_Accounting_Item_ID_In(itemIds)
-            itemCol.Query.SetWhere_Activ_YN_Equals(PosCommon.DbYnHelper.ToYN(True))
+            itemCol.Query.SetWhere_Activ_YN_Equals(DbYnHelper.ToYN(True))
             itemCol.LoadDataUsingQuery()
 
             Return itemCol
@@ -101,7 +101,7 @@ Public Class AccountingHelper
         Dim ignorePayCodes As New List(Of String) From {"MFGDISC", "PAYOUT", "OVERSHORT"}
         Dim payCol As New RefAccountingPayCodesCollection(m_DataManager)
         payCol.Query.SetWhere_Ref_Sale_Pay_CD_NOT_IN(ignorePayCodes)
-        payCol.Query.SetWhere_Activ_YN_Equals(PosCommon.DbYnHelper.ToYN(True))
+        payCol.Query.SetWhere_Activ_YN_Equals(DbYnHelper.ToYN(True))
         payCol.LoadDataUsingQuery()
 
         Dim itemIds As New Generic.HashSet(Of Decimal?)
@@ -111,7 +111,7 @@ Public Class AccountingHelper
 
         Dim itemCol As New AccountingItemCollection(m_DataManager)
         itemCol.Query.SetWhere_Accounting_Item_ID_In(itemIds)
-        itemCol.Query.SetWhere_Activ_YN_Equals(PosCommon.DbYnHelper.ToYN(True))
+        itemCol.Query.SetWhere_Activ_YN_Equals(DbYnHelper.ToYN(True))
         itemCol.LoadDataUsingQuery()
 
         Return itemCol
@@ -161,7 +161,7 @@ Public Class AccountingHelper
 
             Dim payCodeCol As New PosBeData.RefAccountingPayCodesCollection(m_DataManager)
             payCodeCol.Query.SetWhere_Ref_Sale_Pay_CD_Equals(paySalePayCdStr)
-            payCodeCol.Query.SetWhere_Activ_YN_Equals(PosCommon.DbYnHelper.ToYN(True))
+            payCodeCol.Query.SetWhere_Activ_YN_Equals(DbYnHelper.ToYN(True))
             payCodeCol.LoadDataUsingQuery()
             ' Only the first active pay-code row is used when several share the code.
             If payCodeCol.Count > 0 Then
@@ -171,7 +171,7 @@ Public Class AccountingHelper
 
                     Dim itemCol As New AccountingItemCollection(m_DataManager)
                     itemCol.Query.SetWhere_Accounting_Item_ID_Equals(itemID.Value.ToString())
-                    itemCol.Query.SetWhere_Activ_YN_Equals(PosCommon.DbYnHelper.ToYN(True))
+                    itemCol.Query.SetWhere_Activ_YN_Equals(DbYnHelper.ToYN(True))
                     itemCol.LoadDataUsingQuery()
                     If itemCol.Count > 0 Then
                         Return itemCol.Item(0)
@@ -207,7 +207,7 @@ Public Class AccountingHelper
                 Dim batchId As String = batch.Accounting_Batch_ID.Value.ToString()
                 Dim entryCol As New PosBeData.AccountingEntryCollection(m_DataManager)
                 entryCol.Query.SetWhere_Accounting_Batch_ID_Equals(batchId)
-                entryCol.Query.SetWhere_Activ_YN_Equals(PosCommon.DbYnHelper.ToYN(True))
+                entryCol.Query.SetWhere_Activ_YN_Equals(DbYnHelper.ToYN(True))
                 entryCol.LoadDataUsingQuery()
 
                 Return entryCol
@@ -233,7 +233,7 @@ Public Class AccountingHelper
         If regBalSummary.Reg_Bal_Summary_ID.HasValue Then
             Dim entryCol As New PosBeData.AccountingEntryCollection(m_DataManager)
             entryCol.Query.SetWhere_Reg_Bal_Summary_ID_Equals(regBalSummary.Reg_Bal_Summary_ID.Value)
-            entryCol.Query.SetWhere_Activ_YN_Equals(PosCommon.DbYnHelper.ToYN(True))
+            entryCol.Query.SetWhere_Activ_YN_Equals(DbYnHelper.ToYN(True))
             entryCol.LoadDataUsingQuery()
 
             Dim batchIDs As New Generic.HashSet(Of Decimal?)
@@ -243,7 +243,7 @@ Public Class AccountingHelper
 
             Dim batchCol As New PosBeData.AccountingBatchCollection(m_DataManager)
             batchCol.Query.SetWhere_Accounting_Batch_ID_In(batchIDs)
-            batchCol.Query.SetWhere_Activ_YN_Equals(PosCommon.DbYnHelper.ToYN(True))
+            batchCol.Query.SetWhere_Activ_YN_Equals(DbYnHelper.ToYN(True))
             batchCol.LoadDataUsingQuery()
 
             Return batchCol
@@ -293,7 +293,7 @@ Public Class AccountingHelper
                 If batch.Accounting_Batch_ID.HasValue Then
                     Dim batchCol As New AccountingBatchCollection(m_DataManager)
                     batchCol.Query.SetWhere_Accounting_Batch_ID_Equals(batch.Accounting_Batch_ID.Value.ToString())
-                    batchCol.Query.SetWhere_Activ_YN_Equals(PosCommon.DbYnHelper.ToYN(True))
+                    batchCol.Query.SetWhere_Activ_YN_Equals(DbYnHelper.ToYN(True))
                     batchCol.LoadDataUsingQuery()
                     Return batchCol
                 End If
@@ -316,7 +316,7 @@ Public Class AccountingHelper
         If mfgOrder.Mfg_Order_ID.HasValue Then
             Dim entryCol As New PosBeData.AccountingEntryCollection(m_DataManager)
             entryCol.Query.SetWhere_Mfg_Order_ID_Equals(mfgOrder.Mfg_Order_ID.Value)
-            entryCol.Query.SetWhere_Activ_YN_Equals(PosCommon.DbYnHelper.ToYN(True))
+            entryCol.Query.SetWhere_Activ_YN_Equals(DbYnHelper.ToYN(True))
             entryCol.LoadDataUsingQuery()
 
             Dim batchIDs As New Generic.HashSet(Of Decimal?)
@@ -326,7 +326,7 @@ Public Class AccountingHelper
 
             Dim batchCol As New PosBeData.AccountingBatchCollection(m_DataManager)
             batchCol.Query.SetWhere_Accounting_Batch_ID_In(batchIDs)
-            batchCol.Query.SetWhere_Activ_YN_Equals(PosCommon.DbYnHelper.ToYN(True))
+            batchCol.Query.SetWhere_Activ_YN_Equals(DbYnHelper.ToYN(True))
             batchCol.LoadDataUsingQuery()
             If batchCol.Count = 1 Then
                 Return batchCol.Item(0)
@@ -370,7 +370,7 @@ Public Class AccountingHelper
         If id.HasValue Then
             Dim accCol As New Accounting_AccountCollection(m_DataManager)
             accCol.Query.SetWhere_Accounting_Account_ID_Equals(id.Value.ToString())
-            accCol.Query.SetWhere_Activ_YN_Equals(PosCommon.DbYnHelper.ToYN(True))
+            accCol.Query.SetWhere_Activ_YN_Equals(DbYnHelper.ToYN(True))
             accCol.LoadDataUsingQuery()
 
             If accCol.Count > 0 Then
@@ -385,7 +385,7 @@ Public Class AccountingHelper
         If id.HasValue Then
             Dim itemCol As New AccountingItemCollection(m_DataManager)
             itemCol.Query.SetWhere_Accounting_Item_ID_Equals(id.Value.ToString())
-            itemCol.Query.SetWhere_Activ_YN_Equals(PosCommon.DbYnHelper.ToYN(True))
+            itemCol.Query.SetWhere_Activ_YN_Equals(DbYnHelper.ToYN(True))
             itemCol.LoadDataUsingQuery()
 
             If itemCol.Count > 0 Then
@@ -415,7 +415,7 @@ Public Class AccountingHelper
         If id.HasValue Then
             Dim deptCol As New AccountingDeptCollection(m_DataManager)
             deptCol.Query.SetWhere_Accounting_Dept_ID_Equals(id.Value.ToString())
-            deptCol.Query.SetWhere_Activ_YN_Equals(PosCommon.DbYnHelper.ToYN(True))
+            deptCol.Query.SetWhere_Activ_YN_Equals(DbYnHelper.ToYN(True))
             deptCol.LoadDataUsingQuery()
 
             If deptCol.Count > 0 Then
@@ -470,10 +470,10 @@ Public Class AccountingHelper
         If batchId IsNot Nothing Then
             Dim batchCol As New AccountingBatchCollection(m_DataManager)
             batchCol.Query.SetWhere_Accounting_Batch_ID_Equals(batchId.ToString())
-            batchCol.Query.SetWhere_Activ_YN_Equals(PosCommon.DbYnHelper.ToYN(True))
+            batchCol.Query.SetWhere_Activ_YN_Equals(DbYnHelper.ToYN(True))
             batchCol.LoadDataUsingQuery()
             If batchCol.Count > 0 Then
-                batchCol.Item(0).Imported_YN = PosCommon.DbYnHelper.ToYN(imported)
+                batchCol.Item(0).Imported_YN = DbYnHelper.ToYN(imported)
                 If imported Then
                     batchCol.Item(0).Import_DT = DateTime.Now
                     batchCol.Item(0).Accounting_Link_ID = linkId

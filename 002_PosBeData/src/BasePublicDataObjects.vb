@@ -88,7 +88,7 @@ Public Class V_InventoryReceiptReportCollection
 
         ' The in-process emitter service is used when present. Otherwise a client for the
         ' remote service is opened for this one call.
-        Dim svc As PosBeService.iPosBeData = DataManager.EmitterDataService
+        Dim svc As EmitterDataService = DataManager.EmitterDataService
 
         If svc IsNot Nothing Then
             dtos = svc.GetV_InventoryReceiptReports(Query.DataQuery, m_DataManager.UserAuth).ToArray
@@ -112,7 +112,7 @@ Public Class V_InventoryReceiptReportCollection
         Me.ClearItems()
         Dim dtos() As PosCommon.dtoV_InventoryReceiptReport
 
-        Dim svc As PosBeService.iPosBeData = DataManager.EmitterDataService
+        Dim svc As EmitterDataService = DataManager.EmitterDataService
 
         If svc IsNot Nothing Then
             dtos = svc.GetV_InventoryReceiptReportWithDetails(Id, m_DataManager.UserAuth).ToArray
@@ -296,7 +296,7 @@ Public Class V_InventoryReceiveActivityCollection
         Me.ClearItems()
         Dim dtos() As PosCommon.dtoV_InventoryReceiveActivity
 
-        Dim svc As PosBeService.iPosBeData = DataManager.EmitterDataService
+        Dim svc As EmitterDataService = DataManager.EmitterDataService
 
         If svc IsNot Nothing Then
             dtos = svc.GetV_InventoryReceiveActivitys(Query.DataQuery, m_DataManager.UserAuth).ToArray
@@ -317,7 +317,7 @@ Public Class V_InventoryReceiveActivityCollection
         Me.ClearItems()
         Dim dtos() As PosCommon.dtoV_InventoryReceiveActivity
 
-        Dim svc As PosBeService.iPosBeData = DataManager.EmitterDataService
+        Dim svc As EmitterDataService = DataManager.EmitterDataService
 
         If svc IsNot Nothing Then
             dtos = svc.GetV_InventoryReceiveActivityWithDetails(Id, m_DataManager.UserAuth).ToArray

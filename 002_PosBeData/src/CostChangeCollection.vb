@@ -167,7 +167,7 @@ Public Class CostChangeCollection
             If Not VpnCol Is Nothing AndAlso VpnCol.Count > 0 Then
                 For Each ven In VpnCol
                     If ven.Item_ID = i.Item_ID Then
-                        newCost.VendorPartNo = ven.VendorPartNo
+                        newCost.VendorPartNo = ven.jmb
                         newCost.Vendor_ID = ven.Vendor_ID
                         newCost.Min_Qty_NR = ven.Min_Qty_NR
                         newCost.Order_Qty_NR = ven.Order_Qty_NR

@@ -175,7 +175,7 @@ Public Class DataUpdater
                 If Not String.IsNullOrWhiteSpace(Local_PO_ID) Then
                     LocalPOHeaders.Query.SetWhere_Local_PO_ID_Equals(Local_PO_ID)
                 Else
-                    LocalPOHeaders.Query.DataQuery.AddCriteria("UPDATED_YN", daoLocalPOHeader.Enums.Updated_YN.Y, DataqueryOps._Equals)
+                    LocalPOHeaders.Query.DataQuery.AddCriteria("UPDATED_YN", DB_YN.Y, DataqueryOps._Equals)
                 End If
                 LocalPOHeaders.LoadDataUsingQuery()
                 If LocalPOHeaders.Count > 0 Then
@@ -233,7 +233,7 @@ Public Class DataUpdater
 
                         ' ForceUpdate writes the collection, including the new PO_ID.
                         ' CancelHasChanges then clears this header's flag so it is not sent again.
-                        LocalPOHeaders.ForceUpdate()
+                        LocalPOHeaders.ForceUpdate(True)
                         LocalPOHeaderDao.CancelHasChanges(LocalPOHeader.Local_PO_ID) 'Set Updated_YN back to N
 
 
@@ -350,8 +350,8 @@ Public Class DataUpdater
                                 LocalPOHeaders1.DBConn.BeginTransaction()
                                 ' Updated_YN is set to N so that the server copy just written is
                                 ' not sent back on the next upload.
-                                LocalPOHeaders1(0).Updated_YN = daoLocalPOHeader.Enums.Updated_YN.N
-                                LocalPOHeaders1.ForceUpdate()
+                                LocalPOHeaders1(0).Updated_YN = DB_YN.N
+                                LocalPOHeaders1.ForceUpdate(True)
                                 LocalPOHeaders1.DBConn.CommitTransaction()
                                 LocalPOHeaderDao.CancelHasChanges(LocalPOHeaders1(0).Local_PO_ID)
                             Else
@@ -359,14 +359,14 @@ Public Class DataUpdater
                                 Dim NewLocalPOHeader As LocalPOHeader = LocalPOHeaders.NewLocalPOHeader
                                 NewLocalPOHeader.PO_ID = Header.PO_ID
                                 ObjectUpdatePOHeader(Header, NewLocalPOHeader)
-                                NewLocalPOHeader.Updated_YN = daoLocalPOHeader.Enums.Updated_YN.N
+                                NewLocalPOHeader.Updated_YN = DB_YN.N
 
                             End If
                         Else
                             Dim NewLocalPOHeader As LocalPOHeader = LocalPOHeaders.NewLocalPOHeader
                             NewLocalPOHeader.PO_ID = Header.PO_ID
                             ObjectUpdatePOHeader(Header, NewLocalPOHeader)
-                            NewLocalPOHeader.Updated_YN = daoLocalPOHeader.Enums.Updated_YN.N
+                            NewLocalPOHeader.Updated_YN = DB_YN.N
                         End If
                     Next
 
@@ -519,7 +519,7 @@ Public Class DataUpdater
                 If Not String.IsNullOrWhiteSpace(Local_PO_ID) Then
                     LocalPODtls.Query.SetWhere_Local_PO_ID_Equals(Local_PO_ID)
                 Else
-                    LocalPODtls.Query.DataQuery.AddCriteria("UPDATED_YN", daoLocalPODtl.Enums.Updated_YN.Y, DataqueryOps._Equals)
+                    LocalPODtls.Query.DataQuery.AddCriteria("UPDATED_YN", DB_YN.Y, DataqueryOps._Equals)
                 End If
 
                 LocalPODtls.LoadDataUsingQuery()
@@ -737,7 +737,7 @@ Public Class DataUpdater
                                 LocalPODtls1(0).PO_ID = TabletDtl.PO_ID
                                 ObjectUpdatePODtl(TabletDtl, LocalPODtls1(0))
                                 ' Updated_YN is set to N so the server copy is not sent back.
-                                LocalPODtls1(0).Updated_YN = daoLocalPODtl.Enums.Updated_YN.N
+                                LocalPODtls1(0).Updated_YN = DB_YN.N
                                 LocalPODtls1.ForceUpdate()
                                 LocalPODtlDao.CancelHasChanges(LocalPODtls1(0).Local_PO_Dtl_ID)
                             Else
@@ -752,7 +752,7 @@ Public Class DataUpdater
                                 NewLocalPODtl.PO_ID = TabletDtl.PO_ID
                                 NewLocalPODtl.PO_Dtl_ID = TabletDtl.PO_Detail_ID
                                 ObjectUpdatePODtl(TabletDtl, NewLocalPODtl)
-                                NewLocalPODtl.Updated_YN = daoLocalPODtl.Enums.Updated_YN.N
+                                NewLocalPODtl.Updated_YN = DB_YN.N
                             End If
                         Else
                             Dim NewLocalPODtl As LocalPODtl = LocalPODtls.NewLocalPODtl
@@ -762,7 +762,7 @@ Public Class DataUpdater
                             NewLocalPODtl.PO_ID = TabletDtl.PO_ID
                             NewLocalPODtl.PO_Dtl_ID = TabletDtl.PO_Detail_ID
                             ObjectUpdatePODtl(TabletDtl, NewLocalPODtl)
-                            NewLocalPODtl.Updated_YN = daoLocalPODtl.Enums.Updated_YN.N
+                            NewLocalPODtl.Updated_YN = DB_YN.N
                         End If
                     Next
 
@@ -1990,7 +1990,7 @@ Public Class DataUpdater
             If Not InitialLoad Then
                 Dim LocalInventoryCountDtls As New LocalInventoryCountDtlCollection(m_DataManager.GetNewSqliteConn())
                 ' Only lines flagged Y are sent. This upload has no single-record filter.
-                LocalInventoryCountDtls.Query.DataQuery.AddCriteria("UPDATED_YN", daoLocalInventoryCountDtl.Enums.Updated_YN.Y, DataqueryOps._Equals)
+                LocalInventoryCountDtls.Query.DataQuery.AddCriteria("UPDATED_YN", DB_YN.Y, DataqueryOps._Equals)
                 LocalInventoryCountDtls.LoadDataUsingQuery()
                 If LocalInventoryCountDtls.Count > 0 Then
                     Logging.WriteMessage("Uploading to server " & LocalInventoryCountDtls.Count & " InventoryCountDtls", m_DataManager)
@@ -2164,7 +2164,7 @@ Public Class DataUpdater
 
                                 ObjectUpdateInventoryCountDtl(TabletInventoryCountDtl, LocalInventoryCountDtls1(0))
                                 ' Updated_YN is set to N so the server copy is not sent back.
-                                LocalInventoryCountDtls1(0).Updated_YN = daoLocalInventoryCountDtl.Enums.Updated_YN.N
+                                LocalInventoryCountDtls1(0).Updated_YN = DB_YN.N
                                 LocalInventoryCountDtls1.ForceUpdate()
                                 InventoryCountDtlDao.CancelHasChanges(LocalInventoryCountDtls1(0).Local_Inventory_Count_Dtl_ID)
                             Else
@@ -2179,7 +2179,7 @@ Public Class DataUpdater
                                 NewLocalInventoryCountDtl.Inventory_Count_ID = TabletInventoryCountDtl.Inventory_Count_ID
                                 NewLocalInventoryCountDtl.Inventory_Count_Dtl_ID = TabletInventoryCountDtl.Inventory_Count_Dtl_ID
                                 ObjectUpdateInventoryCountDtl(TabletInventoryCountDtl, NewLocalInventoryCountDtl)
-                                NewLocalInventoryCountDtl.Updated_YN = daoLocalInventoryCountDtl.Enums.Updated_YN.N
+                                NewLocalInventoryCountDtl.Updated_YN = DB_YN.N
                             End If
 
                         Else
@@ -2192,7 +2192,7 @@ Public Class DataUpdater
                             NewLocalInventoryCountDtl.Inventory_Count_ID = TabletInventoryCountDtl.Inventory_Count_ID
                             NewLocalInventoryCountDtl.Inventory_Count_Dtl_ID = TabletInventoryCountDtl.Inventory_Count_Dtl_ID
                             ObjectUpdateInventoryCountDtl(TabletInventoryCountDtl, NewLocalInventoryCountDtl)
-                            NewLocalInventoryCountDtl.Updated_YN = daoLocalInventoryCountDtl.Enums.Updated_YN.N
+                            NewLocalInventoryCountDtl.Updated_YN = DB_YN.N
                         End If
                     Next
 
@@ -2265,7 +2265,7 @@ Public Class DataUpdater
 
             If Not InitialLoad Then
                 Dim LocalInventoryCount As New LocalInventoryCountCollection(m_DataManager.GetNewSqliteConn())
-                LocalInventoryCount.Query.DataQuery.AddCriteria("UPDATED_YN", daoLocalInventoryCount.Enums.Updated_YN.Y, DataqueryOps._Equals)
+                LocalInventoryCount.Query.DataQuery.AddCriteria("UPDATED_YN", DB_YN.Y, DataqueryOps._Equals)
                 LocalInventoryCount.LoadDataUsingQuery()
                 If LocalInventoryCount.Count > 0 Then
 
@@ -2391,7 +2391,7 @@ Public Class DataUpdater
                                 ' Updated_YN is set to N inside the transaction so the server copy
                                 ' is not sent back on the next upload.
                                 LocalInventoryCountHdr1.DBConn.BeginTransaction()
-                                LocalInventoryCountHdr1(0).Updated_YN = daoLocalInventoryCount.Enums.Updated_YN.N
+                                LocalInventoryCountHdr1(0).Updated_YN = DB_YN.N
                                 LocalInventoryCountHdr1.ForceUpdate()
                                 LocalInventoryCountHdr1.DBConn.CommitTransaction()
                                 LocalInvoiceCountDao.CancelHasChanges(LocalInventoryCountHdr1(0).Local_Inventory_Count_ID) 'Set Updated_YN back to N
@@ -2400,14 +2400,14 @@ Public Class DataUpdater
                                 Dim NewLocalInventoryCountHdr As LocalInventoryCount = LocalInventoryCountsHdr.NewLocalInventoryCount
                                 NewLocalInventoryCountHdr.Inventory_Count_ID = Header.Inventory_Count_ID
                                 ObjectUpdateInventoryCount(Header, NewLocalInventoryCountHdr)
-                                NewLocalInventoryCountHdr.Updated_YN = daoLocalInventoryCount.Enums.Updated_YN.N
+                                NewLocalInventoryCountHdr.Updated_YN = DB_YN.N
                             End If
 
                         Else
                             Dim NewLocalInventoryCountHdr As LocalInventoryCount = LocalInventoryCountsHdr.NewLocalInventoryCount
                             NewLocalInventoryCountHdr.Inventory_Count_ID = Header.Inventory_Count_ID
                             ObjectUpdateInventoryCount(Header, NewLocalInventoryCountHdr)
-                            NewLocalInventoryCountHdr.Updated_YN = daoLocalInventoryCount.Enums.Updated_YN.N
+                            NewLocalInventoryCountHdr.Updated_YN = DB_YN.N
                         End If
                     Next
 

@@ -141,7 +141,7 @@ Public Class EmailLogCollection
 
   Public Function GetClone() As EmailLogCollection
     Dim coll As New EmailLogCollection(m_DataManager)
-    For Each item In Me
+    For Each item As EmailLog In Me
       coll.Add(item.GetClone)
     Next
     Return coll

@@ -580,7 +580,7 @@ Public Class HQRefNutritionFacts
 		IsDeleted = dto.IsDeleted
 		Ref_Nutrition_Facts_ID = dto.Ref_Nutrition_Facts_ID
 		Name_TX = dto.Name_TX
-		Zenviria_CD = dto.Zenviria_CD
+		Zenviria_CD = dto.Invatron_CD
 		Value_YN = dto.Value_YN
 		Percentage_Value_YN = dto.Percentage_Value_YN
 		Unit_Of_Measure_TX = dto.Unit_Of_Measure_TX
@@ -619,7 +619,7 @@ Public Class HQRefNutritionFacts
 		End If
 		m_Dto.Ref_Nutrition_Facts_ID = Ref_Nutrition_Facts_ID
 		m_Dto.Name_TX = Name_TX
-		m_Dto.Zenviria_CD = Zenviria_CD
+		m_Dto.Invatron_CD = Zenviria_CD
 		m_Dto.Value_YN = Value_YN
 		m_Dto.Percentage_Value_YN = Percentage_Value_YN
 		m_Dto.Unit_Of_Measure_TX = Unit_Of_Measure_TX

@@ -554,7 +554,7 @@ Public Class Invoice
             ' The taxes for this invoice's Store_ID. Every tax in this list is applied in step
             ' two. GetTaxAmnt makes the same call again for each line and tax to count how many
             ' taxes the store has.
-            Dim TaxList As List(Of Tax) = ParentList.DataManager.Taxes.GetStoreTax(Store_ID, ParentList.DataManager)
+            Dim TaxList As List(Of PosCommon.Tax) = ParentList.DataManager.Taxes.GetStoreTax(Store_ID, ParentList.DataManager)
 
             'First - Build "included taxes" list against which to check for Taxability
             For Each line As InvoiceDtl In m_InvoiceDtls
@@ -600,7 +600,7 @@ Public Class Invoice
                 ' The amounts for each tax are added unrounded, and rounding happens once on the
                 ' total below. Two taxes of 0.125 each give 0.25 here. Rounding each one first
                 ' would give 0.13 + 0.13 = 0.26.
-                InvoiceTax_NR += Tax.GetTax(t1.Taxable_Sales_NR, t1.TaxCode, t1.Tax_Rate)
+                InvoiceTax_NR += PosCommon.Tax.GetTax(t1.Taxable_Sales_NR, t1.TaxCode, t1.Tax_Rate)
             Next
             ' Rounded to cents with halves moved away from zero, so 2.345 becomes 2.35 and -2.345
             ' becomes -2.35. The result is stored in Tax_NR as well as returned, so a read of
@@ -639,7 +639,7 @@ Public Class Invoice
     ''' Returns the ExtPrice that one line adds to one tax's taxable base, or 0 when the line does
     ''' not qualify for that tax.
     ''' </summary>
-    Private Function GetTaxAmnt(ByVal id As InvoiceDtl, ByVal t As Tax) As Decimal
+    Private Function GetTaxAmnt(ByVal id As InvoiceDtl, ByVal t As PosCommon.Tax) As Decimal
         Dim TaxAmnt As Decimal = 0
         ' Every line passed here must have an Amnt_NR. And evaluates both of its sides, so
         ' Amnt_NR.Value is read on every call and throws InvalidOperationException when Amnt_NR is
@@ -661,7 +661,7 @@ Public Class Invoice
     ''' <summary>
     ''' Adds ExtPrice only when the line is still flagged taxable. Any other line gives 0.
     ''' </summary>
-    Private Function GetBaseTaxAmnt(ByVal id As InvoiceDtl, ByVal t As Tax) As Decimal
+    Private Function GetBaseTaxAmnt(ByVal id As InvoiceDtl, ByVal t As PosCommon.Tax) As Decimal
         Dim TaxAmnt As Decimal = 0
         If id.Tax_YN = "Y" Then
             TaxAmnt = TaxAmnt + id.ExtPrice

@@ -187,7 +187,7 @@ Public Class InvoiceDtlCollection
     Public Function GetClone() As InvoiceDtlCollection
         ' The copy keeps only the directly given data manager, not the parent invoice.
         Dim coll As New InvoiceDtlCollection(m_DataManager)
-        For Each item In Me
+        For Each item As InvoiceDtl In Me
             coll.Add(item.GetClone)
         Next
         Return coll

@@ -163,7 +163,7 @@ Public Class InvoiceDtlKitCollection
     Public Function GetClone() As InvoiceDtlKitCollection
         ' The copy has no parent line, only the data manager given directly.
         Dim coll As New InvoiceDtlKitCollection(m_DataManager)
-        For Each item In Me
+        For Each item As InvoiceDtlKit In Me
             coll.Add(item.GetClone)
         Next
         Return coll

@@ -152,7 +152,7 @@ Public Class ItemCollection
     End Sub
     Public Function GetClone() As ItemCollection
         Dim coll As New ItemCollection(m_DataManager)
-        For Each item In Me
+        For Each item As Item In Me
             coll.Add(item.GetClone)
         Next
         Return coll

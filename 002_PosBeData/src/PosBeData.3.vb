@@ -159,7 +159,7 @@ Partial Public Class V_InventoryAdjustDtlReportCollection
         ' The copy shares the DataManager but starts with an empty DeletedItems list, a new
         ' query helper and an empty OrderbyField.
         Dim cln As New V_InventoryAdjustDtlReportCollection(Me.m_DataManager)
-        For Each item In Me
+        For Each item As V_InventoryAdjustDtlReport In Me
             cln.Add(item.GetClone)
         Next
         Return cln
@@ -319,7 +319,7 @@ Partial Public Class V_InventoryAdjustmentReportCollection
         ' The clone shares the DataManager, and its DeletedItems, query and ordering start
         ' empty.
         Dim cln As New V_InventoryAdjustmentReportCollection(Me.m_DataManager)
-        For Each item In Me
+        For Each item As V_InventoryAdjustmentReport In Me
             cln.Add(item.GetClone)
         Next
         Return cln

@@ -81,7 +81,7 @@ Public Class SyncCollection
         If cds IsNot Nothing Then
             dtoList = cds.GetSyncs(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
-            Dim sds As PosCommon.PosBeServiceClient = m_DataManager.DataService
+            Dim sds As PosBeServiceClient = m_DataManager.DataService
             dtoList = sds.GetSyncs(Query.DataQuery, m_DataManager.UserAuth)
             sds.Close()
         End If
@@ -97,7 +97,7 @@ Public Class SyncCollection
     ''' </summary>
     Public Overrides Sub LoadDataWithDetails(ByVal Id As String)
         MyBase.ClearItems()
-        Dim sds As PosCommon.PosBeServiceClient = m_DataManager.DataService
+        Dim sds As PosBeServiceClient = m_DataManager.DataService
         Dim dtoList = sds.GetSyncWithDetails(CInt(Id), m_DataManager.UserAuth)
         sds.Close()
 
@@ -120,7 +120,7 @@ Public Class SyncCollection
         If cds IsNot Nothing Then
             dataList = cds.UpdateSyncs(dataListToSave.ToArray, m_DataManager.UserAuth).ToArray
         Else
-            Dim sds As PosCommon.PosBeServiceClient = m_DataManager.DataService
+            Dim sds As PosBeServiceClient = m_DataManager.DataService
             dataList = sds.UpdateSyncs(dataListToSave.ToArray, m_DataManager.UserAuth)
             sds.Close()
         End If

@@ -83,7 +83,7 @@ Public Class TabletAddressCollection
         If cds IsNot Nothing Then
             dtoList = cds.GetTabletAddresss(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
-            Dim sds As PosCommon.PosBeServiceClient = m_DataManager.DataService
+            Dim sds As PosBeServiceClient = m_DataManager.DataService
             dtoList = sds.GetTabletAddresss(Query.DataQuery, m_DataManager.UserAuth)
             sds.Close()
         End If
@@ -100,7 +100,7 @@ Public Class TabletAddressCollection
         If cds IsNot Nothing Then
             dtoList = cds.GetTabletAddressWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
-            Dim sds As PosCommon.PosBeServiceClient = m_DataManager.DataService
+            Dim sds As PosBeServiceClient = m_DataManager.DataService
             ' The remote path narrows to Int32. A value such as 3.5 rounds to 4, 2.5 rounds to 2,
             ' and anything beyond the Int32 range throws OverflowException.
             dtoList = sds.GetTabletAddressWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
@@ -127,7 +127,7 @@ Public Class TabletAddressCollection
         If cds IsNot Nothing Then
             dataList = cds.UpdateTabletAddresss(dataListToSave.ToArray, m_DataManager.UserAuth).ToArray
         Else
-            Dim sds As PosCommon.PosBeServiceClient = m_DataManager.DataService
+            Dim sds As PosBeServiceClient = m_DataManager.DataService
             dataList = sds.UpdateTabletAddresss(dataListToSave.ToArray, m_DataManager.UserAuth)
             sds.Close()
         End If

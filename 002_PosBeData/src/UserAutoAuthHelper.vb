@@ -31,7 +31,7 @@ Public Class UserAutoAuthHelper
         ' A missing UserInfo is created so the id has somewhere to go. UserAuth is updated only if
         ' it already exists.
         If (m_dm.UserInfo Is Nothing) Then
-            m_dm.UserInfo = New PosCommon.UserInfo
+            m_dm.UserInfo = New UserInfo
         End If
         m_dm.UserInfo.UserId = newId
         If m_dm.UserAuth IsNot Nothing Then

@@ -84,7 +84,7 @@ Public Class UserObjectCollection
         End If
         ' Each DTO becomes an item through NewUserObject(False), so ParentList is set and the
         ' loaded DtoGUID is kept for later merges.
-        For Each item In dtoColl
+        For Each item As PosCommon.dtoUserObject In dtoColl
             Me.NewUserObject(False).LoadDataFromDto(item)
         Next
 
@@ -104,7 +104,7 @@ Public Class UserObjectCollection
                 dtoColl = dataSvc.GetUserObjectWithDetails(Id, m_DataManager.UserAuth)
             End Using
         End If
-        For Each item In dtoColl
+        For Each item As PosCommon.dtoUserObject In dtoColl
             Me.NewUserObject(False).LoadDataFromDto(item)
         Next
     End Sub
@@ -290,7 +290,7 @@ Public Class UserPasswordCollection
                 dtoColl = dataSvc.GetUserPasswords(Me.Query.DataQuery, m_DataManager.UserAuth)
             End Using
         End If
-        For Each item In dtoColl
+        For Each item As PosCommon.dtoUserPassword In dtoColl
             Me.NewUserPassword(False).LoadDataFromDto(item)
         Next
     End Sub
@@ -313,7 +313,7 @@ Public Class UserPasswordCollection
                 dtoColl = dataSvc.GetUserPasswordsSalt(Me.Query.DataQuery, "YOUR_QUERY_SALT_KEY")
             End Using
         End If
-        For Each item In dtoColl
+        For Each item As PosCommon.dtoUserPassword In dtoColl
             Me.NewUserPassword(False).LoadDataFromDto(item)
         Next
     End Sub
@@ -332,7 +332,7 @@ Public Class UserPasswordCollection
                 dtoColl = dataSvc.GetUserPasswordWithDetails(Id, m_DataManager.UserAuth)
             End Using
         End If
-        For Each item In dtoColl
+        For Each item As PosCommon.dtoUserPassword In dtoColl
             Me.NewUserPassword(False).LoadDataFromDto(item)
         Next
     End Sub
@@ -532,7 +532,7 @@ Public Class VendorAddressCollection
                 dtoColl = dataSvc.GetVendorAddresss(Me.Query.DataQuery, m_DataManager.UserAuth)
             End Using
         End If
-        For Each item In dtoColl
+        For Each item As PosCommon.dtoVendorAddress In dtoColl
             Me.NewVendorAddress(False).LoadDataFromDto(item)
         Next
     End Sub
@@ -551,7 +551,7 @@ Public Class VendorAddressCollection
                 dtoColl = dataSvc.GetVendorAddressWithDetails(Id, m_DataManager.UserAuth)
             End Using
         End If
-        For Each item In dtoColl
+        For Each item As PosCommon.dtoVendorAddress In dtoColl
             Me.NewVendorAddress(False).LoadDataFromDto(item)
         Next
     End Sub

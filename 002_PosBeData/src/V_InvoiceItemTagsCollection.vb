@@ -69,14 +69,14 @@ Public Class V_InvoiceItemTagsCollection
         ' Clearing first means a failed load leaves the list empty.
         Me.ClearItems()
 
-        Dim ds = GetEmitterDataService()
+        Dim ds = m_DataManager.EmitterDataService
         Dim dtos() As PosCommon.dtoV_InvoiceItemTags
         If ds IsNot Nothing Then
             dtos = ds.GetV_InvoiceItemTagss(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
-            Dim client = Factory.CreateChannel(True)
+            Dim client = m_DataManager.DataService
             dtos = client.GetV_InvoiceItemTagss(Query.DataQuery, m_DataManager.UserAuth)
-            Factory.CloseConnection(client)
+            client.Close()
         End If
         For Each x In dtos
             Me.NewV_InvoiceItemTags(False).LoadDataFromDto(x)
@@ -89,16 +89,16 @@ Public Class V_InvoiceItemTagsCollection
     Public Overrides Sub LoadDataWithDetails(Id As Decimal)
         Me.ClearItems()
 
-        Dim ds = GetEmitterDataService()
+        Dim ds = m_DataManager.EmitterDataService
         Dim dtos() As PosCommon.dtoV_InvoiceItemTags
         If ds IsNot Nothing Then
             dtos = ds.GetV_InvoiceItemTagsWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
-            Dim client = Factory.CreateChannel(True)
+            Dim client = m_DataManager.DataService
             ' The remote call takes an Integer. CInt rounds halves to even, so 2.5 becomes 2 and
             ' 3.5 becomes 4, and a value outside Integer range throws OverflowException.
             dtos = client.GetV_InvoiceItemTagsWithDetails(CInt(Id), m_DataManager.UserAuth)
-            Factory.CloseConnection(client)
+            client.Close()
         End If
         For Each x In dtos
             Me.NewV_InvoiceItemTags(False).LoadDataFromDto(x)

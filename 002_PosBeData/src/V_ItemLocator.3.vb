@@ -5,6 +5,122 @@ Imports GalriVik
 Partial Public Class V_ItemLocator
     Inherits GalriVik.BaseBizDataObject
 
+#Region " Class Property Declarations "
+
+    Private m_DtoGUID As System.Guid
+    Private m_Item_ID As Decimal?
+    Private m_Name_TX As String
+    Private m_Desc_TX As String
+    Private m_Dept_ID As Decimal?
+    Private m_Category_ID As Decimal?
+    Private m_Sub_Category_ID As Decimal?
+    Private m_Style_TX As String
+    Private m_Size_TX As String
+    Private m_Ref_Unit_CD As Decimal?
+    Private m_Color_ID As Decimal?
+    Private m_Mfg_ID As Decimal?
+    Private m_Vendor_Name_TX As String
+    Private m_Ref_Item_CD As String
+    Private m_Image_Url_TX As String
+    Private m_OldItem_ID As Nullable(Of Decimal)
+    Private m_OldName_TX As String
+    Private m_OldDesc_TX As String
+    Private m_OldDept_ID As Nullable(Of Decimal)
+    Private m_OldCategory_ID As Nullable(Of Decimal)
+    Private m_OldSub_Category_ID As Nullable(Of Decimal)
+    Private m_OldStyle_TX As String
+    Private m_OldSize_TX As String
+    Private m_OldRef_Unit_CD As Nullable(Of Decimal)
+    Private m_OldColor_ID As Nullable(Of Decimal)
+    Private m_OldMfg_ID As Nullable(Of Decimal)
+    Private m_OldVendor_Name_TX As String
+    Private m_OldRef_Item_CD As String
+    Private m_OldImage_Url_TX As String
+    Private m_OldTax_YN As String
+    Private m_OldFract_YN As String
+    Private m_OldPrompt_For_Price_YN As String
+    Private m_OldPOS_Discountable_YN As String
+    Private m_OldVariable_Weight_YN As String
+    Private m_OldFood_Stamps_YN As String
+    Private m_OldParent_Item_ID As Nullable(Of Decimal)
+    Private m_OldRain_Check_YN As String
+    Private m_OldCreat_BY As String
+    Private m_OldCreat_DT As Nullable(Of DateTime)
+    Private m_OldMod_BY As String
+    Private m_OldMod_DT As Nullable(Of DateTime)
+    Private m_OldActiv_YN As String
+    Private m_OldUPC_TX As String
+    Private m_OldColor As String
+    Private m_OldItemType As String
+    Private m_OldDept As String
+    Private m_OldCategory As String
+    Private m_OldSub_Category As String
+    Private m_OldReg_Price_NR As Nullable(Of Decimal)
+    Private m_OldAmnt_NR As Nullable(Of Decimal)
+    Private m_OldLast_Price_Change_DT As Nullable(Of DateTime)
+    Private m_OldUPC As String
+    Private m_OldAutoSku As String
+    Private m_OldVendor_ID As Nullable(Of Decimal)
+    Private m_OldVendor_Part_No As String
+    Private m_OldMin_Qty_Nr As Nullable(Of Decimal)
+    Private m_OldInvoice_Qty As Nullable(Of Decimal)
+    Private m_OldPrimaryCaseOrder_Qty As Nullable(Of Decimal)
+    Private m_OldCustom As String
+    Private m_OldUnit_Name_TX As String
+    Private m_OldMfg_Type_Name_TX As String
+    Private m_OldMfg_Type_CD As Nullable(Of Decimal)
+    Private m_OldDeposit_Item_ID As Nullable(Of Decimal)
+    Private m_OldTax1_ID As Nullable(Of Decimal)
+    Private m_OldTax2_ID As Nullable(Of Decimal)
+    Private m_OldTax3_ID As Nullable(Of Decimal)
+    Private m_OldTax4_ID As Nullable(Of Decimal)
+    Private m_OldTax5_ID As Nullable(Of Decimal)
+    Private m_OldTax6_ID As Nullable(Of Decimal)
+    Private m_OldRef_Custom_ID As Nullable(Of Decimal)
+    Private m_OldInventory_Qty_NR As Nullable(Of Decimal)
+    Private m_OldDiscontinued_YN As String
+    Private m_OldTransmitToScale_YN As String
+    Private m_OldCalculateQtyFromPrice_YN As String
+    Private m_OldSendSpecialPrices_YN As String
+    Private m_OldPLU_TX As String
+    Private m_OldScale_Desc_TX As String
+    Private m_OldOverride_Desc_YN As String
+    Private m_OldWrapped_Tare_Wght_NR As Nullable(Of Decimal)
+    Private m_OldUnwrapped_Tare_Wght_NR As Nullable(Of Decimal)
+    Private m_OldIngredients_TX As String
+    Private m_OldIngredients_ID As Nullable(Of Decimal)
+    Private m_OldShelf_Life_TX As String
+    Private m_OldProduct_Life_TX As String
+    Private m_OldWeb_Item_YN As String
+    Private m_OldWeb_Deactivate_YN As String
+    Private m_OldRef_Web_Category_ID As Nullable(Of Decimal)
+    Private m_OldWeb_Category_Num_TX As String
+    Private m_OldWebCatName As String
+    Private m_OldWeb_Link_ID As Nullable(Of Decimal)
+    Private m_OldCost_NR As Nullable(Of Decimal)
+    Private m_OldLastCount_DT As Nullable(Of DateTime)
+    Private m_OldStore_Ingredients_TX As String
+    Private m_OldLast_Sale_DT As Nullable(Of DateTime)
+    Private m_OldWeb_Inventory_Item_ID As String
+    Private m_OldWebsite_Title_TX As String
+    Private m_OldWebsite_Handle_TX As String
+    Private m_OldShipping_Weight_NR As Nullable(Of Decimal)
+    Private m_OldRef_Web_Template_ID As Nullable(Of Decimal)
+    Private m_OldShip_Length_NR As Nullable(Of Decimal)
+    Private m_OldShip_Width_NR As Nullable(Of Decimal)
+    Private m_OldShip_Height_NR As Nullable(Of Decimal)
+    Private m_OldSEO_Title_TX As String
+    Private m_OldSEO_Desc_TX As String
+    Private m_OldWeb_Desc_TX As String
+    Private m_OldWeb_Variant_Item_ID As Nullable(Of Decimal)
+    Private m_OldLabel_Format_TX As String
+    Private m_OldLabel_Format2_TX As String
+    Private m_OldProduct_Group_TX As String
+    Private m_OldCase_Qty_NR As Nullable(Of Decimal)
+    Private m_OldSerialize_YN As String
+
+#End Region
+
 #Region " Business Core Instance Methods Overrides "
 
 
