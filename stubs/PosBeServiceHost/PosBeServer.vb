@@ -68,7 +68,7 @@ Public Class PosBeServer
 
     Public Sub New(ByVal databasePath As String)
         m_Store = New DtoStore(databasePath)
-        Dim contract As Type = GetType(PosBeService)
+        Dim contract As Type = GetType(Global.PosBeData.PosBeService)
         Dim sc = contract.GetCustomAttribute(Of ServiceContractAttribute)()
         m_Namespace = If(sc.Namespace, "http://tempuri.org/")
         m_ActionBase = m_Namespace & If(sc.Name, contract.Name) & "/"
