@@ -1,0 +1,45 @@
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.ServiceModel
+Imports PosBeData
+
+''' <summary>
+''' The PosBeService stand-in served in the test process for one test class: a free port on
+''' 127.0.0.1 and a new SQLite file, both let go by Dispose.
+''' </summary>
+Public Class PosBeStandIn
+    Implements IDisposable
+
+    Private ReadOnly m_DbFile As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString & ".s3db")
+    Private ReadOnly m_Host As ServiceHost
+    Public ReadOnly Address As String = FreeAddress()
+
+    Public Sub New()
+        m_Host = PosBeServiceHost.PosBeServer.Start(Address, m_DbFile)
+    End Sub
+
+    ''' <summary>
+    ''' A PosBeService address on a port of 127.0.0.1 that nothing listens on.
+    ''' </summary>
+    Public Shared Function FreeAddress() As String
+        Dim listener As New TcpListener(IPAddress.Loopback, 0)
+        listener.Start()
+        Dim port As Integer = CType(listener.LocalEndpoint, IPEndPoint).Port
+        listener.Stop()
+        Return "http://127.0.0.1:" & port & "/PosBeService"
+    End Function
+
+    ''' <summary>
+    ''' A DataManager on the stand-in for signed-in user 1 (not started: LoadNewObjects is the caller's).
+    ''' </summary>
+    Public Function NewDataManager() As DataManager
+        Dim dm As New DataManager(New PosCommon.UserAuth With {.UserId = 1, .IPAddress = "127.0.0.1"}, False, Address)
+        dm.UserInfo = New UserInfo With {.UserId = 1}
+        Return dm
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        m_Host.Close()
+        IO.File.Delete(m_DbFile)
+    End Sub
+End Class
