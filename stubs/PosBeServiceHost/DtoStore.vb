@@ -13,6 +13,10 @@ Public Class DtoStore
 
     Private m_ConnectionString As String
     Private m_Tables As New HashSet(Of Type)
+    ''' <summary>
+    ''' When each table was last saved to, by the name the database gives it (dtoRefItem: REF_ITEM).
+    ''' </summary>
+    Private m_Modified As New Dictionary(Of String, Date)
 
 #End Region
 
@@ -113,10 +117,22 @@ Public Class DtoStore
 
 #End Region
 
+    ''' <summary>
+    ''' The tables saved to after lastSyncDate, joined by commas (GetObjectsModified).
+    ''' </summary>
+    Public Function ObjectsModified(ByVal lastSyncDate As Date) As String
+        SyncLock m_Modified
+            Return String.Join(",", m_Modified.Where(Function(m) m.Value > lastSyncDate).Select(Function(m) m.Key))
+        End SyncLock
+    End Function
+
 #Region "Writing"
 
     Private Sub SaveRows(ByVal conn As SQLiteConnection, ByVal dtoType As Type, ByVal dtos As Array)
         EnsureTable(conn, dtoType)
+        SyncLock m_Modified
+            m_Modified(Text.RegularExpressions.Regex.Replace(dtoType.Name.Substring(3), "([a-z0-9])([A-Z])", "$1_$2").ToUpper()) = Now
+        End SyncLock
         Dim key As PropertyInfo = RequireKey(dtoType)
         Dim cols As PropertyInfo() = Columns(dtoType)
         Dim deleteSql As String = "delete from [" & dtoType.Name & "] where [" & key.Name & "] = @p0"

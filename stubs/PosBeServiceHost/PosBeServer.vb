@@ -16,7 +16,8 @@ End Interface
 
 ''' <summary>
 ''' Serves Get&lt;X&gt;s(dq, ua), Get&lt;X&gt;WithDetails(id, ua) and Update&lt;X&gt;s(dtos, ua) of the
-''' PosBeService contract; every other operation is answered with a fault. Parameters and results
+''' PosBeService contract, and GetObjectsModified (the tables saved to since a date, which BoLov's
+''' cache refresh asks for); every other operation is answered with a fault. Parameters and results
 ''' travel as WCF's DataContract formatter writes them, read by the names and types of the contract.
 ''' </summary>
 <ServiceBehavior(InstanceContextMode:=InstanceContextMode.Single, ConcurrencyMode:=ConcurrencyMode.Single, IncludeExceptionDetailInFaults:=True)> _
@@ -101,6 +102,9 @@ Public Class PosBeServer
             ElseIf op.Name.StartsWith("Update") AndAlso pars(0).ParameterType Is rt Then
                 result = m_Store.Save(dtoType, args(0))
             End If
+        End If
+        If op.Name = "GetObjectsModified" Then
+            Return Message.CreateMessage(request.Version, ReplyAction(op), New ResultWriter(OperationName(op), m_Namespace, rt, m_Store.ObjectsModified(CDate(args(0)))))
         End If
         If result Is Nothing Then
             Throw New FaultException("The PosBeService stand-in does not serve the operation " & op.Name & ".")
