@@ -150,6 +150,9 @@ Public Class DtoStore
             End If
             SetFlag(dto, "IsInserted", False)
             SetFlag(dto, "HasChanges", False)
+            ' Stamped as the server stamps each saved row: BoLov's refresh and the device sync read rows by Mod_DT.
+            SetStamp(dto, "Mod_DT", True)
+            SetStamp(dto, "Creat_DT", False)
             Execute(conn, deleteSql, key.GetValue(dto))
             Execute(conn, insertSql, cols.Select(Function(c) c.GetValue(dto)).ToArray())
             For Each child As PropertyInfo In ChildArrays(dtoType)
@@ -260,6 +263,15 @@ Public Class DtoStore
     Private Shared Sub SetFlag(ByVal dto As Object, ByVal name As String, ByVal value As Boolean)
         Dim prop As PropertyInfo = dto.GetType().GetProperty(name)
         If prop IsNot Nothing Then prop.SetValue(dto, value)
+    End Sub
+
+    ''' <summary>
+    ''' Sets the date property name (any case) to now; when always is False, only where it is empty.
+    ''' </summary>
+    Private Shared Sub SetStamp(ByVal dto As Object, ByVal name As String, ByVal always As Boolean)
+        Dim prop As PropertyInfo = dto.GetType().GetProperty(name, BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.IgnoreCase)
+        If prop Is Nothing OrElse Not prop.CanWrite OrElse If(Nullable.GetUnderlyingType(prop.PropertyType), prop.PropertyType) IsNot GetType(Date) Then Return
+        If always OrElse prop.GetValue(dto) Is Nothing Then prop.SetValue(dto, Now)
     End Sub
 
 #End Region
