@@ -60,11 +60,16 @@ Public Class DriverLicenseParser
             If Info.Length >= Info.IndexOf("DAA") + 3 Then
                 ' LastSpace splits the DAA name into the last name and the rest, and LastSpace2
                 ' splits the rest into first name and middle initial. For example, "ANN B LEE"
-                ' gives "ANN", "B" and "LEE".
+                ' gives "ANN", "B" and "LEE", and "KIM PARK" gives "KIM", "" and "PARK".
                 Dim LastSpace As Integer = Info.Substring(Info.IndexOf("DAA") + 3, Info.IndexOf("DAG") - Info.IndexOf("DAA")).LastIndexOf(" ")
                 rtn.LastName = Info.Substring(Info.IndexOf("DAA") + LastSpace + 4, Info.IndexOf("DAG") - (Info.IndexOf("DAA") + LastSpace + 4))
                 Dim LastSpace2 As Integer = Info.Substring(Info.IndexOf("DAA") + 3, Info.IndexOf("DAA") + LastSpace + 3 - (Info.IndexOf("DAA") + 3)).LastIndexOf(" ")
-                rtn.MI = Info.Substring(Info.IndexOf("DAA") + LastSpace2 + 4, Info.IndexOf("DAA") + LastSpace + 3 - (Info.IndexOf("DAA") + LastSpace2 + 4))
+                If LastSpace2 < 0 Then
+                    rtn.MI = String.Empty
+                    LastSpace2 = LastSpace
+                Else
+                    rtn.MI = Info.Substring(Info.IndexOf("DAA") + LastSpace2 + 4, Info.IndexOf("DAA") + LastSpace + 3 - (Info.IndexOf("DAA") + LastSpace2 + 4))
+                End If
                 rtn.FirstName = Info.Substring(Info.IndexOf("DAA") + 3, Info.IndexOf("DAA") + LastSpace2 + 3 - (Info.IndexOf("DAA") + 3))
             End If
 

@@ -19,6 +19,12 @@ Public Class DriverLicenseParserTests
     End Sub
 
     <Fact>
+    Public Sub ReadsAamvaNameWithoutMiddleName()
+        Dim dl As DriverLicense = New DriverLicenseParser().ParseDL("@AAMVA6360DAQ1234 567DAAKIM PARKDAG1 ELM STDAIMAPLEDAJPADAK19000DBB19800102")
+        Assert.Equal({"KIM", "", "PARK"}, {dl.FirstName, dl.MI, dl.LastName})
+    End Sub
+
+    <Fact>
     Public Sub GivesNothingForOtherText()
         Assert.Null(New DriverLicenseParser().ParseDL("not a licence"))
     End Sub
