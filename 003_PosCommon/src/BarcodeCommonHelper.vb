@@ -13,6 +13,7 @@ Public Class BarcodeCommonHelper
 		"D"c,
 		"$"c,
 		"U"c,
+		"P"c,
 		"C"c
 	}
 

@@ -2,10 +2,10 @@ Public Class Number
 
     Public Shared Function IsNullOrZero(value As Object) As Boolean
 
-        Dim iValue As Integer
+        Dim iValue As Double
 
         Try
-            iValue = Convert.ToInt32(value)
+            iValue = Convert.ToDouble(value)
         Catch
             iValue = 0
         End Try

@@ -7,10 +7,10 @@ Public Module UriExtensions
 		Dim queryItems = query.TrimStart("?"c).Split("&"c)
 		Dim output = New Dictionary(Of String, String)
 		For Each itm In queryItems
-			Dim parts = itm.Split("="c)
-			If parts.Length = 2 Then
-				Dim key = parts(0)
-				Dim value = parts(1)
+			Dim parts = itm.Split({"="c}, 2)
+			If parts(0) <> "" Then
+				Dim key = Uri.UnescapeDataString(parts(0))
+				Dim value = If(parts.Length = 2, Uri.UnescapeDataString(parts(1)), "")
 				output(key) = value
 			End If
 		Next

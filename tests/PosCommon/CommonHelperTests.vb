@@ -45,6 +45,8 @@ Public Class CommonHelperTests
         Assert.Equal(Tuple.Create("991234", 0), Tuple.Create(bc.ItemNo, bc.BarcodeType))
         bc = read("291234501997", New List(Of String) From {"2-29UUUUU$$$$C"})
         Assert.Equal(Tuple.Create("12345", 1.99D, 2), Tuple.Create(bc.ItemNo, bc.Price, bc.BarcodeType))
+        bc = read("291234501997", New List(Of String) From {"2-29PPPPP$$$$C"})
+        Assert.Equal(Tuple.Create("12345", 1.99D, 2), Tuple.Create(bc.ItemNo, bc.Price, bc.BarcodeType))
     End Sub
 
     <Fact>
@@ -73,10 +75,9 @@ Public Class CommonHelperTests
 
     <Fact>
     Public Sub UriExtensionsExtractsNameValuePairs()
-        Dim p = New Uri("http://localhost/page?store=12&reg=3&flag").ExtractParameters()
-        Assert.Equal(2, p.Count)
-        Assert.Equal("12", p("store"))
-        Assert.Equal("3", p("reg"))
+        Dim p = New Uri("http://localhost/page?store=12&item=AB%2012&q=a=b&flag").ExtractParameters()
+        Assert.Equal({"store", "item", "q", "flag"}, p.Keys)
+        Assert.Equal({"12", "AB 12", "a=b", ""}, p.Values)
     End Sub
 
     <Fact>
@@ -94,5 +95,7 @@ Public Class CommonHelperTests
         Assert.True(Number.IsNullOrZero("abc"))
         Assert.False(Number.IsNullOrZero(5))
         Assert.False(Number.IsNullOrZero("7"))
+        Assert.False(Number.IsNullOrZero("12.50"))
+        Assert.False(Number.IsNullOrZero(0.4))
     End Sub
 End Class
