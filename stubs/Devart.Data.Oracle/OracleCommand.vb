@@ -1,6 +1,6 @@
 ' Stand-in for Devart.Data.Oracle.OracleCommand, OracleDataReader and OracleDataAdapter (the Oracle
-' driver, not served here). The SQL text and parameters are run as they are on the SQLite database
-' of the command's connection; SQLite errors come out as OracleException.
+' driver, not served here). The SQL text (its Oracle forms put in SQLite's) and parameters are run
+' on the SQLite database of the command's connection; SQLite errors come out as OracleException.
 
 ''' <summary>
 ''' A command on an OracleConnection. A StoredProcedure command runs "select name(inputs...)" and
@@ -128,9 +128,27 @@ Public Class OracleCommand
         If m_Type = CommandType.StoredProcedure Then
             m_Inner.CommandText = "select " & m_Text & "(" & String.Join(", ", inputs) & ")"
         Else
-            m_Inner.CommandText = m_Text
+            m_Inner.CommandText = Translated()
         End If
         Return m_Inner
+    End Function
+
+    ''' <summary>
+    ''' The text in SQLite's forms: "select name.nextval from dual" steps the name's counter (from
+    ''' 1) kept in the table ora_sequences; to_date(...) + n becomes add_days(to_date(...), n); a
+    ''' closing "where rownum &lt; n" becomes a limit.
+    ''' </summary>
+    Private Function Translated() As String
+        Dim m As Match = Regex.Match(m_Text, "^\s*select\s+([\w$#.]+)\.nextval\s+from\s+dual\s*$", RegexOptions.IgnoreCase)
+        If m.Success Then
+            m_Inner.Parameters.AddWithValue("@ora_seq", m.Groups(1).Value.ToUpper)
+            Return "create table if not exists ora_sequences (name text primary key, value integer not null); " &
+                "insert into ora_sequences values (@ora_seq, 1) on conflict (name) do update set value = value + 1 returning value"
+        End If
+        Dim sql As String = Regex.Replace(m_Text, "\b(to_date\((?>[^()]+|\((?<d>)|\)(?<-d>))*(?(d)(?!))\))\s*([+-])\s*(\d*\.?\d+)", "add_days($1, $2$3)", RegexOptions.IgnoreCase)
+        m = Regex.Match(sql, "\s+where\s+rownum\s*(<=?)\s*(\d+)\s*$", RegexOptions.IgnoreCase)
+        If m.Success Then sql = sql.Substring(0, m.Index) & " limit " & (CInt(m.Groups(2).Value) - If(m.Groups(1).Value = "<", 1, 0))
+        Return sql
     End Function
 
     Private Function ReturnParam() As OracleParameter

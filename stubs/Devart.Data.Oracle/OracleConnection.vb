@@ -65,13 +65,47 @@ Public Class OracleConnection
         End Get
     End Property
 
+    ''' <summary>
+    ''' Opens the SQLite database and gives it Oracle's trunc and to_date, and add_days (Oracle's
+    ''' date + n).
+    ''' </summary>
     Public Overrides Sub Open()
         Try
             m_Inner.Open()
         Catch ex As SQLiteException
             Throw New OracleException(ex)
         End Try
+        m_Inner.BindFunction(New SQLiteFunctionAttribute("trunc", 1, FunctionType.Scalar), New SQLiteInvokeDelegate(AddressOf Trunc), Nothing)
+        m_Inner.BindFunction(New SQLiteFunctionAttribute("to_date", 1, FunctionType.Scalar), New SQLiteInvokeDelegate(AddressOf ToDate), Nothing)
+        m_Inner.BindFunction(New SQLiteFunctionAttribute("add_days", 2, FunctionType.Scalar), New SQLiteInvokeDelegate(AddressOf AddDays), Nothing)
     End Sub
+
+#Region "Oracle functions"
+    ''' <summary>
+    ''' trunc(date) gives the date's midnight, trunc(number) the number's whole part.
+    ''' </summary>
+    Private Shared Function Trunc(ByVal name As String, ByVal args() As Object) As Object
+        If TypeOf args(0) Is String Then Return CDate(ToDate(name, args)).Date
+        If TypeOf args(0) Is Double Then Return Math.Truncate(CDbl(args(0)))
+        Return args(0)
+    End Function
+
+    ''' <summary>
+    ''' to_date(text): the date written as SQLite holds dates (yyyy-MM-dd HH:mm:ss).
+    ''' </summary>
+    Private Shared Function ToDate(ByVal name As String, ByVal args() As Object) As Object
+        If args(0) Is DBNull.Value Then Return DBNull.Value
+        Return Date.Parse(CStr(args(0)), Globalization.CultureInfo.InvariantCulture)
+    End Function
+
+    ''' <summary>
+    ''' add_days(date, n): the date n days later, a fraction of a day counting.
+    ''' </summary>
+    Private Shared Function AddDays(ByVal name As String, ByVal args() As Object) As Object
+        If args(0) Is DBNull.Value Then Return DBNull.Value
+        Return CDate(ToDate(name, args)).AddDays(CDbl(args(1)))
+    End Function
+#End Region
 
     Public Overrides Sub Close()
         m_Inner.Close()

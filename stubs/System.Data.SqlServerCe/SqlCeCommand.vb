@@ -1,6 +1,6 @@
 ' Stand-in for System.Data.SqlServerCe.SqlCeCommand, SqlCeResultSet and ResultSetOptions (SQL
-' Server Compact, not served here). The SQL text and parameters are run as they are on the SQLite
-' database of the command's connection.
+' Server Compact, not served here). The SQL text and parameters are run as they are (@@IDENTITY
+' read as SQLite's last inserted rowid) on the SQLite database of the command's connection.
 
 ''' <summary>
 ''' A command on an SqlCeConnection.
@@ -124,10 +124,12 @@ Public Class SqlCeCommand
     ''' <summary>
     ''' Sets up the SQLite command with this command's connection, transaction, text and
     ''' parameters. TableDirect reads the whole table named by the text, in the order of the
-    ''' index named by IndexName when one is named.
+    ''' index named by IndexName when one is named. @@IDENTITY is the connection's last inserted
+    ''' key.
     ''' </summary>
     Private Function Prepared() As SQLiteCommand
         Dim trans As SQLiteTransaction = If(m_Trans Is Nothing, Nothing, m_Trans.Inner)
+        m_Inner = m_Conn.LiveCommand(m_Inner)
         m_Inner.Parameters.Clear()
         m_Inner.Connection = m_Conn.Inner
         m_Inner.Transaction = trans
@@ -140,7 +142,7 @@ Public Class SqlCeCommand
             m_Inner.CommandText = "select * from [" & m_Text & "]" & If(TypeOf orderBy Is String, " order by " & CStr(orderBy), "")
         Else
             If m_Text.ToUpper.Contains("INFORMATION_SCHEMA") Then m_Conn.RefreshSchema(trans)
-            m_Inner.CommandText = m_Text
+            m_Inner.CommandText = Text.RegularExpressions.Regex.Replace(m_Text, "@@IDENTITY\b", "last_insert_rowid()", Text.RegularExpressions.RegexOptions.IgnoreCase)
             For Each p As SqlCeParameter In m_Params
                 m_Inner.Parameters.Add(p.ToSQLite())
             Next

@@ -12,6 +12,7 @@ Public Class SqlCeConnection
     Private m_ConnStr As String = ""
     Private m_Exclusive As Boolean = False
     Private m_Inner As New SQLiteConnection
+    Private m_Commands As New List(Of SQLiteCommand)
 
 #Region "Constructors"
     Public Sub New()
@@ -82,7 +83,22 @@ Public Class SqlCeConnection
         End Using
     End Sub
 
+    ''' <summary>
+    ''' cmd when it is one of this connection's live SQLite commands, else a new one. Close
+    ''' disposes them all, so no statement left prepared keeps the file (and its lock) once closed.
+    ''' </summary>
+    Friend Function LiveCommand(ByVal cmd As SQLiteCommand) As SQLiteCommand
+        If m_Commands.Contains(cmd) Then Return cmd
+        cmd = New SQLiteCommand(m_Inner)
+        m_Commands.Add(cmd)
+        Return cmd
+    End Function
+
     Public Overrides Sub Close()
+        For Each cmd As SQLiteCommand In m_Commands
+            cmd.Dispose()
+        Next
+        m_Commands.Clear()
         m_Inner.Close()
     End Sub
 

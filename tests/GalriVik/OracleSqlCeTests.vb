@@ -1,5 +1,6 @@
 Imports System.Data.SQLite
 Imports System.Data.SqlServerCe
+Imports Devart.Data.Oracle
 Imports System.IO
 Imports GalriVik
 
@@ -38,6 +39,35 @@ Public Class OracleSqlCeTests
         sel.setCmdParam(-3D)
         Dim ex As DBAppErrorException = Assert.Throws(Of DBAppErrorException)(Sub() sel.executeCRUD())
         Assert.Equal("Quantity below zero", ex.Message)
+    End Sub
+
+    <Fact>
+    Public Sub OracleSequencesWholeDaysAndMaxRecordsRunOnTheStandIn()
+        Dim conn As New OracleConn("u", "p", NewDb("create table gk_ora (id integer, sold date); insert into gk_ora values (1, '2024-03-04 23:59:59'), (2, '2024-03-05 00:00:00'), (3, '2024-03-05 18:30:00'), (4, '2024-03-06 00:00:00'), (5, '2024-03-05 20:00:00');"), "XE")
+        Dim bq As New BaseQuery
+        Assert.Equal({1, 2, 1}, {bq.getSequence("gk_a", conn, New OracleCommand), bq.getSequence("gk_a", conn, New OracleCommand), OracleSelect.getSequence("gk_b", conn.GetConn)})
+        Dim helper As New BaseQueryHelper
+        helper.DateTruncParams("sold") = New Date(2024, 3, 5, 12, 0, 0)
+        helper.OrderBy = "id"
+        helper.DataQuery.MaxRecords = 2
+        Dim q As New OracleBaseQuery With {.SelectStr = "Select id from gk_ora"}
+        q.SetQuery(helper)
+        Dim dt As DataTable = New OracleSelect(q, conn.GetConn).getDataTable()
+        Assert.Equal({2L, 3L}, dt.Rows.Cast(Of DataRow).Select(Function(r) CLng(r("id"))))
+    End Sub
+
+    <Fact>
+    Public Sub SqlCeExclusiveGivesIdentityInEachTransaction()
+        Dim conn As New SqlCeConn("", "", NewDb("create table gk_ce (id integer primary key, name text);"), "", True)
+        Dim q As New SqlCeBaseQuery
+        Dim ids As New List(Of Integer)
+        For i As Integer = 1 To 2
+            conn.BeginTransaction()
+            q.executeCRUD(New SqlCeCommand("insert into gk_ce (name) values ('Cup')", conn.GetConn), conn)
+            ids.Add(q.getIdentity(conn, New SqlCeCommand))
+            conn.CommitTransaction()
+        Next
+        Assert.Equal({1, 2}, ids)
     End Sub
 
     <Fact>
