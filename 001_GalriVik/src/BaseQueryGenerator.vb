@@ -168,7 +168,9 @@ Public MustInherit Class BaseQueryGenerator
     Protected MustOverride Sub AddParam(paramNumber As Integer, Value As Object, DataType As String)
     Protected MustOverride Sub AddParam(paramNumber As Integer, Value As Object, t As SqlDbType)
     Protected Overridable Sub AddEqualsCondition(dq As DataQueryCriteria, paramnumber As Integer)
-        If dq.TableName <> String.Empty Then
+        If dq.ForceCase Then
+            m_QueryString += " upper(" & dq.GetFullColumnName() & ") = upper(" & m_ParamPrefix & paramnumber.ToString & ")"
+        ElseIf dq.TableName <> String.Empty Then
             m_QueryString += " " & dq.TableName & "." & dq.colname & " = " & m_ParamPrefix & paramnumber.ToString
         Else
             m_QueryString += " " & dq.colname & " = " & m_ParamPrefix & paramnumber.ToString
@@ -211,7 +213,9 @@ Public MustInherit Class BaseQueryGenerator
         m_QueryString += " " & dq.GetFullColumnName() & " is not null "
     End Sub
     Protected Overridable Sub AddNotEqualsCondition(dq As DataQueryCriteria, paramnumber As Integer)
-        If dq.TableName <> String.Empty Then
+        If dq.ForceCase Then
+            m_QueryString += " upper(" & dq.GetFullColumnName() & ") <> upper(" & m_ParamPrefix & paramnumber.ToString & ")"
+        ElseIf dq.TableName <> String.Empty Then
             m_QueryString += " " & dq.TableName & "." & dq.colname & " <> " & m_ParamPrefix & paramnumber.ToString
         Else
             m_QueryString += " " & dq.colname & " <> " & m_ParamPrefix & paramnumber.ToString

@@ -34,20 +34,30 @@ Public Class NpgsqlQueryGenerator
         Select Case DataType
             Case "String"
                 p = New NpgsqlParameter(m_ParamPrefix & paramNumber.ToString, NpgsqlTypes.NpgsqlDbType.Varchar)
+                Value = CStr(Value)
             Case "Integer" ' likely not used, not a base .Net type
                 p = New NpgsqlParameter(m_ParamPrefix & paramNumber.ToString, NpgsqlTypes.NpgsqlDbType.Integer)
+                Value = CInt(Value)
             Case "Decimal" ' likely not used, not a base .Net type
                 p = New NpgsqlParameter(m_ParamPrefix & paramNumber.ToString, NpgsqlTypes.NpgsqlDbType.Numeric)
+                Value = CDec(Value)
             Case "DateTime"
                 p = New NpgsqlParameter(m_ParamPrefix & paramNumber.ToString, NpgsqlTypes.NpgsqlDbType.Timestamp)
+                Value = CDate(Value)
             Case "Int64"
                 p = New NpgsqlParameter(m_ParamPrefix & paramNumber.ToString, NpgsqlTypes.NpgsqlDbType.Integer)
+                Value = CInt(Value)
             Case "Int16"
                 p = New NpgsqlParameter(m_ParamPrefix & paramNumber.ToString, NpgsqlTypes.NpgsqlDbType.Integer)
+                Value = CInt(Value)
             Case Else
                 ' this is only potentially used in testing right now
                 If DataUtils.IsDbDate(Value) Then
                     p = New NpgsqlParameter(m_ParamPrefix & paramNumber.ToString, NpgsqlTypes.NpgsqlDbType.Date)
+                    Value = CDate(Value)
+                ElseIf TypeOf Value Is String Then
+                    ' Sent untyped, so PostgreSQL reads the text as the type of the column it meets.
+                    p = New NpgsqlParameter(m_ParamPrefix & paramNumber.ToString, NpgsqlTypes.NpgsqlDbType.Unknown)
                 Else
                     p = New NpgsqlParameter(m_ParamPrefix & paramNumber.ToString, Value)
                 End If

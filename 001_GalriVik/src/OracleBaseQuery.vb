@@ -468,7 +468,7 @@ Public Class OracleBaseQuery
                 While en4.MoveNext
                     str &= " and " _
                          & en4.Key.ToString() _
-                         & ") between trunc(:" & oc.Parameters.Count + 1 & ")" _
+                         & " between trunc(:" & oc.Parameters.Count + 1 & ")" _
                          & " and  to_date(" _
                          & "trunc(:" & oc.Parameters.Count + 2 & "))" _
                          & " + .99999 "
@@ -721,7 +721,7 @@ Public Class OracleBaseQuery
             q.AddCriteria(en.Key.ToString(), en.Value, DataqueryOps.EndsWith, True)
         End While
 
-        ' Equals without upper case
+        ' Equals in upper case
         en = EqualsUpper.GetEnumerator
         While en.MoveNext
             q.AddCriteria(en.Key.ToString(), en.Value, DataqueryOps._Equals, True)

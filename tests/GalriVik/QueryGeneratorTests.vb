@@ -1,6 +1,8 @@
 Imports System.Data.Common
+Imports System.IO
 Imports System.Text.RegularExpressions
 Imports GalriVik
+Imports PosCommon
 
 Public Class QueryGeneratorTests
     ''' <summary>
@@ -47,5 +49,63 @@ Public Class QueryGeneratorTests
                 Assert.Equal(values(i), cmd.Parameters(i).Value)
             Next
         Next
+    End Sub
+
+    ''' <summary>
+    ''' Opens conn on a new gk_dept table holding Produce (1), Dairy (2) and Bakery (3).
+    ''' </summary>
+    Private Shared Function WithDepts(ByVal conn As DbConnection) As DbConnection
+        conn.Open()
+        Dim cmd As DbCommand = conn.CreateCommand()
+        cmd.CommandText = "drop table if exists gk_dept; create table gk_dept (dept_id integer, name_tx text); insert into gk_dept values (1, 'Produce'), (2, 'Dairy'), (3, 'Bakery')"
+        cmd.ExecuteNonQuery()
+        Return conn
+    End Function
+
+    Private Shared Function Ids(ByVal conn As DbConnection, ByVal gen As BaseQueryGenerator, ByVal h As BaseQueryHelper) As Long()
+        h.DataQuery.SelectStr = "Select dept_id from gk_dept"
+        h.DataQuery.OrderBy = "dept_id"
+        Dim cmd As DbCommand = gen.GetCommand(h.DataQuery)
+        cmd.Connection = conn
+        Dim dt As New DataTable
+        dt.Load(cmd.ExecuteReader())
+        Return dt.Rows.Cast(Of DataRow).Select(Function(r) CLng(r(0))).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub NpgsqlBindsNumbersAndListsOnPostgres()
+        Dim conn As DbConnection = WithDepts(New PostgresConn("postgres", "postgres", "127.0.0.1", "backend_test").GetConn)
+        Dim gt As New DeptQueryHelper
+        gt.SetWhere_Dept_ID_GreaterThan("2")
+        Assert.Equal({3L}, Ids(conn, New NpgsqlQueryGenerator, gt))
+        Dim inList As New DeptQueryHelper
+        inList.SetWhere_Dept_ID_IN_List(New List(Of String) From {"1", "3"})
+        Assert.Equal({1L, 3L}, Ids(conn, New NpgsqlQueryGenerator, inList))
+        conn.Close()
+    End Sub
+
+    <Fact>
+    Public Sub EqualsAndNotEqualHonourForceCase()
+        Dim file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString & ".db")
+        Dim conn As DbConnection = WithDepts(New SqliteConn("", "", file, "").GetConn)
+        Dim eq As New DeptQueryHelper
+        eq.SetWhere_Name_TX_EqualsNoCase("PRODUCE")
+        Assert.Equal({1L}, Ids(conn, New SqliteQueryGenerator, eq))
+        Dim ne As New DeptQueryHelper
+        ne.DataQuery.AddCriteria("name_tx", "dairy", "String", DataqueryOps.NotEqual, True)
+        Assert.Equal({1L, 3L}, Ids(conn, New SqliteQueryGenerator, ne))
+        conn.Close()
+        Dim q As New OracleBaseQuery With {.SelectStr = "select dept_id from gk_dept"}
+        q.EqualsUpper("name_tx") = "dairy"
+        Assert.Equal(2L, CLng(New OracleSelect(q, New OracleConn("u", "p", file, "XE").GetConn).getDataTable().Rows(0)(0)))
+    End Sub
+
+    <Fact>
+    Public Sub OracleSubQueryDateFilterStaysInsideTheSubQuery()
+        Dim inq As New INQueryHelper With {.MainQueryField = "id", .SelectCommand = "select item_id from sale"}
+        inq.DateParams("sold") = New Date(2024, 5, 1)
+        Dim q As New OracleBaseQuery With {.SelectStr = "select name from item"}
+        q.inParams.Add(inq)
+        Assert.Equal("select name from item where id in (select item_id from sale Where 1=1 and sold between trunc(:1) and to_date(trunc(:2)) + .99999 )", Regex.Replace(q.GetSelectCommand().CommandText, "\s+", " "))
     End Sub
 End Class

@@ -33,7 +33,7 @@ Public Class QueryHelperTests
         Assert.True(h.DataQuery.Criteria(1).ForceCase)
 
         Dim cmd As DbCommand = Command(h, "Select * from Dept")
-        Assert.Equal("Select * from Dept where Dept_ID = @P1 and Name_TX = @P2 and upper(Name_TX) like '%' || upper(@P3) || '%' and " &
+        Assert.Equal("Select * from Dept where Dept_ID = @P1 and upper(Name_TX) = upper(@P2) and upper(Name_TX) like '%' || upper(@P3) || '%' and " &
                      "upper(Name_TX) like upper(@P4) ||'%' and upper(Creat_BY) like '%' || upper(@P5) and upper(Activ_YN) like upper(@P6) ||'%' and " &
                      "Name_TX In (@P7, @P8) and Mod_BY is null and Dept_ID is not null and date(Creat_DT) between date(@P9) and date(@P10) and " &
                      "Sq_Ft_NR > @P11 and Mod_DT < @P12", Regex.Replace(cmd.CommandText, "\s+", " ").Trim())
