@@ -94,12 +94,17 @@ Public Class BindingListView(Of T)
     End Sub
 
     ''' <summary>
-    ''' Restores the snapshot order and empties it, so the next sort takes a fresh snapshot.
+    ''' Puts the current items back in the snapshot order, items added since after them, and
+    ''' empties the snapshot, so the next sort takes a fresh one.
     ''' </summary>
     Protected Overrides Sub RemoveSortCore()
         If m_Sorted Then
+            Dim current As New List(Of T)(Me)
             Me.Clear()
             For Each item As T In m_OriginalCollection
+                If current.Remove(item) Then MyBase.Add(item)
+            Next
+            For Each item As T In current
                 MyBase.Add(item)
             Next
             m_OriginalCollection.Clear()

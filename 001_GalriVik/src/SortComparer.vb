@@ -21,9 +21,9 @@ Public Class SortComparer(Of T)
     End Function
 
     ''' <summary>
-    ''' Nothing is replaced before comparing: by "" when the other value is a String, else by 0D
-    ''' when the other value reads as a number. For example, Nothing against "abc" compares ""
-    ''' to "abc", so Nothing sorts first when ascending.
+    ''' Nothing is replaced before comparing: by "" when the other value is a String, else by zero
+    ''' of the other value's type when that value reads as a number. For example, Nothing against
+    ''' "abc" compares "" to "abc", so Nothing sorts first when ascending.
     ''' </summary>
     Private Function CompareValues(ByVal xValue As Object, ByVal yValue As Object, ByVal direction As ListSortDirection) As Integer
         Dim retValue As Integer = 0
@@ -31,13 +31,13 @@ Public Class SortComparer(Of T)
         If xValue Is Nothing And TypeOf yValue Is String Then
             xValue = ""
         ElseIf xValue Is Nothing And DataUtils.IsNumber(CStr(yValue)) Then
-            xValue = 0D
+            xValue = Convert.ChangeType(0D, yValue.GetType())
         End If
 
         If yValue Is Nothing And TypeOf xValue Is String Then
             yValue = ""
         ElseIf yValue Is Nothing And DataUtils.IsNumber(CStr(xValue)) Then
-            yValue = 0D
+            yValue = Convert.ChangeType(0D, xValue.GetType())
         End If
 
         ' If neither value is IComparable, their ToString texts are compared; equal values

@@ -58,6 +58,23 @@ Public Class BindingListViewTests
     End Sub
 
     <Fact>
+    Public Sub SortsNullableIntegersWithNothingAsZero()
+        Dim list As IBindingList = New BindingListView(Of Tuple(Of Integer?))(New List(Of Tuple(Of Integer?)) From {Tuple.Create(Of Integer?)(3), Tuple.Create(Of Integer?)(Nothing), Tuple.Create(Of Integer?)(-1)})
+        list.ApplySort(TypeDescriptor.GetProperties(GetType(Tuple(Of Integer?)))("Item1"), ListSortDirection.Ascending)
+        Assert.Equal(New Integer?() {-1, Nothing, 3}, list.Cast(Of Tuple(Of Integer?)).Select(Function(t) t.Item1))
+    End Sub
+
+    <Fact>
+    Public Sub RemoveSortGivesTheCurrentItemsUnsorted()
+        Dim list As BindingListView(Of Item) = NewList()
+        DirectCast(list, IBindingList).ApplySort(TypeDescriptor.GetProperties(GetType(Item))("Name"), ListSortDirection.Ascending)
+        list.RemoveAt(0)
+        list.Add(New Item("d", False))
+        DirectCast(list, IBindingList).RemoveSort()
+        Assert.Equal({"c", "b", "d"}, list.Select(Function(i) i.Name))
+    End Sub
+
+    <Fact>
     Public Sub RemovingQueuesOnlyLoadedItems()
         Dim list As BindingListView(Of Item) = NewList()
         Dim loaded As Item = list(0)
