@@ -51,6 +51,8 @@ Public Class OracleConn : Implements IDBConn
 
     Public Function isLoginValid() As Boolean Implements IDBConn.isLoginValid
         Try
+            m_conn.Open()
+            m_conn.Close()
             Return True
         Catch ex As Exception
             Return False

@@ -57,6 +57,8 @@ Public Class PostgresConn
 
     Public Function isLoginValid() As Boolean Implements IDBConn.isLoginValid
         Try
+            m_conn.Open()
+            m_conn.Close()
             Return True
         Catch ex As Exception
             Return False

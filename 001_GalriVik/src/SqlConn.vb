@@ -63,8 +63,9 @@ Public Class SqlConn
     End Function
 
     Public Function isLoginValid() As Boolean Implements IDBConn.isLoginValid
-        ' No query reaches the server, and this always returns True.
         Try
+            m_conn.Open()
+            m_conn.Close()
             Return True
         Catch ex As Exception
             Return False

@@ -55,6 +55,8 @@ Public Class SqliteConn
 
     Public Function isLoginValid() As Boolean Implements IDBConn.isLoginValid
         Try
+            m_conn.Open()
+            m_conn.Close()
             Return True
         Catch ex As Exception
             Return False

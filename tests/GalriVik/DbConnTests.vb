@@ -95,6 +95,12 @@ Public Class DbConnTests
     End Sub
 
     <Fact>
+    Public Sub PostgresLoginIsTried()
+        Assert.True(New PostgresConn("postgres", "postgres", "127.0.0.1", "backend_test").isLoginValid())
+        Assert.False(New PostgresConn("postgres", "wrong", "127.0.0.1", "backend_test").isLoginValid())
+    End Sub
+
+    <Fact>
     Public Sub SqliteNextKey()
         Dim conn As IDBConn = NewSqlite()
         Exec(conn, "insert into gk_item (id, name) values (41, 'pen')")
