@@ -3,6 +3,9 @@ Imports System.Net.Sockets
 Imports System.ServiceModel
 Imports PosBeData
 
+' Mono's WCF client setup is not safe when two test classes open clients at once: the tests run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' The PosBeService stand-in served in the test process for one test class: a free port on
 ''' 127.0.0.1 and a new SQLite file, both let go by Dispose.
