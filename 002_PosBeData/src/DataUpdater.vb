@@ -625,7 +625,7 @@ Public Class DataUpdater
                     ' COMPLETED and not CANCELLED are taken. Each line must also be active itself.
                     Dim DQParent As GalriVik.DataQueryCriteria = TabletPODtls.Query.DataQuery.NewQueryCriteria
                     DQParent.colname = "PO_ID"
-                    DQParent.op = GalriVik.DataqueryOps._Equals
+                    DQParent.op = GalriVik.DataqueryOps.InQuery
                     DQParent.NamedSubQuery = "Select PO_ID from PO_Header"
                     Dim DQCompleted As New GalriVik.DataQueryCriteria()
                     DQCompleted.colname = "Ref_PO_Sts_CD"

@@ -79,13 +79,13 @@ Public Class LocalSettings
 
     Public Shared ReadOnly Property SettingsFullPath As String
         Get
-            Return Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\" & m_AppName & Application.StartupPath.Substring(Application.StartupPath.LastIndexOf("\")) & "\"
+            Return Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\" & m_AppName & "\" & Application.StartupPath.Substring(Application.StartupPath.LastIndexOfAny("\/".ToCharArray()) + 1) & "\"
         End Get
     End Property
 
     Public Shared ReadOnly Property SettingsFullPathAndFileName As String
         Get
-            Return Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\" & m_AppName & Application.StartupPath.Substring(Application.StartupPath.LastIndexOf("\")) & "\" & PosBeUpdateSettingsFileName
+            Return Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\" & m_AppName & "\" & Application.StartupPath.Substring(Application.StartupPath.LastIndexOfAny("\/".ToCharArray()) + 1) & "\" & PosBeUpdateSettingsFileName
         End Get
     End Property
 

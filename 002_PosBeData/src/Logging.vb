@@ -58,6 +58,7 @@ Public Class Logging
             secLog.User_ID = dm.UserInfo.UserId
             secLog.UserName_TX = dm.UserInfo.UserName
             secLog.Log_Date_Time_DT = Now
+            secLog.IP_Address_TX = ipadd
         Next
         secLogs.Update()
     End Sub

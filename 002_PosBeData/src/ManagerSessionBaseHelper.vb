@@ -153,7 +153,7 @@ Public Class ManagerSessionBaseHelper
     End Sub
 
     Public Sub ManagerSessionLogout(ByVal dm As DataManager, ByVal reason As String)
-        Logging.WriteMessage($"Entering ManagerSessionLogout because: {reason}. SessionHash: {dm.SessionHash}", dm)
+        Logging.WriteMessage($"Entering ManagerSessionLogout because: {reason}. SessionHash: {dm?.SessionHash}", dm)
         If dm IsNot Nothing Then
             If Not String.IsNullOrEmpty(dm.SessionHash) Then
                 Dim mgrSessioncolHash As New ManagerSessionCollection(dm)

@@ -30,7 +30,7 @@ Friend Class daoLocalSyncSettings
         ' Zero rows updated means no row exists for this table yet. The insert reuses the same
         ' parameter values, which keeps one row per table name.
         If upCmd.ExecuteNonQuery < 1 Then 'record did not exist
-            upCmd.CommandText = "insert into syncsettings (LastUpdate_Dt, tblName) values (@p1, @p2)"
+            upCmd.CommandText = "insert into syncsettings (LastUpdate_Dt, tblName) values (@P1, @P2)"
             upCmd.ExecuteNonQuery()
         End If
         ' Closes the connection only if this method opened it.
