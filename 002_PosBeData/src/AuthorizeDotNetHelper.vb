@@ -530,7 +530,8 @@ Public Class AuthorizeDotNetHelper
                 ' newExpDate.
                 custPymtProfile &= ",""payment"":{""creditCard"":{""cardNumber"":""" & GetProperty(resp, "cardNumber") & """,""expirationDate"":""" & GetProperty(resp, "expirationDate") & """}},"
                 custPymtProfile &= """defaultPaymentProfile"":"
-                Dim defPympProf = GetProperty(resp, "defaultPaymentProfile")
+                ' The gateway sends defaultPaymentProfile as a JSON boolean, quoted or not.
+                Dim defPympProf = System.Text.RegularExpressions.Regex.Match(resp, """defaultPaymentProfile"":\s*""?(true|false)").Groups(1).Value
                 If defPympProf <> String.Empty Then
                     custPymtProfile &= defPympProf
                 Else

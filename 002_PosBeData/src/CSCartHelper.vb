@@ -130,7 +130,7 @@ Public Class CSCartHelper
 						json &= ",""products"":" & ProductJSON & "}"
 
 						Dim data As Byte() = Encoding.Default.GetBytes(json)
-						Dim reply() As Byte = client.UploadData(m_Datamanager.Settings.WebCartUrl(Nothing) & "/stores/1/shipments", "POST", data)
+						Dim reply() As Byte = client.UploadData(m_Datamanager.Settings.WebCartUrl(m_WebIntegration) & "/stores/1/shipments", "POST", data)
 						Dim uploadReply As String
 						uploadReply = (New UTF8Encoding).GetString(reply)
 						If uploadReply.IndexOf("{""shipment_id"":") >= 0 Then
@@ -159,7 +159,7 @@ Public Class CSCartHelper
 			client.Headers.Add("Authorization", "Basic " & Convert.ToBase64String(Encoding.ASCII.GetBytes(authInfo)))
 			Dim returned As String = String.Empty
 			Try
-				returned = client.DownloadString(m_Datamanager.Settings.WebCartUrl(Nothing) & "/stores/1/orders")
+				returned = client.DownloadString(m_Datamanager.Settings.WebCartUrl(m_WebIntegration) & "/stores/1/orders")
 			Catch ex As Exception
 				If ex.Message.IndexOf("404") >= 0 Then
 					returned = False
@@ -249,7 +249,7 @@ Public Class CSCartHelper
 	''' invoices that existed at the start.
 	''' </summary>
 	Public Sub DownloadWebsiteOrders()
-		If m_Datamanager.Settings.WebCartUrl(Nothing) <> String.Empty Then
+		If m_Datamanager.Settings.WebCartUrl(m_WebIntegration) <> String.Empty Then
 			Dim client As New WebClient()
 			client.Headers.Add("Authorization", "Basic " & Convert.ToBase64String(Encoding.ASCII.GetBytes(authInfo)))
 			Dim returned As String = String.Empty

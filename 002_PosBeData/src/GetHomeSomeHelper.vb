@@ -164,7 +164,7 @@ Public Class GetHomeSomeHelper
         Dim fileContents As String
 
         Dim stringbuilder As New StringBuilder()
-        stringbuilder.Append("""Item_ID"",""Name_TX"",""Tax_YN"",""Web_Item_YN"",""Dept_Name_TX"",""Size_TX"",""Unit_Name_TX"",""Store_ID"",""Deposit_Item_Price_NR"",""Tax_Rate_NR"",""""Unit_Price_NR"",""Sale_Price_NR"",""Last_Sale_DT"",""Past_1_Day_Sales_NR"",""Past_7_Day_Sales_NR"",""Past_30_Day_Sales_NR"",""Past_60_Day_Sales_NR"",""""On_Sale_YN"",""Start_Time_DT"",""End_Time_DT"",""Ingredients_TX"",""UPC_TX""" & vbCrLf)
+        stringbuilder.Append("""Item_ID"",""Name_TX"",""Tax_YN"",""Web_Item_YN"",""Dept_Name_TX"",""Size_TX"",""Unit_Name_TX"",""Store_ID"",""Deposit_Item_Price_NR"",""Tax_Rate_NR"",""Unit_Price_NR"",""Sale_Price_NR"",""Last_Sale_DT"",""Past_1_Day_Sales_NR"",""Past_7_Day_Sales_NR"",""Past_30_Day_Sales_NR"",""Past_60_Day_Sales_NR"",""On_Sale_YN"",""Start_Time_DT"",""End_Time_DT"",""Ingredients_TX"",""UPC_TX""" & vbCrLf)
         If col.Count > 0 Then
             For Each itemdata In col
                 stringbuilder.Append("""" & itemdata.Item_ID & """,")
@@ -212,7 +212,7 @@ Public Class GetHomeSomeHelper
         Dim fileContents As String
 
         Dim stringbuilder As New StringBuilder()
-        stringbuilder.Append("""Item_ID"",""Name_TX"",""Tax_YN"",""Web_Item_YN"",""Dept_Name_TX"",""Size_TX"",""Unit_Name_TX"",""Store_ID"",""Deposit_Item_Price_NR"",""Tax_Rate_NR"",""""Unit_Price_NR"",""Sale_Price_NR"",""Last_Sale_DT"",""""On_Sale_YN"",""Start_Time_DT"",""End_Time_DT"",""Ingredients_TX"",""UPC_TX""" & vbCrLf)
+        stringbuilder.Append("""Item_ID"",""Name_TX"",""Tax_YN"",""Web_Item_YN"",""Dept_Name_TX"",""Size_TX"",""Unit_Name_TX"",""Store_ID"",""Deposit_Item_Price_NR"",""Tax_Rate_NR"",""Unit_Price_NR"",""Sale_Price_NR"",""Last_Sale_DT"",""On_Sale_YN"",""Start_Time_DT"",""End_Time_DT"",""Ingredients_TX"",""UPC_TX""" & vbCrLf)
         If col.Count > 0 Then
             For Each itemdata In col
                 stringbuilder.Append("""" & itemdata.Item_ID & """,")

@@ -1,0 +1,81 @@
+''' <summary>
+''' The payment gateway's card update (against a loopback gateway) and the GetHomeSome item file,
+''' on settings and rows kept by the PosBeService stand-in.
+''' </summary>
+Public Class WebServiceHelperTests
+    Implements IClassFixture(Of PosBeStandIn)
+
+    Private ReadOnly m_StandIn As PosBeStandIn
+
+    Public Sub New(ByVal standIn As PosBeStandIn)
+        m_StandIn = standIn
+    End Sub
+
+    Private Const GatewayOk As String = """messages"":{""resultCode"":""Ok"",""message"":[{""code"":""I00001"",""text"":""Successful.""}]}"
+
+    <Fact>
+    Public Sub ExpirationDateUpdateKeepsABooleanDefaultProfile()
+        ' The gateway's stored payment profile; it sends defaultPaymentProfile as a JSON boolean.
+        Dim stored As New Dictionary(Of String, String) From {{"expirationDate", "2026-01"}, {"defaultPaymentProfile", "true"}}
+        Using gateway As New LoopbackResponder(
+            Function(request, body)
+                Dim json As Newtonsoft.Json.Linq.JObject
+                Try
+                    json = Newtonsoft.Json.Linq.JObject.Parse(body)
+                Catch ex As Newtonsoft.Json.JsonException
+                    Return "{""messages"":{""resultCode"":""Error"",""message"":[{""code"":""E00003"",""text"":""Invalid JSON.""}]}}"
+                End Try
+                Dim update = json.SelectToken("updateCustomerPaymentProfileRequest.paymentProfile")
+                If update IsNot Nothing Then
+                    stored("expirationDate") = update.SelectToken("payment.creditCard.expirationDate").ToString()
+                    stored("defaultPaymentProfile") = update("defaultPaymentProfile").ToString().ToLower()
+                    Return "{" & GatewayOk & "}"
+                End If
+                Return "{""paymentProfile"":{""defaultPaymentProfile"":" & stored("defaultPaymentProfile") & ",""customerPaymentProfileId"":""P1"",""payment"":{""creditCard"":{""cardNumber"":""XXXX1111"",""expirationDate"":""" & stored("expirationDate") &
+                    """}},""customerProfileId"":""C1"",""billTo"":{""firstName"":""Ann"",""lastName"":""Lee"",""address"":""1 Main St"",""city"":""Town"",""state"":""NY"",""zip"":""10001"",""country"":""US""}}," & GatewayOk & "}"
+            End Function)
+            Using dm = m_StandIn.NewDataManager()
+                dm.LoadNewObjects()
+                Dim settings As New PosBeData.PosAdminSettingCollection(dm)
+                Dim url = settings.NewPosAdminSetting()
+                url.Name_TX = "PaymentUrl"
+                url.Value_TX = gateway.Url
+                settings.Update()
+                dm.PosSettings.LoadSettings()
+
+                Assert.Equal("2030-12", New PosBeData.AuthorizeDotNetHelper(dm).UpdateExpirationDate("C1", "P1", "2030-12").Result)
+                Assert.Equal("true", stored("defaultPaymentProfile"))
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GetHomeSomeFileNamesEachColumnOnce()
+        Using dm = m_StandIn.NewDataManager()
+            dm.LoadNewObjects()
+            Dim stores As New PosBeData.RefStoreCollection(dm)
+            Dim store = stores.NewRefStore()
+            store.Name_TX = "Main St"
+            stores.Update()
+            Dim items As New PosBeData.V_WebItemsWithSalesCollection(dm)
+            Dim item = items.NewV_WebItemsWithSales()
+            item.Item_ID = 9D
+            item.Store_ID = store.Store_ID
+            item.Web_Item_YN = "Y"
+            item.Unit_Price_NR = 2.5D
+            item.On_Sale_YN = "Y"
+            items.Update()
+            Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())
+
+            Call New PosBeData.GetHomeSomeHelper(dm, Nothing).CreateCSVFiles(folder, True)
+            Dim lines As String() = IO.File.ReadAllLines(IO.Directory.GetFiles(folder).Single())
+            IO.Directory.Delete(folder, True)
+
+            Dim names As String() = lines(0).Split(","c)
+            Assert.All(names, Sub(n) Assert.Matches("^""\w+""$", n))
+            Dim values As String() = lines(1).Split(","c)
+            Assert.Equal("""2.5""", values(Array.IndexOf(names, """Unit_Price_NR""")))
+            Assert.Equal("""Y""", values(Array.IndexOf(names, """On_Sale_YN""")))
+        End Using
+    End Sub
+End Class
