@@ -64,6 +64,36 @@ Public Class DtoStore
         Return dtos
     End Function
 
+    ''' <summary>
+    ''' The stored rows of dtoType whose column equals value.
+    ''' </summary>
+    Public Function SelectWhere(ByVal dtoType As Type, ByVal column As String, ByVal value As Object) As Array
+        Using conn As SQLiteConnection = Open()
+            Return ReadByColumn(conn, dtoType, column, value)
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' The next number of the counter name (1 on first use), kept in the file's Counter table, so
+    ''' each call gives a new number, also after a restart.
+    ''' </summary>
+    Public Function NextNumber(ByVal name As String) As Integer
+        SyncLock m_Modified
+            Using conn As SQLiteConnection = Open()
+                Using tx As SQLiteTransaction = conn.BeginTransaction()
+                    Execute(conn, "create table if not exists [Counter] ([Name] TEXT primary key, [Value] INTEGER)")
+                    Execute(conn, "insert or ignore into [Counter] ([Name], [Value]) values (@p0, 0)", name)
+                    Execute(conn, "update [Counter] set [Value] = [Value] + 1 where [Name] = @p0", name)
+                    Dim cmd As New SQLiteCommand("select [Value] from [Counter] where [Name] = @p0", conn)
+                    cmd.Parameters.AddWithValue("@p0", name)
+                    Dim n As Integer = Convert.ToInt32(cmd.ExecuteScalar())
+                    tx.Commit()
+                    Return n
+                End Using
+            End Using
+        End SyncLock
+    End Function
+
 #End Region
 
 #Region "Reading"

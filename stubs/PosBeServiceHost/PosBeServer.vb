@@ -16,12 +16,12 @@ End Interface
 
 ''' <summary>
 ''' Serves Get&lt;X&gt;s(dq, ua), Get&lt;X&gt;WithDetails(id, ua) and Update&lt;X&gt;s(dtos, ua) of the
-''' PosBeService contract, and GetObjectsModified (the tables saved to since a date, which BoLov's
-''' cache refresh asks for); every other operation is answered with a fault. Parameters and results
+''' PosBeService contract, and the other operations the libraries call, each by a method of its own
+''' name (Operations.vb); every other operation is answered with a fault. Parameters and results
 ''' travel as WCF's DataContract formatter writes them, read by the names and types of the contract.
 ''' </summary>
 <ServiceBehavior(InstanceContextMode:=InstanceContextMode.Single, ConcurrencyMode:=ConcurrencyMode.Single, IncludeExceptionDetailInFaults:=True)> _
-Public Class PosBeServer
+Partial Public Class PosBeServer
     Implements IPosBeServiceMessages
 
 #Region "Fields"
@@ -89,27 +89,38 @@ Public Class PosBeServer
         If Not m_Operations.TryGetValue(request.Headers.Action, op) Then
             Throw New FaultException("The PosBeService stand-in knows no operation for the action " & request.Headers.Action & ".")
         End If
-        Dim args As Object() = ReadParameters(request, op)
+        Dim result As Object = Invoke(op, ReadParameters(request, op))
+        Return Message.CreateMessage(request.Version, ReplyAction(op), New ResultWriter(OperationName(op), m_Namespace, op.ReturnType, result))
+    End Function
+
+    ''' <summary>
+    ''' Runs the contract operation op on its arguments: the method of this class named as the operation,
+    ''' with the same parameter and result types, where there is one (Operations.vb), else the list
+    ''' operation its shape names: Get&lt;X&gt;s(dq, ua), Get&lt;X&gt;WithDetails(id, ua) or Update&lt;X&gt;s(dtos, ua).
+    ''' </summary>
+    Public Function Invoke(ByVal op As MethodInfo, ByVal args As Object()) As Object
         Dim pars As ParameterInfo() = op.GetParameters()
+        Dim own As MethodInfo = GetType(PosBeServer).GetMethod(op.Name, BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly, _
+                                                              Nothing, pars.Select(Function(p) p.ParameterType).ToArray(), Nothing)
+        If own IsNot Nothing AndAlso own.ReturnType Is op.ReturnType Then
+            Try
+                Return own.Invoke(Me, args)
+            Catch ex As TargetInvocationException
+                Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex.InnerException).Throw()
+            End Try
+        End If
         Dim rt As Type = op.ReturnType
         Dim dtoType As Type = If(rt.IsArray, rt.GetElementType(), Nothing)
-        Dim result As Array = Nothing
         If dtoType IsNot Nothing AndAlso dtoType.IsClass AndAlso dtoType IsNot GetType(String) AndAlso pars.Length = 2 Then
             If op.Name.StartsWith("Get") AndAlso pars(0).ParameterType Is GetType(GalriVik.DataQuery) Then
-                result = m_Store.Select(dtoType, args(0))
+                Return m_Store.Select(dtoType, args(0))
             ElseIf op.Name.StartsWith("Get") AndAlso op.Name.EndsWith("WithDetails") AndAlso pars(0).ParameterType Is GetType(Integer) Then
-                result = m_Store.SelectWithDetails(dtoType, args(0))
+                Return m_Store.SelectWithDetails(dtoType, args(0))
             ElseIf op.Name.StartsWith("Update") AndAlso pars(0).ParameterType Is rt Then
-                result = m_Store.Save(dtoType, args(0))
+                Return m_Store.Save(dtoType, args(0))
             End If
         End If
-        If op.Name = "GetObjectsModified" Then
-            Return Message.CreateMessage(request.Version, ReplyAction(op), New ResultWriter(OperationName(op), m_Namespace, rt, m_Store.ObjectsModified(CDate(args(0)))))
-        End If
-        If result Is Nothing Then
-            Throw New FaultException("The PosBeService stand-in does not serve the operation " & op.Name & ".")
-        End If
-        Return Message.CreateMessage(request.Version, ReplyAction(op), New ResultWriter(OperationName(op), m_Namespace, rt, result))
+        Throw New FaultException("The PosBeService stand-in does not serve the operation " & op.Name & ".")
     End Function
 
     ''' <summary>
@@ -171,6 +182,11 @@ Public Class PosBeServer
 
         Protected Overrides Sub OnWriteBodyContents(ByVal writer As XmlDictionaryWriter)
             writer.WriteStartElement(m_OperationName & "Response", m_Namespace)
+            ' An operation with no result (a Sub) answers with the empty wrapper.
+            If m_Type Is GetType(System.Void) Then
+                writer.WriteEndElement()
+                Return
+            End If
             Dim serializer As New DataContractSerializer(m_Type, m_OperationName & "Result", m_Namespace)
             serializer.WriteObject(writer, m_Result)
             writer.WriteEndElement()
