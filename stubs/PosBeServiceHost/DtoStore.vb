@@ -163,18 +163,19 @@ Public Class DtoStore
         SyncLock m_Modified
             m_Modified(Text.RegularExpressions.Regex.Replace(dtoType.Name.Substring(3), "([a-z0-9])([A-Z])", "$1_$2").ToUpper()) = Now
         End SyncLock
-        Dim key As PropertyInfo = RequireKey(dtoType)
+        Dim keys As PropertyInfo() = KeyColumns(dtoType)
+        Dim key As PropertyInfo = keys(0)
         Dim cols As PropertyInfo() = Columns(dtoType)
-        Dim deleteSql As String = "delete from [" & dtoType.Name & "] where [" & key.Name & "] = @p0"
+        Dim deleteSql As String = "delete from [" & dtoType.Name & "] where " & KeyWhere(keys)
         Dim insertSql As String = "insert into [" & dtoType.Name & "] (" & String.Join(", ", cols.Select(Function(c) "[" & c.Name & "]")) & _
             ") values (" & String.Join(", ", cols.Select(Function(c, i) "@p" & i)) & ")"
         For Each dto As Object In dtos
             If dto Is Nothing Then Continue For
             If GetFlag(dto, "IsDeleted") Then
-                Execute(conn, deleteSql, key.GetValue(dto))
+                Execute(conn, deleteSql, keys.Select(Function(k) k.GetValue(dto)).ToArray())
                 Continue For
             End If
-            If IsEmptyKey(key.GetValue(dto)) AndAlso IsNumber(key.PropertyType) Then
+            If keys.Length = 1 AndAlso IsEmptyKey(key.GetValue(dto)) AndAlso IsNumber(key.PropertyType) Then
                 Dim nextKey As Object = New SQLiteCommand("select coalesce(max([" & key.Name & "]), 0) + 1 from [" & dtoType.Name & "]", conn).ExecuteScalar()
                 key.SetValue(dto, ToPropertyValue(nextKey, key.PropertyType))
             End If
@@ -183,7 +184,7 @@ Public Class DtoStore
             ' Stamped as the server stamps each saved row: BoLov's refresh and the device sync read rows by Mod_DT.
             SetStamp(dto, "Mod_DT", True)
             SetStamp(dto, "Creat_DT", False)
-            Execute(conn, deleteSql, key.GetValue(dto))
+            Execute(conn, deleteSql, keys.Select(Function(k) k.GetValue(dto)).ToArray())
             Execute(conn, insertSql, cols.Select(Function(c) c.GetValue(dto)).ToArray())
             For Each child As PropertyInfo In ChildArrays(dtoType)
                 Dim rows As Array = child.GetValue(dto)
@@ -197,6 +198,21 @@ Public Class DtoStore
                 SaveRows(conn, child.PropertyType.GetElementType(), rows)
             Next
         Next
+    End Sub
+
+    ''' <summary>
+    ''' Writes the named columns of each DTO to its stored row, found by its key.
+    ''' </summary>
+    Public Sub UpdateColumns(ByVal dtoType As Type, ByVal dtos As IEnumerable, ParamArray columns As String())
+        Dim keys As PropertyInfo() = KeyColumns(dtoType)
+        Dim props As PropertyInfo() = columns.Select(Function(c) dtoType.GetProperty(c)).ToArray()
+        Dim sql As String = "update [" & dtoType.Name & "] set " & String.Join(", ", columns.Select(Function(c, i) "[" & c & "] = @p" & (keys.Length + i))) & " where " & KeyWhere(keys)
+        Using conn As SQLiteConnection = Open()
+            EnsureTable(conn, dtoType)
+            For Each dto As Object In dtos
+                Execute(conn, sql, keys.Concat(props).Select(Function(p) p.GetValue(dto)).ToArray())
+            Next
+        End Using
     End Sub
 
     ''' <summary>
@@ -216,11 +232,38 @@ Public Class DtoStore
 #Region "Shape of a DTO"
 
     ''' <summary>
-    ''' The key column: the property named as the type with ID or CD after it (Dept_ID for dtoDept,
-    ''' Ref_Item_CD for dtoRefItem, underscores aside), else the first numeric property, in declaration
-    ''' order, whose name ends in ID, else the first whose name ends in _CD.
+    ''' The key columns of the DTO types whose rows the libraries key otherwise than KeyColumn's rule
+    ''' finds; the first is the one Get&lt;X&gt;WithDetails and child rows go by.
+    ''' </summary>
+    Private Shared ReadOnly s_Keys As New Dictionary(Of String, String()) From {
+        {"dtoV_ItemLocator", {"Item_ID", "Warehouse_ID"}}
+    }
+
+    ''' <summary>
+    ''' The columns that together tell a stored row of dtoType from the others.
+    ''' </summary>
+    Public Shared Function KeyColumns(ByVal dtoType As Type) As PropertyInfo()
+        Dim names As String() = Nothing
+        If s_Keys.TryGetValue(dtoType.Name, names) Then Return names.Select(Function(n) dtoType.GetProperty(n)).ToArray()
+        Return {RequireKey(dtoType)}
+    End Function
+
+    ''' <summary>
+    ''' "[k0] is @p0 and [k1] is @p1...": the row of the key values bound from @p0 on (a null matches a null).
+    ''' </summary>
+    Private Shared Function KeyWhere(ByVal keys As PropertyInfo()) As String
+        Return String.Join(" and ", keys.Select(Function(k, i) "[" & k.Name & "] is @p" & i))
+    End Function
+
+    ''' <summary>
+    ''' The key column: the first of KeyColumns where given, else the property named as the type with
+    ''' ID or CD after it (Dept_ID for dtoDept, Ref_Item_CD for dtoRefItem, underscores aside), else
+    ''' the first numeric property, in declaration order, whose name ends in ID, else the first whose
+    ''' name ends in _CD.
     ''' </summary>
     Public Shared Function KeyColumn(ByVal dtoType As Type) As PropertyInfo
+        Dim names As String() = Nothing
+        If s_Keys.TryGetValue(dtoType.Name, names) Then Return dtoType.GetProperty(names(0))
         Dim name As String = dtoType.Name.Replace("_", "")
         If name.StartsWith("dto", StringComparison.OrdinalIgnoreCase) Then name = name.Substring(3)
         Dim cols As PropertyInfo() = Columns(dtoType)

@@ -36,4 +36,78 @@ Public Class InvoicingTests
             Assert.NotEqual(order.PO_ID, copy.PO_ID)
         End Using
     End Sub
+    <Fact>
+    Public Sub NewCountAndAdjustLinesTakeTheLastReceivedCostElseTheCatalogCost()
+        Using dm As DataManager = m_StandIn.NewDataManager()
+            Dim receives As New InventoryReceiveCollection(dm)
+            For Each cost As Decimal In {2.4D, 2.75D}
+                Dim line As InventoryReceiveDtl = receives.NewInventoryReceive().InventoryReceiveDtls.NewInventoryReceiveDtl()
+                line.Item_ID = 5 : line.Qty_NR = 12 : line.Cost_NR = cost
+                receives.Update()
+            Next
+            Dim catalog As New V_VendorCatalogCollection(dm)
+            Dim row As V_VendorCatalog = catalog.NewV_VendorCatalog()
+            row.Item_ID = 6 : row.Unit_Cost_NR = 1.1D : row.Activ_YN = "Y"
+            catalog.Update()
+
+            Dim count As InventoryCountDtl = New InventoryCountCollection(dm).NewInventoryCount().InventoryCountDtls.NewInventoryCountDtl()
+            count.Item_ID = 5
+            Assert.Equal(2.75D, count.Cost_NR)
+            Dim adjust As InventoryAdjustDtl = New InventoryAdjustCollection(dm).NewInventoryAdjust().InventoryAdjustDtls.NewInventoryAdjustDtl()
+            adjust.Item_ID = 6
+            Assert.Equal(1.1D, adjust.Cost_NR)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OnOrderQtyIsWhatOpenOrdersStillAwait()
+        Using dm As DataManager = m_StandIn.NewDataManager()
+            Dim orders As New PurchaseOrderCollection(dm)
+            Dim lines As New List(Of PurchaseOrderDtl)
+            For Each status As String In {"OPEN", "OPEN", "CANCELLED"}
+                Dim order As PurchaseOrder = orders.NewPurchaseOrder()
+                order.PO_No_TX = "P" & orders.Count : order.Ref_PO_Sts_CD = status : order.Ship_To_Warehouse_ID = 3
+                Dim line As PurchaseOrderDtl = order.PurchaseOrderDtls.NewPurchaseOrderDtl()
+                line.Item_ID = 8 : line.Qty_NR = 10
+                lines.Add(line)
+            Next
+            orders.Update()
+            ' Four of the first order's ten came in.
+            Dim receives As New InventoryReceiveCollection(dm)
+            Dim received As InventoryReceiveDtl = receives.NewInventoryReceive().InventoryReceiveDtls.NewInventoryReceiveDtl()
+            received.Item_ID = 8 : received.Qty_NR = 4 : received.PO_Dtl_ID = lines(0).PO_Detail_ID
+            receives.Update()
+
+            Dim tool As PurchaseToolWarehouseDtl = New PurchaseToolWarehouseDtlCollection(dm).NewPurchaseToolWarehouseDtl()
+            tool.Item_ID = 8 : tool.Warehouse_ID = 3
+            tool.LoadOnOrderQty()
+            Assert.Equal(16D, tool.Order_Qty)
+            tool.Warehouse_ID = 4
+            tool.LoadOnOrderQty()
+            Assert.Equal(0D, tool.Order_Qty)
+        End Using
+    End Sub
+    <Fact>
+    Public Sub SavedInvoiceHoldsItsTaxableAndNonTaxableAmountsAndItsLinesItsNumber()
+        Using dm As DataManager = m_StandIn.NewDataManager()
+            dm.LoadNewObjects()
+            Dim invoices As New InvoiceCollection(dm)
+            Dim invoice As Invoice = invoices.NewInvoice()
+            For Each line As Object() In {New Object() {2D, 3D, "Y", "Y"}, New Object() {1D, 4.5D, "N", "Y"}, New Object() {5D, 1D, "Y", "N"}}
+                Dim dtl As InvoiceDtl = invoice.InvoiceDtls.NewInvoiceDtl()
+                dtl.Item_ID = 1 : dtl.Qty_NR = line(0) : dtl.Amnt_NR = line(1) : dtl.Tax_YN = line(2) : dtl.Activ_YN = line(3)
+            Next
+            invoices.Update()
+
+            Dim stored As New InvoiceCollection(dm)
+            stored.Query.SetWhere_InvoiceNo_TX_Equals(invoice.InvoiceNo_TX)
+            stored.LoadDataUsingQuery()
+            Assert.Equal(6D, stored(0).Taxable_Amnt_NR)
+            Assert.Equal(4.5D, stored(0).Non_Taxable_Amnt_NR)
+            Dim lines As New InvoiceDtlCollection(dm)
+            lines.Query.SetWhere_InvoiceNo_TX_Equals(invoice.InvoiceNo_TX)
+            lines.LoadDataUsingQuery()
+            Assert.Equal(3, lines.Count)
+        End Using
+    End Sub
 End Class

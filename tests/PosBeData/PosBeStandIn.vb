@@ -3,6 +3,11 @@ Imports System.Net.Sockets
 Imports System.ServiceModel
 Imports PosBeData
 
+' Mono's WCF keeps its configuration and HTTP listener tables in shared lists that are not safe across
+' threads: test classes serving or calling the stand-in at the same time fail now and then, so the
+' classes of this assembly run one after another.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' The PosBeService stand-in served in the test process for one test class: a free port on
 ''' 127.0.0.1 and a new SQLite file, both let go by Dispose.
