@@ -49,7 +49,7 @@ Public Class WebOrderImportTests
     End Function
 
     ''' <summary>
-    ''' The stored invoice numbered invoiceNo with its lines, each line read as "name qty price location tax".
+    ''' The stored invoice numbered invoiceNo with its lines, each line read as "name qty price location-less-Item_ID tax" (100 for the location NewShop gave it).
     ''' </summary>
     Private Shared Function StoredInvoice(ByVal dm As PosBeData.DataManager, ByVal invoiceNo As String, ByRef lines As String()) As PosBeData.Invoice
         Dim found As New PosBeData.InvoiceCollection(dm)
