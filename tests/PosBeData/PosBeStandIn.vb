@@ -3,7 +3,9 @@ Imports System.Net.Sockets
 Imports System.ServiceModel
 Imports PosBeData
 
-' Mono's WCF client setup is not safe when two test classes open clients at once: the tests run one at a time.
+' Mono's WCF keeps its configuration and HTTP listener tables in shared lists that are not safe across
+' threads: test classes serving or calling the stand-in at the same time fail now and then, so the
+' classes of this assembly run one after another.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
