@@ -567,8 +567,8 @@ Public Class Invoice
                     For Each t In TaxList
                         ' A line with no tax IDs of its own is treated as covered by every store
                         ' tax. A line with IDs is covered only by the taxes for which
-                        ' line.Item(Tax_ID) is true.
-                        If line.HasTaxID = False OrElse line.Item(t.Tax_ID) Then
+                        ' line(Tax_ID) is true.
+                        If line.HasTaxID = False OrElse line(t.Tax_ID) Then
                             ' A zero-rate tax does not make a line taxable. A line covered only by
                             ' a 0% tax falls through and is marked non-taxable below.
                             If t.Tax_Rate <> 0 Then
@@ -652,7 +652,7 @@ Public Class Invoice
             ' Records the store's single tax on the line as Tax1_ID. This write happens during
             ' what callers see as a read of the tax total.
             id.Tax1_ID = CDec(t.Tax_ID)
-        ElseIf id.Item(t.Tax_ID) And Math.Abs(id.Amnt_NR.Value) >= t.Min_Taxable_NR Then
+        ElseIf id(t.Tax_ID) And Math.Abs(id.Amnt_NR.Value) >= t.Min_Taxable_NR Then
             TaxAmnt = GetBaseTaxAmnt(id, t)
         End If
         Return TaxAmnt

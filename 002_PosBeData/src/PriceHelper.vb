@@ -252,7 +252,7 @@ Public Class PriceHelper
                                               orginalprice.Query.DataQuery.OrderBy = "Item_ID ASC"
                                               orginalprice.LoadDataUsingQuery()
                                               For Each p In orginalprice
-                                                  Pcol.Add(p)
+                                                  Pcol.Insert(Pcol.Where(Function(q) q.Item_ID <= p.Item_ID).Count, p)
                                               Next
                                           End If
                                       End If

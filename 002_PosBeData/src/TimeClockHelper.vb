@@ -927,6 +927,7 @@ Public Class TimeClockHelper
 
 
             hours = 0
+            minutes = 0
             ' start is pushed down and endOfPunchType pushed up by each matching punch. A type
             ' with no punches keeps these sentinel values and still gets a row with 0 hours. Month
             ' and day are both 1, so the literals read the same whether the culture puts day or
@@ -952,7 +953,7 @@ Public Class TimeClockHelper
                             ' hours. Example: 8h 15m is 29700 seconds, or 8.25 hours.
                             Dim dtDiff As Long = DateDiff(DateInterval.Second, punchInDate, punchOutDate)
                             hours = hours + (dtDiff / 3600)
-                            minutes = minutes + dtDiff
+                            minutes = minutes + dtDiff \ 60
                             inPunch = False
 
                         Else
@@ -963,7 +964,7 @@ Public Class TimeClockHelper
                             Dim pOutDateOnly As Date = punchOutDate.Date
                             Dim dtDiff As Long = DateDiff(DateInterval.Second, pOutDateOnly, punchOutDate)
                             hours = hours + (dtDiff / 3600)
-                            minutes = minutes + dtDiff
+                            minutes = minutes + dtDiff \ 60
                             inPunch = False
 
                         End If
@@ -994,7 +995,7 @@ Public Class TimeClockHelper
                     otHourTotal.PunchTypeName = "Overtime"
                     otHourTotal.Hours = hours - maxHoursPerWeek
                     otHourTotal.FullHours = Math.Floor(hours - maxHoursPerWeek)
-                    otHourTotal.FullMinutes = minutes - ((maxHoursPerWeek * 60) - (otHourTotal.FullHours * 60))
+                    otHourTotal.FullMinutes = minutes - (maxHoursPerWeek * 60) - (otHourTotal.FullHours * 60)
                     otHourTotal.UserName = currentUser.UserName
                     otHourTotal.FullName = currentUser.Name
                     otHourTotal.UserAccountingId = currentUser.Accounting_Link_ID
@@ -1095,7 +1096,7 @@ Public Class TimeClockHelper
                                     Dim punchOutDate As Date = punch.Punch_DT
                                     Dim dtDiff As Long = DateDiff(DateInterval.Second, punchInDate, punchOutDate)
                                     hours = hours + (dtDiff / 3600)
-                                    minutes = minutes + dtDiff
+                                    minutes = minutes + dtDiff \ 60
                                     inPunch = False
 
                                 Else
@@ -1104,7 +1105,7 @@ Public Class TimeClockHelper
                                     Dim pOutDateOnly As Date = punchOutDate.Date
                                     Dim dtDiff As Long = DateDiff(DateInterval.Second, pOutDateOnly, punchOutDate)
                                     hours = hours + (dtDiff / 3600)
-                                    minutes = minutes + dtDiff
+                                    minutes = minutes + dtDiff \ 60
                                     inPunch = False
 
                                 End If
@@ -1154,12 +1155,12 @@ Public Class TimeClockHelper
         Dim objFormatInfo As Globalization.DateTimeFormatInfo = Globalization.DateTimeFormatInfo.CurrentInfo
         Dim objCalendar As Globalization.Calendar = objFormatInfo.Calendar
 
-        ' Only weeks whose Sunday falls inside the punch range are listed. REG rows in a leading
-        ' partial week, before the first Sunday, are never checked for overtime.
+        ' Each week is listed by its Sunday; the first punch day stands for a week whose Sunday
+        ' falls before the punch range.
         Do Until startDate > endDate
 
             'gets number of week based on sundays
-            If startDate.DayOfWeek = DayOfWeek.Sunday Then
+            If startDate.DayOfWeek = DayOfWeek.Sunday OrElse startDate = startDateOfPunches Then
 
                 sundaysList.Add(objCalendar.GetWeekOfYear(startDate, objFormatInfo.CalendarWeekRule, DayOfWeek.Sunday))
 
@@ -1168,9 +1169,6 @@ Public Class TimeClockHelper
             startDate = startDate.AddDays(1)
 
         Loop
-
-        hours = 0
-        minutes = 0
 
         Dim newHourTotals As New HourTotalCollection
 
@@ -1182,6 +1180,8 @@ Public Class TimeClockHelper
 
             For Each sunday In sundaysList
 
+                hours = 0
+                minutes = 0
                 ' This is the index of the previous listed Sunday, or 0 for the first one. It is
                 ' used below to catch year-end days numbered 52 or 53 that belong with week 1.
                 Dim startCheck As Integer = IIf(weekCheck - 1 < 0, 0, weekCheck - 1)
@@ -1220,6 +1220,7 @@ Public Class TimeClockHelper
 
                             otHourTotal.FullHours = Math.Floor(otHourTotal.Hours)
                             otHourTotal.FullMinutes = minutes - 2400 - (otHourTotal.FullHours * 60)
+                            minutes = 2400
 
                             otHourTotal.UserId = h.UserId
                             otHourTotal.UserAccountingId = h.UserAccountingId
@@ -1228,11 +1229,9 @@ Public Class TimeClockHelper
                             otHourTotal.UserName = u.UserName
                             otHourTotal.FullName = u.Name
 
-                            h.FullMinutes = theMinutes - ((h.FullHours * 60) + otHourTotal.FullMinutes)
-
-
-                            h.FullHours = h.FullHours - otHourTotal.FullHours
                             h.Hours = h.Hours - theHours
+                            h.FullMinutes = (h.FullHours * 60) + h.FullMinutes - theMinutes - (Math.Floor(h.Hours) * 60)
+                            h.FullHours = Math.Floor(h.Hours)
 
                             ' OVER rows are gathered separately and appended after the loops, so
                             ' hourTotals is not changed while it is being enumerated.
@@ -1339,13 +1338,9 @@ Public Class TimeClockHelper
 
     End Function
 
-    ''' <summary>
-    ''' Opens its own PosBeServiceClient instead of using m_Datamanager.DataService; only UserAuth
-    ''' is taken from the data manager.
-    ''' </summary>
     Function getServerUTCDate() As Date
 
-        Dim _dataService As New PosBeServiceClient()
+        Dim _dataService = m_Datamanager.DataService
 
         Dim serverTime As Date = _dataService.GetCurrentUTCDateTime(m_Datamanager.UserAuth)
 
@@ -1377,7 +1372,7 @@ Public Class TimeClockHelper
 
         punches.Update()
 
-        Return Convert.ToInt32(punches(0).Punch_ID.Value)
+        Return If(punches.Count > 0, Convert.ToInt32(punches(0).Punch_ID.Value), 0)
 
     End Function
 

@@ -226,6 +226,18 @@ Partial Public Class V_Item
     ''' fields directly.
     ''' </summary>
     Public Sub New()
+        m_UPCs = New UPCCollection(Me)
+        m_RegPrices = New PriceCollection(Me, "SLPRC")
+        m_StoreSpecificRegPrices = New PriceCollection(Me, "SLPRC")
+        m_Prices = New PriceCollection(Me)
+        m_VendorPartNos = New V_VendorPartNoCollection(Me)
+        m_Kits = New KitCollection(Me)
+        m_BaseKits = New KitCollection(Me)
+        m_Inventorys = New V_InventoryCollection(Me)
+        m_ItemLocations = New ItemLocationCollection(Me)
+        m_V_Nutrition_Facts = New V_NutritionFactCollection(Me)
+        m_ItemImages = New ItemImageCollection(Me)
+        m_ItemOptions = New ItemOptionCollection(Me)
         Me.LoadNew()
     End Sub
     ''' <summary>

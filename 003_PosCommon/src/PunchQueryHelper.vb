@@ -24,8 +24,8 @@ Public Class PunchQueryHelper
             .colname = "Approved_YN"
             .value = "N"
             .op = DataqueryOps._Equals
-            .DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
-            ' This opens the bracket that cr3 closes. Keeping the OR terms inside one group stops
+            .DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
+            ' This opens the bracket that cr2 closes. Keeping the OR terms inside one group stops
             ' them from widening any AND criteria the caller has already added.
             .StartParen = True
 
@@ -35,16 +35,16 @@ Public Class PunchQueryHelper
             .colname = "Pending_Deactivate_YN"
             .value = "Y"
             .op = DataqueryOps._Equals
-            ' This middle term is the only one marked orc. Moving StartParen or EndParen off the
-            ' first or last term would leave part of the OR outside the bracket.
-            .DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
+            ' Each term's condition joins it to the next: (Approved_YN = 'N' or
+            ' Pending_Deactivate_YN = 'Y') and Change_To_ID is null.
+            .DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
+            .EndParen = True
         End With
         Dim cr3 = MyBase.DataQuery.NewQueryCriteria()
         With cr3
             .colname = "Change_To_ID"
             ' A null test needs no operand, so no value is set on this term.
             .op = DataqueryOps.IsNull
-            .EndParen = True
         End With
 
 
