@@ -117,7 +117,7 @@ Partial Public Class PosBeServer
             .Where(Function(w) w.Warehouse_Location_ID.HasValue).ToDictionary(Function(w) w.Warehouse_Location_ID.Value, Function(w) w.Warehouse_ID)
         Dim found = From l As PosCommon.dtoItemLocation In m_Store.SelectWhere(GetType(PosCommon.dtoItemLocation), "Item_ID", ItemID)
                     Where l.Activ_YN <> "N" AndAlso l.Location_ID.HasValue _
-                        AndAlso If(l.Warehouse_ID, If(warehouses.ContainsKey(l.Location_ID.Value), warehouses(l.Location_ID.Value), Nothing)) = Warehouse_ID _
+                        AndAlso If(l.Warehouse_ID, If(warehouses.ContainsKey(l.Location_ID.Value), warehouses(l.Location_ID.Value), Nothing)).GetValueOrDefault(-1) = Warehouse_ID _
                         AndAlso (String.IsNullOrEmpty(Sale_YN) OrElse l.Sale_YN = Sale_YN) AndAlso (String.IsNullOrEmpty(Receive_YN) OrElse l.Receive_YN = Receive_YN)
                     Order By If(l.Order_NR, Decimal.MaxValue)
                     Select l.Location_ID.Value
@@ -148,8 +148,8 @@ Partial Public Class PosBeServer
         Dim received As PosCommon.dtoInventoryReceiveDtl() = m_Store.SelectWhere(GetType(PosCommon.dtoInventoryReceiveDtl), "Item_ID", itemId)
         Dim open = From l As PosCommon.dtoPurchaseOrderDtl In m_Store.SelectWhere(GetType(PosCommon.dtoPurchaseOrderDtl), "Item_ID", itemId)
                    Where l.Activ_YN <> "N" AndAlso l.PO_ID.HasValue AndAlso orders.ContainsKey(l.PO_ID.Value) _
-                       AndAlso If(l.Warehouse_ID, orders(l.PO_ID.Value).Ship_To_Warehouse_ID) = WarehouseId
-                   Select If(l.Qty_NR, 0D) - received.Where(Function(r) r.Activ_YN <> "N" AndAlso r.PO_Dtl_ID = l.PO_Detail_ID).Sum(Function(r) If(r.Qty_NR, 0D))
+                       AndAlso If(l.Warehouse_ID, orders(l.PO_ID.Value).Ship_To_Warehouse_ID).GetValueOrDefault(-1) = WarehouseId
+                   Select If(l.Qty_NR, 0D) - received.Where(Function(r) r.Activ_YN <> "N" AndAlso r.PO_Dtl_ID.HasValue AndAlso r.PO_Dtl_ID.Value = l.PO_Detail_ID.GetValueOrDefault(-1)).Sum(Function(r) If(r.Qty_NR, 0D))
         Return open.Sum(Function(q) Math.Max(q, 0D))
     End Function
 
