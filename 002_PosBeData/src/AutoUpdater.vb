@@ -254,12 +254,16 @@ Public Class AutoUpdater
     End Sub
 
     ''' <summary>
-    ''' Performs the DB Maintenance that is Done After Auto Update 
+    ''' Performs the DB Maintenance that is Done After Auto Update: the service maintains its database.
+    ''' Without a Data Manager there is no service to ask.
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub DBMaintenance()
-
-
+        If (m_DataManager IsNot Nothing) Then
+            Using ds As PosBeServiceClient = m_DataManager.DataService
+                ds.DatabaseMaintenance(m_DataManager.UserAuth)
+            End Using
+        End If
     End Sub
 
 

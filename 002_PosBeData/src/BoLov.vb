@@ -28,6 +28,7 @@ Partial Public Class BoLov
     Private m_RefPrices As RefPriceCollection
     Private m_RefInvoiceStatuses As RefInvoiceStsCollection
     Private WithEvents m_RefreshCacheTimer As New System.Timers.Timer
+    Private m_RefreshStopped As Boolean = False
     ''' <summary>
     ''' Both times start at construction. The first pass does not use them, and the second pass
     ''' queries from the first pass's start.
@@ -156,6 +157,15 @@ Partial Public Class BoLov
         End If
     End Sub
 
+    ''' <summary>
+    ''' Stops the cache refresh for good (DataManager.Dispose): a pass still running does not start
+    ''' the timer again.
+    ''' </summary>
+    Public Sub StopRefresh()
+        m_RefreshStopped = True
+        m_RefreshCacheTimer.Stop()
+    End Sub
+
     Private Sub m_RefreshCacheTimer_Elapsed(ByVal sender As Object, ByVal e As System.Timers.ElapsedEventArgs) Handles m_RefreshCacheTimer.Elapsed
         LoadCache()
     End Sub
@@ -280,7 +290,7 @@ Partial Public Class BoLov
         m_IsCacheLoadingData = False
         ' The timer restarts only after the pass ends, so the next check comes one full interval
         ' after this load finishes.
-        m_RefreshCacheTimer.Start()
+        If Not m_RefreshStopped Then m_RefreshCacheTimer.Start()
     End Sub
 
 

@@ -360,6 +360,9 @@ Public Class DataManager
 
 #Region "IDisposable Support"
     Public Sub Dispose() Implements IDisposable.Dispose
+        ' The session refresh and the cache refresh would otherwise keep reaching the service.
+        If m_SessionRefreshTimer IsNot Nothing Then m_SessionRefreshTimer.Stop()
+        If m_BoLov IsNot Nothing Then m_BoLov.StopRefresh()
         DeleteTempDirectory()
     End Sub
 

@@ -156,12 +156,42 @@ Public Class DtoStore
         End SyncLock
     End Function
 
+    ''' <summary>
+    ''' Names BoLov's cache refresh waits for where the name from the type's differs (dtoRefUnit: REF_UNITS).
+    ''' </summary>
+    Private Shared ReadOnly s_TableNames As New Dictionary(Of String, String) From {
+        {"dtoCustGroup", "V_CUST_GROUP"}, {"dtoCustomLabelName", "REF_CUSTOM_LABEL_NAME"}, {"dtoV_OptionValue", "V_OPTION_VALUES"},
+        {"dtoPosAdminSetting", "POSSETTINGS"}, {"dtoRefScaleBatchStatus", "REF_SCALE_BATCH_STS"}, {"dtoRefShipType", "REF_SHIP"},
+        {"dtoRefTerm", "REF_TERMS"}, {"dtoReportName", "V_REPORTS"}, {"dtoRefUnit", "REF_UNITS"}, {"dtoV_User", "V_USERS"},
+        {"dtoWarehouse", "V_WAREHOUSE"}, {"dtoRefWebCategory", "REF_WEB_CATEGORIES"}
+    }
+
+    ''' <summary>
+    ''' The name the database gives the table of dtoType: words and numbers split by underscores,
+    ''' upper case (dtoRefItem: REF_ITEM, dtoRefCustomUserDropdown1: REF_CUSTOM_USER_DROPDOWN_1), or
+    ''' the name BoLov waits for.
+    ''' </summary>
+    Public Shared Function TableName(ByVal dtoType As Type) As String
+        Dim name As String = Nothing
+        If s_TableNames.TryGetValue(dtoType.Name, name) Then Return name
+        Return Text.RegularExpressions.Regex.Replace(dtoType.Name.Substring(3), "([a-z0-9])([A-Z])|([a-zA-Z])([0-9])", "$1$3_$2$4").ToUpper()
+    End Function
+
+    ''' <summary>
+    ''' Compacts the file (DatabaseMaintenance).
+    ''' </summary>
+    Public Sub Compact()
+        Using conn As SQLiteConnection = Open()
+            Execute(conn, "vacuum")
+        End Using
+    End Sub
+
 #Region "Writing"
 
     Private Sub SaveRows(ByVal conn As SQLiteConnection, ByVal dtoType As Type, ByVal dtos As Array)
         EnsureTable(conn, dtoType)
         SyncLock m_Modified
-            m_Modified(Text.RegularExpressions.Regex.Replace(dtoType.Name.Substring(3), "([a-z0-9])([A-Z])", "$1_$2").ToUpper()) = Now
+            m_Modified(TableName(dtoType)) = Now
         End SyncLock
         Dim keys As PropertyInfo() = KeyColumns(dtoType)
         Dim key As PropertyInfo = keys(0)
@@ -233,9 +263,38 @@ Public Class DtoStore
 
     ''' <summary>
     ''' The key columns of the DTO types whose rows the libraries key otherwise than KeyColumn's rule
-    ''' finds; the first is the one Get&lt;X&gt;WithDetails and child rows go by.
+    ''' finds, as their business objects' PkId names them (TaxStore has none: a tax is kept per store;
+    ''' the purchase tool keeps V_ItemLocator's min/max per warehouse); the first is the one
+    ''' Get&lt;X&gt;WithDetails and child rows go by.
     ''' </summary>
     Private Shared ReadOnly s_Keys As New Dictionary(Of String, String()) From {
+        {"dtoTaxStore", {"TAX_ID", "Store_ID"}},
+        {"dtoReg", {"Reg_No_NR"}},
+        {"dtoPosReg", {"REG_NO_NR"}},
+        {"dtoPosPymt", {"Pymt_ID"}},
+        {"dtoStoreLiveTimer", {"Timer_ID"}},
+        {"dtoRefPymt", {"Ref_Sale_Pay_CD"}},
+        {"dtoPOS_Ref_Pymt", {"Ref_Sale_Pay_CD"}},
+        {"dtoRefKeyAction", {"Key_Map_ID"}},
+        {"dtoRefLocBin", {"Loc_Bin_ID"}},
+        {"dtoRefLocLevel", {"Loc_Level_ID"}},
+        {"dtoCaseCostTool", {"Part_ID"}},
+        {"dtoPurchaseToolItemDtl", {"Part_ID"}},
+        {"dtoOrderKit", {"Kit_Item_ID"}},
+        {"dtoItemLookup", {"ItemNum"}},
+        {"dtoSync", {"SyncTable_TX"}},
+        {"dtoV_Inventory", {"Psuedo_Min_Max_ID"}},
+        {"dtoV_ItemMinMax", {"Item_Location_ID"}},
+        {"dtoV_InventoryLocator", {"Item_ID"}},
+        {"dtoV_CustomerPymtBalance", {"Pymt_ID"}},
+        {"dtoV_UnpaidInvoice", {"Invoice_ID"}},
+        {"dtoV_Production", {"Invoice_Dtl_ID"}},
+        {"dtoV_PickListDetail", {"Transfer_Dtl_ID"}},
+        {"dtoV_POReceiveSheetReport", {"PO_Detail_ID"}},
+        {"dtoV_InventoryReceiptReport", {"Inventory_Receive_Dtl_ID"}},
+        {"dtoV_PunchesListReport", {"Punch_ID"}},
+        {"dtoV_AccountingRegBalDeposits", {"Accounting_Batch_ID"}},
+        {"dtoV_PartsList", {"Item_ID"}},
         {"dtoV_ItemLocator", {"Item_ID", "Warehouse_ID"}}
     }
 

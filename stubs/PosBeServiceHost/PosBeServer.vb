@@ -96,7 +96,8 @@ Partial Public Class PosBeServer
     ''' <summary>
     ''' Runs the contract operation op on its arguments: the method of this class named as the operation,
     ''' with the same parameter and result types, where there is one (Operations.vb), else the list
-    ''' operation its shape names: Get&lt;X&gt;s(dq, ua), Get&lt;X&gt;WithDetails(id, ua) or Update&lt;X&gt;s(dtos, ua).
+    ''' operation its shape names: Get&lt;X&gt;s(dq, ua), Get&lt;X&gt;WithDetails(id, ua), Update&lt;X&gt;s(dtos, ua)
+    ''' or Count&lt;X&gt;s(dq, ua).
     ''' </summary>
     Public Function Invoke(ByVal op As MethodInfo, ByVal args As Object()) As Object
         Dim pars As ParameterInfo() = op.GetParameters()
@@ -119,6 +120,11 @@ Partial Public Class PosBeServer
             ElseIf op.Name.StartsWith("Update") AndAlso pars(0).ParameterType Is rt Then
                 Return m_Store.Save(dtoType, args(0))
             End If
+        End If
+        ' Count<X>s(dq, ua): how many rows Get<X>s(dq, ua) gives.
+        If op.Name.StartsWith("Count") AndAlso rt Is GetType(Integer) AndAlso pars.Length = 2 AndAlso pars(0).ParameterType Is GetType(GalriVik.DataQuery) Then
+            Dim getOp As MethodInfo = op.DeclaringType.GetMethod("Get" & op.Name.Substring(5))
+            If getOp IsNot Nothing Then Return CType(Invoke(getOp, args), Array).Length
         End If
         Throw New FaultException("The PosBeService stand-in does not serve the operation " & op.Name & ".")
     End Function

@@ -19,6 +19,15 @@ Public Class PosBeStandIn
     Private ReadOnly m_Host As ServiceHost
     Public ReadOnly Address As String = FreeAddress()
 
+    ''' <summary>
+    ''' The stand-in's SQLite file.
+    ''' </summary>
+    Public ReadOnly Property DatabaseFile As String
+        Get
+            Return m_DbFile
+        End Get
+    End Property
+
     Public Sub New()
         m_Host = PosBeServiceHost.PosBeServer.Start(Address, m_DbFile)
     End Sub
