@@ -47,14 +47,16 @@ Public Class TimeClockPunchTests
         Using dm As DataManager = m_StandIn.NewDataManager()
             dm.LoadNewObjects()
             Dim clock As New TimeClockHelper(dm)
-            Dim first As Integer = clock.SubmitPunch(Today.AddHours(9), 3, Now, "IN", "127.0.0.1", "TEST")
-            Dim second As Integer = clock.ChangePunch(first, Today.AddHours(10), 3, Now, "IN", "127.0.0.1", "TEST", "Y")
+            ' A day of its own, far from the other test's period around today.
+            Dim day As New Date(2024, 3, 4)
+            Dim first As Integer = clock.SubmitPunch(day.AddHours(9), 3, Now, "IN", "127.0.0.1", "TEST")
+            Dim second As Integer = clock.ChangePunch(first, day.AddHours(10), 3, Now, "IN", "127.0.0.1", "TEST", "Y")
             Dim old As Punch = clock.GetPunchById(first, onlyActiv:=False)(0)
             Assert.Equal("N", old.Activ_YN)
             Assert.Equal(second, CInt(old.Change_To_ID))
-            Assert.Equal(Today.AddHours(10), Assert.Single(clock.GetPunches(userId:=3)).Punch_DT.Value)
+            Assert.Equal(day.AddHours(10), Assert.Single(clock.GetPunches(userId:=3)).Punch_DT.Value)
 
-            clock.AddHours(Today.AddDays(-1).AddHours(9), 4.5D, {3, 4}, "VAC")
+            clock.AddHours(day.AddDays(-1).AddHours(9), 4.5D, {3, 4}, "VAC")
             For Each user As Integer In {3, 4}
                 Dim pair As PunchCollection = clock.GetPunches(userId:=user, punchTypeCode:="VAC", orderBy:=" Punch_DT asc ")
                 Assert.Equal({"IN", "OUT"}, pair.Select(Function(p) p.Ref_Punch_CD))
