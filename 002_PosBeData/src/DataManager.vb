@@ -34,6 +34,7 @@ Public Class DataManager
     Private ReadOnly m_Lock As New Object
     Private m_NukeProgram As Boolean = False
     Private m_SessionFailCount As Integer = 0
+    <ThreadStatic> Private Shared s_CreatingEmitter As Boolean
 
 #End Region    'Private Members
 
@@ -190,9 +191,21 @@ Public Class DataManager
         End Get
     End Property
 
+    ''' <summary>
+    ''' A new EmitterDataService (one serves one request) when the settings name an Emitter server,
+    ''' else Nothing, and the lists use DataService. Its constructor loads its settings through
+    ''' SettingCollection, which asks here first: those loads, like all before the settings are
+    ''' loaded, go over WCF.
+    ''' </summary>
     Public ReadOnly Property EmitterDataService As EmitterDataService
         Get
-            Return Nothing
+            If s_CreatingEmitter OrElse m_Settings Is Nothing OrElse String.IsNullOrEmpty(m_Settings.GetSetting("EmitterServer").Value_TX) Then Return Nothing
+            s_CreatingEmitter = True
+            Try
+                Return New EmitterDataService(Me)
+            Finally
+                s_CreatingEmitter = False
+            End Try
         End Get
     End Property
 

@@ -166,14 +166,8 @@ Partial Public Class EmitterDataService
                 messagelist.Add(requestjson)
             End If
             For i As Integer = 0 To messagelist.Count - 1
-                Dim messagejsoninit As String = JsonConvert.SerializeObject(New message With {.clientid = ClientKey, .messagetype = "client", .Number = m_MessageCounter, .responsenumber = i + 1, .totalresponses = messagelist.Count}, Formatting.None)
-                ' Drops the last five characters of the serialized header and appends the chunk as
-                ' a quoted string plus a closing brace. This relies on the header's serialized
-                ' text ending in exactly those five characters, so a change to the message class's
-                ' property order or serializer settings breaks every chunked request. The
-                ' replacements run on each other's output, longest pattern first, so reordering
-                ' them changes how quotes that are already escaped get escaped again.
-                Dim messagejson As String = messagejsoninit.Substring(0, messagejsoninit.Length - 5) & """" & messagelist(i).Replace("\\\""", "\\\\""").Replace("\\""", "\\\""").Replace("\""", "\\""").Replace("""", "\""") & """}"
+                ' Each chunk is the value of its message, serialized as the single message is.
+                Dim messagejson As String = JsonConvert.SerializeObject(New message With {.clientid = ClientKey, .messagetype = "client", .Number = m_MessageCounter, .responsenumber = i + 1, .totalresponses = messagelist.Count, .value = messagelist(i)}, Formatting.None)
                 m_emitter.Publish(m_ChannelKey, $"{m_ChatroomKey}/client", messagejson)
 
             Next

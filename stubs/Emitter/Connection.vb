@@ -103,7 +103,8 @@ Namespace Emitter
 
     ''' <summary>
     ''' Holds the subscriptions of all connections of this process and hands each published message to
-    ''' the handlers subscribed to its address, each on a pool thread, as a network client would.
+    ''' the handlers subscribed to its address on a pool thread, as a network client would; each
+    ''' subscription gets its messages one at a time, in the order they were published.
     ''' </summary>
     Friend NotInheritable Class Broker
 
@@ -111,6 +112,37 @@ Namespace Emitter
             Public Address As String
             Public Owner As Connection
             Public Handler As MessageHandler
+            Private ReadOnly m_Pending As New Queue(Of KeyValuePair(Of String, Byte()))
+            Private m_Delivering As Boolean = False
+
+            ''' <summary>
+            ''' Queues the message; unless a delivery runs already, starts one on a pool thread.
+            ''' </summary>
+            Public Sub Deliver(ByVal channel As String, ByVal message As Byte())
+                SyncLock m_Pending
+                    m_Pending.Enqueue(New KeyValuePair(Of String, Byte())(channel, message))
+                    If m_Delivering Then Return
+                    m_Delivering = True
+                End SyncLock
+                ThreadPool.QueueUserWorkItem(AddressOf DeliverPending)
+            End Sub
+
+            ''' <summary>
+            ''' Hands the queued messages to the handler in order until none is left.
+            ''' </summary>
+            Private Sub DeliverPending(ByVal state As Object)
+                Do
+                    Dim item As KeyValuePair(Of String, Byte())
+                    SyncLock m_Pending
+                        If m_Pending.Count = 0 Then
+                            m_Delivering = False
+                            Return
+                        End If
+                        item = m_Pending.Dequeue()
+                    End SyncLock
+                    Handler(item.Key, item.Value)
+                Loop
+            End Sub
         End Class
 
         Private Shared ReadOnly s_Subscriptions As New List(Of Subscription)
@@ -134,18 +166,13 @@ Namespace Emitter
         End Sub
 
         Friend Shared Sub Publish(ByVal address As String, ByVal channel As String, ByVal message As Byte())
-            Dim targets As New List(Of Subscription)
+            ' Queued under the lock, so messages published one after another reach each subscriber in that order.
             SyncLock s_Lock
                 For Each s In s_Subscriptions
-                    If s.Address = address Then targets.Add(s)
+                    ' Each subscriber gets its own copy, so one handler changing the bytes cannot affect another.
+                    If s.Address = address Then s.Deliver(channel, CType(message.Clone(), Byte()))
                 Next
             End SyncLock
-            For Each s In targets
-                Dim target As Subscription = s
-                ' Each subscriber gets its own copy, so one handler changing the bytes cannot affect another.
-                Dim copy As Byte() = CType(message.Clone(), Byte())
-                ThreadPool.QueueUserWorkItem(Sub(state) target.Handler(channel, copy))
-            Next
         End Sub
 
     End Class

@@ -53,6 +53,15 @@ Partial Public Class PosBeServer
     End Function
 
     ''' <summary>
+    ''' Starts answering, beside host's WCF endpoint, the requests EmitterDataService sends on the
+    ''' Emitter channel {chatroom}/client under channelKey at server:port (the settings EmitterServer,
+    ''' EmitterPort, EmitterChannelKey, EmitterChatroomKey). Dispose the responder to stop.
+    ''' </summary>
+    Public Shared Function StartEmitter(ByVal host As ServiceHost, ByVal server As String, ByVal port As Integer, ByVal channelKey As String, ByVal chatroom As String) As EmitterResponder
+        Return New EmitterResponder(CType(host.SingletonInstance, PosBeServer), server, port, channelKey, chatroom)
+    End Function
+
+    ''' <summary>
     ''' The binding the client names CustomBinding_PosBeService: binary message encoding over HTTP,
     ''' with no size limits that a large list would pass.
     ''' </summary>
@@ -127,6 +136,13 @@ Partial Public Class PosBeServer
             If getOp IsNot Nothing Then Return CType(Invoke(getOp, args), Array).Length
         End If
         Throw New FaultException("The PosBeService stand-in does not serve the operation " & op.Name & ".")
+    End Function
+
+    ''' <summary>
+    ''' The contract operation of the name (GetDepts), Nothing when there is none.
+    ''' </summary>
+    Public Function Operation(ByVal name As String) As MethodInfo
+        Return m_Operations.Values.FirstOrDefault(Function(o) o.Name = name)
     End Function
 
     ''' <summary>

@@ -52,6 +52,14 @@ Public Class PosBeStandIn
         Return dm
     End Function
 
+    ''' <summary>
+    ''' Starts the stand-in's answering on the Emitter channel of the settings EmitterServer (server),
+    ''' EmitterPort, EmitterChannelKey and EmitterChatroomKey; the caller disposes it.
+    ''' </summary>
+    Public Function StartEmitter(ByVal server As String, ByVal port As Integer, ByVal channelKey As String, ByVal chatroom As String) As PosBeServiceHost.EmitterResponder
+        Return PosBeServiceHost.PosBeServer.StartEmitter(m_Host, server, port, channelKey, chatroom)
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         m_Host.Close()
         IO.File.Delete(m_DbFile)
