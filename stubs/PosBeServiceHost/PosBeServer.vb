@@ -109,6 +109,13 @@ Partial Public Class PosBeServer
     ''' or Count&lt;X&gt;s(dq, ua).
     ''' </summary>
     Public Function Invoke(ByVal op As MethodInfo, ByVal args As Object()) As Object
+        ' The WCF side and the Emitter responder call on their own threads; the store serves one call at a time.
+        SyncLock m_Store
+            Return InvokeOperation(op, args)
+        End SyncLock
+    End Function
+
+    Private Function InvokeOperation(ByVal op As MethodInfo, ByVal args As Object()) As Object
         Dim pars As ParameterInfo() = op.GetParameters()
         Dim own As MethodInfo = GetType(PosBeServer).GetMethod(op.Name, BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly, _
                                                               Nothing, pars.Select(Function(p) p.ParameterType).ToArray(), Nothing)
