@@ -53,6 +53,15 @@ Partial Public Class PosBeServer
     End Function
 
     ''' <summary>
+    ''' Starts answering, beside host's WCF endpoint, the requests EmitterDataService sends on the
+    ''' Emitter channel {chatroom}/client under channelKey at server:port (the settings EmitterServer,
+    ''' EmitterPort, EmitterChannelKey, EmitterChatroomKey). Dispose the responder to stop.
+    ''' </summary>
+    Public Shared Function StartEmitter(ByVal host As ServiceHost, ByVal server As String, ByVal port As Integer, ByVal channelKey As String, ByVal chatroom As String) As EmitterResponder
+        Return New EmitterResponder(CType(host.SingletonInstance, PosBeServer), server, port, channelKey, chatroom)
+    End Function
+
+    ''' <summary>
     ''' The binding the client names CustomBinding_PosBeService: binary message encoding over HTTP,
     ''' with no size limits that a large list would pass.
     ''' </summary>
@@ -100,6 +109,13 @@ Partial Public Class PosBeServer
     ''' or Count&lt;X&gt;s(dq, ua).
     ''' </summary>
     Public Function Invoke(ByVal op As MethodInfo, ByVal args As Object()) As Object
+        ' The WCF side and the Emitter responder call on their own threads; the store serves one call at a time.
+        SyncLock m_Store
+            Return InvokeOperation(op, args)
+        End SyncLock
+    End Function
+
+    Private Function InvokeOperation(ByVal op As MethodInfo, ByVal args As Object()) As Object
         Dim pars As ParameterInfo() = op.GetParameters()
         Dim own As MethodInfo = GetType(PosBeServer).GetMethod(op.Name, BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly, _
                                                               Nothing, pars.Select(Function(p) p.ParameterType).ToArray(), Nothing)
@@ -127,6 +143,13 @@ Partial Public Class PosBeServer
             If getOp IsNot Nothing Then Return CType(Invoke(getOp, args), Array).Length
         End If
         Throw New FaultException("The PosBeService stand-in does not serve the operation " & op.Name & ".")
+    End Function
+
+    ''' <summary>
+    ''' The contract operation of the name (GetDepts), Nothing when there is none.
+    ''' </summary>
+    Public Function Operation(ByVal name As String) As MethodInfo
+        Return m_Operations.Values.FirstOrDefault(Function(o) o.Name = name)
     End Function
 
     ''' <summary>
