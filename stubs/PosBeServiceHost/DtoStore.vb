@@ -105,7 +105,7 @@ Public Class DtoStore
         Dim cmd As Common.DbCommand = New GalriVik.SqliteQueryGenerator().GetCommand(dq)
         cmd.Connection = conn
         Dim rows As New ArrayList()
-        Using reader As Common.DbDataReader = cmd.ExecuteReader()
+        Using reader As Common.DbDataReader = ExecuteReader(conn, dtoType, cmd)
             While reader.Read()
                 Dim dto As Object = Activator.CreateInstance(dtoType)
                 For i As Integer = 0 To reader.FieldCount - 1
@@ -117,6 +117,28 @@ Public Class DtoStore
             End While
         End Using
         Return rows.ToArray(dtoType)
+    End Function
+
+    ''' <summary>
+    ''' Runs cmd. A table its sub-queries name as the database does (Select PO_ID from PO_Header) is
+    ''' made first a temporary view over the tables of the DTO types whose TableName it is (their
+    ''' common columns).
+    ''' </summary>
+    Private Function ExecuteReader(ByVal conn As SQLiteConnection, ByVal dtoType As Type, ByVal cmd As Common.DbCommand) As Common.DbDataReader
+        Do
+            Try
+                Return cmd.ExecuteReader()
+            Catch ex As SQLiteException
+                Dim name As String = Text.RegularExpressions.Regex.Match(ex.Message, "no such table: (\w+)").Groups(1).Value
+                Dim types As Type() = dtoType.Assembly.GetTypes().Where(Function(t) t.Name.StartsWith("dto") AndAlso String.Equals(TableName(t), name, StringComparison.OrdinalIgnoreCase)).ToArray()
+                If types.Length = 0 Then Throw
+                Dim cols As String() = Columns(types(0)).Select(Function(c) c.Name).Where(Function(n) types.All(Function(t) Columns(t).Any(Function(c) String.Equals(c.Name, n, StringComparison.OrdinalIgnoreCase)))).ToArray()
+                For Each t As Type In types
+                    EnsureTable(conn, t)
+                Next
+                Execute(conn, "create temp view [" & name & "] as " & String.Join(" union ", types.Select(Function(t) "select [" & String.Join("], [", cols) & "] from [" & t.Name & "]")))
+            End Try
+        Loop
     End Function
 
     Private Function ReadByColumn(ByVal conn As SQLiteConnection, ByVal dtoType As Type, ByVal column As String, ByVal value As Object) As Array
@@ -157,24 +179,27 @@ Public Class DtoStore
     End Function
 
     ''' <summary>
-    ''' Names BoLov's cache refresh waits for where the name from the type's differs (dtoRefUnit: REF_UNITS).
+    ''' Names where the name from the type's differs: those BoLov's cache refresh waits for (dtoRefUnit:
+    ''' REF_UNITS) and the tables the libraries' sub-queries name (PO_Header).
     ''' </summary>
     Private Shared ReadOnly s_TableNames As New Dictionary(Of String, String) From {
         {"dtoCustGroup", "V_CUST_GROUP"}, {"dtoCustomLabelName", "REF_CUSTOM_LABEL_NAME"}, {"dtoV_OptionValue", "V_OPTION_VALUES"},
         {"dtoPosAdminSetting", "POSSETTINGS"}, {"dtoRefScaleBatchStatus", "REF_SCALE_BATCH_STS"}, {"dtoRefShipType", "REF_SHIP"},
         {"dtoRefTerm", "REF_TERMS"}, {"dtoReportName", "V_REPORTS"}, {"dtoRefUnit", "REF_UNITS"}, {"dtoV_User", "V_USERS"},
-        {"dtoWarehouse", "V_WAREHOUSE"}, {"dtoRefWebCategory", "REF_WEB_CATEGORIES"}
+        {"dtoWarehouse", "V_WAREHOUSE"}, {"dtoRefWebCategory", "REF_WEB_CATEGORIES"},
+        {"dtoPurchaseOrder", "PO_HEADER"}, {"dtoTabletPurchaseOrder", "PO_HEADER"}, {"dtoPurchaseOrderDtl", "PO_DETAIL"},
+        {"dtoTabletPurchaseOrderDtl", "PO_DETAIL"}, {"dtoVendorPartNo", "VENDORPARTNO"}, {"dtoTabletVendorPartNo", "VENDORPARTNO"}
     }
 
     ''' <summary>
     ''' The name the database gives the table of dtoType: words and numbers split by underscores,
-    ''' upper case (dtoRefItem: REF_ITEM, dtoRefCustomUserDropdown1: REF_CUSTOM_USER_DROPDOWN_1), or
-    ''' the name BoLov waits for.
+    ''' upper case, a device's Tablet DTO as its table (dtoRefItem: REF_ITEM, dtoRefCustomUserDropdown1:
+    ''' REF_CUSTOM_USER_DROPDOWN_1, dtoTabletItem: ITEM), or the name s_TableNames gives.
     ''' </summary>
     Public Shared Function TableName(ByVal dtoType As Type) As String
         Dim name As String = Nothing
         If s_TableNames.TryGetValue(dtoType.Name, name) Then Return name
-        Return Text.RegularExpressions.Regex.Replace(dtoType.Name.Substring(3), "([a-z0-9])([A-Z])|([a-zA-Z])([0-9])", "$1$3_$2$4").ToUpper()
+        Return Text.RegularExpressions.Regex.Replace(Text.RegularExpressions.Regex.Replace(dtoType.Name, "^dto(Tablet)?", ""), "([a-z0-9])([A-Z])|([a-zA-Z])([0-9])", "$1$3_$2$4").ToUpper()
     End Function
 
     ''' <summary>

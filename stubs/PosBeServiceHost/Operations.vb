@@ -37,7 +37,7 @@ Partial Public Class PosBeServer
 
     ''' <summary>
     ''' The item with its children. The stored prices of the item are split as the item shows them:
-    ''' selling prices (SLPRC) of no store (RegPrices), selling prices of StoreID, or of every store
+    ''' selling prices (SLPRC) of no store or of store 0, all stores (RegPrices), selling prices of StoreID, or of every store
     ''' with MultiStore (StoreSpecificRegPrices), and the other prices (Prices); BaseKits are the kits
     ''' the item is a part of.
     ''' </summary>
@@ -45,8 +45,8 @@ Partial Public Class PosBeServer
         Dim items As PosCommon.dtoV_Item() = m_Store.SelectWithDetails(GetType(PosCommon.dtoV_Item), Id)
         For Each item As PosCommon.dtoV_Item In items
             Dim prices As PosCommon.dtoPrice() = If(item.Prices, {})
-            item.RegPrices = prices.Where(Function(p) p.Ref_Price_CD = PosCommon.DB_Ref_Price_CD.SLPRC AndAlso p.Store_ID Is Nothing).ToArray()
-            item.StoreSpecificRegPrices = prices.Where(Function(p) p.Ref_Price_CD = PosCommon.DB_Ref_Price_CD.SLPRC AndAlso p.Store_ID IsNot Nothing AndAlso (MultiStore OrElse p.Store_ID = StoreID)).ToArray()
+            item.RegPrices = prices.Where(Function(p) p.Ref_Price_CD = PosCommon.DB_Ref_Price_CD.SLPRC AndAlso If(p.Store_ID, 0D) = 0).ToArray()
+            item.StoreSpecificRegPrices = prices.Where(Function(p) p.Ref_Price_CD = PosCommon.DB_Ref_Price_CD.SLPRC AndAlso If(p.Store_ID, 0D) <> 0 AndAlso (MultiStore OrElse p.Store_ID = StoreID)).ToArray()
             item.Prices = prices.Where(Function(p) p.Ref_Price_CD <> PosCommon.DB_Ref_Price_CD.SLPRC).ToArray()
             item.BaseKits = m_Store.SelectWhere(GetType(PosCommon.dtoKit), "Kit_Item_ID", Id)
         Next

@@ -139,8 +139,7 @@ Public Class LocalStoreTests
         End Using
     End Sub
 
-    <Fact(Skip:="The PosBeService stand-in keeps PO headers in its table dtoTabletPurchaseOrder and has no PO_Header, " &
-        "so InitialLoadPODtl's sub-query (PO_ID In (Select PO_ID from PO_Header where ...)) ends in 'no such table: PO_Header'.")>
+    <Fact>
     Public Sub InitialLoadTakesTheLinesOfOpenPOsJoinedToTheirHeader()
         Using device As New LocalDevice()
             device.SeedServer()

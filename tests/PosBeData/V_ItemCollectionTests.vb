@@ -23,6 +23,8 @@ Public Class V_ItemCollectionTests
             upc.UPC_TX = "012345678905" : upc.Ref_UPC_CD = "UPC" : upc.Primary_YN = "Y" : upc.Activ_YN = "Y"
             Dim price As Price = item.StoreSpecificRegPrices.NewPrice()
             price.Amnt_NR = 1.99D : price.Store_ID = 1D
+            ' A regular price keeps its default store, 0: all stores.
+            item.RegPrices.NewPrice().Amnt_NR = 2.49D
             items.Update()
             Assert.True(item.Item_ID > 0)
 
@@ -33,6 +35,7 @@ Public Class V_ItemCollectionTests
             Assert.Equal("012345678905", Assert.Single(stored.UPCs).UPC_TX)
             Dim storedPrice As Price = Assert.Single(stored.StoreSpecificRegPrices)
             Assert.Equal({"SLPRC", "1.99"}, {storedPrice.Ref_Price_CD, storedPrice.Amnt_NR.Value.ToString("0.00")})
+            Assert.Equal(2.49D, Assert.Single(stored.RegPrices).Amnt_NR.Value)
         End Using
     End Sub
 End Class
