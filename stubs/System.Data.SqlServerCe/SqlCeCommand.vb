@@ -1,6 +1,6 @@
 ' Stand-in for System.Data.SqlServerCe.SqlCeCommand, SqlCeResultSet and ResultSetOptions (SQL
-' Server Compact, not served here). The SQL text and parameters are run as they are (@@IDENTITY
-' read as SQLite's last inserted rowid) on the SQLite database of the command's connection.
+' Server Compact, not served here). The SQL text (its SQL Server Compact forms put in SQLite's)
+' and parameters are run on the SQLite database of the command's connection.
 
 ''' <summary>
 ''' A command on an SqlCeConnection.
@@ -124,8 +124,7 @@ Public Class SqlCeCommand
     ''' <summary>
     ''' Sets up the SQLite command with this command's connection, transaction, text and
     ''' parameters. TableDirect reads the whole table named by the text, in the order of the
-    ''' index named by IndexName when one is named. @@IDENTITY is the connection's last inserted
-    ''' key.
+    ''' index named by IndexName when one is named.
     ''' </summary>
     Private Function Prepared() As SQLiteCommand
         Dim trans As SQLiteTransaction = If(m_Trans Is Nothing, Nothing, m_Trans.Inner)
@@ -142,12 +141,27 @@ Public Class SqlCeCommand
             m_Inner.CommandText = "select * from [" & m_Text & "]" & If(TypeOf orderBy Is String, " order by " & CStr(orderBy), "")
         Else
             If m_Text.ToUpper.Contains("INFORMATION_SCHEMA") Then m_Conn.RefreshSchema(trans)
-            m_Inner.CommandText = Text.RegularExpressions.Regex.Replace(m_Text, "@@IDENTITY\b", "last_insert_rowid()", Text.RegularExpressions.RegexOptions.IgnoreCase)
+            m_Inner.CommandText = Translated()
             For Each p As SqlCeParameter In m_Params
                 m_Inner.Parameters.Add(p.ToSQLite())
             Next
         End If
         Return m_Inner
+    End Function
+
+    ''' <summary>
+    ''' The text in SQLite's forms: @@IDENTITY is the connection's last inserted key; "Select Top n
+    ''' ..." becomes "Select ... limit n"; + beside a quoted text joins with ||; x's day
+    ''' cast(floor(cast(x as float)) as datetime) is date(x), and that + n is n days after it
+    ''' (+ .99999: 23:59:59.136 of the day), as SQLite holds dates (yyyy-MM-dd HH:mm:ss).
+    ''' </summary>
+    Private Function Translated() As String
+        Dim sql As String = Regex.Replace(m_Text, "@@IDENTITY\b", "last_insert_rowid()", RegexOptions.IgnoreCase)
+        sql = Regex.Replace(sql, "^(\s*select\s+)top\s+(\d+)\s+(.*)$", "$1$3 limit $2", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+        sql = Regex.Replace(sql, "(\+\s*)?('(?:[^']|'')*')(\s*\+)?", Function(m) If(m.Groups(1).Success, "|| ", "") & m.Groups(2).Value & If(m.Groups(3).Success, " ||", ""))
+        Dim day As String = "cast\(floor\(cast\(([^()]+) as float\)\) as datetime\)"
+        sql = Regex.Replace(sql, day & "\s*\+\s*(\d*\.?\d+)", "strftime('%Y-%m-%d %H:%M:%f', date($1), '+$2 days')", RegexOptions.IgnoreCase)
+        Return Regex.Replace(sql, day, "date($1)", RegexOptions.IgnoreCase)
     End Function
 
     Public Overrides Function ExecuteNonQuery() As Integer

@@ -83,4 +83,37 @@ Public Class OracleSqlCeTests
         conn.RollBackTransaction()
         Assert.Equal({"a", "b", "c"}, codes)
     End Sub
+
+    <Fact>
+    Public Sub SqlCeGeneratorsTopJoinsAndWholeDaysGiveSqlitesRows()
+        Dim file As String = NewDb("create table gk_ce (id integer, name text, cat text, note text, qty integer, sold datetime); insert into gk_ce values (1, 'Pen red', 'stat', null, 5, '2024-03-05 08:00:00'), (2, 'Pencil', 'stat', null, 3, '2024-03-05 23:59:59'), (3, 'Pen blue', 'stat', 'old', 5, '2024-03-05 10:00:00'), (4, 'Pen', 'stat', null, 5, '2024-03-06 00:00:00'), (5, 'Open', 'office', null, 5, '2024-03-05 09:00:00'), (6, 'pen', 'stat', null, 9, '2024-03-04 23:59:59');")
+        Dim dq As New DataQuery With {.SelectStr = "Select id from gk_ce", .OrderBy = "id", .MaxRecords = 1}
+        dq.AddCriteria("name", "EN", DataqueryOps.Contains)
+        dq.AddCriteria("cat", "st", DataqueryOps.Startswith)
+        dq.AddCriteria("note", Nothing, DataqueryOps.IsNull)
+        dq.AddCriteria("qty", 2, DataqueryOps.Between)
+        dq.Criteria(3).Endvalue = 8
+        dq.AddCriteria("id", 1, DataqueryOps.GreaterThanOrEqualTo)
+        dq.AddCriteria("id", 4, DataqueryOps.NotEqual)
+        dq.AddCriteria("cat", Nothing, DataqueryOps.InQuery)
+        dq.Criteria(6).StaticInValues.AddRange({"stat", "tools"})
+        dq.AddCriteria("sold", New Date(2024, 3, 5, 12, 0, 0), "DateTime", DataqueryOps._Equals)
+        dq.Criteria(7).TruncDate = True
+        Dim groups As New DataQuery With {.SelectStr = "Select cat, count(*) from gk_ce", .GroupBy = "cat", .OrderBy = "cat", .MaxRecords = 10}
+        groups.AddCriteria("id", Nothing, DataqueryOps.NotInQuery)
+        groups.Criteria(0).NamedSubQuery = "select id from gk_ce"
+        groups.Criteria(0).NameSubQueryCriteria.Add(New DataQueryCriteria With {.colname = "name", .value = "RED", .op = DataqueryOps.EndsWith})
+        Dim run = Function(gen As BaseQueryGenerator, conn As IDBConn, q As DataQuery, max As Integer) As String
+                      q.MaxRecords = max
+                      Dim cmd = gen.GetCommand(q)
+                      cmd.Connection = conn.GetConn
+                      Dim dt As New DataTable
+                      dt.Load(New BaseQuery().getDataReader(cmd, conn))
+                      Return String.Join(";", dt.Rows.Cast(Of DataRow).Select(Function(r) String.Join(",", r.ItemArray)))
+                  End Function
+        Dim ce As New SqlCeConn("", "", file, ""), lite As New SqliteConn("", "", file, "")
+        Dim got() As String = {run(New SqlCeQueryGenerator, ce, dq, 1), run(New SqlCeQueryGenerator, ce, dq, 0), run(New SqlCeQueryGenerator, ce, groups, 10)}
+        Assert.Equal({"1", "1;2", "office,1;stat,4"}, got)
+        Assert.Equal({run(New SqliteQueryGenerator, lite, dq, 1), run(New SqliteQueryGenerator, lite, dq, 0), run(New SqliteQueryGenerator, lite, groups, 10)}, got)
+    End Sub
 End Class
