@@ -101,7 +101,7 @@ Public Class DtoStore
     Private Function Read(ByVal conn As SQLiteConnection, ByVal dtoType As Type, ByVal dq As GalriVik.DataQuery) As Array
         EnsureTable(conn, dtoType)
         If dq Is Nothing Then dq = New GalriVik.DataQuery()
-        dq.SelectStr = "Select * from " & dtoType.Name
+        If Not String.Equals(dq.SelectStr, "Select * from " & TableName(dtoType) & "_store", StringComparison.OrdinalIgnoreCase) Then dq.SelectStr = "Select * from " & dtoType.Name
         Dim cmd As Common.DbCommand = New GalriVik.SqliteQueryGenerator().GetCommand(dq)
         cmd.Connection = conn
         Dim rows As New ArrayList()
@@ -122,7 +122,8 @@ Public Class DtoStore
     ''' <summary>
     ''' Runs cmd. A table its sub-queries name as the database does (Select PO_ID from PO_Header) is
     ''' made first a temporary view over the tables of the DTO types whose TableName it is (their
-    ''' common columns).
+    ''' common columns); the store view of dtoType (v_item_locator_store) over its table, with a
+    ''' Store_ID column: a row held without a store (null) counts for every store.
     ''' </summary>
     Private Function ExecuteReader(ByVal conn As SQLiteConnection, ByVal dtoType As Type, ByVal cmd As Common.DbCommand) As Common.DbDataReader
         Do
@@ -130,6 +131,10 @@ Public Class DtoStore
                 Return cmd.ExecuteReader()
             Catch ex As SQLiteException
                 Dim name As String = Text.RegularExpressions.Regex.Match(ex.Message, "no such table: (\w+)").Groups(1).Value
+                If String.Equals(name, TableName(dtoType) & "_store", StringComparison.OrdinalIgnoreCase) Then
+                    Execute(conn, "create temp view [" & name & "] as select *, null as [Store_ID] from [" & dtoType.Name & "]")
+                    Continue Do
+                End If
                 Dim types As Type() = dtoType.Assembly.GetTypes().Where(Function(t) t.Name.StartsWith("dto") AndAlso String.Equals(TableName(t), name, StringComparison.OrdinalIgnoreCase)).ToArray()
                 If types.Length = 0 Then Throw
                 Dim cols As String() = Columns(types(0)).Select(Function(c) c.Name).Where(Function(n) types.All(Function(t) Columns(t).Any(Function(c) String.Equals(c.Name, n, StringComparison.OrdinalIgnoreCase)))).ToArray()

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Web orders becoming invoices against the PosBeService stand-in: CSVOrderImportHelper's file import
-''' and CSCartHelper's download from a shop answered by a loopback responder.
+''' and CSCartHelper's download from a shop answered by a loopback responder, and its upload of web items.
 ''' </summary>
 Public Class WebOrderImportTests
     Implements IClassFixture(Of PosBeStandIn)
@@ -132,6 +132,44 @@ Public Class WebOrderImportTests
             Dim second = StoredInvoice(dm, "CS102", lines)
             Assert.Equal({"Item S1 2 3 100 N", "Item S2 1 1.5 100 N"}, lines)
             Assert.Equal(first.Cust_ID, second.Cust_ID)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CsCartGetsTheWebItemsOfTheStoreView()
+        Using dm = NewShop()
+            Dim items As New PosBeData.V_ItemLocatorCollection(dm)
+            For Each id As Integer In {1, 2, 3}
+                Dim item = items.NewV_ItemLocator()
+                item.Item_ID = id
+                item.UPC_TX = "W" & id
+                item.Name_TX = "Web " & id
+                item.Web_Item_YN = "Y"
+                item.Activ_YN = "Y"
+                item.Ref_Web_Category_ID = If(id = 3, CType(Nothing, Decimal?), 9D)
+                item.Amnt_NR = 2.5D
+                item.Inventory_Qty_NR = 4D
+            Next
+            items.Update()
+            Dim sent As New List(Of String)
+            ' The shop has W1 as its product 55; every product search lists it.
+            Using shop As New LoopbackResponder(
+                Function(request, body)
+                    If request = "GET /stores/1/products" Then Return "{""products"":[{""product_id"":55,""product_code"":""W1""}],""params"":{}}"
+                    SyncLock sent
+                        sent.Add(request & " " & Newtonsoft.Json.Linq.JObject.Parse(body)("product_code").ToString())
+                    End SyncLock
+                    Return "{}"
+                End Function)
+                Dim integrations As New PosBeData.WebIntegrationCollection(dm)
+                Dim cart = integrations.NewWebIntegration()
+                cart.Integration_Name_TX = "Items"
+                cart.URL_TX = shop.Url
+                cart.Web_Store_ID = 2D
+                integrations.Update()
+                Call New PosBeData.CSCartHelper(dm, "Items").UploadWebsiteItems()
+            End Using
+            Assert.Equal({"PUT /stores/1/products/55 W1", "POST /stores/1/products W2"}, sent)
         End Using
     End Sub
 End Class
