@@ -53,6 +53,17 @@ Partial Public Class PosBeServer
         Return items
     End Function
 
+    ''' <summary>
+    ''' The customers dq selects, each with its stored Cards (the web-order importers reuse a customer's first card).
+    ''' </summary>
+    Public Function GetV_Customers(ByVal dq As GalriVik.DataQuery, ByVal ua As PosCommon.UserAuth) As PosCommon.dtoV_Customer()
+        Dim customers As PosCommon.dtoV_Customer() = m_Store.Select(GetType(PosCommon.dtoV_Customer), dq)
+        For Each customer As PosCommon.dtoV_Customer In customers
+            customer.Cards = m_Store.SelectWhere(GetType(PosCommon.dtoCustomerCard), "Cust_ID", customer.Cust_ID)
+        Next
+        Return customers
+    End Function
+
 #End Region
 
 #Region "Invoices"

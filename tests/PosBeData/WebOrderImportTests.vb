@@ -91,6 +91,33 @@ Public Class WebOrderImportTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ReturningCsvCustomerKeepsItsCard()
+        Using dm = NewShop("R1")
+            For Each orderId As String In {"6001", "6002"}
+                Dim file As String = IO.Path.GetTempFileName()
+                IO.File.WriteAllText(file, New FileHelpers.FileHelperEngine(Of PosBeData.CSVOrderHeader)().WriteString({
+                    New PosBeData.CSVOrderHeader With {.RecordType = "O", .OrderID = orderId, .BillingFirstname = "Cy", .BillingLastname = "Poe", .BillingStreetaddress1 = "3 Oak St", .BillingPostalcode = "12345"}}) &
+                    New FileHelpers.FileHelperEngine(Of PosBeData.CSVOrderDetail)().WriteString({
+                    New PosBeData.CSVOrderDetail With {.RecordTypeIndicator = "D", .OrderID = orderId, .SKU = "R1", .Quantity = 1D, .Price = 2D}}))
+                Try
+                    Call New PosBeData.CSVOrderImportHelper().ImportOrders(dm, file, file)
+                Finally
+                    IO.File.Delete(file)
+                End Try
+            Next
+
+            ' The second order finds the customer the first one made, with its card.
+            Dim lines As String() = Nothing
+            Dim first = StoredInvoice(dm, "6001", lines)
+            Dim second = StoredInvoice(dm, "6002", lines)
+            Assert.Equal(first.Cust_Card_ID, second.Cust_Card_ID)
+            Dim customers As New PosBeData.V_CustomerCollection(dm)
+            customers.LoadDataWithDetails(second.Cust_ID.Value)
+            Assert.Single(Assert.Single(customers).Cards)
+        End Using
+    End Sub
+
     ''' <summary>
     ''' A CS-Cart product line of an order, as the shop lists it under "products".
     ''' </summary>
