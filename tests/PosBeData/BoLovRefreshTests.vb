@@ -87,7 +87,8 @@ Public Class BoLovRefreshTests
         Dim initialLoad As Reflection.FieldInfo = GetType(BoLov).GetField("m_InitialLoad", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Assert.True(WaitFor(Function() Not CBool(initialLoad.GetValue(dm.BoLov))), "first pass")
         dm.Dispose()
-        Threading.Thread.Sleep(500)
+        ' A session refresh the timer started before Dispose may still be on its way to the service.
+        Threading.Thread.Sleep(3000)
 
         Dim lastQuery As Func(Of Date?) = Function()
                                               Dim stored As New ManagerSessionCollection(m_StandIn.NewDataManager())
