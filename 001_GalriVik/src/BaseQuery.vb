@@ -60,14 +60,15 @@ Public Class BaseQuery
         Else
             connOpenedByMe = True
         End If
+        Try
         ' A return-value parameter is added for the call and removed afterwards, so the caller's
         ' parameter list is left as it was.
         If cmd.CommandType = CommandType.StoredProcedure Then
             Dim p As DbParameter = cmd.CreateParameter
             p.Direction = ParameterDirection.ReturnValue
             cmd.Parameters.Add(p)
-            cmd.ExecuteNonQuery()
             Try
+                cmd.ExecuteNonQuery()
                 i = CInt(p.Value)
             Catch ex As Exception
                 If ex.Message.ToUpper.Contains("ORA") Then 'This participates in repairing connection errors. Leave this alone!
@@ -77,6 +78,7 @@ Public Class BaseQuery
                     cmd.Connection.Close()
                     conn.ClearConnectionPool()
                     If cmd.Connection.State <> ConnectionState.Open Then cmd.Connection.Open()
+                    cmd.ExecuteNonQuery()
                     i = CInt(p.Value)
                 Else
                     Throw ex
@@ -97,7 +99,9 @@ Public Class BaseQuery
                 End If
             End Try
         End If
-        If Not connOpenedByMe Then cmd.Connection.Close()
+        Finally
+            If Not connOpenedByMe Then cmd.Connection.Close()
+        End Try
         ' The connection is already closed here, so the exception does not leave a connection that
         ' this method opened.
         If i < 1 Then
@@ -121,6 +125,8 @@ Public Class BaseQuery
         Dim p As DbParameter = cmd.CreateParameter
         p.Direction = ParameterDirection.ReturnValue
         cmd.Parameters.Add(p)
+        Dim i As Integer
+        Try
         Try
             cmd.ExecuteNonQuery()
         Catch ex As Exception
@@ -134,9 +140,11 @@ Public Class BaseQuery
             End If
         End Try
 
-        Dim i As Integer = CInt(p.Value)
-        cmd.Parameters.Remove(p)
-        If Not connOpenedByMe Then cmd.Connection.Close()
+        i = CInt(p.Value)
+        Finally
+            cmd.Parameters.Remove(p)
+            If Not connOpenedByMe Then cmd.Connection.Close()
+        End Try
         Return i
     End Function
     ''' <summary>
@@ -155,6 +163,7 @@ Public Class BaseQuery
         End If
         Dim dr As DbDataReader = Nothing
         Try
+        Try
             dr = cmd.ExecuteReader
         Catch ex As Exception
             If ex.Message.ToUpper.Contains("ORA") Then 'This participates in repairing connection errors. Leave this alone!
@@ -165,6 +174,10 @@ Public Class BaseQuery
             Else
                 Throw ex
             End If
+        End Try
+        Catch
+            If m_ConnOpenedByDr Then cmd.Connection.Close()
+            Throw
         End Try
         Return dr
     End Function
@@ -188,6 +201,7 @@ Public Class BaseQuery
         End If
         Dim i As Integer
         Try
+        Try
             i = CInt(cmd.ExecuteScalar)
         Catch ex As Exception
             If ex.Message.ToUpper.Contains("ORA") Then 'This participates in repairing connection errors. Leave this alone!
@@ -199,8 +213,9 @@ Public Class BaseQuery
                 Throw ex
             End If
         End Try
-
-        If Not connOpenedByMe Then cmd.Connection.Close()
+        Finally
+            If Not connOpenedByMe Then cmd.Connection.Close()
+        End Try
         Return i
     End Function
 
@@ -221,6 +236,8 @@ Public Class BaseQuery
         Dim p As DbParameter = cmd.CreateParameter
         p.Direction = ParameterDirection.ReturnValue
         cmd.Parameters.Add(p)
+        Dim i As Integer
+        Try
         Try
             cmd.ExecuteNonQuery()
         Catch ex As Exception
@@ -234,9 +251,11 @@ Public Class BaseQuery
             End If
         End Try
 
-        Dim i As Integer = CInt(p.Value)
-        cmd.Parameters.Remove(p)
-        If Not connOpenedByMe Then cmd.Connection.Close()
+        i = CInt(p.Value)
+        Finally
+            cmd.Parameters.Remove(p)
+            If Not connOpenedByMe Then cmd.Connection.Close()
+        End Try
         Return i
     End Function
 
@@ -250,8 +269,12 @@ Public Class BaseQuery
             cmd.Connection.Open()
             connOpenedByMe = False
         End If
-        Dim i As Integer = CInt(cmd.ExecuteScalar)
-        If Not connOpenedByMe Then cmd.Connection.Close()
+        Dim i As Integer
+        Try
+            i = CInt(cmd.ExecuteScalar)
+        Finally
+            If Not connOpenedByMe Then cmd.Connection.Close()
+        End Try
         Return i
     End Function
 
@@ -267,8 +290,12 @@ Public Class BaseQuery
             cmd.Connection.Open()
             connOpenedByMe = False
         End If
-        Dim i As Integer = CInt(cmd.ExecuteScalar)
-        If Not connOpenedByMe Then cmd.Connection.Close()
+        Dim i As Integer
+        Try
+            i = CInt(cmd.ExecuteScalar)
+        Finally
+            If Not connOpenedByMe Then cmd.Connection.Close()
+        End Try
         Return i
     End Function
     Public Function getScopeIdentity(ByVal conn As IDBConn, ByVal cmd As DbCommand) As Integer
@@ -298,7 +325,7 @@ Public Class BaseQuery
         Return i
     End Function
 
-    Private m_Random As New Random(DateTime.Now.Millisecond)
+    Private m_Random As New Random(Guid.NewGuid().GetHashCode())
     ''' <summary>
     ''' Format is RRRRR-MMDDYYYY-HH:MM:SS:fff-RRRRRRRR. The first random part is 0 to 99998, padded
     ''' to 5 digits, and the last is 0 to 99999998, padded to 8.
@@ -335,9 +362,13 @@ Public Class BaseQuery
         cmd.Parameters.Add(sp)
         ' With no row for the name, ExecuteScalar returns Nothing, which CInt turns into 0, so the
         ' result is "1".
-        Dim i As Integer = CInt(cmd.ExecuteScalar)
-        cmd.Parameters.Remove(sp)
-        If Not connOpenedByMe Then cmd.Connection.Close()
+        Dim i As Integer
+        Try
+            i = CInt(cmd.ExecuteScalar)
+        Finally
+            cmd.Parameters.Remove(sp)
+            If Not connOpenedByMe Then cmd.Connection.Close()
+        End Try
         Return CStr(i + 1)
     End Function
 
@@ -377,6 +408,7 @@ Public Class BaseQuery
         Else
             connOpenedByMe = True
         End If
+        Try
         If cmd.CommandType = CommandType.StoredProcedure Then
             Dim p As DbParameter = cmd.CreateParameter
             p.Direction = ParameterDirection.ReturnValue
@@ -387,7 +419,9 @@ Public Class BaseQuery
         Else
             i = Await cmd.ExecuteNonQueryAsync(token)
         End If
-        If Not connOpenedByMe Then cmd.Connection.Close()
+        Finally
+            If Not connOpenedByMe Then cmd.Connection.Close()
+        End Try
         If i < 1 Then
             Throw New DBConcurrencyException(cmd.CommandText & vbCrLf & "Database Operation Affected 0 Records!")
         End If
@@ -405,10 +439,14 @@ Public Class BaseQuery
         Dim p As DbParameter = cmd.CreateParameter
         p.Direction = ParameterDirection.ReturnValue
         cmd.Parameters.Add(p)
-        Await cmd.ExecuteNonQueryAsync(token)
-        Dim i As Integer = CInt(p.Value)
-        cmd.Parameters.Remove(p)
-        If Not connOpenedByMe Then cmd.Connection.Close()
+        Dim i As Integer
+        Try
+            Await cmd.ExecuteNonQueryAsync(token)
+            i = CInt(p.Value)
+        Finally
+            cmd.Parameters.Remove(p)
+            If Not connOpenedByMe Then cmd.Connection.Close()
+        End Try
         Return i
     End Function
 
@@ -424,7 +462,13 @@ Public Class BaseQuery
             m_ConnOpenedByDr = False
         End If
 
-        Dim dr As DbDataReader = Await cmd.ExecuteReaderAsync(token)
+        Dim dr As DbDataReader = Nothing
+        Try
+            dr = Await cmd.ExecuteReaderAsync(token)
+        Catch
+            If m_ConnOpenedByDr Then cmd.Connection.Close()
+            Throw
+        End Try
         Return dr
     End Function
 
@@ -441,10 +485,14 @@ Public Class BaseQuery
         Dim p As DbParameter = cmd.CreateParameter
         p.Direction = ParameterDirection.ReturnValue
         cmd.Parameters.Add(p)
-        Await cmd.ExecuteNonQueryAsync(token)
-        Dim i As Integer = CInt(p.Value)
-        cmd.Parameters.Remove(p)
-        If Not connOpenedByMe Then cmd.Connection.Close()
+        Dim i As Integer
+        Try
+            Await cmd.ExecuteNonQueryAsync(token)
+            i = CInt(p.Value)
+        Finally
+            cmd.Parameters.Remove(p)
+            If Not connOpenedByMe Then cmd.Connection.Close()
+        End Try
         Return i
     End Function
 
