@@ -65,6 +65,8 @@ Public MustInherit Class BaseQueryGenerator
                             AddParam(Me.m_ParamNumber, inValue, dq.Criteria(i).DataType)
                         Next
                         m_QueryString += InVals
+                    ElseIf dq.Criteria(i).NameSubQueryCriteria.Count > 0 AndAlso Not dq.Criteria(i).NamedSubQuery.Trim.ToLower.EndsWith("and") AndAlso Not dq.Criteria(i).NamedSubQuery.Trim.ToLower.EndsWith("or") AndAlso Not dq.Criteria(i).NamedSubQuery.Trim.ToLower.EndsWith("where") Then
+                        m_QueryString += " and "
                     End If
                     For i2 = 0 To dq.Criteria(i).NameSubQueryCriteria.Count - 1
                         Dim IsLastCriteria2 As Boolean = False
