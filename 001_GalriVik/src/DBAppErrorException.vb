@@ -6,10 +6,10 @@ Public Class DBAppErrorException
     Public Sub New(ByVal msg As String)
         m_Msg = msg
 
-        ' When a line feed appears after the first character, only the text from index 11 up to it
-        ' is kept. This expects at least 11 characters before that line feed.
+        ' When a line feed appears at or after index 11, only the text from index 11 up to it
+        ' is kept. Otherwise the message is kept whole.
         Dim Pos As Integer = m_Msg.IndexOf(ControlChars.Lf)
-        If Pos > 0 Then
+        If Pos >= 11 Then
             m_Msg = m_Msg.Substring(11, Pos - 11)
         End If
 
