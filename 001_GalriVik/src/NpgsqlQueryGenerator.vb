@@ -45,8 +45,8 @@ Public Class NpgsqlQueryGenerator
                 p = New NpgsqlParameter(m_ParamPrefix & paramNumber.ToString, NpgsqlTypes.NpgsqlDbType.Timestamp)
                 Value = CDate(Value)
             Case "Int64"
-                p = New NpgsqlParameter(m_ParamPrefix & paramNumber.ToString, NpgsqlTypes.NpgsqlDbType.Integer)
-                Value = CInt(Value)
+                p = New NpgsqlParameter(m_ParamPrefix & paramNumber.ToString, NpgsqlTypes.NpgsqlDbType.Bigint)
+                Value = CLng(Value)
             Case "Int16"
                 p = New NpgsqlParameter(m_ParamPrefix & paramNumber.ToString, NpgsqlTypes.NpgsqlDbType.Integer)
                 Value = CInt(Value)
