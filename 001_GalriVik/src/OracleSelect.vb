@@ -216,10 +216,10 @@ Public Class OracleSelect
         If seqName Is Nothing OrElse Not System.Text.RegularExpressions.Regex.IsMatch(seqName, "^[A-Za-z0-9_$#.]+$") Then
             Throw New ArgumentException("Invalid sequence name.", "seqName")
         End If
+        Dim connIsOpen As Boolean = True
         Try
             Dim sqlCmd As New OracleCommand("Select " & seqName & ".nextval from dual", conn)
             sql = sqlCmd.CommandText
-            Dim connIsOpen As Boolean = True
             If Not conn.State = ConnectionState.Open Then
                 conn.Open()
                 connIsOpen = False
@@ -251,6 +251,7 @@ Public Class OracleSelect
             If Not connIsOpen Then conn.Close()
             val_return = val
         Catch ex As OracleException
+            If Not connIsOpen Then conn.Close()
             ' Codes 1031 and 942 become DBPermissionsException carrying the SQL text. Every other
             ' OracleException is rethrown.
             If (ex.Code = 1031) Or (ex.Code = 942) Then
@@ -273,11 +274,11 @@ Public Class OracleSelect
         If seqName Is Nothing OrElse Not System.Text.RegularExpressions.Regex.IsMatch(seqName, "^[A-Za-z0-9_$#.]+$") Then
             Throw New ArgumentException("Invalid sequence name.", "seqName")
         End If
+        Dim connIsOpen As Boolean = True
         Try
             Dim sqlCmd As New OracleCommand("Select " & seqName & ".nextval from dual", conn)
             sql = sqlCmd.CommandText
             If t IsNot Nothing Then sqlCmd.Transaction = t
-            Dim connIsOpen As Boolean = True
             If Not conn.State = ConnectionState.Open Then
                 conn.Open()
                 connIsOpen = False
@@ -304,6 +305,7 @@ Public Class OracleSelect
             If Not connIsOpen Then conn.Close()
             val_return = val
         Catch ex As OracleException
+            If Not connIsOpen Then conn.Close()
 
             If (ex.Code = 1031) Or (ex.Code = 942) Then
                 Throw New DBPermissionsException(sql)
@@ -345,6 +347,7 @@ Public Class OracleSelect
                         ConnOpenedByDataReader = False
                     End If
                     da.Fill(ds)
+                    If Not ConnIsOpen Then da.SelectCommand.Connection.Close()
                 Else
                     Throw ex2
                 End If
@@ -385,6 +388,7 @@ Public Class OracleSelect
                         ConnOpenedByDataReader = False
                     End If
                     da.Fill(ds, ds.Tables(0).TableName)
+                    If Not ConnIsOpen Then da.SelectCommand.Connection.Close()
                 Else
                     Throw ex2
                 End If
@@ -420,6 +424,7 @@ Public Class OracleSelect
                         ConnOpenedByDataReader = False
                     End If
                     da.Fill(dt)
+                    If Not ConnIsOpen Then da.SelectCommand.Connection.Close()
                 Else
                     Throw ex2
                 End If
@@ -485,6 +490,7 @@ Public Class OracleSelect
 
         Catch ex As OracleException
 
+            If ConnOpenedByDataReader Then da.SelectCommand.Connection.Close()
             HandleOracleException(ex, sql)
             ' Never reached, because HandleOracleException always throws.
             Return Nothing
@@ -568,6 +574,7 @@ Public Class OracleSelect
             Return New DbNumber(val)
         Catch ex As OracleException
 
+            If da.SelectCommand.Connection.State = ConnectionState.Open And Not ConnIsOpen Then da.SelectCommand.Connection.Close()
             HandleOracleException(ex, sql)
             Return New DbNumber(val)
 
@@ -645,6 +652,7 @@ Public Class OracleSelect
 
         Catch ex As OracleException
 
+            If da.SelectCommand.Connection.State = ConnectionState.Open And Not ConnIsOpen Then da.SelectCommand.Connection.Close()
             HandleOracleException(ex, sql)
             Return String.Empty
 
@@ -707,6 +715,7 @@ Public Class OracleSelect
 
         Catch ex As OracleException
 
+            If da.SelectCommand.Connection.State = ConnectionState.Open And Not ConnIsOpen Then da.SelectCommand.Connection.Close()
             HandleOracleException(ex, sql)
             ' Never reached, because HandleOracleException always throws.
             Return New DbDate
@@ -761,7 +770,7 @@ Public Class OracleSelect
         Catch ex As OracleException
 
             ' Closes a connection this method opened before the error is reported and rethrown.
-            ' The other execute methods do not do this.
+            ' The other execute methods do the same.
             If da.SelectCommand.Connection.State = ConnectionState.Open And Not ConnIsOpen Then da.SelectCommand.Connection.Close()
 
             HandleOracleException(ex, sql)
@@ -823,6 +832,7 @@ Public Class OracleSelect
 
         Catch ex As OracleException
 
+            If da.SelectCommand.Connection.State = ConnectionState.Open And Not ConnIsOpen Then da.SelectCommand.Connection.Close()
             HandleOracleException(ex, sql)
 
         End Try
@@ -915,7 +925,7 @@ Public Class OracleSelect
 
     Public Sub SetSpRawParam(ByVal value() As Byte, ByVal ParamName As String)
         Dim param As OracleParameter
-        param = da.SelectCommand.Parameters.Add(ParamName, OracleDbType.Ref)
+        param = da.SelectCommand.Parameters.Add(ParamName, OracleDbType.Raw)
         param.Value = value
     End Sub
 

@@ -12,6 +12,7 @@ Public Enum OracleDbType
     VarChar = 28
     Int64 = 33
     Ref = 34
+    Raw = 35
 End Enum
 
 ''' <summary>
