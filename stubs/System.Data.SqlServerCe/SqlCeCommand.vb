@@ -153,14 +153,15 @@ Public Class SqlCeCommand
     ''' The text in SQLite's forms: @@IDENTITY is the connection's last inserted key; "Select Top n
     ''' ..." becomes "Select ... limit n"; + beside a quoted text joins with ||; x's day
     ''' cast(floor(cast(x as float)) as datetime) is date(x), and that + n is n days after it
-    ''' (+ .99999: 23:59:59.136 of the day), as SQLite holds dates (yyyy-MM-dd HH:mm:ss).
+    ''' (+ .99999: 23:59:59.136 of the day; + 1: the next midnight, without fraction), as SQLite
+    ''' holds dates (yyyy-MM-dd HH:mm:ss).
     ''' </summary>
     Private Function Translated() As String
         Dim sql As String = Regex.Replace(m_Text, "@@IDENTITY\b", "last_insert_rowid()", RegexOptions.IgnoreCase)
         sql = Regex.Replace(sql, "^(\s*select\s+)top\s+(\d+)\s+(.*)$", "$1$3 limit $2", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
         sql = Regex.Replace(sql, "(\+\s*)?('(?:[^']|'')*')(\s*\+)?", Function(m) If(m.Groups(1).Success, "|| ", "") & m.Groups(2).Value & If(m.Groups(3).Success, " ||", ""))
         Dim day As String = "cast\(floor\(cast\(([^()]+) as float\)\) as datetime\)"
-        sql = Regex.Replace(sql, day & "\s*\+\s*(\d*\.?\d+)", "strftime('%Y-%m-%d %H:%M:%f', date($1), '+$2 days')", RegexOptions.IgnoreCase)
+        sql = Regex.Replace(sql, day & "\s*\+\s*(\d*\.?\d+)", Function(m) "strftime('%Y-%m-%d %H:%M:" & If(m.Groups(2).Value.Contains("."), "%f", "%S") & "', date(" & m.Groups(1).Value & "), '+" & m.Groups(2).Value & " days')", RegexOptions.IgnoreCase)
         Return Regex.Replace(sql, day, "date($1)", RegexOptions.IgnoreCase)
     End Function
 
