@@ -37,10 +37,16 @@ Public Class SqlConn
             m_conn = New SqlConnection("Data Source=" & host & ";Initial Catalog=" & Database & ";Integrated Security=True;")
         ElseIf (pass Is Nothing Or pass = String.Empty) AndAlso user <> String.Empty Then
             ' This sections allows for Roles only if user exists
-            m_conn = New SqlConnection("Data Source=" & host & ";Initial Catalog=" & Database & ";User ID=" & user & ";")
+            Dim csb As New SqlConnectionStringBuilder("Data Source=" & host & ";Initial Catalog=" & Database & ";")
+            csb.UserID = user
+            m_conn = New SqlConnection(csb.ConnectionString)
         Else
             ' Default User/Pass Credentials
-            m_conn = New SqlConnection("Data Source=" & host & ";Initial Catalog=" & Database & ";User ID=" & user & ";Password=" & pass & "; Persist Security Info=True")
+            Dim csb As New SqlConnectionStringBuilder("Data Source=" & host & ";Initial Catalog=" & Database & ";")
+            csb.UserID = If(user, String.Empty)
+            csb.Password = pass
+            csb.PersistSecurityInfo = True
+            m_conn = New SqlConnection(csb.ConnectionString)
         End If
 
     End Sub
@@ -104,9 +110,9 @@ Public Class SqlConn
     End Sub
 
     Public Sub ClearConnectionPool() Implements IDBConn.ClearConnectionPool
-        ' This closes only this connection. The SqlClient pool is left as it is, so the physical
-        ' connection may stay open there.
+        ' This closes this connection and clears the SqlClient pool that it belongs to.
         m_conn.Close()
+        SqlConnection.ClearPool(m_conn)
     End Sub
 
 End Class
