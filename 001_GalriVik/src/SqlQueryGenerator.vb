@@ -86,12 +86,12 @@ Public Class SqlQueryGenerator
 
     Protected Overrides Sub AddEqualsCondition(dq As DataQueryCriteria, paramnumber As Integer)
         ' Casting to float gives days, with the time as a fraction. Floor drops the fraction, so
-        ' 18:00 (day N.75) becomes midnight of day N. Adding .99999 of a day (≈ 86399.1 s) reaches
-        ' about 23:59:59.14, so the range covers the whole day. The value is bound twice, as @Pn
+        ' 18:00 (day N.75) becomes midnight of day N. The range runs from that midnight up to, but
+        ' not including, the next midnight, so it covers the whole day. The value is bound twice, as @Pn
         ' and @Pn+1.
         If dq.TruncDate Then
-            ' use between clause to allow us to get rid of time
-            m_QueryString &= " " & dq.GetFullColumnName & " between cast(floor(cast(" & m_ParamPrefix & paramnumber.ToString & " as float)) as datetime) and cast(floor(cast(" & m_ParamPrefix & (paramnumber + 1).ToString & " as float)) as datetime) + .99999 "
+            ' use a half-open range to allow us to get rid of time
+            m_QueryString &= " (" & dq.GetFullColumnName & " >= cast(floor(cast(" & m_ParamPrefix & paramnumber.ToString & " as float)) as datetime) and " & dq.GetFullColumnName & " < cast(floor(cast(" & m_ParamPrefix & (paramnumber + 1).ToString & " as float)) as datetime) + 1) "
             AddParam(paramnumber, dq.value, SqlDbType.DateTime)
             ' This assumes m_ParamNumber equals paramnumber on entry. After the increment it names
             ' @Pn+1, and the next criterion starts past it.
