@@ -13,7 +13,12 @@ Public Class AWGSettingsHelper
 			If .Count > 0 Then
 				If .Item(0).Import_Username_TX Is Nothing Then Throw New System.Exception("AWG import username not found!")
 				If .Item(0).Import_Password_TX Is Nothing Then Throw New System.Exception("AWG import password not found!")
-				AWGPassword = Runtime.InteropServices.Marshal.PtrToStringUni(System.Runtime.InteropServices.Marshal.SecureStringToBSTR(DecryptionHelper.DecryptData(.Item(0).Import_Password_TX)))
+				Dim PasswordPtr As IntPtr = System.Runtime.InteropServices.Marshal.SecureStringToBSTR(DecryptionHelper.DecryptData(.Item(0).Import_Password_TX))
+				Try
+					AWGPassword = Runtime.InteropServices.Marshal.PtrToStringUni(PasswordPtr)
+				Finally
+					System.Runtime.InteropServices.Marshal.ZeroFreeBSTR(PasswordPtr)
+				End Try
 			Else
 				AWGPassword = Nothing
 			End If
