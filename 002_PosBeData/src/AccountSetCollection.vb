@@ -117,8 +117,13 @@ Public Class AccountSetCollection
 			dtoItems = ds.GetAccountSets(Query.DataQuery, m_DataManager.UserAuth).ToArray
 		Else
 			Dim svc As PosBeServiceClient = m_DataManager.DataService
-			dtoItems = svc.GetAccountSets(Query.DataQuery, m_DataManager.UserAuth)
-			svc.Close()
+			Try
+				dtoItems = svc.GetAccountSets(Query.DataQuery, m_DataManager.UserAuth)
+				svc.Close()
+			Catch
+				svc.Abort()
+				Throw
+			End Try
 		End If
 
 		For Each dto As dtoAccountSet In dtoItems
@@ -140,8 +145,13 @@ Public Class AccountSetCollection
 			' The remote service takes an Integer id. CInt rounds half to even, so 4.5 becomes
 			' 4 and 5.5 becomes 6, and it throws OverflowException beyond Int32. The local
 			' service receives the Decimal as is.
-			dtoItems = svc.GetAccountSetWithDetails(CInt(Id), m_DataManager.UserAuth)
-			svc.Close()
+			Try
+				dtoItems = svc.GetAccountSetWithDetails(CInt(Id), m_DataManager.UserAuth)
+				svc.Close()
+			Catch
+				svc.Abort()
+				Throw
+			End Try
 		End If
 
 		For Each dto As dtoAccountSet In dtoItems
@@ -167,8 +177,13 @@ Public Class AccountSetCollection
 			dtoItems = ds.UpdateAccountSets(dLst.ToArray, m_DataManager.UserAuth).ToArray
 		Else
 			Dim svc As PosBeServiceClient = m_DataManager.DataService
-			dtoItems = svc.UpdateAccountSets(dLst.ToArray, m_DataManager.UserAuth)
-			svc.Close()
+			Try
+				dtoItems = svc.UpdateAccountSets(dLst.ToArray, m_DataManager.UserAuth)
+				svc.Close()
+			Catch
+				svc.Abort()
+				Throw
+			End Try
 		End If
 		MergeDtos(dtoItems)
 
