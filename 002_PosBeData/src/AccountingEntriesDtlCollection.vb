@@ -83,8 +83,12 @@ Public Class AccountingEntriesDtlCollection
         ' Clears first so that a reload replaces the list rather than appending to it.
         Me.ClearItems()
         Dim mgr As PosBeServiceClient = m_DataManager.DataService
-        Dim oDbos As PosCommon.dtoAccountingEntriesDtl() = mgr.GetAccountingEntriesDtls(Me.Query.DataQuery, m_DataManager.UserAuth)
-        mgr.Close()
+        Dim oDbos As PosCommon.dtoAccountingEntriesDtl() = Nothing
+        Try
+            oDbos = mgr.GetAccountingEntriesDtls(Me.Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            mgr.Close()
+        End Try
 
         For Each oDbo As PosCommon.dtoAccountingEntriesDtl In oDbos
             Me.NewAccountingEntriesDtl(False).LoadDataFromDto(oDbo)
@@ -103,8 +107,12 @@ Public Class AccountingEntriesDtlCollection
         oPendingChanges.AddRange(From dBo In Me.DeletedItems Select dBo.GetDto)
         'pass them to the service for update
         Dim mgr As PosBeServiceClient = m_DataManager.DataService
-        Dim dtos As PosCommon.dtoAccountingEntriesDtl() = mgr.UpdateAccountingEntriesDtls(oPendingChanges.ToArray, m_DataManager.UserAuth)
-        mgr.Close()
+        Dim dtos As PosCommon.dtoAccountingEntriesDtl() = Nothing
+        Try
+            dtos = mgr.UpdateAccountingEntriesDtls(oPendingChanges.ToArray, m_DataManager.UserAuth)
+        Finally
+            mgr.Close()
+        End Try
         Me.MergeDtos(dtos)
     End Sub
     Public Sub MergeDtos(ByVal dtoList As PosCommon.dtoAccountingEntriesDtl())
