@@ -84,12 +84,14 @@ Public Class AccountingEntryCollection
     ''' Load Data into the collection using the Query object
     ''' </summary>
     Public Sub LoadDataUsingQuery()
-        ' Uses the field, not the DataManager property, so this needs a list that was built with a
-        ' DataManager.
         Me.ClearItems()
-        Dim mgr As PosBeServiceClient = m_DataManager.DataService
-        Dim oDbos As PosCommon.dtoAccountingEntry() = mgr.GetAccountingEntrys(Me.Query.DataQuery, m_DataManager.UserAuth)
-        mgr.Close()
+        Dim mgr As PosBeServiceClient = DataManager.DataService
+        Dim oDbos As PosCommon.dtoAccountingEntry() = Nothing
+        Try
+            oDbos = mgr.GetAccountingEntrys(Me.Query.DataQuery, DataManager.UserAuth)
+        Finally
+            mgr.Close()
+        End Try
 
         For Each oDbo As PosCommon.dtoAccountingEntry In oDbos
             Me.NewAccountingEntry(False).LoadDataFromDto(oDbo)
@@ -103,9 +105,13 @@ Public Class AccountingEntryCollection
     ''' </summary>
     Public Overrides Sub LoadDataWithDetails(Id As Decimal)
         Me.ClearItems()
-        Dim mgr As PosBeServiceClient = m_DataManager.DataService
-        Dim oDtos As PosCommon.dtoAccountingEntry() = mgr.GetAccountingEntryWithDetails(Id, m_DataManager.UserAuth)
-        mgr.Close()
+        Dim mgr As PosBeServiceClient = DataManager.DataService
+        Dim oDtos As PosCommon.dtoAccountingEntry() = Nothing
+        Try
+            oDtos = mgr.GetAccountingEntryWithDetails(Id, DataManager.UserAuth)
+        Finally
+            mgr.Close()
+        End Try
         For Each dto As PosCommon.dtoAccountingEntry In oDtos
 
             Me.NewAccountingEntry(False).LoadDataFromDto(dto)
@@ -120,9 +126,13 @@ Public Class AccountingEntryCollection
         oPendingChanges.AddRange(From s In Me Where s.HasChanges = True Or s.IsInserted = True Select s.GetDto)
         oPendingChanges.AddRange(From dBo In Me.DeletedItems Select dBo.GetDto)
         'pass them to the service for update
-        Dim mgr As PosBeServiceClient = m_DataManager.DataService
-        Dim dtos As PosCommon.dtoAccountingEntry() = mgr.UpdateAccountingEntrys(oPendingChanges.ToArray, m_DataManager.UserAuth)
-        mgr.Close()
+        Dim mgr As PosBeServiceClient = Me.DataManager.DataService
+        Dim dtos As PosCommon.dtoAccountingEntry() = Nothing
+        Try
+            dtos = mgr.UpdateAccountingEntrys(oPendingChanges.ToArray, Me.DataManager.UserAuth)
+        Finally
+            mgr.Close()
+        End Try
         Me.MergeDtos(dtos)
     End Sub
     ''' <summary>
@@ -136,8 +146,12 @@ Public Class AccountingEntryCollection
         oPendingChanges.AddRange(From dBo In Me.DeletedItems Select dBo.GetDto)
         'pass them to the service for update
         Dim mgr As PosBeServiceClient = dm.DataService
-        Dim dtos As PosCommon.dtoAccountingEntry() = mgr.UpdateAccountingEntrys(oPendingChanges.ToArray, dm.UserAuth)
-        mgr.Close()
+        Dim dtos As PosCommon.dtoAccountingEntry() = Nothing
+        Try
+            dtos = mgr.UpdateAccountingEntrys(oPendingChanges.ToArray, dm.UserAuth)
+        Finally
+            mgr.Close()
+        End Try
         Me.MergeDtos(dtos)
     End Sub
     Public Sub MergeDtos(ByVal dtoList As PosCommon.dtoAccountingEntry())
