@@ -401,6 +401,7 @@ Public Class AccountingHelper
     ''' collection. Its order follows the HashSet and is not guaranteed.
     ''' </summary>
     Public Function GetItemLinkIdsFromCol(itemCol As PosBeData.AccountingItemCollection) As String()
+        If itemCol Is Nothing Then Return New String() {}
         Dim linkIds As New Generic.HashSet(Of String)
         For Each item In itemCol
             Dim linkId = item.Accounting_Item_TX
