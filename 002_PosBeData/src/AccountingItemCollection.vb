@@ -90,8 +90,11 @@ Public Class AccountingItemCollection
             oDbos = emt.GetAccountingItems(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim mgr As PosBeServiceClient = m_DataManager.DataService
-            oDbos = mgr.GetAccountingItems(Me.Query.DataQuery, m_DataManager.UserAuth)
-            mgr.Close()
+            Try
+                oDbos = mgr.GetAccountingItems(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                mgr.Close()
+            End Try
         End If
 
         For Each oDbo As PosCommon.dtoAccountingItem In oDbos
@@ -113,8 +116,11 @@ Public Class AccountingItemCollection
         Else
 
             Dim mgr As PosBeServiceClient = m_DataManager.DataService
-            oDtos = mgr.GetAccountingItemWithDetails(Id, m_DataManager.UserAuth)
-            mgr.Close()
+            Try
+                oDtos = mgr.GetAccountingItemWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                mgr.Close()
+            End Try
         End If
         For Each dto As PosCommon.dtoAccountingItem In oDtos
 
@@ -139,8 +145,11 @@ Public Class AccountingItemCollection
             dtos = emt.UpdateAccountingItems(oPendingChanges.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim mgr As PosBeServiceClient = m_DataManager.DataService
-            dtos = mgr.UpdateAccountingItems(oPendingChanges.ToArray, m_DataManager.UserAuth)
-            mgr.Close()
+            Try
+                dtos = mgr.UpdateAccountingItems(oPendingChanges.ToArray, m_DataManager.UserAuth)
+            Finally
+                mgr.Close()
+            End Try
         End If
 
         Me.MergeDtos(dtos)
