@@ -118,8 +118,11 @@ Public Class Accounting_AccountCollection
 			dtoItems = ds.GetAccounting_Accounts(Query.DataQuery, m_DataManager.UserAuth).ToArray
 		Else
 			Dim svc As PosBeServiceClient = m_DataManager.DataService
-			dtoItems = svc.GetAccounting_Accounts(Query.DataQuery, m_DataManager.UserAuth)
-			svc.Close()
+			Try
+				dtoItems = svc.GetAccounting_Accounts(Query.DataQuery, m_DataManager.UserAuth)
+			Finally
+				svc.Close()
+			End Try
 		End If
 
 		For Each dto As dtoAccounting_Account In dtoItems
@@ -141,8 +144,11 @@ Public Class Accounting_AccountCollection
 			' The remote service takes an Integer id. CInt rounds half to even, so 2.5 becomes
 			' 2 and 3.5 becomes 4, and it throws OverflowException outside the Int32 range.
 			' The local service gets the Decimal unchanged.
-			dtoItems = svc.GetAccounting_AccountWithDetails(CInt(Id), m_DataManager.UserAuth)
-			svc.Close()
+			Try
+				dtoItems = svc.GetAccounting_AccountWithDetails(CInt(Id), m_DataManager.UserAuth)
+			Finally
+				svc.Close()
+			End Try
 		End If
 
 		For Each dto As dtoAccounting_Account In dtoItems
@@ -168,8 +174,11 @@ Public Class Accounting_AccountCollection
 			dtoItems = ds.UpdateAccounting_Accounts(dLst.ToArray, m_DataManager.UserAuth).ToArray
 		Else
 			Dim svc As PosBeServiceClient = m_DataManager.DataService
-			dtoItems = svc.UpdateAccounting_Accounts(dLst.ToArray, m_DataManager.UserAuth)
-			svc.Close()
+			Try
+				dtoItems = svc.UpdateAccounting_Accounts(dLst.ToArray, m_DataManager.UserAuth)
+			Finally
+				svc.Close()
+			End Try
 		End If
 		MergeDtos(dtoItems)
 
