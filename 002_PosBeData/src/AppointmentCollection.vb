@@ -87,8 +87,11 @@ Public Class AppointmentCollection
         Else
             Dim serviceClient As PosBeServiceClient
             serviceClient = m_DataManager.DataService
-            dtoList = serviceClient.GetAppointments(Me.Query.DataQuery, m_DataManager.UserAuth)
-            serviceClient.Close()
+            Try
+                dtoList = serviceClient.GetAppointments(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                serviceClient.Close()
+            End Try
         End If
         For Each dto As dtoAppointment In dtoList
             Me.NewAppointment(False).LoadDataFromDto(dto)
@@ -108,8 +111,11 @@ Public Class AppointmentCollection
             serviceClient = m_DataManager.DataService
             ' The client takes an Int32. Convert.ToInt32 rounds halves to even (2.5 gives 2) and
             ' throws outside the Int32 range.
-            dtoList = serviceClient.GetAppointmentWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
-            serviceClient.Close()
+            Try
+                dtoList = serviceClient.GetAppointmentWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
+            Finally
+                serviceClient.Close()
+            End Try
         End If
         For Each dtoElement As dtoAppointment In dtoList
             Me.NewAppointment(False).LoadDataFromDto(dtoElement)
@@ -129,8 +135,11 @@ Public Class AppointmentCollection
         Else
             Dim serviceClient As PosBeServiceClient
             serviceClient = m_DataManager.DataService
-            returnedDtoList = serviceClient.UpdateAppointments(dtoList.ToArray, m_DataManager.UserAuth)
-            serviceClient.Close()
+            Try
+                returnedDtoList = serviceClient.UpdateAppointments(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                serviceClient.Close()
+            End Try
         End If
         MergeDtos(returnedDtoList)
     End Sub
