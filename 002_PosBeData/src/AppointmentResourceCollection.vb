@@ -87,8 +87,11 @@ Public Class AppointmentResourceCollection
         Else
             Dim serviceClient As PosBeServiceClient
             serviceClient = m_DataManager.DataService
-            dtoList = serviceClient.GetAppointmentResources(Me.Query.DataQuery, m_DataManager.UserAuth)
-            serviceClient.Close()
+            Try
+                dtoList = serviceClient.GetAppointmentResources(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                serviceClient.Close()
+            End Try
         End If
         For Each dto As dtoAppointmentResource In dtoList
             Me.NewAppointmentResource(False).LoadDataFromDto(dto)
@@ -108,8 +111,11 @@ Public Class AppointmentResourceCollection
             serviceClient = m_DataManager.DataService
             ' The client takes an Int32. Convert.ToInt32 rounds halves to even (3.5 gives 4) and
             ' throws outside the Int32 range.
-            dtoList = serviceClient.GetAppointmentResourceWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
-            serviceClient.Close()
+            Try
+                dtoList = serviceClient.GetAppointmentResourceWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
+            Finally
+                serviceClient.Close()
+            End Try
         End If
         For Each dtoElement As dtoAppointmentResource In dtoList
             Me.NewAppointmentResource(False).LoadDataFromDto(dtoElement)
@@ -129,8 +135,11 @@ Public Class AppointmentResourceCollection
         Else
             Dim serviceClient As PosBeServiceClient
             serviceClient = m_DataManager.DataService
-            returnedDtoList = serviceClient.UpdateAppointmentResources(dtoList.ToArray, m_DataManager.UserAuth)
-            serviceClient.Close()
+            Try
+                returnedDtoList = serviceClient.UpdateAppointmentResources(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                serviceClient.Close()
+            End Try
         End If
         MergeDtos(returnedDtoList)
     End Sub
