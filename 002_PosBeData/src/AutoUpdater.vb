@@ -1,6 +1,7 @@
 Imports System.Net
 Imports System.IO
 Imports System.Security.AccessControl
+Imports System.Security.Principal
 Imports System.Security
 Imports System.Windows.Forms
 
@@ -133,9 +134,9 @@ Public Class AutoUpdater
                         Dim dSecurity As DirectorySecurity = Directory.GetAccessControl(m_DownloadFolder & m_UpdateFolder)
 
                         ' Add the FileSystemAccessRule to the security settings. 
-                        dSecurity.AddAccessRule(New FileSystemAccessRule("Everyone", FileSystemRights.Write, AccessControlType.Allow))
+                        dSecurity.AddAccessRule(New FileSystemAccessRule(WindowsIdentity.GetCurrent().User, FileSystemRights.Write, AccessControlType.Allow))
                         dSecurity.AddAccessRule(New FileSystemAccessRule("Everyone", FileSystemRights.Read, AccessControlType.Allow))
-                        dSecurity.AddAccessRule(New FileSystemAccessRule("Everyone", FileSystemRights.FullControl, AccessControlType.Allow))
+                        dSecurity.AddAccessRule(New FileSystemAccessRule(WindowsIdentity.GetCurrent().User, FileSystemRights.FullControl, AccessControlType.Allow))
 
                         ' Set the new access settings.
                         Directory.SetAccessControl(m_DownloadFolder & m_UpdateFolder, dSecurity)
