@@ -100,7 +100,7 @@ Public Class AvalaraHelper
                 End If
                 ' Line numbers start at 1 (i + 1); UpdateInvoice counts details from 1 to find
                 ' each line's tax again.
-                itemSegment &= String.Format("{{""number"":""{0}"",""quantity"":{1},""amount"":{2},", i + 1, qty, price)
+                itemSegment &= String.Format(System.Globalization.CultureInfo.InvariantCulture, "{{""number"":""{0}"",""quantity"":{1},""amount"":{2},", i + 1, qty, price)
                 itemSegment &= String.Format("""taxCode"":""{0}"",""itemCode"":""{1}"",""description"":""{2}""}}", JsonText(taxCode), JsonText(dtlCollection(i).ItemNum), JsonText(description))
                 If i <> dtlCollection.Count - 1 Then
                     itemSegment &= ","
@@ -132,6 +132,7 @@ Public Class AvalaraHelper
         OpsCollection.Query.SetWhere_Activ_YN_Equals("Y")
         OpsCollection.LoadDataUsingQuery()
 
+        If OpsCollection.Count = 0 Then Return Nothing
         Return OpsCollection(0).Value_Tx
 
     End Function
@@ -262,12 +263,14 @@ Public Class AvalaraHelper
         refCol.LoadDataUsingQuery()
         ' Ship-from is resolved store → default warehouse → warehouse address, using the first row
         ' at each step.
+        If Not refCol(0).Default_Warehouse_ID.HasValue Then Return
         Dim whid As String = refCol(0).Default_Warehouse_ID.Value
 
         'Get warehouse address id from warehouse id
         Dim warehouseCol As New WarehouseCollection(m_Datamanager)
         warehouseCol.Query.SetWhere_Warehouse_ID_Equals(whid)
         warehouseCol.LoadDataUsingQuery()
+        If Not warehouseCol(0).Warehouse_Address_ID.HasValue Then Return
         Dim addressid As String = warehouseCol(0).Warehouse_Address_ID.Value
 
 
@@ -331,12 +334,11 @@ Public Class AvalaraHelper
 
             If (m_Datamanager.PosSettings.TaxProviderURL IsNot Nothing) Then
                 Dim url As String = m_Datamanager.PosSettings.TaxProviderURL & "transactions/create"
-                ' The body is encoded with the system's default ANSI code page, and the response
-                ' is decoded the same way.
-                Dim byteArray As Byte() = Encoding.Default.GetBytes(m_String)
+                ' The body is encoded as UTF-8, and the response is decoded the same way.
+                Dim byteArray As Byte() = Encoding.UTF8.GetBytes(m_String)
                 Dim client As Net.WebClient = GetNewWebClient()
                 Dim response As Byte() = client.UploadData(url, "POST", byteArray)
-                m_Response = Encoding.Default.GetString(response)
+                m_Response = Encoding.UTF8.GetString(response)
 
             Else
                 MessageBox.Show("Missing Tax Provider URL Setting", "Upload Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
