@@ -84,8 +84,11 @@ Public Class refCustomUserDropdown14Collection
             dtoList = dService.GetrefCustomUserDropdown14s(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim ws As PosBeServiceClient = m_DataManager.DataService
-            dtoList = ws.GetrefCustomUserDropdown14s(Me.Query.DataQuery, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                dtoList = ws.GetrefCustomUserDropdown14s(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
         For Each dbo As PosCommon.dtorefCustomUserDropdown14 In dtoList
             ' False skips the new GUID and the defaults, because the dto supplies the stored
@@ -101,8 +104,11 @@ Public Class refCustomUserDropdown14Collection
         Dim ws As PosBeServiceClient = m_DataManager.DataService
         ' Id must parse as an integer. CInt("7") sends 7, while a non-numeric Id throws before any
         ' service call. This path always uses DataService, never EmitterDataService.
-        dtoList = ws.GetrefCustomUserDropdown14WithDetails(CInt(Id), m_DataManager.UserAuth)
-        ws.Close()
+        Try
+            dtoList = ws.GetrefCustomUserDropdown14WithDetails(CInt(Id), m_DataManager.UserAuth)
+        Finally
+            ws.Close()
+        End Try
         For Each dbo As PosCommon.dtorefCustomUserDropdown14 In dtoList
             Me.NewrefCustomUserDropdown14(False).LoadDataFromDto(dbo)
         Next
@@ -123,8 +129,11 @@ Public Class refCustomUserDropdown14Collection
             savedDtos = dService.UpdaterefCustomUserDropdown14s(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ws As PosBeServiceClient = m_DataManager.DataService
-            savedDtos = ws.UpdaterefCustomUserDropdown14s(dtoList.ToArray, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                savedDtos = ws.UpdaterefCustomUserDropdown14s(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
         ' The collection only reflects the save through the returned dtos. If the service call
         ' throws, nothing is merged and DeletedItems keeps its entries.
@@ -264,8 +273,11 @@ Public Class refCustomUserDropdown17Collection
             dtoList = dService.GetrefCustomUserDropdown17s(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim ws As PosBeServiceClient = m_DataManager.DataService
-            dtoList = ws.GetrefCustomUserDropdown17s(Me.Query.DataQuery, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                dtoList = ws.GetrefCustomUserDropdown17s(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
         For Each dbo As PosCommon.dtorefCustomUserDropdown17 In dtoList
             Me.NewrefCustomUserDropdown17(False).LoadDataFromDto(dbo)
@@ -277,8 +289,11 @@ Public Class refCustomUserDropdown17Collection
         Dim dtoList() As PosCommon.dtorefCustomUserDropdown17
         Dim ws As PosBeServiceClient = m_DataManager.DataService
         ' Id must parse as an integer, and this path always uses DataService.
-        dtoList = ws.GetrefCustomUserDropdown17WithDetails(CInt(Id), m_DataManager.UserAuth)
-        ws.Close()
+        Try
+            dtoList = ws.GetrefCustomUserDropdown17WithDetails(CInt(Id), m_DataManager.UserAuth)
+        Finally
+            ws.Close()
+        End Try
         For Each dbo As PosCommon.dtorefCustomUserDropdown17 In dtoList
             Me.NewrefCustomUserDropdown17(False).LoadDataFromDto(dbo)
         Next
@@ -297,8 +312,11 @@ Public Class refCustomUserDropdown17Collection
             savedDtos = dService.UpdaterefCustomUserDropdown17s(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ws As PosBeServiceClient = m_DataManager.DataService
-            savedDtos = ws.UpdaterefCustomUserDropdown17s(dtoList.ToArray, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                savedDtos = ws.UpdaterefCustomUserDropdown17s(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
         MergeDtos(savedDtos)
 
@@ -419,8 +437,11 @@ Public Class RefCustomUserDropdown1Collection
             dtoList = dService.GetRefCustomUserDropdown1s(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim ws As PosBeServiceClient = m_DataManager.DataService
-            dtoList = ws.GetRefCustomUserDropdown1s(Me.Query.DataQuery, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                dtoList = ws.GetRefCustomUserDropdown1s(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
         For Each dbo As PosCommon.dtoRefCustomUserDropdown1 In dtoList
             Me.NewRefCustomUserDropdown1(False).LoadDataFromDto(dbo)
@@ -432,8 +453,11 @@ Public Class RefCustomUserDropdown1Collection
         Dim dtoList() As PosCommon.dtoRefCustomUserDropdown1
         Dim ws As PosBeServiceClient = m_DataManager.DataService
         ' Id must parse as an integer, and this path always uses DataService.
-        dtoList = ws.GetRefCustomUserDropdown1WithDetails(CInt(Id), m_DataManager.UserAuth)
-        ws.Close()
+        Try
+            dtoList = ws.GetRefCustomUserDropdown1WithDetails(CInt(Id), m_DataManager.UserAuth)
+        Finally
+            ws.Close()
+        End Try
         For Each dbo As PosCommon.dtoRefCustomUserDropdown1 In dtoList
             Me.NewRefCustomUserDropdown1(False).LoadDataFromDto(dbo)
         Next
@@ -452,8 +476,11 @@ Public Class RefCustomUserDropdown1Collection
             savedDtos = dService.UpdateRefCustomUserDropdown1s(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ws As PosBeServiceClient = m_DataManager.DataService
-            savedDtos = ws.UpdateRefCustomUserDropdown1s(dtoList.ToArray, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                savedDtos = ws.UpdateRefCustomUserDropdown1s(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
         MergeDtos(savedDtos)
 
