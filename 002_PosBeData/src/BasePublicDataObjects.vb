@@ -146,9 +146,9 @@ Public Class V_InventoryReceiptReportCollection
         If svc IsNot Nothing Then
             dtos = svc.UpdateV_InventoryReceiptReports(updatedDtos.ToArray, m_DataManager.UserAuth).ToArray
         Else
-            Dim svc2 As PosBeServiceClient = m_DataManager.DataService
-            dtos = svc2.UpdateV_InventoryReceiptReports(updatedDtos.ToArray, m_DataManager.UserAuth)
-            svc2.Close()
+            Using svc2 As PosBeServiceClient = m_DataManager.DataService
+                dtos = svc2.UpdateV_InventoryReceiptReports(updatedDtos.ToArray, m_DataManager.UserAuth)
+            End Using
         End If
 
         MergeDtos(dtos)
@@ -350,9 +350,9 @@ Public Class V_InventoryReceiveActivityCollection
         If svc IsNot Nothing Then
             dtos = svc.UpdateV_InventoryReceiveActivitys(updatedDtos.ToArray, m_DataManager.UserAuth).ToArray
         Else
-            Dim svc2 As PosBeServiceClient = m_DataManager.DataService
-            dtos = svc2.UpdateV_InventoryReceiveActivitys(updatedDtos.ToArray, m_DataManager.UserAuth)
-            svc2.Close()
+            Using svc2 As PosBeServiceClient = m_DataManager.DataService
+                dtos = svc2.UpdateV_InventoryReceiveActivitys(updatedDtos.ToArray, m_DataManager.UserAuth)
+            End Using
         End If
 
         MergeDtos(dtos)
