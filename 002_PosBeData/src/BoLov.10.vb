@@ -53,7 +53,9 @@ Partial Public Class BoLov
 					Else
 						' Entries not already cached go to the end, so they don't follow the
 						' Name_TX order of the full load.
-						SpecLov.Insert(SpecLov.Count, g)
+						If g.Activ_YN = "Y" Then
+							SpecLov.Insert(SpecLov.Count, g)
+						End If
 					End If
 				Next
 			End If
@@ -116,7 +118,9 @@ Partial Public Class BoLov
 							SpecLov.Insert(idx, g)
 						End If
 					Else
-						SpecLov.Insert(SpecLov.Count, g)
+						If g.Activ_YN = "Y" Then
+							SpecLov.Insert(SpecLov.Count, g)
+						End If
 					End If
 				Next
 			End If
@@ -333,7 +337,9 @@ Partial Public Class BoLov
 							SpecLov.Insert(idx, g)
 						End If
 					Else
-						SpecLov.Insert(SpecLov.Count, g)
+						If g.Activ_YN = "Y" Then
+							SpecLov.Insert(SpecLov.Count, g)
+						End If
 					End If
 				Next
 			End If
