@@ -116,7 +116,7 @@ Partial Public Class BoLov
                             'Place activ items back in the list
                             RefCustomUserDropdown2s.Insert(index, RefCustomUserDropdown2)
                         End If
-                    Else
+                    ElseIf RefCustomUserDropdown2.Activ_YN = "Y" Then
                         'Put new items at the end of the list
                         RefCustomUserDropdown2s.Insert(RefCustomUserDropdown2s.Count, RefCustomUserDropdown2)
                     End If
@@ -230,7 +230,7 @@ Partial Public Class BoLov
                             'Place activ items back in the list
                             RefCustomUserDropdown3s.Insert(index, RefCustomUserDropdown3)
                         End If
-                    Else
+                    ElseIf RefCustomUserDropdown3.Activ_YN = "Y" Then
                         'Put new items at the end of the list
                         RefCustomUserDropdown3s.Insert(RefCustomUserDropdown3s.Count, RefCustomUserDropdown3)
                     End If
@@ -334,7 +334,7 @@ Partial Public Class BoLov
                             'Place activ items back in the list
                             RefCustomUserDropdown4s.Insert(index, RefCustomUserDropdown4)
                         End If
-                    Else
+                    ElseIf RefCustomUserDropdown4.Activ_YN = "Y" Then
                         'Put new items at the end of the list
                         RefCustomUserDropdown4s.Insert(RefCustomUserDropdown4s.Count, RefCustomUserDropdown4)
                     End If
@@ -437,7 +437,7 @@ Partial Public Class BoLov
                             'Place activ items back in the list
                             RefCustomUserDropdown5s.Insert(index, RefCustomUserDropdown5)
                         End If
-                    Else
+                    ElseIf RefCustomUserDropdown5.Activ_YN = "Y" Then
                         'Put new items at the end of the list
                         RefCustomUserDropdown5s.Insert(RefCustomUserDropdown5s.Count, RefCustomUserDropdown5)
                     End If
