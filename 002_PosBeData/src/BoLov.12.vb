@@ -70,7 +70,7 @@ Partial Public Class BoLov
 						If Element.Activ_YN = "Y" Then
 							lReturn12.Insert(toRemoveIndex, Element)
 						End If
-					Else
+					ElseIf Element.Activ_YN = "Y" Then
 						' Rows not yet cached go to the end, outside the Name_TX order, until the
 						' next full load.
 						lReturn12.Insert(lReturn12.Count, Element)
@@ -198,7 +198,7 @@ Partial Public Class BoLov
 						If Element.Activ_YN = "Y" Then
 							lReturn12.Insert(toRemoveIndex, Element)
 						End If
-					Else
+					ElseIf Element.Activ_YN = "Y" Then
 						lReturn12.Insert(lReturn12.Count, Element)
 					End If
 
@@ -314,7 +314,7 @@ Partial Public Class BoLov
 						If Element.Activ_YN = "Y" Then
 							lReturn12.Insert(toRemoveIndex, Element)
 						End If
-					Else
+					ElseIf Element.Activ_YN = "Y" Then
 						lReturn12.Insert(lReturn12.Count, Element)
 					End If
 
@@ -430,7 +430,7 @@ Partial Public Class BoLov
 						If Element.Activ_YN = "Y" Then
 							lReturn12.Insert(toRemoveIndex, Element)
 						End If
-					Else
+					ElseIf Element.Activ_YN = "Y" Then
 						lReturn12.Insert(lReturn12.Count, Element)
 					End If
 
