@@ -41,11 +41,13 @@ Partial Public Class BoLov
 
                     Else
 
-                        ' A code not yet cached is appended after all existing rows, not placed by
-                        ' Name_TX.
+                        ' An active code not yet cached is appended after all existing rows, not
+                        ' placed by Name_TX.
                         Dim index As Int32 = tempRefCustomUserDropdown14s.Count
 
-                        tempRefCustomUserDropdown14s.Insert(index, adtlRefCustomUserDropdown14)
+                        If adtlRefCustomUserDropdown14.Activ_YN = "Y" Then
+                            tempRefCustomUserDropdown14s.Insert(index, adtlRefCustomUserDropdown14)
+                        End If
 
                     End If
 
@@ -148,7 +150,7 @@ Partial Public Class BoLov
 #Region "RefCustomUserDropdown17"
     ''' <summary>
     ''' Same incremental reload as dropdown 14: rows changed after m_CacheUpdateTime replace their
-    ''' cached row in place, deactivated rows are dropped, and new codes are appended. The edited
+    ''' cached row in place, deactivated rows are dropped, and new active codes are appended. The edited
     ''' copy is then swapped in under the lock.
     ''' </summary>
     Public Sub ReloadRefCustomUserDropdown17s()
@@ -182,10 +184,12 @@ Partial Public Class BoLov
 
                     Else
 
-                        ' New codes go at the end, not into Name_TX order.
+                        ' New active codes go at the end, not into Name_TX order.
                         Dim index As Int32 = tempRefCustomUserDropdown17s.Count
 
-                        tempRefCustomUserDropdown17s.Insert(index, adtlRefCustomUserDropdown17)
+                        If adtlRefCustomUserDropdown17.Activ_YN = "Y" Then
+                            tempRefCustomUserDropdown17s.Insert(index, adtlRefCustomUserDropdown17)
+                        End If
 
                     End If
 
@@ -300,10 +304,12 @@ Partial Public Class BoLov
 
                     Else
 
-                        ' New codes go at the end, not into Name_TX order.
+                        ' New active codes go at the end, not into Name_TX order.
                         Dim index As Int32 = tempRefCustomUserDropdown27s.Count
 
-                        tempRefCustomUserDropdown27s.Insert(index, adtlRefCustomUserDropdown27)
+                        If adtlRefCustomUserDropdown27.Activ_YN = "Y" Then
+                            tempRefCustomUserDropdown27s.Insert(index, adtlRefCustomUserDropdown27)
+                        End If
 
                     End If
 
@@ -418,10 +424,12 @@ Partial Public Class BoLov
 
                     Else
 
-                        ' New codes go at the end, not into Name_TX order.
+                        ' New active codes go at the end, not into Name_TX order.
                         Dim index As Int32 = tempRefCustomUserDropdown28s.Count
 
-                        tempRefCustomUserDropdown28s.Insert(index, adtlRefCustomUserDropdown28)
+                        If adtlRefCustomUserDropdown28.Activ_YN = "Y" Then
+                            tempRefCustomUserDropdown28s.Insert(index, adtlRefCustomUserDropdown28)
+                        End If
 
                     End If
 
