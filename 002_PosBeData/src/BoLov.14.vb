@@ -51,10 +51,12 @@ Partial Public Class BoLov
               cloneCollection.Insert(index, item)
             End If
           Else
-            ' A code not already in the cache is appended at the end without checking Activ_YN,
+            ' A code not already in the cache is appended at the end only if it is active,
             ' so it sits outside the ordering a full load would give until the list is loaded
             ' again.
-            cloneCollection.Insert(cloneCollection.Count, item)
+            If item.Activ_YN = "Y" Then
+              cloneCollection.Insert(cloneCollection.Count, item)
+            End If
           End If
         Next
       End If
