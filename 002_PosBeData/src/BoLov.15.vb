@@ -76,7 +76,9 @@ Partial Public Class BoLov
                         ' A record not yet cached goes at the end, so it does not follow the
                         ' Store_ID, Value_TX order. For example, [A,B,C] plus new D gives
                         ' [A,B,C,D].
-                        oClone.Insert(oClone.Count, newObj)
+                        If newObj.Activ_YN = "Y" Then
+                            oClone.Insert(oClone.Count, newObj)
+                        End If
                     End If
                 Next
             End If
@@ -195,7 +197,9 @@ Partial Public Class BoLov
                             oClone.Insert(xInd, newObj)
                         End If
                     Else
-                        oClone.Insert(oClone.Count, newObj)
+                        If newObj.Activ_YN = "Y" Then
+                            oClone.Insert(oClone.Count, newObj)
+                        End If
                     End If
                 Next
             End If
@@ -288,7 +292,9 @@ Partial Public Class BoLov
                             oClone.Insert(xInd, newObj)
                         End If
                     Else
-                        oClone.Insert(oClone.Count, newObj)
+                        If newObj.Activ_YN = "Y" Then
+                            oClone.Insert(oClone.Count, newObj)
+                        End If
                     End If
                 Next
             End If
@@ -381,7 +387,9 @@ Partial Public Class BoLov
                             oClone.Insert(xInd, newObj)
                         End If
                     Else
-                        oClone.Insert(oClone.Count, newObj)
+                        If newObj.Activ_YN = "Y" Then
+                            oClone.Insert(oClone.Count, newObj)
+                        End If
                     End If
                 Next
             End If
