@@ -42,9 +42,11 @@ Partial Public Class BoLov
                             _CustGroupsClone.Insert(_Index, _NewCustGroup)
                         End If
                     Else
-                        ' Rows not yet cached go to the end, so the list stays unsorted by Name_TX
-                        ' until a full load.
-                        _CustGroupsClone.Insert(_CustGroupsClone.Count, _NewCustGroup)
+                        ' Active rows not yet cached go to the end, so the list stays unsorted by
+                        ' Name_TX until a full load.
+                        If _NewCustGroup.Activ_YN = "Y" Then
+                            _CustGroupsClone.Insert(_CustGroupsClone.Count, _NewCustGroup)
+                        End If
                     End If
                 Next
             End If
