@@ -44,7 +44,9 @@ Partial Public Class BoLov
                   End If
                Else
                   'A new item
-                  newItems.Insert(newItems.Count, lov)
+                  If lov.Activ_YN = "Y" Then
+                     newItems.Insert(newItems.Count, lov)
+                  End If
                End If
             Next
          End If
