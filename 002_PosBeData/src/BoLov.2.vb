@@ -111,8 +111,10 @@ Partial Public Class BoLov
                         End If
 
                     Else
-                        ' A category not yet cached is appended at the end.
-                        dbList.Insert(dbList.Count, tempCategory)
+                        ' An active category not yet cached is appended at the end.
+                        If (tempCategory.Activ_YN = "Y") Then
+                            dbList.Insert(dbList.Count, tempCategory)
+                        End If
                     End If
                 Next
             End If
@@ -165,7 +167,9 @@ Partial Public Class BoLov
                         End If
 
                     Else
-                        dbList.Insert(dbList.Count, tempSubCategory)
+                        If (tempSubCategory.Activ_YN = "Y") Then
+                            dbList.Insert(dbList.Count, tempSubCategory)
+                        End If
                     End If
                 Next
             End If
@@ -278,8 +282,8 @@ Partial Public Class BoLov
                             dbList.Insert(intdlist, tempmfg)
                         End If
 
-                    Else
-                        ' A manufacturer not yet cached is appended at the end.
+                    ElseIf tempmfg.Activ_YN = "Y" Then
+                        ' An active manufacturer not yet cached is appended at the end.
                         dbList.Insert(dbList.Count, tempmfg)
                     End If
                 Next
@@ -322,8 +326,8 @@ Partial Public Class BoLov
                             dbList.Insert(intdlist, tempvendor)
                         End If
 
-                    Else
-                        ' A vendor not yet cached is appended at the end.
+                    ElseIf tempvendor.Activ_YN = "Y" Then
+                        ' An active vendor not yet cached is appended at the end.
                         dbList.Insert(dbList.Count, tempvendor)
                     End If
                 Next
@@ -367,8 +371,8 @@ Partial Public Class BoLov
                             dbList.Insert(intdlist, templovColors)
                         End If
 
-                    Else
-                        ' A colour not yet cached is appended at the end.
+                    ElseIf templovColors.Activ_YN = "Y" Then
+                        ' An active colour not yet cached is appended at the end.
                         dbList.Insert(dbList.Count, templovColors)
                     End If
                 Next
@@ -412,8 +416,8 @@ Partial Public Class BoLov
                             dbList.Insert(intdlist, templglovUnittypes)
                         End If
 
-                    Else
-                        ' A unit not yet cached is appended at the end.
+                    ElseIf templglovUnittypes.Activ_YN = "Y" Then
+                        ' An active unit not yet cached is appended at the end.
                         dbList.Insert(dbList.Count, templglovUnittypes)
                     End If
                 Next
