@@ -47,7 +47,7 @@ Partial Public Class BoLov
                         If oRefCustom.Activ_YN = "Y" Then
                             oCustoms.Insert(nIndex, oRefCustom)
                         End If
-                    Else
+                    ElseIf oRefCustom.Activ_YN = "Y" Then
                         ' Inserting at Count appends. Records that are new since the last update
                         ' land after all existing ones, in the order the query returned them.
                         oCustoms.Insert(oCustoms.Count, oRefCustom)
@@ -149,7 +149,7 @@ Partial Public Class BoLov
                         If oNutrifact.Activ_YN = "Y" Then
                             oNutritionFacts.Insert(nIndex, oNutrifact)
                         End If
-                    Else
+                    ElseIf oNutrifact.Activ_YN = "Y" Then
                         oNutritionFacts.Insert(oNutritionFacts.Count, oNutrifact)
                     End If
 
@@ -241,7 +241,7 @@ Partial Public Class BoLov
                         If oCustGroup.Activ_YN = "Y" Then
                             oRefCustGroups.Insert(nIndex, oCustGroup)
                         End If
-                    Else
+                    ElseIf oCustGroup.Activ_YN = "Y" Then
                         oRefCustGroups.Insert(oRefCustGroups.Count, oCustGroup)
                     End If
                 Next
@@ -287,7 +287,7 @@ Partial Public Class BoLov
                         If oScaleDept.Activ_YN = "Y" Then
                             oRefScaleDepts.Insert(nIndex, oScaleDept)
                         End If
-                    Else
+                    ElseIf oScaleDept.Activ_YN = "Y" Then
                         oRefScaleDepts.Insert(oRefScaleDepts.Count, oScaleDept)
                     End If
                 Next
@@ -305,7 +305,7 @@ Partial Public Class BoLov
 
     ''' <summary>
     ''' Same clone, merge and swap as ReloadCustoms, matched on Tax_Cd and guarded by
-    ''' m_LockTaxCodes. The fetch here also filters on Activ_YN.
+    ''' m_LockTaxCodes. A new tax is only added when it is active.
     ''' </summary>
     Public Sub ReloadTaxes()
 
@@ -314,9 +314,8 @@ Partial Public Class BoLov
             Dim oCol As New TaxCollection(m_Datamanager)
 
             oCol.Query.SetWhere_Mod_DT_GreaterThan(m_CacheUpdateTime)
-            ' Unlike the other lists, only active taxes are fetched. A matched tax is therefore
-            ' always reinserted, and this pass never drops a tax.
-            oCol.Query.SetWhere_Activ_YN_Equals("Y")
+            ' Inactive taxes are fetched too, so a changed tax that is no longer active
+            ' leaves the cache.
             oCol.LoadDataUsingQuery()
 
             If oCol.Count > 0 Then
@@ -331,14 +330,14 @@ Partial Public Class BoLov
 
                         Dim nIndex As Integer = 0
                         nIndex = oTaxes.IndexOf(oItem)
-                        ' Every fetched tax is active, so the reinsertion below always follows
-                        ' this removal.
+                        ' The removal comes before the Activ_YN test, so a changed tax that is
+                        ' no longer active leaves the cache.
                         oTaxes.RemoveAt(nIndex)
 
                         If oTax.Activ_YN = "Y" Then
                             oTaxes.Insert(nIndex, oTax)
                         End If
-                    Else
+                    ElseIf oTax.Activ_YN = "Y" Then
                         oTaxes.Insert(oTaxes.Count, oTax)
                     End If
                 Next
@@ -384,7 +383,7 @@ Partial Public Class BoLov
                         If oZone.Activ_YN = "Y" Then
                             oRefZones.Insert(nIndex, oZone)
                         End If
-                    Else
+                    ElseIf oZone.Activ_YN = "Y" Then
                         oRefZones.Insert(oRefZones.Count, oZone)
                     End If
                 Next
