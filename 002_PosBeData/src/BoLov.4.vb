@@ -98,7 +98,9 @@ Partial Public Class BoLov
                         End If
                     Else
                         'I would think adding the entire web category would suffice here also
-                        refWebCollectionNew.Insert(refWebCollectionNew.Count, webCat)
+                        If webCat.Activ_YN = "Y" Then
+                            refWebCollectionNew.Insert(refWebCollectionNew.Count, webCat)
+                        End If
                     End If
                 Next
             End If
@@ -192,7 +194,7 @@ Partial Public Class BoLov
                         If whl.Activ_YN = "Y" Then
                             WarehouseLocationCollectionNew.Insert(iRow, whl)
                         End If
-                    Else
+                    ElseIf whl.Activ_YN = "Y" Then
                         'I would think adding the entire warehouse would suffice here also
                         WarehouseLocationCollectionNew.Insert(WarehouseLocationCollectionNew.Count, whl)
                     End If
@@ -242,7 +244,7 @@ Partial Public Class BoLov
                         If o.Activ_YN = "Y" Then
                             optionCategoryNew.Insert(iRow, o)
                         End If
-                    Else
+                    ElseIf o.Activ_YN = "Y" Then
                         'I would think adding the entire option category would suffice here also
                         optionCategoryNew.Insert(optionCategoryNew.Count, o)
                     End If
@@ -292,7 +294,7 @@ Partial Public Class BoLov
                         If o.Activ_YN = "Y" Then
                             optionValueNew.Insert(iRow, o)
                         End If
-                    Else
+                    ElseIf o.Activ_YN = "Y" Then
                         'I would think adding the entire option category would suffice here also
                         optionValueNew.Insert(optionValueNew.Count, o)
                     End If
@@ -342,7 +344,7 @@ Partial Public Class BoLov
                         If r.Activ_YN = "Y" Then
                             refInvoiceStatusNew.Insert(iRow, r)
                         End If
-                    Else
+                    ElseIf r.Activ_YN = "Y" Then
                         'I would think adding the entire option category would suffice here also
                         refInvoiceStatusNew.Insert(refInvoiceStatusNew.Count, r)
                     End If
