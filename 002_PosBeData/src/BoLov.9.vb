@@ -696,7 +696,7 @@ Partial Public Class BoLov
             If RefShipType.Activ_YN = "Y" Then
               output.Insert(index, RefShipType)
             End If
-          Else
+          ElseIf RefShipType.Activ_YN = "Y" Then
             ' A code not already in the cache goes to the end, so it sits outside the Name_TX
             ' order until the next full load.
             output.Insert(output.Count, RefShipType)
@@ -830,7 +830,7 @@ Partial Public Class BoLov
             If RefTerm.Activ_YN = "Y" Then
               output.Insert(index, RefTerm)
             End If
-          Else
+          ElseIf RefTerm.Activ_YN = "Y" Then
             output.Insert(output.Count, RefTerm)
           End If
         Next
@@ -921,7 +921,7 @@ Partial Public Class BoLov
             If vUser.Activ_YN = "Y" Then
               output.Insert(index, vUser)
             End If
-          Else
+          ElseIf vUser.Activ_YN = "Y" Then
             output.Insert(output.Count, vUser)
           End If
         Next
