@@ -36,6 +36,7 @@ Partial Public Class BoLov
     Private m_CacheUpdateTime As Date = Now
     Private m_NewCacheUpdateTime As Date = Now
     Private m_IsCacheLoadingData As Boolean = False
+    Private m_LockCacheLoading As New Object
 
     ''' <summary>
     ''' Each cached list has its own lock object, so reloading one list does not hold up readers of
@@ -173,22 +174,24 @@ Partial Public Class BoLov
     Public Sub LoadCache()
         ' Starts one refresh pass unless a pass is still running. The timer stays stopped until
         ' the pass ends, so Elapsed cannot start a second load on top of the one in progress.
-        If Not m_IsCacheLoadingData Then
-            m_IsCacheLoadingData = True
-            m_RefreshCacheTimer.Stop()
-            Try
-                Dim t As New System.Threading.Thread(AddressOf GetCacheData)
-                t.Name = "GetCacheData"
-                ' A background thread does not keep the process alive at shutdown.
-                t.IsBackground = True
-                ' Shift the window before the thread starts. The query then uses the start time of
-                ' the previous pass, and this pass's start becomes the base for the next one.
-                m_CacheUpdateTime = m_NewCacheUpdateTime
-                m_NewCacheUpdateTime = Now()
-                t.Start()
-            Catch ex As System.Exception
-            End Try
-        End If
+        SyncLock m_LockCacheLoading
+            If Not m_IsCacheLoadingData Then
+                m_IsCacheLoadingData = True
+                m_RefreshCacheTimer.Stop()
+                Try
+                    Dim t As New System.Threading.Thread(AddressOf GetCacheData)
+                    t.Name = "GetCacheData"
+                    ' A background thread does not keep the process alive at shutdown.
+                    t.IsBackground = True
+                    ' Shift the window before the thread starts. The query then uses the start time of
+                    ' the previous pass, and this pass's start becomes the base for the next one.
+                    m_CacheUpdateTime = m_NewCacheUpdateTime
+                    m_NewCacheUpdateTime = Now()
+                    t.Start()
+                Catch ex As System.Exception
+                End Try
+            End If
+        End SyncLock
     End Sub
 
     ''' <summary>
@@ -204,10 +207,19 @@ Partial Public Class BoLov
             ' one minute. With a 300000 ms interval it asks for changes since six minutes before
             ' the previous pass began. A table changed near the boundary may be reported twice and
             ' reloaded twice, but it is not skipped.
-            Objects = m_Datamanager.DataService.GetObjectsModified(m_CacheUpdateTime.AddMilliseconds(((m_RefreshCacheTimer.Interval + 60000) * -1)), m_Datamanager.UserAuth)
-            ' The reply is a comma-separated list of names. An empty reply splits into one empty
-            ' entry, which matches no table.
-            objectsModified.AddRange(Objects.Split(","c).ToList)
+            Try
+                Using svc As PosBeServiceClient = m_Datamanager.DataService
+                    Objects = svc.GetObjectsModified(m_CacheUpdateTime.AddMilliseconds(((m_RefreshCacheTimer.Interval + 60000) * -1)), m_Datamanager.UserAuth)
+                End Using
+                ' The reply is a comma-separated list of names. An empty reply splits into one empty
+                ' entry, which matches no table.
+                objectsModified.AddRange(Objects.Split(","c).ToList)
+            Catch ex As Exception
+                ' When the query gives no usable reply, nothing is reloaded and the next pass keeps
+                ' the same base time, so no change is skipped.
+                objectsModified.Clear()
+                m_NewCacheUpdateTime = m_CacheUpdateTime
+            End Try
             For i As Integer = 0 To objectsModified.Count - 1
                 If objectsModified(i) = String.Empty Then
                 Else
