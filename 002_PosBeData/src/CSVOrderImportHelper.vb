@@ -18,6 +18,7 @@ Public Class CSVOrderImportHelper
             orders = engine.ReadFile(OrdersfilePath)
         Catch ex As Exception
             MessageBox.Show($"Error Reading Order File. {ex.Message}")
+            Exit Sub
         End Try
 
         Dim engine2 As New FileHelperEngine(GetType(CSVOrderDetail))
@@ -26,6 +27,7 @@ Public Class CSVOrderImportHelper
             orderProducts = engine2.ReadFile(OrderProductsFilePath)
         Catch ex As Exception
             MessageBox.Show($"Error Reading Order Detail File. {ex.Message}")
+            Exit Sub
         End Try
         ' One collection serves the duplicate check for every order. Its query is cleared and
         ' reloaded for each order.
