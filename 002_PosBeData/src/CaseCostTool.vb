@@ -297,7 +297,7 @@ Public Class CaseCostTool
                 ' The NewCost check is needed because NewTotalCost does not fall back to Cost.
                 ' Without a new cost it holds only extra plus freight, which would make the margin
                 ' look larger than it is.
-                If Me.NewCost IsNot Nothing AndAlso Me.NewPrice IsNot Nothing AndAlso (Me.NewPrice - Me.NewTotalCost) <> 0 Then
+                If Me.NewCost IsNot Nothing AndAlso Me.NewPrice IsNot Nothing Then
                     Return ((Me.NewPrice - Me.NewTotalCost) / Me.NewPrice)
                 ElseIf Me.NewCost IsNot Nothing AndAlso Me.Amnt_NR IsNot Nothing AndAlso (Me.Amnt_NR - Me.NewTotalCost) <> 0 Then
                     Return ((Me.Amnt_NR - Me.NewTotalCost) / Me.Amnt_NR)
