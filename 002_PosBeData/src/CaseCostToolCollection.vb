@@ -21,8 +21,8 @@ Public Class CaseCostToolCollection
     End Sub
     Private m_ParentCaseCostTool As CaseCostTool
     ''' <summary>
-    ''' Sets no data manager. The DataManager property then falls back to the parent's list, but
-    ''' loading and saving read the field.
+    ''' Sets no data manager. The DataManager property then falls back to the parent's list, and
+    ''' loading and saving use that property.
     ''' </summary>
     Public Sub New(ByVal parentO As CaseCostTool)
         m_ParentCaseCostTool = parentO
@@ -92,16 +92,19 @@ Public Class CaseCostToolCollection
         'load data
         ' check if emitter endpoint is populated
         Dim dataservice As EmitterDataService
-        dataservice = m_DataManager.EmitterDataService
+        dataservice = DataManager.EmitterDataService
         ' Cleared before the fetch, so a failing call leaves the list empty.
         Me.ClearItems()
         If dataservice IsNot Nothing Then
-            dtoList = dataservice.GetCaseCostTools(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
+            dtoList = dataservice.GetCaseCostTools(Me.Query.DataQuery, DataManager.UserAuth).ToArray
         Else
             Dim serviceClient As PosBeServiceClient
-            serviceClient = m_DataManager.DataService
-            dtoList = serviceClient.GetCaseCostTools(Me.Query.DataQuery, m_DataManager.UserAuth)
-            serviceClient.Close()
+            serviceClient = DataManager.DataService
+            Try
+                dtoList = serviceClient.GetCaseCostTools(Me.Query.DataQuery, DataManager.UserAuth)
+            Finally
+                serviceClient.Close()
+            End Try
         End If
         For Each dto As dtoCaseCostTool In dtoList
             Me.NewCaseCostTool(False).LoadDataFromDto(dto)
@@ -112,17 +115,20 @@ Public Class CaseCostToolCollection
         'load data with details
         'data service supports this method
         Dim dataservice As EmitterDataService
-        dataservice = m_DataManager.EmitterDataService
+        dataservice = DataManager.EmitterDataService
         Me.ClearItems()
         If dataservice IsNot Nothing Then
-            dtoList = dataservice.GetCaseCostToolWithDetails(Id, m_DataManager.UserAuth).ToArray
+            dtoList = dataservice.GetCaseCostToolWithDetails(Id, DataManager.UserAuth).ToArray
         Else
             Dim serviceClient As PosBeServiceClient
-            serviceClient = m_DataManager.DataService
+            serviceClient = DataManager.DataService
             ' The client takes an Int32. Convert.ToInt32 rounds halves to even (2.5 gives 2) and
             ' throws outside the Int32 range.
-            dtoList = serviceClient.GetCaseCostToolWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
-            serviceClient.Close()
+            Try
+                dtoList = serviceClient.GetCaseCostToolWithDetails(Convert.ToInt32(Id), DataManager.UserAuth)
+            Finally
+                serviceClient.Close()
+            End Try
         End If
         For Each dtoElement As dtoCaseCostTool In dtoList
             Me.NewCaseCostTool(False).LoadDataFromDto(dtoElement)
@@ -135,15 +141,18 @@ Public Class CaseCostToolCollection
         dtoList.AddRange((From s In Me Where s.HasChanges Or s.IsInserted Select s.GetDto))
         dtoList.AddRange((From dBo In Me.DeletedItems Select dBo.GetDto))
         Dim dataservice As EmitterDataService
-        dataservice = m_DataManager.EmitterDataService
+        dataservice = DataManager.EmitterDataService
         Dim returnedDtoList() As dtoCaseCostTool
         If dataservice IsNot Nothing Then
-            returnedDtoList = dataservice.UpdateCaseCostTools(dtoList.ToArray, m_DataManager.UserAuth).ToArray
+            returnedDtoList = dataservice.UpdateCaseCostTools(dtoList.ToArray, DataManager.UserAuth).ToArray
         Else
             Dim serviceClient As PosBeServiceClient
-            serviceClient = m_DataManager.DataService
-            returnedDtoList = serviceClient.UpdateCaseCostTools(dtoList.ToArray, m_DataManager.UserAuth)
-            serviceClient.Close()
+            serviceClient = DataManager.DataService
+            Try
+                returnedDtoList = serviceClient.UpdateCaseCostTools(dtoList.ToArray, DataManager.UserAuth)
+            Finally
+                serviceClient.Close()
+            End Try
         End If
         MergeDtos(returnedDtoList)
     End Sub
@@ -187,11 +196,12 @@ Public Class CaseCostToolCollection
         Next
     End Sub
     ''' <summary>
-    ''' Clones current rows only and passes m_DataManager, which is Nothing for a collection built
-    ''' from a parent tool.
+    ''' Clones current rows only and passes m_DataManager and the parent tool, so a collection built
+    ''' from a parent tool keeps its fallback.
     ''' </summary>
     Public Function GetClone() As CaseCostToolCollection
         Dim coll As New CaseCostToolCollection(m_DataManager)
+        coll.m_ParentCaseCostTool = m_ParentCaseCostTool
         For Each child In Me
             coll.Add(child.GetClone)
         Next
