@@ -77,8 +77,11 @@ Public Class CashierTimeCollection
             objDtos = EmService.GetCashierTimes(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim WebServices = m_DataManager.DataService
-            objDtos = WebServices.GetCashierTimes(Me.Query.DataQuery, m_DataManager.UserAuth)
-            WebServices.Close()
+            Try
+                objDtos = WebServices.GetCashierTimes(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                WebServices.Close()
+            End Try
         End If
         For Each objDto As dtoCashierTime In objDtos
             Me.NewCashierTime(False).LoadDataFromDto(objDto)
@@ -93,8 +96,11 @@ Public Class CashierTimeCollection
             objDtos = EmService.GetCashierTimeWithDetails(Id, m_DataManager.UserAuth).ToArray()
         Else
             Dim WebServices = m_DataManager.DataService
-            objDtos = WebServices.GetCashierTimeWithDetails(Id, m_DataManager.UserAuth)
-            WebServices.Close()
+            Try
+                objDtos = WebServices.GetCashierTimeWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                WebServices.Close()
+            End Try
         End If
         For Each objDto As dtoCashierTime In objDtos
             Me.NewCashierTime(False).LoadDataFromDto(objDto)
@@ -115,8 +121,11 @@ Public Class CashierTimeCollection
             UpdatedDtos = EmService.UpdateCashierTimes(objDtos.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim WebServices = m_DataManager.DataService
-            UpdatedDtos = WebServices.UpdateCashierTimes(objDtos.ToArray, m_DataManager.UserAuth)
-            WebServices.Close()
+            Try
+                UpdatedDtos = WebServices.UpdateCashierTimes(objDtos.ToArray, m_DataManager.UserAuth)
+            Finally
+                WebServices.Close()
+            End Try
         End If
         MergeDtos(UpdatedDtos)
     End Sub
