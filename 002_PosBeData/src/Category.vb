@@ -142,10 +142,15 @@ Public Class Category
 
         If Me.Category_ID.HasValue Then
             Dim oService As PosBeServiceClient = m_ParentList.DataManager.DataService()
-            ' CInt rounds a fractional Decimal to the nearest even integer (2.5 gives 2, 3.5 gives
-            ' 4). It throws OverflowException above Int32.MaxValue.
-            oService.SetItemDefaultsFromCat(CInt(Me.Category_ID.Value), m_ParentList.DataManager.UserAuth)
-            oService.Close()
+            Try
+                ' CInt rounds a fractional Decimal to the nearest even integer (2.5 gives 2, 3.5 gives
+                ' 4). It throws OverflowException above Int32.MaxValue.
+                oService.SetItemDefaultsFromCat(CInt(Me.Category_ID.Value), m_ParentList.DataManager.UserAuth)
+                oService.Close()
+            Catch
+                oService.Abort()
+                Throw
+            End Try
         End If
 
 
