@@ -65,19 +65,22 @@ Public Class CategoryCollection
     End Property
 
     ''' <summary>
-    ''' Reads m_DataManager directly rather than the DataManager property, so a collection built
-    ''' only from a Dept cannot load or update. Items are cleared first.
+    ''' Uses the DataManager property, so a collection built only from a Dept loads and updates
+    ''' through its parent. Items are cleared first.
     ''' </summary>
     Public Sub LoadDataUsingQuery()
         Me.ClearItems()
-        Dim EmService As EmitterDataService = m_DataManager.EmitterDataService
+        Dim EmService As EmitterDataService = Me.DataManager.EmitterDataService
         Dim objDtos As dtoCategory()
         If EmService IsNot Nothing Then
-            objDtos = EmService.GetCategorys(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
+            objDtos = EmService.GetCategorys(Me.Query.DataQuery, Me.DataManager.UserAuth).ToArray
         Else
-            Dim WebServices = m_DataManager.DataService
-            objDtos = WebServices.GetCategorys(Me.Query.DataQuery, m_DataManager.UserAuth)
-            WebServices.Close()
+            Dim WebServices = Me.DataManager.DataService
+            Try
+                objDtos = WebServices.GetCategorys(Me.Query.DataQuery, Me.DataManager.UserAuth)
+            Finally
+                WebServices.Close()
+            End Try
         End If
         For Each objDto As dtoCategory In objDtos
             Me.NewCategory(False).LoadDataFromDto(objDto)
@@ -89,14 +92,17 @@ Public Class CategoryCollection
     ''' </summary>
     Public Overrides Sub LoadDataWithDetails(Id As Decimal)
         Me.ClearItems()
-        Dim EmService As EmitterDataService = m_DataManager.EmitterDataService
+        Dim EmService As EmitterDataService = Me.DataManager.EmitterDataService
         Dim objDtos As dtoCategory()
         If EmService IsNot Nothing Then
-            objDtos = EmService.GetCategoryWithDetails(Id, m_DataManager.UserAuth).ToArray()
+            objDtos = EmService.GetCategoryWithDetails(Id, Me.DataManager.UserAuth).ToArray()
         Else
-            Dim WebServices = m_DataManager.DataService
-            objDtos = WebServices.GetCategoryWithDetails(Id, m_DataManager.UserAuth)
-            WebServices.Close()
+            Dim WebServices = Me.DataManager.DataService
+            Try
+                objDtos = WebServices.GetCategoryWithDetails(Id, Me.DataManager.UserAuth)
+            Finally
+                WebServices.Close()
+            End Try
         End If
         For Each objDto As dtoCategory In objDtos
             Me.NewCategory(False).LoadDataFromDto(objDto)
@@ -111,14 +117,17 @@ Public Class CategoryCollection
         Dim objDtos As New List(Of dtoCategory)
         objDtos.AddRange(From s In Me Where s.HasChanges = True Or s.IsInserted = True Select s.GetDto)
         objDtos.AddRange(From dBo In Me.DeletedItems Select dBo.GetDto)
-        Dim EmService As EmitterDataService = m_DataManager.EmitterDataService
+        Dim EmService As EmitterDataService = Me.DataManager.EmitterDataService
         Dim UpdatedDtos As dtoCategory()
         If EmService IsNot Nothing Then
-            UpdatedDtos = EmService.UpdateCategorys(objDtos.ToArray, m_DataManager.UserAuth).ToArray
+            UpdatedDtos = EmService.UpdateCategorys(objDtos.ToArray, Me.DataManager.UserAuth).ToArray
         Else
-            Dim WebServices = m_DataManager.DataService
-            UpdatedDtos = WebServices.UpdateCategorys(objDtos.ToArray, m_DataManager.UserAuth)
-            WebServices.Close()
+            Dim WebServices = Me.DataManager.DataService
+            Try
+                UpdatedDtos = WebServices.UpdateCategorys(objDtos.ToArray, Me.DataManager.UserAuth)
+            Finally
+                WebServices.Close()
+            End Try
         End If
         MergeDtos(UpdatedDtos)
     End Sub
@@ -227,17 +236,16 @@ Public Class CategoryCollection
         If Me.Count > 0 Then
             Return Me.Item(0)
         End If
-        ' The new category is active and stores the name untrimmed, although the search used the
-        ' trimmed name.
+        ' The new category is active and stores the trimmed name, as used by the search.
         Dim newO = Me.NewCategory()
         newO.Activ_YN = "Y"
-        newO.Name_TX = Name_Tx
+        newO.Name_TX = Name_Tx.Trim
         newO.Dept_ID = DeptId
         ' The merge finds newO by its GUID, so the returned object carries the values sent back by
         ' the service.
         Me.Update()
         ' Departments in BoLov are reloaded after the insert.
-        m_DataManager.BoLov.ReloadDepts(True)
+        Me.DataManager.BoLov.ReloadDepts(True)
         Return newO
     End Function
 End Class
