@@ -87,13 +87,16 @@ Public Class RegBalBatchSetupDtlCollection
         Dim dtoList() As dtoRegBalBatchSetupDtl
         ' The local service returns a sequence that is copied with ToArray. The remote client
         ' returns an array and is closed after its single call.
-        Dim es As EmitterDataService = m_DataManager.EmitterDataService
+        Dim es As EmitterDataService = Me.DataManager.EmitterDataService
         If es IsNot Nothing Then
-            dtoList = es.GetRegBalBatchSetupDtls(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
+            dtoList = es.GetRegBalBatchSetupDtls(Me.Query.DataQuery, Me.DataManager.UserAuth).ToArray
         Else
-            Dim ds As PosBeServiceClient = m_DataManager.DataService
-            dtoList = ds.GetRegBalBatchSetupDtls(Me.Query.DataQuery, m_DataManager.UserAuth)
-            ds.Close()
+            Dim ds As PosBeServiceClient = Me.DataManager.DataService
+            Try
+                dtoList = ds.GetRegBalBatchSetupDtls(Me.Query.DataQuery, Me.DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         For Each dto As dtoRegBalBatchSetupDtl In dtoList
@@ -104,16 +107,19 @@ Public Class RegBalBatchSetupDtlCollection
     Public Overrides Sub LoadDataWithDetails(ByVal Id As Decimal)
         Me.ClearItems()
         Dim dtoList() As dtoRegBalBatchSetupDtl
-        Dim es As EmitterDataService = m_DataManager.EmitterDataService
+        Dim es As EmitterDataService = DataManager.EmitterDataService
         If es IsNot Nothing Then
-            dtoList = es.GetRegBalBatchSetupDtlWithDetails(Id, m_DataManager.UserAuth).ToArray
+            dtoList = es.GetRegBalBatchSetupDtlWithDetails(Id, DataManager.UserAuth).ToArray
         Else
-            Dim ds As PosBeServiceClient = m_DataManager.DataService
+            Dim ds As PosBeServiceClient = DataManager.DataService
             ' CInt narrows the Decimal Id for the remote call, rounding a fractional Id to the
             ' nearest even integer and throwing OverflowException outside the Int32 range; the
             ' local path at 99 passes the Decimal unchanged.
-            dtoList = ds.GetRegBalBatchSetupDtlWithDetails(CInt(Id), m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtoList = ds.GetRegBalBatchSetupDtlWithDetails(CInt(Id), DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
 
@@ -134,13 +140,16 @@ Public Class RegBalBatchSetupDtlCollection
         g.AddRange(Me.DeletedItems.Select(Function(dBo) dBo.GetDto))
 
         Dim dtoList() As dtoRegBalBatchSetupDtl
-        Dim es As EmitterDataService = m_DataManager.EmitterDataService
+        Dim es As EmitterDataService = Me.DataManager.EmitterDataService
         If es IsNot Nothing Then
-            dtoList = es.UpdateRegBalBatchSetupDtls(g.ToArray, m_DataManager.UserAuth).ToArray
+            dtoList = es.UpdateRegBalBatchSetupDtls(g.ToArray, Me.DataManager.UserAuth).ToArray
         Else
-            Dim ds As PosBeServiceClient = m_DataManager.DataService
-            dtoList = ds.UpdateRegBalBatchSetupDtls(g.ToArray, m_DataManager.UserAuth)
-            ds.Close()
+            Dim ds As PosBeServiceClient = Me.DataManager.DataService
+            Try
+                dtoList = ds.UpdateRegBalBatchSetupDtls(g.ToArray, Me.DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         MergeDtos(dtoList)
@@ -275,13 +284,16 @@ Public Class RegBalBillBreakDownCollection
     Public Sub LoadDataUsingQuery()
         Me.ClearItems()
         Dim dtoList() As dtoRegBalBillBreakDown
-        Dim es As EmitterDataService = m_DataManager.EmitterDataService
+        Dim es As EmitterDataService = Me.DataManager.EmitterDataService
         If es IsNot Nothing Then
-            dtoList = es.GetRegBalBillBreakDowns(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
+            dtoList = es.GetRegBalBillBreakDowns(Me.Query.DataQuery, Me.DataManager.UserAuth).ToArray
         Else
-            Dim ds As PosBeServiceClient = m_DataManager.DataService
-            dtoList = ds.GetRegBalBillBreakDowns(Me.Query.DataQuery, m_DataManager.UserAuth)
-            ds.Close()
+            Dim ds As PosBeServiceClient = Me.DataManager.DataService
+            Try
+                dtoList = ds.GetRegBalBillBreakDowns(Me.Query.DataQuery, Me.DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         For Each dto As dtoRegBalBillBreakDown In dtoList
@@ -292,15 +304,18 @@ Public Class RegBalBillBreakDownCollection
     Public Overrides Sub LoadDataWithDetails(ByVal Id As Decimal)
         Me.ClearItems()
         Dim dtoList() As dtoRegBalBillBreakDown
-        Dim es As EmitterDataService = m_DataManager.EmitterDataService
+        Dim es As EmitterDataService = DataManager.EmitterDataService
         If es IsNot Nothing Then
-            dtoList = es.GetRegBalBillBreakDownWithDetails(Id, m_DataManager.UserAuth).ToArray
+            dtoList = es.GetRegBalBillBreakDownWithDetails(Id, DataManager.UserAuth).ToArray
         Else
-            Dim ds As PosBeServiceClient = m_DataManager.DataService
+            Dim ds As PosBeServiceClient = DataManager.DataService
             ' CInt rounds a fractional Id and throws OverflowException beyond Int32, unlike the
             ' Decimal passed on the local path.
-            dtoList = ds.GetRegBalBillBreakDownWithDetails(CInt(Id), m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtoList = ds.GetRegBalBillBreakDownWithDetails(CInt(Id), DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
 
@@ -319,13 +334,16 @@ Public Class RegBalBillBreakDownCollection
         g.AddRange(Me.DeletedItems.Select(Function(dBo) dBo.GetDto))
 
         Dim dtoList() As dtoRegBalBillBreakDown
-        Dim es As EmitterDataService = m_DataManager.EmitterDataService
+        Dim es As EmitterDataService = Me.DataManager.EmitterDataService
         If es IsNot Nothing Then
-            dtoList = es.UpdateRegBalBillBreakDowns(g.ToArray, m_DataManager.UserAuth).ToArray
+            dtoList = es.UpdateRegBalBillBreakDowns(g.ToArray, Me.DataManager.UserAuth).ToArray
         Else
-            Dim ds As PosBeServiceClient = m_DataManager.DataService
-            dtoList = ds.UpdateRegBalBillBreakDowns(g.ToArray, m_DataManager.UserAuth)
-            ds.Close()
+            Dim ds As PosBeServiceClient = Me.DataManager.DataService
+            Try
+                dtoList = ds.UpdateRegBalBillBreakDowns(g.ToArray, Me.DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         MergeDtos(dtoList)
@@ -459,13 +477,16 @@ Public Class RegBalCardPymtCollection
 
 
         Dim dtoList() As dtoRegBalCardPymt
-        Dim es As EmitterDataService = m_DataManager.EmitterDataService
+        Dim es As EmitterDataService = Me.DataManager.EmitterDataService
         If es IsNot Nothing Then
-            dtoList = es.GetRegBalCardPymts(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
+            dtoList = es.GetRegBalCardPymts(Me.Query.DataQuery, Me.DataManager.UserAuth).ToArray
         Else
-            Dim ds As PosBeServiceClient = m_DataManager.DataService
-            dtoList = ds.GetRegBalCardPymts(Me.Query.DataQuery, m_DataManager.UserAuth)
-            ds.Close()
+            Dim ds As PosBeServiceClient = Me.DataManager.DataService
+            Try
+                dtoList = ds.GetRegBalCardPymts(Me.Query.DataQuery, Me.DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         For Each dto As dtoRegBalCardPymt In dtoList
