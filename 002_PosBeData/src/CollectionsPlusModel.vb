@@ -89,8 +89,13 @@ Public Class ItemLookupCollection
             dtoList = eds.GetItemLookups(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim bes As PosBeServiceClient = m_DataManager.DataService
-            dtoList = bes.GetItemLookups(Query.DataQuery, m_DataManager.UserAuth)
-            bes.Close()
+            Try
+                dtoList = bes.GetItemLookups(Query.DataQuery, m_DataManager.UserAuth)
+                bes.Close()
+            Catch
+                bes.Abort()
+                Throw
+            End Try
         End If
 
         For Each dto As dtoItemLookup In dtoList
@@ -105,8 +110,13 @@ Public Class ItemLookupCollection
         Dim dtoList() As dtoItemLookup
         ' CInt fails on an Id that is not numeric text. This load always goes to the remote
         ' service, even when an emitter service exists.
-        dtoList = bes.GetItemLookupWithDetails(CInt(Id), m_DataManager.UserAuth)
-        bes.Close()
+        Try
+            dtoList = bes.GetItemLookupWithDetails(CInt(Id), m_DataManager.UserAuth)
+            bes.Close()
+        Catch
+            bes.Abort()
+            Throw
+        End Try
 
         For Each dto As dtoItemLookup In dtoList
             NewItemLookup(False).LoadDataFromDto(dto)
@@ -134,8 +144,13 @@ Public Class ItemLookupCollection
             updateDtos = eds.UpdateItemLookups(myDtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim bes As PosBeServiceClient = m_DataManager.DataService
-            updateDtos = bes.UpdateItemLookups(myDtoList.ToArray, m_DataManager.UserAuth)
-            bes.Close()
+            Try
+                updateDtos = bes.UpdateItemLookups(myDtoList.ToArray, m_DataManager.UserAuth)
+                bes.Close()
+            Catch
+                bes.Abort()
+                Throw
+            End Try
         End If
 
         MergeDtos(updateDtos)
@@ -295,13 +310,18 @@ Public Class ItemOptionCollection
 
         Dim dtoList() As dtoItemOption
 
-        Dim eds As EmitterDataService = m_DataManager.EmitterDataService
+        Dim eds As EmitterDataService = Me.DataManager.EmitterDataService
         If eds IsNot Nothing Then
-            dtoList = eds.GetItemOptions(Query.DataQuery, m_DataManager.UserAuth).ToArray
+            dtoList = eds.GetItemOptions(Query.DataQuery, Me.DataManager.UserAuth).ToArray
         Else
-            Dim bes As PosBeServiceClient = m_DataManager.DataService
-            dtoList = bes.GetItemOptions(Query.DataQuery, m_DataManager.UserAuth)
-            bes.Close()
+            Dim bes As PosBeServiceClient = Me.DataManager.DataService
+            Try
+                dtoList = bes.GetItemOptions(Query.DataQuery, Me.DataManager.UserAuth)
+                bes.Close()
+            Catch
+                bes.Abort()
+                Throw
+            End Try
         End If
 
         For Each dto As dtoItemOption In dtoList
@@ -314,16 +334,21 @@ Public Class ItemOptionCollection
         Call Me.Clear()
 
         Dim itemOptions() As dtoItemOption
-        Dim eds As EmitterDataService = m_DataManager.EmitterDataService
+        Dim eds As EmitterDataService = Me.DataManager.EmitterDataService
         If eds IsNot Nothing Then
-            itemOptions = eds.GetItemOptionWithDetails(Id, m_DataManager.UserAuth).ToArray
+            itemOptions = eds.GetItemOptionWithDetails(Id, Me.DataManager.UserAuth).ToArray
         Else
-            Dim bes As PosBeServiceClient = m_DataManager.DataService
+            Dim bes As PosBeServiceClient = Me.DataManager.DataService
             ' The remote call takes an Integer. Math.Truncate drops the fraction first so CInt
             ' does not round it: 12.7 becomes 12, not 13. The local service gets the Decimal
             ' unchanged.
-            itemOptions = bes.GetItemOptionWithDetails(CInt(Math.Truncate(Id)), m_DataManager.UserAuth)
-            bes.Close()
+            Try
+                itemOptions = bes.GetItemOptionWithDetails(CInt(Math.Truncate(Id)), Me.DataManager.UserAuth)
+                bes.Close()
+            Catch
+                bes.Abort()
+                Throw
+            End Try
         End If
 
         For Each dto As dtoItemOption In itemOptions
@@ -344,13 +369,18 @@ Public Class ItemOptionCollection
 
         Dim updateDtos() As dtoItemOption
 
-        Dim eds As EmitterDataService = m_DataManager.EmitterDataService
+        Dim eds As EmitterDataService = Me.DataManager.EmitterDataService
         If eds IsNot Nothing Then
-            updateDtos = eds.UpdateItemOptions(myDtoList.ToArray, m_DataManager.UserAuth).ToArray
+            updateDtos = eds.UpdateItemOptions(myDtoList.ToArray, Me.DataManager.UserAuth).ToArray
         Else
-            Dim bes As PosBeServiceClient = m_DataManager.DataService
-            updateDtos = bes.UpdateItemOptions(myDtoList.ToArray, m_DataManager.UserAuth)
-            bes.Close()
+            Dim bes As PosBeServiceClient = Me.DataManager.DataService
+            Try
+                updateDtos = bes.UpdateItemOptions(myDtoList.ToArray, Me.DataManager.UserAuth)
+                bes.Close()
+            Catch
+                bes.Abort()
+                Throw
+            End Try
         End If
 
         MergeDtos(updateDtos)
@@ -491,8 +521,13 @@ Public Class ItemVendorCollection
             dtoList = eds.GetItemVendors(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim bes As PosBeServiceClient = m_DataManager.DataService
-            dtoList = bes.GetItemVendors(Query.DataQuery, m_DataManager.UserAuth)
-            bes.Close()
+            Try
+                dtoList = bes.GetItemVendors(Query.DataQuery, m_DataManager.UserAuth)
+                bes.Close()
+            Catch
+                bes.Abort()
+                Throw
+            End Try
         End If
 
         For Each dto As dtoItemVendor In dtoList
@@ -511,8 +546,13 @@ Public Class ItemVendorCollection
         Else
             Dim bes As PosBeServiceClient = m_DataManager.DataService
             ' Same truncation as for options: an Id of 12.7 is sent to the remote service as 12.
-            itemVendors = bes.GetItemVendorWithDetails(CInt(Math.Truncate(Id)), m_DataManager.UserAuth)
-            bes.Close()
+            Try
+                itemVendors = bes.GetItemVendorWithDetails(CInt(Math.Truncate(Id)), m_DataManager.UserAuth)
+                bes.Close()
+            Catch
+                bes.Abort()
+                Throw
+            End Try
         End If
 
         For Each dto As dtoItemVendor In itemVendors
@@ -538,8 +578,13 @@ Public Class ItemVendorCollection
             updateDtos = eds.UpdateItemVendors(myDtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim bes As PosBeServiceClient = m_DataManager.DataService
-            updateDtos = bes.UpdateItemVendors(myDtoList.ToArray, m_DataManager.UserAuth)
-            bes.Close()
+            Try
+                updateDtos = bes.UpdateItemVendors(myDtoList.ToArray, m_DataManager.UserAuth)
+                bes.Close()
+            Catch
+                bes.Abort()
+                Throw
+            End Try
         End If
 
         MergeDtos(updateDtos)
