@@ -76,8 +76,11 @@ Public Class ColorCollection
             objDtos = EmService.GetColors(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim WebServices = m_DataManager.DataService
-            objDtos = WebServices.GetColors(Me.Query.DataQuery, m_DataManager.UserAuth)
-            WebServices.Close()
+            Try
+                objDtos = WebServices.GetColors(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                WebServices.Close()
+            End Try
         End If
         For Each objDto As dtoColor In objDtos
             Me.NewColor(False).LoadDataFromDto(objDto)
@@ -92,8 +95,11 @@ Public Class ColorCollection
             objDtos = EmService.GetColorWithDetails(Id, m_DataManager.UserAuth).ToArray()
         Else
             Dim WebServices = m_DataManager.DataService
-            objDtos = WebServices.GetColorWithDetails(Id, m_DataManager.UserAuth)
-            WebServices.Close()
+            Try
+                objDtos = WebServices.GetColorWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                WebServices.Close()
+            End Try
         End If
         For Each objDto As dtoColor In objDtos
             Me.NewColor(False).LoadDataFromDto(objDto)
@@ -114,8 +120,11 @@ Public Class ColorCollection
             UpdatedDtos = EmService.UpdateColors(objDtos.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim WebServices = m_DataManager.DataService
-            UpdatedDtos = WebServices.UpdateColors(objDtos.ToArray, m_DataManager.UserAuth)
-            WebServices.Close()
+            Try
+                UpdatedDtos = WebServices.UpdateColors(objDtos.ToArray, m_DataManager.UserAuth)
+            Finally
+                WebServices.Close()
+            End Try
         End If
         MergeDtos(UpdatedDtos)
     End Sub
