@@ -13,15 +13,15 @@ Partial Public Class CostChange
     Public ReadOnly Property NewMargin As Decimal
         Get
             Try
-                ' Each tier is used only when its gross profit is nonzero, so a break-even
-                ' combination falls through to the next. New price with new cost comes first, then
-                ' current price with new cost, then new price with current cost. Example: NewPrice
-                ' 10 and NewTotalCost 7 give 0.3.
-                If NewCost.HasValue AndAlso NewPrice.HasValue AndAlso (NewPrice - NewTotalCost) <> 0 Then
+                ' A zero price falls through to the next tier, as does a break-even in the later
+                ' two; a new price at the new total cost gives 0. New price with new cost comes first,
+                ' then current price with new cost, then new price with current cost. Example:
+                ' NewPrice 10 and NewTotalCost 7 give 0.3.
+                If NewCost.HasValue AndAlso NewPrice.HasValue AndAlso NewPrice <> 0 Then
                     Return ((NewPrice - NewTotalCost) / NewPrice).Value
-                ElseIf NewCost.HasValue AndAlso Amnt_NR.HasValue AndAlso (Amnt_NR - NewTotalCost) <> 0 Then
+                ElseIf NewCost.HasValue AndAlso Amnt_NR.HasValue AndAlso Amnt_NR <> 0 AndAlso (Amnt_NR - NewTotalCost) <> 0 Then
                     Return ((Amnt_NR - NewTotalCost) / Amnt_NR).Value
-                ElseIf NewPrice.HasValue AndAlso (NewPrice - TotalCost) <> 0 Then
+                ElseIf NewPrice.HasValue AndAlso NewPrice <> 0 AndAlso (NewPrice - TotalCost) <> 0 Then
                     Return ((NewPrice - TotalCost) / NewPrice).Value
                 Else
                     Return CurrentMargin
@@ -112,7 +112,7 @@ Partial Public Class CostChange
 
     Public ReadOnly Property BaseGrossProfitDollars As Decimal
         Get
-            If Case_Qty_NR.HasValue AndAlso TotalCost <> 0 AndAlso Case_Qty_NR <> 0 Then
+            If Base_Price_Nr.HasValue AndAlso Case_Qty_NR.HasValue AndAlso TotalCost <> 0 AndAlso Case_Qty_NR <> 0 Then
                 ' TotalCost is divided by the case quantity to get a unit cost. Example: base
                 ' price 2.50, TotalCost 24 and Case_Qty_NR 12 give 0.50.
                 Return (Base_Price_Nr - (TotalCost / Case_Qty_NR)).Value
@@ -208,7 +208,7 @@ Partial Public Class CostChange
 
     Public Property NewCaseCost_NR As Decimal?
         Get
-            If Order_Qty_NR.HasValue Then
+            If Order_Qty_NR.HasValue AndAlso Order_Qty_NR <> 0 Then
                 Return NewCost * Order_Qty_NR
             Else
                 Return NewCost
