@@ -78,8 +78,14 @@ Public Class CostChange2Collection
 	Public Sub LoadDataUsingQuery()
         Me.ClearItems()
 		Dim db As PosBeServiceClient = DataManager.DataService
-		Dim dtoList() As dtoCostChange2 = db.GetCostChange2s(Me.Query.DataQuery, DataManager.UserAuth)
-        db.Close()
+		Dim dtoList() As dtoCostChange2
+        Try
+            dtoList = db.GetCostChange2s(Me.Query.DataQuery, DataManager.UserAuth)
+            db.Close()
+        Catch
+            db.Abort()
+            Throw
+        End Try
 
         For Each dto As dtoCostChange2 In dtoList
             NewCostChange2(False).LoadDataFromDto(dto)
@@ -95,8 +101,14 @@ Public Class CostChange2Collection
         dtoList.AddRange((From dBo In Me.DeletedItems Select dBo.GetDto()))
 
         Dim db As PosBeServiceClient = DataManager.DataService
-        Dim dtoResults() As dtoCostChange2 = db.UpdateCostChange2s(dtoList.ToArray, DataManager.UserAuth)
-        db.Close()
+        Dim dtoResults() As dtoCostChange2
+        Try
+            dtoResults = db.UpdateCostChange2s(dtoList.ToArray, DataManager.UserAuth)
+            db.Close()
+        Catch
+            db.Abort()
+            Throw
+        End Try
 
         MergeDtos(dtoResults)
     End Sub
