@@ -308,14 +308,17 @@ Public Class CostChangeCollection
     ''' </summary>
     Public Sub LoadDataUsingQuery()
         Me.ClearItems()
-        Dim eds = m_DataManager.EmitterDataService
+        Dim eds = DataManager.EmitterDataService
         Dim foundList As dtoCostChange()
         If eds IsNot Nothing Then
-            foundList = eds.GetCostChanges(Query.DataQuery, m_DataManager.UserAuth).ToArray
+            foundList = eds.GetCostChanges(Query.DataQuery, DataManager.UserAuth).ToArray
         Else
-            Dim ds = m_DataManager.DataService
-            foundList = ds.GetCostChanges(Query.DataQuery, m_DataManager.UserAuth)
-            ds.Close()
+            Dim ds = DataManager.DataService
+            Try
+                foundList = ds.GetCostChanges(Query.DataQuery, DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
         For Each dtoCostChange In foundList
             ' False keeps the GUID from the DTO instead of making a new one.
@@ -325,14 +328,17 @@ Public Class CostChangeCollection
 
     Public Overrides Sub LoadDataWithDetails(ByVal Id As System.Decimal)
         Me.ClearItems()
-        Dim eds = m_DataManager.EmitterDataService
+        Dim eds = DataManager.EmitterDataService
         Dim foundList As dtoCostChange()
         If eds IsNot Nothing Then
-            foundList = eds.GetCostChangeWithDetails(Id, m_DataManager.UserAuth).ToArray
+            foundList = eds.GetCostChangeWithDetails(Id, DataManager.UserAuth).ToArray
         Else
-            Dim ds = m_DataManager.DataService
-            foundList = ds.GetCostChangeWithDetails(Id, m_DataManager.UserAuth)
-            ds.Close()
+            Dim ds = DataManager.DataService
+            Try
+                foundList = ds.GetCostChangeWithDetails(Id, DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         For Each dtoCostChange In foundList
@@ -359,14 +365,17 @@ Public Class CostChangeCollection
         oList.AddRange((From dBo In Me.DeletedItems Select dBo.GetDto))
 
         'Update the records
-        Dim eds = m_DataManager.EmitterDataService
+        Dim eds = DataManager.EmitterDataService
         Dim list As dtoCostChange()
         If eds IsNot Nothing Then
-            list = eds.UpdateCostChanges(oList.ToArray, m_DataManager.UserAuth).ToArray
+            list = eds.UpdateCostChanges(oList.ToArray, DataManager.UserAuth).ToArray
         Else
-            Dim ds = m_DataManager.DataService
-            list = ds.UpdateCostChanges(oList.ToArray, m_DataManager.UserAuth)
-            ds.Close()
+            Dim ds = DataManager.DataService
+            Try
+                list = ds.UpdateCostChanges(oList.ToArray, DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         'Merge any changes
