@@ -90,8 +90,13 @@ Public Class CustGroupCollection
 			objs = eds.GetCustGroups(Query.DataQuery, m_DataManager.UserAuth).ToArray
 		Else
 			Dim client As PosBeServiceClient = m_DataManager.DataService
-			objs = client.GetCustGroups(Query.DataQuery, m_DataManager.UserAuth)
-			client.Close()
+			Try
+				objs = client.GetCustGroups(Query.DataQuery, m_DataManager.UserAuth)
+				client.Close()
+			Catch
+				client.Abort()
+				Throw
+			End Try
 		End If
     For Each dto In objs
       Me.NewCustGroup(LoadDefaults:=False).LoadDataFromDto(dto)
@@ -112,8 +117,13 @@ Public Class CustGroupCollection
 			Dim client As PosBeServiceClient = m_DataManager.DataService
 			' The remote call takes an Integer, so CInt rounds the id to nearest even: 7.5 becomes
 			' 8 and 6.5 becomes 6.
-			objs = client.GetCustGroupWithDetails(CInt(Id), m_DataManager.UserAuth)
-			client.Close()
+			Try
+				objs = client.GetCustGroupWithDetails(CInt(Id), m_DataManager.UserAuth)
+				client.Close()
+			Catch
+				client.Abort()
+				Throw
+			End Try
 		End If
 		For Each dto In objs
 			Me.NewCustGroup(LoadDefaults:=False).LoadDataFromDto(dto)
@@ -137,8 +147,13 @@ Public Class CustGroupCollection
 			updDtos = eds.UpdateCustGroups(dtos.ToArray, m_DataManager.UserAuth).ToArray
 		Else
 			Dim client As PosBeServiceClient = m_DataManager.DataService
-			updDtos = client.UpdateCustGroups(dtos.ToArray, m_DataManager.UserAuth)
-			client.Close()
+			Try
+				updDtos = client.UpdateCustGroups(dtos.ToArray, m_DataManager.UserAuth)
+				client.Close()
+			Catch
+				client.Abort()
+				Throw
+			End Try
 		End If
 
     MergeDtos(updDtos)
