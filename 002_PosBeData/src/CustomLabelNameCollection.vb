@@ -80,8 +80,11 @@ Public Class CustomLabelNameCollection
             dtoList = emData.GetCustomLabelNames(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim svcClient As PosBeServiceClient = m_DataManager.DataService
-            dtoList = svcClient.GetCustomLabelNames(Query.DataQuery, m_DataManager.UserAuth)
-            svcClient.Close()
+            Try
+                dtoList = svcClient.GetCustomLabelNames(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                svcClient.Close()
+            End Try
         End If
         For Each Dto As dtoCustomLabelName In dtoList
             NewCustomLabelName(False).LoadDataFromDto(Dto)
@@ -93,8 +96,12 @@ Public Class CustomLabelNameCollection
         Dim svcClient As PosBeServiceClient = m_DataManager.DataService
         ' CInt converts the string id, so "12" becomes 12. A non-numeric string throws here, after
         ' the list has already been cleared.
-        Dim dtoList() As dtoCustomLabelName = svcClient.GetCustomLabelNameWithDetails(CInt(Id), m_DataManager.UserAuth)
-        svcClient.Close()
+        Dim dtoList() As dtoCustomLabelName
+        Try
+            dtoList = svcClient.GetCustomLabelNameWithDetails(CInt(Id), m_DataManager.UserAuth)
+        Finally
+            svcClient.Close()
+        End Try
         For Each Dto As dtoCustomLabelName In dtoList
             NewCustomLabelName(False).LoadDataFromDto(Dto)
         Next
@@ -115,8 +122,11 @@ Public Class CustomLabelNameCollection
             ret = emData.UpdateCustomLabelNames(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim svcClient As PosBeServiceClient = m_DataManager.DataService
-            ret = svcClient.UpdateCustomLabelNames(dtoList.ToArray, m_DataManager.UserAuth)
-            svcClient.Close()
+            Try
+                ret = svcClient.UpdateCustomLabelNames(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                svcClient.Close()
+            End Try
         End If
         MergeDtos(ret)
     End Sub
