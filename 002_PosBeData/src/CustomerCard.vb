@@ -92,7 +92,15 @@ End Sub
                oList.Query.SetWhere_Activ_YN_Equals("Y")
                oList.LoadDataUsingQuery()
 
-               If oList.Count > 0 Then
+               ' The card's own saved row is not a duplicate of itself.
+               Dim nOthers As Integer = 0
+               For Each oCard As CustomerCard In oList
+                   If Not (Me.Cust_Card_ID.HasValue AndAlso Me.Cust_Card_ID.Equals(oCard.Cust_Card_ID)) Then
+                       nOthers += 1
+                   End If
+               Next
+
+               If nOthers > 0 Then
                    ' Any earlier Card_TX message is removed first, so each outcome leaves one
                    ' message at most under that key.
                    m_ErrorList.Remove("Card_TX")
