@@ -88,14 +88,19 @@ Public Class CustomerCardCollection
     ''' </summary>
     Public Sub LoadDataUsingQuery()
         Me.ClearItems()
-        Dim emData As EmitterDataService = m_DataManager.EmitterDataService
+        Dim emData As EmitterDataService = DataManager.EmitterDataService
         Dim dtoList As dtoCustomerCard()
         If emData IsNot Nothing Then
-            dtoList = emData.GetCustomerCards(Query.DataQuery, m_DataManager.UserAuth).ToArray
+            dtoList = emData.GetCustomerCards(Query.DataQuery, DataManager.UserAuth).ToArray
         Else
-            Dim svcClient As PosBeServiceClient = m_DataManager.DataService
-            dtoList = svcClient.GetCustomerCards(Query.DataQuery, m_DataManager.UserAuth)
-            svcClient.Close()
+            Dim svcClient As PosBeServiceClient = DataManager.DataService
+            Try
+                dtoList = svcClient.GetCustomerCards(Query.DataQuery, DataManager.UserAuth)
+                svcClient.Close()
+            Catch
+                svcClient.Abort()
+                Throw
+            End Try
         End If
         For Each Dto As dtoCustomerCard In dtoList
             NewCustomerCard(False).LoadDataFromDto(Dto)
@@ -105,16 +110,21 @@ Public Class CustomerCardCollection
     Public Overrides Sub LoadDataWithDetails(ByVal Id As Decimal)
         'CAREFUL
         Me.ClearItems()
-        Dim emData As EmitterDataService = m_DataManager.EmitterDataService
+        Dim emData As EmitterDataService = DataManager.EmitterDataService
         Dim dtoList As dtoCustomerCard()
         If emData IsNot Nothing Then
-            dtoList = emData.GetCustomerCardWithDetails(Id, m_DataManager.UserAuth).ToArray
+            dtoList = emData.GetCustomerCardWithDetails(Id, DataManager.UserAuth).ToArray
         Else
-            Dim svcClient As PosBeServiceClient = m_DataManager.DataService
+            Dim svcClient As PosBeServiceClient = DataManager.DataService
             ' The local service gets the Decimal id unchanged, but here CInt rounds half to even
             ' (2.5 becomes 2, 3.5 becomes 4) and throws beyond the Int32 range.
-            dtoList = svcClient.GetCustomerCardWithDetails(CInt(Id), m_DataManager.UserAuth)
-            svcClient.Close()
+            Try
+                dtoList = svcClient.GetCustomerCardWithDetails(CInt(Id), DataManager.UserAuth)
+                svcClient.Close()
+            Catch
+                svcClient.Abort()
+                Throw
+            End Try
         End If
         For Each Dto As dtoCustomerCard In dtoList
             NewCustomerCard(False).LoadDataFromDto(Dto)
@@ -128,14 +138,19 @@ Public Class CustomerCardCollection
         Dim dtoList As New List(Of dtoCustomerCard)
         dtoList.AddRange((From s As CustomerCard In Me Where s.HasChanges Or s.IsInserted Select s.GetDto).ToArray)
         dtoList.AddRange((From dBo As CustomerCard In DeletedItems Select dBo.GetDto).ToArray)
-        Dim emData As EmitterDataService = m_DataManager.EmitterDataService
+        Dim emData As EmitterDataService = DataManager.EmitterDataService
         Dim ret As dtoCustomerCard()
         If emData IsNot Nothing Then
-            ret = emData.UpdateCustomerCards(dtoList.ToArray, m_DataManager.UserAuth).ToArray
+            ret = emData.UpdateCustomerCards(dtoList.ToArray, DataManager.UserAuth).ToArray
         Else
-            Dim svcClient As PosBeServiceClient = m_DataManager.DataService
-            ret = svcClient.UpdateCustomerCards(dtoList.ToArray, m_DataManager.UserAuth)
-            svcClient.Close()
+            Dim svcClient As PosBeServiceClient = DataManager.DataService
+            Try
+                ret = svcClient.UpdateCustomerCards(dtoList.ToArray, DataManager.UserAuth)
+                svcClient.Close()
+            Catch
+                svcClient.Abort()
+                Throw
+            End Try
         End If
         MergeDtos(ret)
     End Sub
@@ -182,7 +197,7 @@ Public Class CustomerCardCollection
     ''' The clone shares this DataManager. Deleted items are not carried over.
     ''' </summary>
     Public Function GetClone() As CustomerCardCollection
-        Dim clone As New CustomerCardCollection(m_DataManager)
+        Dim clone As New CustomerCardCollection(If(m_ParentV_Customer Is Nothing, m_DataManager, DataManager))
         For Each itm As CustomerCard In Me
             clone.Add(itm.GetClone)
         Next
