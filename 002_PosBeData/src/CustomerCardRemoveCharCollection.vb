@@ -110,8 +110,14 @@ Public Class CustomerCardRemoveCharCollection
 
 		' Always uses the remote client; no local service is consulted for these rules.
 		Dim svc As PosBeServiceClient = m_DataManager.DataService
-		Dim dtoItems As dtoCustomerCardRemoveChar() = svc.GetCustomerCardRemoveChars(Query.DataQuery, m_DataManager.UserAuth)
-		svc.Close()
+		Dim dtoItems As dtoCustomerCardRemoveChar() = Nothing
+		Try
+			dtoItems = svc.GetCustomerCardRemoveChars(Query.DataQuery, m_DataManager.UserAuth)
+			svc.Close()
+		Catch
+			svc.Abort()
+			Throw
+		End Try
 		For Each dto As dtoCustomerCardRemoveChar In dtoItems
 			' No defaults and no new GUID; the dto provides the values.
 			NewCustomerCardRemoveChar(False).LoadDataFromDto(dto)
@@ -126,8 +132,14 @@ Public Class CustomerCardRemoveCharCollection
 		Dim svc As PosBeServiceClient = m_DataManager.DataService
 		' CInt rounds half to even, so 6.5 becomes 6 and 7.5 becomes 8, and it throws
 		' OverflowException beyond the Int32 range.
-		Dim dtoItems As dtoCustomerCardRemoveChar() = svc.GetCustomerCardRemoveCharWithDetails(CInt(Id), m_DataManager.UserAuth)
-		svc.Close()
+		Dim dtoItems As dtoCustomerCardRemoveChar() = Nothing
+		Try
+			dtoItems = svc.GetCustomerCardRemoveCharWithDetails(CInt(Id), m_DataManager.UserAuth)
+			svc.Close()
+		Catch
+			svc.Abort()
+			Throw
+		End Try
 		For Each dto As dtoCustomerCardRemoveChar In dtoItems
 			NewCustomerCardRemoveChar(False).LoadDataFromDto(dto)
 		Next
@@ -147,8 +159,14 @@ Public Class CustomerCardRemoveCharCollection
 		dLst.AddRange(From dBo In Me.DeletedItems Select dBo.GetDto)
 
 		Dim svc As PosBeServiceClient = m_DataManager.DataService
-		Dim dtoItems As dtoCustomerCardRemoveChar() = svc.UpdateCustomerCardRemoveChars(dLst.ToArray, m_DataManager.UserAuth)
-		svc.Close()
+		Dim dtoItems As dtoCustomerCardRemoveChar() = Nothing
+		Try
+			dtoItems = svc.UpdateCustomerCardRemoveChars(dLst.ToArray, m_DataManager.UserAuth)
+			svc.Close()
+		Catch
+			svc.Abort()
+			Throw
+		End Try
 		MergeDtos(dtoItems)
 
 	End Sub
