@@ -104,16 +104,19 @@ Public Class CustomerNoteCollection
     ' Loaded rows replace the whole list rather than adding to it.
     Me.ClearItems()
 
-		Dim eds As EmitterDataService = m_DataManager.EmitterDataService
+		Dim eds As EmitterDataService = Me.DataManager.EmitterDataService
 		Dim objs() As dtoCustomerNote
 		' A local EmitterDataService is used when there is one. Otherwise a service client is
 		' opened and closed for this one call.
 		If eds IsNot Nothing Then
-			objs = eds.GetCustomerNotes(Query.DataQuery, m_DataManager.UserAuth).ToArray
+			objs = eds.GetCustomerNotes(Query.DataQuery, Me.DataManager.UserAuth).ToArray
 		Else
-			Dim client As PosBeServiceClient = m_DataManager.DataService
-			objs = client.GetCustomerNotes(Query.DataQuery, m_DataManager.UserAuth)
-			client.Close()
+			Dim client As PosBeServiceClient = Me.DataManager.DataService
+			Try
+				objs = client.GetCustomerNotes(Query.DataQuery, Me.DataManager.UserAuth)
+			Finally
+				client.Close()
+			End Try
 		End If
     For Each dto In objs
       Me.NewCustomerNote(LoadDefaults:=False).LoadDataFromDto(dto)
@@ -126,16 +129,19 @@ Public Class CustomerNoteCollection
 
 		Me.ClearItems()
 
-		Dim eds As EmitterDataService = m_DataManager.EmitterDataService
+		Dim eds As EmitterDataService = Me.DataManager.EmitterDataService
 		Dim objs() As dtoCustomerNote
 		If eds IsNot Nothing Then
-			objs = eds.GetCustomerNoteWithDetails(Id, m_DataManager.UserAuth).ToArray
+			objs = eds.GetCustomerNoteWithDetails(Id, Me.DataManager.UserAuth).ToArray
 		Else
-			Dim client As PosBeServiceClient = m_DataManager.DataService
+			Dim client As PosBeServiceClient = Me.DataManager.DataService
 			' The remote call takes an Integer, so CInt rounds the id to nearest even: 7.5 becomes
 			' 8 and 6.5 becomes 6.
-			objs = client.GetCustomerNoteWithDetails(CInt(Id), m_DataManager.UserAuth)
-			client.Close()
+			Try
+				objs = client.GetCustomerNoteWithDetails(CInt(Id), Me.DataManager.UserAuth)
+			Finally
+				client.Close()
+			End Try
 		End If
 		For Each dto In objs
 			Me.NewCustomerNote(LoadDefaults:=False).LoadDataFromDto(dto)
@@ -153,14 +159,17 @@ Public Class CustomerNoteCollection
 		dtos.AddRange(Me.Where(Function(s) s.HasChanges Or s.IsInserted).Select(Function(s) s.GetDto()))
     dtos.AddRange(Me.DeletedItems.Select(Function(dBo) dBo.GetDto()))
 
-		Dim eds As EmitterDataService = m_DataManager.EmitterDataService
+		Dim eds As EmitterDataService = Me.DataManager.EmitterDataService
 		Dim updDtos() As dtoCustomerNote
 		If eds IsNot Nothing Then
-			updDtos = eds.UpdateCustomerNotes(dtos.ToArray, m_DataManager.UserAuth).ToArray
+			updDtos = eds.UpdateCustomerNotes(dtos.ToArray, Me.DataManager.UserAuth).ToArray
 		Else
-			Dim client As PosBeServiceClient = m_DataManager.DataService
-			updDtos = client.UpdateCustomerNotes(dtos.ToArray, m_DataManager.UserAuth)
-			client.Close()
+			Dim client As PosBeServiceClient = Me.DataManager.DataService
+			Try
+				updDtos = client.UpdateCustomerNotes(dtos.ToArray, Me.DataManager.UserAuth)
+			Finally
+				client.Close()
+			End Try
 		End If
 
     MergeDtos(updDtos)
@@ -216,8 +225,8 @@ Public Class CustomerNoteCollection
 	Public Function GetClone() As CustomerNoteCollection
 
 		' Only current rows are cloned and pending deletions are not carried over. The clone keeps
-		' the given DataManager but no owning customer.
-		Dim newList = New CustomerNoteCollection(Me.m_DataManager)
+		' this list's DataManager but no owning customer.
+		Dim newList = New CustomerNoteCollection(If(m_ParentV_Customer Is Nothing, m_DataManager, Me.DataManager))
 
 		For Each obj In Me
 			newList.Add(obj.GetClone)
