@@ -34,6 +34,7 @@ Public Class DVXChangeSettings
                 ' plain string CustomerPassword takes.
                 Ptr = Runtime.InteropServices.Marshal.SecureStringToBSTR(ds.DecryptData(vmfgs.Item(0).Import_Password_TX))
                 SetDVX.CustomerPassword = Runtime.InteropServices.Marshal.PtrToStringUni(Ptr)
+                Runtime.InteropServices.Marshal.ZeroFreeBSTR(Ptr)
                 Return SetDVX
             Else
                 Return Nothing
