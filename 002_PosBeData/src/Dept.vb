@@ -93,8 +93,11 @@ Public Class Dept
 			Dim DataService As PosBeServiceClient = m_ParentList.DataManager.DataService
 			' CInt rounds a fractional ID half to even, so 2.5 becomes 2, and it throws
 			' OverflowException outside the Int32 range.
-			DataService.SetItemDefaultsFromDept(CInt(Me.Dept_ID.Value), m_ParentList.DataManager.UserAuth)
-			DataService.Close()
+			Try
+				DataService.SetItemDefaultsFromDept(CInt(Me.Dept_ID.Value), m_ParentList.DataManager.UserAuth)
+			Finally
+				DataService.Close()
+			End Try
 		End If
 
 	End Sub
