@@ -87,8 +87,11 @@ Public Class DeptCollection
 		    dtoList = emData.GetDepts(Query.DataQuery, m_DataManager.UserAuth).ToArray
 	    Else
             Dim svcClient As PosBeServiceClient = m_DataManager.DataService
-            dtoList = svcClient.GetDepts(Query.DataQuery, m_DataManager.UserAuth)
-            svcClient.Close
+            Try
+                dtoList = svcClient.GetDepts(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                svcClient.Close
+            End Try
 	    End If
         For Each Dto As posCommon.dtoDept In dtoList
             NewDept(False).LoadDataFromDto(Dto)
@@ -106,8 +109,11 @@ Public Class DeptCollection
             Dim svcClient As PosBeServiceClient = m_DataManager.DataService
             ' Unlike the local path, the id passes through CInt, so 2.5 becomes 2 and values
             ' beyond the Int32 range throw.
-            dtoList = svcClient.GetDeptWithDetails(CInt(Id), m_DataManager.UserAuth)
-            svcClient.Close
+            Try
+                dtoList = svcClient.GetDeptWithDetails(CInt(Id), m_DataManager.UserAuth)
+            Finally
+                svcClient.Close
+            End Try
         End If
         For Each Dto As posCommon.dtoDept In dtoList
             NewDept(False).LoadDataFromDto(Dto)
@@ -129,8 +135,11 @@ Public Class DeptCollection
             ret = emData.UpdateDepts(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim svcClient As PosBeServiceClient = m_DataManager.DataService
-            ret = svcClient.UpdateDepts(dtoList.ToArray, m_DataManager.UserAuth)
-            svcClient.Close
+            Try
+                ret = svcClient.UpdateDepts(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                svcClient.Close
+            End Try
         End If
         MergeDtos(ret)
     End Sub
