@@ -71,8 +71,14 @@ Public Class EmailLogCollection
     ' list empty.
     Me.ClearItems()
     Dim client As PosBeServiceClient = m_DataManager.DataService
-    Dim coll As dtoEmailLog() = client.GetEmailLogs(Me.Query.DataQuery, m_DataManager.UserAuth)
-    client.Close()
+    Dim coll As dtoEmailLog() = Nothing
+    Try
+      coll = client.GetEmailLogs(Me.Query.DataQuery, m_DataManager.UserAuth)
+      client.Close()
+    Catch
+      client.Abort()
+      Throw
+    End Try
     For Each dto As dtoEmailLog In coll
       Me.NewEmailLog(False).LoadDataFromDto(dto)
     Next
@@ -81,8 +87,14 @@ Public Class EmailLogCollection
   Public Overrides Sub LoadDataWithDetails(Id As Decimal)
     Me.ClearItems()
     Dim client As PosBeServiceClient = m_DataManager.DataService
-    Dim coll As dtoEmailLog() = client.GetEmailLogWithDetails(Id, m_DataManager.UserAuth)
-    client.Close()
+    Dim coll As dtoEmailLog() = Nothing
+    Try
+      coll = client.GetEmailLogWithDetails(Id, m_DataManager.UserAuth)
+      client.Close()
+    Catch
+      client.Abort()
+      Throw
+    End Try
     For Each dto As dtoEmailLog In coll
       Me.NewEmailLog(False).LoadDataFromDto(dto)
     Next
@@ -97,8 +109,14 @@ Public Class EmailLogCollection
     dtoList.AddRange((From s In Me Where s.HasChanges Or s.IsInserted Select s.GetDto))
     dtoList.AddRange((From dBo In Me.DeletedItems Select dBo.GetDto))
     Dim client As PosBeServiceClient = m_DataManager.DataService
-    Dim rDtoList As dtoEmailLog() = client.UpdateEmailLogs(dtoList.ToArray, m_DataManager.UserAuth)
-    client.Close()
+    Dim rDtoList As dtoEmailLog() = Nothing
+    Try
+      rDtoList = client.UpdateEmailLogs(dtoList.ToArray, m_DataManager.UserAuth)
+      client.Close()
+    Catch
+      client.Abort()
+      Throw
+    End Try
     MergeDtos(rDtoList)
   End Sub
 
