@@ -94,8 +94,11 @@ Public Class GiftCardCollection
             dtoList = ds.GetGiftCards(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim bsv As PosBeServiceClient = m_DataManager.DataService
-            dtoList = bsv.GetGiftCards(Query.DataQuery, m_DataManager.UserAuth)
-            bsv.Close()
+            Try
+                dtoList = bsv.GetGiftCards(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                bsv.Close()
+            End Try
         End If
         For Each dto As PosCommon.dtoGiftCard In dtoList
             NewGiftCard(False).LoadDataFromDto(dto)
@@ -111,8 +114,11 @@ Public Class GiftCardCollection
             dtoList = ds.GetGiftCardWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim bsv As PosBeServiceClient = m_DataManager.DataService
-            dtoList = bsv.GetGiftCardWithDetails(Id, m_DataManager.UserAuth)
-            bsv.Close()
+            Try
+                dtoList = bsv.GetGiftCardWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                bsv.Close()
+            End Try
         End If
         For Each dto As PosCommon.dtoGiftCard In dtoList
             NewGiftCard(False).LoadDataFromDto(dto)
@@ -145,8 +151,11 @@ Public Class GiftCardCollection
             dtoUpdatedList = ds.UpdateGiftCards(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim bsv As PosBeServiceClient = m_DataManager.DataService
-            dtoUpdatedList = bsv.UpdateGiftCards(dtoList.ToArray, m_DataManager.UserAuth)
-            bsv.Close()
+            Try
+                dtoUpdatedList = bsv.UpdateGiftCards(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                bsv.Close()
+            End Try
         End If
 
         ' Returned rows are matched by DtoGUID. A returned row that matches no row here is
