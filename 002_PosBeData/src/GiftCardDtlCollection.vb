@@ -100,13 +100,16 @@ Public Class GiftCardDtlCollection
         Me.ClearItems()
 
         Dim dtoList() As PosCommon.dtoGiftCardDtl
-        Dim ds As EmitterDataService = m_DataManager.EmitterDataService
+        Dim ds As EmitterDataService = Me.DataManager.EmitterDataService
         If ds IsNot Nothing Then
-            dtoList = ds.GetGiftCardDtls(Query.DataQuery, m_DataManager.UserAuth).ToArray
+            dtoList = ds.GetGiftCardDtls(Query.DataQuery, Me.DataManager.UserAuth).ToArray
         Else
-            Dim bsv As PosBeServiceClient = m_DataManager.DataService
-            dtoList = bsv.GetGiftCardDtls(Query.DataQuery, m_DataManager.UserAuth)
-            bsv.Close()
+            Dim bsv As PosBeServiceClient = Me.DataManager.DataService
+            Try
+                dtoList = bsv.GetGiftCardDtls(Query.DataQuery, Me.DataManager.UserAuth)
+            Finally
+                bsv.Close()
+            End Try
         End If
         For Each dto As PosCommon.dtoGiftCardDtl In dtoList
             NewGiftCardDtl(False).LoadDataFromDto(dto)
@@ -117,13 +120,16 @@ Public Class GiftCardDtlCollection
         Me.ClearItems()
 
         Dim dtoList() As PosCommon.dtoGiftCardDtl
-        Dim ds As EmitterDataService = m_DataManager.EmitterDataService
+        Dim ds As EmitterDataService = Me.DataManager.EmitterDataService
         If ds IsNot Nothing Then
-            dtoList = ds.GetGiftCardDtlWithDetails(Id, m_DataManager.UserAuth).ToArray
+            dtoList = ds.GetGiftCardDtlWithDetails(Id, Me.DataManager.UserAuth).ToArray
         Else
-            Dim bsv As PosBeServiceClient = m_DataManager.DataService
-            dtoList = bsv.GetGiftCardDtlWithDetails(Id, m_DataManager.UserAuth)
-            bsv.Close()
+            Dim bsv As PosBeServiceClient = Me.DataManager.DataService
+            Try
+                dtoList = bsv.GetGiftCardDtlWithDetails(Id, Me.DataManager.UserAuth)
+            Finally
+                bsv.Close()
+            End Try
         End If
         For Each dto As PosCommon.dtoGiftCardDtl In dtoList
             NewGiftCardDtl(False).LoadDataFromDto(dto)
@@ -151,13 +157,16 @@ Public Class GiftCardDtlCollection
 
 
         Dim dtoUpdatedList() As PosCommon.dtoGiftCardDtl
-        Dim ds As EmitterDataService = m_DataManager.EmitterDataService
+        Dim ds As EmitterDataService = Me.DataManager.EmitterDataService
         If ds IsNot Nothing Then
-            dtoUpdatedList = ds.UpdateGiftCardDtls(dtoList.ToArray, m_DataManager.UserAuth).ToArray
+            dtoUpdatedList = ds.UpdateGiftCardDtls(dtoList.ToArray, Me.DataManager.UserAuth).ToArray
         Else
-            Dim bsv As PosBeServiceClient = m_DataManager.DataService
-            dtoUpdatedList = bsv.UpdateGiftCardDtls(dtoList.ToArray, m_DataManager.UserAuth)
-            bsv.Close()
+            Dim bsv As PosBeServiceClient = Me.DataManager.DataService
+            Try
+                dtoUpdatedList = bsv.UpdateGiftCardDtls(dtoList.ToArray, Me.DataManager.UserAuth)
+            Finally
+                bsv.Close()
+            End Try
         End If
 
         ' Returned rows are matched by DtoGUID. A returned row that matches no row here is
@@ -215,9 +224,9 @@ Public Class GiftCardDtlCollection
 
 #Region " Clone "
     Public Function GetClone() As GiftCardDtlCollection
-        ' Items are cloned and the DataManager field is passed on. The query helper and order-by
+        ' Items are cloned and this list's DataManager is passed on. The query helper and order-by
         ' field start at their defaults.
-        Dim cloneCollection As New GiftCardDtlCollection(m_DataManager)
+        Dim cloneCollection As New GiftCardDtlCollection(If(m_ParentGiftCard Is Nothing, m_DataManager, DataManager))
         For Each item As GiftCardDtl In Me
             cloneCollection.Add(item.GetClone)
         Next
