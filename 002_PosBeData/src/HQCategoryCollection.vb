@@ -89,8 +89,12 @@ Public Class HQCategoryCollection
         ' Clearing first makes a load replace the contents rather than append to them.
         Me.ClearItems()
         Dim cli As PosBeServiceClient = m_DataManager.DataService
-        Dim dtoList() As PosCommon.dtoHQCategory = cli.GetHQCategorys(Query.DataQuery, m_DataManager.UserAuth)
-        cli.Close()
+        Dim dtoList() As PosCommon.dtoHQCategory = Nothing
+        Try
+            dtoList = cli.GetHQCategorys(Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            cli.Close()
+        End Try
         For Each dto As PosCommon.dtoHQCategory In dtoList
             NewHQCategory(False).LoadDataFromDto(dto)
         Next
@@ -99,8 +103,12 @@ Public Class HQCategoryCollection
     Public Overrides Sub LoadDataWithDetails(ByVal Id As Decimal)
         Me.ClearItems()
         Dim cli As PosBeServiceClient = m_DataManager.DataService
-        Dim dtoList() As PosCommon.dtoHQCategory = cli.GetHQCategoryWithDetails(Id, m_DataManager.UserAuth)
-        cli.Close()
+        Dim dtoList() As PosCommon.dtoHQCategory = Nothing
+        Try
+            dtoList = cli.GetHQCategoryWithDetails(Id, m_DataManager.UserAuth)
+        Finally
+            cli.Close()
+        End Try
         For Each dto As PosCommon.dtoHQCategory In dtoList
             NewHQCategory(False).LoadDataFromDto(dto)
         Next
@@ -125,8 +133,12 @@ Public Class HQCategoryCollection
                          Select dBo.GetDto()))
 
         Dim cli As PosBeServiceClient = m_DataManager.DataService
-        Dim dtoUpdatedList() As PosCommon.dtoHQCategory = cli.UpdateHQCategorys(dtoList.ToArray, m_DataManager.UserAuth)
-        cli.Close()
+        Dim dtoUpdatedList() As PosCommon.dtoHQCategory = Nothing
+        Try
+            dtoUpdatedList = cli.UpdateHQCategorys(dtoList.ToArray, m_DataManager.UserAuth)
+        Finally
+            cli.Close()
+        End Try
         ' Returned rows are matched by DtoGUID. One that matches no row here is appended as new.
         MergeDtos(dtoUpdatedList)
 
