@@ -73,11 +73,14 @@ Public Class HQDeptCollection
         Me.ClearItems()
 
         Dim dataService = m_DataManager.DataService
-        Dim sDtoArr = dataService.GetHQDepts(Query.DataQuery, m_DataManager.UserAuth)
-        dataService.Close()
-        For Each oneDto In sDtoArr
-            NewHQDept(False).LoadDataFromDto(oneDto)
-        Next
+        Try
+            Dim sDtoArr = dataService.GetHQDepts(Query.DataQuery, m_DataManager.UserAuth)
+            For Each oneDto In sDtoArr
+                NewHQDept(False).LoadDataFromDto(oneDto)
+            Next
+        Finally
+            dataService.Close()
+        End Try
 
     End Sub
     'this is proabably not used since loading is taken care of by the Parent object
@@ -85,11 +88,14 @@ Public Class HQDeptCollection
 
         Me.ClearItems()
         Dim dataService = m_DataManager.DataService
-        Dim sDtoArr = dataService.GetHQDeptWithDetails(Id, m_DataManager.UserAuth)
-        dataService.Close()
-        For Each oneDto In sDtoArr
-            NewHQDept(False).LoadDataFromDto(oneDto)
-        Next
+        Try
+            Dim sDtoArr = dataService.GetHQDeptWithDetails(Id, m_DataManager.UserAuth)
+            For Each oneDto In sDtoArr
+                NewHQDept(False).LoadDataFromDto(oneDto)
+            Next
+        Finally
+            dataService.Close()
+        End Try
 
     End Sub
 
@@ -101,10 +107,13 @@ Public Class HQDeptCollection
         dtoCollection.AddRange((From dBo In Me.DeletedItems Select dBo.GetDto))
 
         Dim dataService = m_DataManager.DataService
-        Dim sdtoArr = dataService.UpdateHQDepts(dtoCollection.ToArray, m_DataManager.UserAuth)
-        dataService.Close()
-        ' Saved records come back matched by DtoGUID, not by position.
-        MergeDtos(sdtoArr)
+        Try
+            Dim sdtoArr = dataService.UpdateHQDepts(dtoCollection.ToArray, m_DataManager.UserAuth)
+            ' Saved records come back matched by DtoGUID, not by position.
+            MergeDtos(sdtoArr)
+        Finally
+            dataService.Close()
+        End Try
     End Sub
 
     Public Sub MergeDtos(dtoList As dtoHQDept())
