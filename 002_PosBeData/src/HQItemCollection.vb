@@ -73,11 +73,14 @@ Public Class HQItemCollection
         Me.ClearItems()
 
         Dim dataService = m_DataManager.DataService
-        Dim sDtoArr = dataService.GetHQItems(Query.DataQuery, m_DataManager.UserAuth)
-        dataService.Close()
-        For Each oneDto In sDtoArr
-            NewHQItem(False).LoadDataFromDto(oneDto)
-        Next
+        Try
+            Dim sDtoArr = dataService.GetHQItems(Query.DataQuery, m_DataManager.UserAuth)
+            For Each oneDto In sDtoArr
+                NewHQItem(False).LoadDataFromDto(oneDto)
+            Next
+        Finally
+            dataService.Close()
+        End Try
 
     End Sub
     'this is proabably not used since loading is taken care of by the Parent object
@@ -85,11 +88,14 @@ Public Class HQItemCollection
 
         Me.ClearItems()
         Dim dataService = m_DataManager.DataService
-        Dim sDtoArr = dataService.GetHQItemWithDetails(Id, m_DataManager.UserAuth)
-        dataService.Close()
-        For Each oneDto In sDtoArr
-            NewHQItem(False).LoadDataFromDto(oneDto)
-        Next
+        Try
+            Dim sDtoArr = dataService.GetHQItemWithDetails(Id, m_DataManager.UserAuth)
+            For Each oneDto In sDtoArr
+                NewHQItem(False).LoadDataFromDto(oneDto)
+            Next
+        Finally
+            dataService.Close()
+        End Try
 
     End Sub
 
@@ -101,10 +107,13 @@ Public Class HQItemCollection
         dtoCollection.AddRange((From dBo In Me.DeletedItems Select dBo.GetDto))
 
         Dim dataService = m_DataManager.DataService
-        Dim sdtoArr = dataService.UpdateHQItems(dtoCollection.ToArray, m_DataManager.UserAuth)
-        dataService.Close()
-        ' Saved records come back matched by DtoGUID, not by position.
-        MergeDtos(sdtoArr)
+        Try
+            Dim sdtoArr = dataService.UpdateHQItems(dtoCollection.ToArray, m_DataManager.UserAuth)
+            ' Saved records come back matched by DtoGUID, not by position.
+            MergeDtos(sdtoArr)
+        Finally
+            dataService.Close()
+        End Try
     End Sub
 
     Public Sub MergeDtos(dtoList As dtoHQItem())
