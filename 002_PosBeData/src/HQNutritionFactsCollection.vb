@@ -56,9 +56,13 @@ Public Class HQNutritionFactsCollection
         ' The list is cleared before the call, so a failing call leaves it empty.
         Me.ClearItems()
         Dim s As PosBeServiceClient = m_DataManager.DataService
-        Dim dtos() As PosCommon.dtoHQNutritionFacts = s.GetHQNutritionFactss( _
+        Dim dtos() As PosCommon.dtoHQNutritionFacts
+        Try
+            dtos = s.GetHQNutritionFactss( _
       Me.Query.DataQuery, m_DataManager.UserAuth)
-        s.Close()
+        Finally
+            s.Close()
+        End Try
         For Each dto In dtos
             NewHQNutritionFacts(False).LoadDataFromDto(dto)
         Next
@@ -66,9 +70,13 @@ Public Class HQNutritionFactsCollection
     Public Overrides Sub LoadDataWithDetails(ByVal Id As Decimal)
         Me.ClearItems()
         Dim s As PosBeServiceClient = m_DataManager.DataService
-        Dim dtos() As PosCommon.dtoHQNutritionFacts = s.GetHQNutritionFactsWithDetails( _
+        Dim dtos() As PosCommon.dtoHQNutritionFacts
+        Try
+            dtos = s.GetHQNutritionFactsWithDetails( _
             System.Convert.ToInt32(Id), m_DataManager.UserAuth)
-        s.Close()
+        Finally
+            s.Close()
+        End Try
         For Each dto In dtos
             NewHQNutritionFacts(False).LoadDataFromDto(dto)
         Next
@@ -79,9 +87,12 @@ Public Class HQNutritionFactsCollection
         dtos.AddRange((From bo In Me Where bo.HasChanges Or bo.IsInserted Select bo.GetDto))
         dtos.AddRange((From dBo In Me.DeletedItems Select dBo.GetDto))
         Dim s As PosBeServiceClient = m_DataManager.DataService
-        Dim ldtos() As PosCommon.dtoHQNutritionFacts = _
-            s.UpdateHQNutritionFactss(dtos.ToArray, m_DataManager.UserAuth)
-        s.Close()
+        Dim ldtos() As PosCommon.dtoHQNutritionFacts
+        Try
+            ldtos = s.UpdateHQNutritionFactss(dtos.ToArray, m_DataManager.UserAuth)
+        Finally
+            s.Close()
+        End Try
         MergeDtos(ldtos)
     End Sub
     Public Sub MergeDtos(ByVal dtoList As PosCommon.dtoHQNutritionFacts())
