@@ -56,9 +56,13 @@ Public Class HQPriceCollection
         ' Clearing comes first, so if the service call throws the list stays empty.
         Me.ClearItems()
         Dim s As PosBeServiceClient = m_DataManager.DataService
-        Dim dtos() As PosCommon.dtoHQPrice = s.GetHQPrices( _
+        Dim dtos() As PosCommon.dtoHQPrice
+        Try
+            dtos = s.GetHQPrices( _
       Me.Query.DataQuery, m_DataManager.UserAuth)
-        s.Close()
+        Finally
+            s.Close()
+        End Try
         For Each dto In dtos
             NewHQPrice(False).LoadDataFromDto(dto)
         Next
@@ -66,9 +70,13 @@ Public Class HQPriceCollection
     Public Overrides Sub LoadDataWithDetails(ByVal Id As Decimal)
         Me.ClearItems()
         Dim s As PosBeServiceClient = m_DataManager.DataService
-        Dim dtos() As PosCommon.dtoHQPrice = s.GetHQPriceWithDetails( _
-            System.Convert.ToInt32(Id), m_DataManager.UserAuth)
-        s.Close()
+        Dim dtos() As PosCommon.dtoHQPrice
+        Try
+            dtos = s.GetHQPriceWithDetails( _
+                System.Convert.ToInt32(Id), m_DataManager.UserAuth)
+        Finally
+            s.Close()
+        End Try
         For Each dto In dtos
             NewHQPrice(False).LoadDataFromDto(dto)
         Next
@@ -79,9 +87,12 @@ Public Class HQPriceCollection
         dtos.AddRange((From bo In Me Where bo.HasChanges Or bo.IsInserted Select bo.GetDto))
         dtos.AddRange((From dBo In Me.DeletedItems Select dBo.GetDto))
         Dim s As PosBeServiceClient = m_DataManager.DataService
-        Dim ldtos() As PosCommon.dtoHQPrice = _
-            s.UpdateHQPrices(dtos.ToArray, m_DataManager.UserAuth)
-        s.Close()
+        Dim ldtos() As PosCommon.dtoHQPrice
+        Try
+            ldtos = s.UpdateHQPrices(dtos.ToArray, m_DataManager.UserAuth)
+        Finally
+            s.Close()
+        End Try
         MergeDtos(ldtos)
     End Sub
     Public Sub MergeDtos(ByVal dtoList As PosCommon.dtoHQPrice())
