@@ -57,9 +57,13 @@ Public Class HQRefNutritionFactsCollection
         ' Items are cleared before the service call, so a failing call leaves the list empty.
         Me.ClearItems()
         Dim s As PosBeServiceClient = m_DataManager.DataService
-        Dim dtos() As PosCommon.dtoHQRefNutritionFacts = s.GetHQRefNutritionFactss( _
+        Dim dtos() As PosCommon.dtoHQRefNutritionFacts = Nothing
+        Try
+            dtos = s.GetHQRefNutritionFactss( _
       Me.Query.DataQuery, m_DataManager.UserAuth)
-        s.Close()
+        Finally
+            s.Close()
+        End Try
         For Each dto In dtos
             NewHQRefNutritionFacts(False).LoadDataFromDto(dto)
         Next
@@ -67,9 +71,13 @@ Public Class HQRefNutritionFactsCollection
     Public Overrides Sub LoadDataWithDetails(ByVal Id As Decimal)
         Me.ClearItems()
         Dim s As PosBeServiceClient = m_DataManager.DataService
-        Dim dtos() As PosCommon.dtoHQRefNutritionFacts = s.GetHQRefNutritionFactsWithDetails( _
+        Dim dtos() As PosCommon.dtoHQRefNutritionFacts = Nothing
+        Try
+            dtos = s.GetHQRefNutritionFactsWithDetails( _
             System.Convert.ToInt32(Id), m_DataManager.UserAuth)
-        s.Close()
+        Finally
+            s.Close()
+        End Try
         For Each dto In dtos
             NewHQRefNutritionFacts(False).LoadDataFromDto(dto)
         Next
@@ -81,9 +89,12 @@ Public Class HQRefNutritionFactsCollection
         dtos.AddRange((From bo In Me Where bo.HasChanges Or bo.IsInserted Select bo.GetDto))
         dtos.AddRange((From dBo In Me.DeletedItems Select dBo.GetDto))
         Dim s As PosBeServiceClient = m_DataManager.DataService
-        Dim ldtos() As PosCommon.dtoHQRefNutritionFacts = _
-            s.UpdateHQRefNutritionFactss(dtos.ToArray, m_DataManager.UserAuth)
-        s.Close()
+        Dim ldtos() As PosCommon.dtoHQRefNutritionFacts = Nothing
+        Try
+            ldtos = s.UpdateHQRefNutritionFactss(dtos.ToArray, m_DataManager.UserAuth)
+        Finally
+            s.Close()
+        End Try
         MergeDtos(ldtos)
     End Sub
     ''' <summary>
