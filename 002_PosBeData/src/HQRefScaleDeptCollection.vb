@@ -78,8 +78,12 @@ Public Class HQRefScaleDeptCollection
         Me.ClearItems()
         'Get the Array of Dto objects from the database
         Dim _ds As PosBeServiceClient = m_DataManager.DataService
-        Dim _resultList() As dtoHQRefScaleDept = _ds.GetHQRefScaleDepts(Me.Query.DataQuery, m_DataManager.UserAuth)
-        _ds.Close()
+        Dim _resultList() As dtoHQRefScaleDept = Nothing
+        Try
+            _resultList = _ds.GetHQRefScaleDepts(Me.Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            _ds.Close()
+        End Try
         For Each av As dtoHQRefScaleDept In _resultList
             Dim newobj As HQRefScaleDept = Me.NewHQRefScaleDept(False)
             newobj.LoadDataFromDto(av)
@@ -92,8 +96,12 @@ Public Class HQRefScaleDeptCollection
         Me.ClearItems()
         'Get the Array of Dto objects from the database
         Dim _ds As PosBeServiceClient = m_DataManager.DataService
-        Dim _resultList() As dtoHQRefScaleDept = _ds.GetHQRefScaleDeptWithDetails(Id, m_DataManager.UserAuth)
-        _ds.Close()
+        Dim _resultList() As dtoHQRefScaleDept = Nothing
+        Try
+            _resultList = _ds.GetHQRefScaleDeptWithDetails(Id, m_DataManager.UserAuth)
+        Finally
+            _ds.Close()
+        End Try
         For Each av As dtoHQRefScaleDept In _resultList
             Dim newobj As HQRefScaleDept = Me.NewHQRefScaleDept(False)
             newobj.LoadDataFromDto(av)
@@ -113,8 +121,12 @@ Public Class HQRefScaleDeptCollection
         _dtoList.AddRange((From dBo As HQRefScaleDept In Me.DeletedItems Select dBo.GetDto))
 
         Dim _ds As PosBeServiceClient = m_DataManager.DataService
-        Dim _resultList() As dtoHQRefScaleDept = _ds.UpdateHQRefScaleDepts(_dtoList.ToArray, m_DataManager.UserAuth)
-        _ds.Close()
+        Dim _resultList() As dtoHQRefScaleDept = Nothing
+        Try
+            _resultList = _ds.UpdateHQRefScaleDepts(_dtoList.ToArray, m_DataManager.UserAuth)
+        Finally
+            _ds.Close()
+        End Try
 
         ' A deleted row leaves DeletedItems only when the service returns it flagged IsDeleted.
         ' Any others are sent again on the next Update.
