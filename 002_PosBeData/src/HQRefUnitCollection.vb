@@ -78,8 +78,12 @@ Public Class HQRefUnitCollection
         Me.ClearItems()
         'Get the Array of Dto objects from the database
         Dim _ds As PosBeServiceClient = m_DataManager.DataService
-        Dim _resultList() As dtoHQRefUnit = _ds.GetHQRefUnits(Me.Query.DataQuery, m_DataManager.UserAuth)
-        _ds.Close()
+        Dim _resultList() As dtoHQRefUnit = Nothing
+        Try
+            _resultList = _ds.GetHQRefUnits(Me.Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            _ds.Close()
+        End Try
         For Each av As dtoHQRefUnit In _resultList
             Dim newobj As HQRefUnit = Me.NewHQRefUnit(False)
             newobj.LoadDataFromDto(av)
@@ -92,8 +96,12 @@ Public Class HQRefUnitCollection
         Me.ClearItems()
         'Get the Array of Dto objects from the database
         Dim _ds As PosBeServiceClient = m_DataManager.DataService
-        Dim _resultList() As dtoHQRefUnit = _ds.GetHQRefUnitWithDetails(Id, m_DataManager.UserAuth)
-        _ds.Close()
+        Dim _resultList() As dtoHQRefUnit = Nothing
+        Try
+            _resultList = _ds.GetHQRefUnitWithDetails(Id, m_DataManager.UserAuth)
+        Finally
+            _ds.Close()
+        End Try
         For Each av As dtoHQRefUnit In _resultList
             Dim newobj As HQRefUnit = Me.NewHQRefUnit(False)
             newobj.LoadDataFromDto(av)
@@ -113,8 +121,12 @@ Public Class HQRefUnitCollection
         _dtoList.AddRange((From dBo As HQRefUnit In Me.DeletedItems Select dBo.GetDto))
 
         Dim _ds As PosBeServiceClient = m_DataManager.DataService
-        Dim _resultList() As dtoHQRefUnit = _ds.UpdateHQRefUnits(_dtoList.ToArray, m_DataManager.UserAuth)
-        _ds.Close()
+        Dim _resultList() As dtoHQRefUnit = Nothing
+        Try
+            _resultList = _ds.UpdateHQRefUnits(_dtoList.ToArray, m_DataManager.UserAuth)
+        Finally
+            _ds.Close()
+        End Try
 
         ' Deleted rows stay in DeletedItems until returned flagged IsDeleted. Unconfirmed ones are
         ' resent on the next Update.
