@@ -79,8 +79,12 @@ Public Class HQSubCategoryCollection
         Me.ClearItems()
         'Get the Array of Dto objects from the database
         Dim _ds As PosBeServiceClient = m_DataManager.DataService
-        Dim _resultList() As dtoHQSubCategory = _ds.GetHQSubCategorys(Me.Query.DataQuery, m_DataManager.UserAuth)
-        _ds.Close()
+        Dim _resultList() As dtoHQSubCategory = Nothing
+        Try
+            _resultList = _ds.GetHQSubCategorys(Me.Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            _ds.Close()
+        End Try
         For Each av As dtoHQSubCategory In _resultList
             Dim newobj As HQSubCategory = Me.NewHQSubCategory(False)
             newobj.LoadDataFromDto(av)
@@ -93,8 +97,12 @@ Public Class HQSubCategoryCollection
         Me.ClearItems()
         'Get the Array of Dto objects from the database
         Dim _ds As PosBeServiceClient = m_DataManager.DataService
-        Dim _resultList() As dtoHQSubCategory = _ds.GetHQSubCategoryWithDetails(Id, m_DataManager.UserAuth)
-        _ds.Close()
+        Dim _resultList() As dtoHQSubCategory = Nothing
+        Try
+            _resultList = _ds.GetHQSubCategoryWithDetails(Id, m_DataManager.UserAuth)
+        Finally
+            _ds.Close()
+        End Try
         For Each av As dtoHQSubCategory In _resultList
             Dim newobj As HQSubCategory = Me.NewHQSubCategory(False)
             newobj.LoadDataFromDto(av)
@@ -114,8 +122,12 @@ Public Class HQSubCategoryCollection
         _dtoList.AddRange((From dBo As HQSubCategory In Me.DeletedItems Select dBo.GetDto))
 
         Dim _ds As PosBeServiceClient = m_DataManager.DataService
-        Dim _resultList() As dtoHQSubCategory = _ds.UpdateHQSubCategorys(_dtoList.ToArray, m_DataManager.UserAuth)
-        _ds.Close()
+        Dim _resultList() As dtoHQSubCategory = Nothing
+        Try
+            _resultList = _ds.UpdateHQSubCategorys(_dtoList.ToArray, m_DataManager.UserAuth)
+        Finally
+            _ds.Close()
+        End Try
 
         ' Deleted rows leave DeletedItems only when the service returns them flagged IsDeleted.
         ' The rest are sent again on the next Update.
