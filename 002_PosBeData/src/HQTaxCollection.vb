@@ -64,8 +64,14 @@ Public Class HQTaxCollection
         Me.ClearItems()
 
         Dim proxy As PosBeServiceClient = m_DataManager.DataService
-        Dim dtoList() As PosCommon.dtoHQTax = proxy.GetHQTaxs(Me.Query.DataQuery, m_DataManager.UserAuth)
-        proxy.Close()
+        Dim dtoList() As PosCommon.dtoHQTax = Nothing
+        Try
+            dtoList = proxy.GetHQTaxs(Me.Query.DataQuery, m_DataManager.UserAuth)
+            proxy.Close()
+        Catch
+            proxy.Abort()
+            Throw
+        End Try
         For Each dto In dtoList
             NewHQTax(False).LoadDataFromDto(dto)
         Next
@@ -73,8 +79,14 @@ Public Class HQTaxCollection
     Public Overrides Sub LoadDataWithDetails(ByVal Id As Decimal)
         Me.ClearItems()
         Dim proxy As PosBeServiceClient = m_DataManager.DataService
-        Dim dtoList() As PosCommon.dtoHQTax = proxy.GetHQTaxWithDetails(Id, m_DataManager.UserAuth)
-        proxy.Close()
+        Dim dtoList() As PosCommon.dtoHQTax = Nothing
+        Try
+            dtoList = proxy.GetHQTaxWithDetails(Id, m_DataManager.UserAuth)
+            proxy.Close()
+        Catch
+            proxy.Abort()
+            Throw
+        End Try
         For Each dto In dtoList
             NewHQTax(False).LoadDataFromDto(dto)
         Next
@@ -87,8 +99,14 @@ Public Class HQTaxCollection
 
         Dim proxy As PosBeServiceClient = m_DataManager.DataService
 
-        Dim dtoList() As PosCommon.dtoHQTax = proxy.UpdateHQTaxs(updateDtos.ToArray, m_DataManager.UserAuth)
-        proxy.Close()
+        Dim dtoList() As PosCommon.dtoHQTax = Nothing
+        Try
+            dtoList = proxy.UpdateHQTaxs(updateDtos.ToArray, m_DataManager.UserAuth)
+            proxy.Close()
+        Catch
+            proxy.Abort()
+            Throw
+        End Try
         ' The reply is matched back to rows by DtoGUID, so a row must keep the GUID it was sent
         ' with or it comes back as a second copy.
         MergeDtos(dtoList)
