@@ -64,8 +64,14 @@ Public Class HQUPCCollection
         Me.ClearItems()
 
         Dim proxy As PosBeServiceClient = m_DataManager.DataService
-        Dim dtoList() As PosCommon.dtoHQUPC = proxy.GetHQUPCs(Me.Query.DataQuery, m_DataManager.UserAuth)
-        proxy.Close()
+        Dim dtoList() As PosCommon.dtoHQUPC
+        Try
+            dtoList = proxy.GetHQUPCs(Me.Query.DataQuery, m_DataManager.UserAuth)
+            proxy.Close()
+        Catch
+            proxy.Abort()
+            Throw
+        End Try
         ' Rows loaded from the service take the service's GUID and get no defaults.
         For Each dto In dtoList
             NewHQUPC(False).LoadDataFromDto(dto)
@@ -74,8 +80,14 @@ Public Class HQUPCCollection
     Public Overrides Sub LoadDataWithDetails(ByVal Id As Decimal)
         Me.ClearItems()
         Dim proxy As PosBeServiceClient = m_DataManager.DataService
-        Dim dtoList() As PosCommon.dtoHQUPC = proxy.GetHQUPCWithDetails(Id, m_DataManager.UserAuth)
-        proxy.Close()
+        Dim dtoList() As PosCommon.dtoHQUPC
+        Try
+            dtoList = proxy.GetHQUPCWithDetails(Id, m_DataManager.UserAuth)
+            proxy.Close()
+        Catch
+            proxy.Abort()
+            Throw
+        End Try
         For Each dto In dtoList
             NewHQUPC(False).LoadDataFromDto(dto)
         Next
@@ -90,8 +102,14 @@ Public Class HQUPCCollection
 
         Dim proxy As PosBeServiceClient = m_DataManager.DataService
 
-        Dim dtoList() As PosCommon.dtoHQUPC = proxy.UpdateHQUPCs(updateDtos.ToArray, m_DataManager.UserAuth)
-        proxy.Close()
+        Dim dtoList() As PosCommon.dtoHQUPC
+        Try
+            dtoList = proxy.UpdateHQUPCs(updateDtos.ToArray, m_DataManager.UserAuth)
+            proxy.Close()
+        Catch
+            proxy.Abort()
+            Throw
+        End Try
         MergeDtos(dtoList)
     End Sub
 
