@@ -60,8 +60,14 @@ Public Class HQVendorCollection
         Me.ClearItems()
 
         Dim proxy As PosBeServiceClient = m_DataManager.DataService
-        Dim dtoList() As PosCommon.dtoHQVendor = proxy.GetHQVendors(Me.Query.DataQuery, m_DataManager.UserAuth)
-        proxy.Close()
+        Dim dtoList() As PosCommon.dtoHQVendor = Nothing
+        Try
+            dtoList = proxy.GetHQVendors(Me.Query.DataQuery, m_DataManager.UserAuth)
+            proxy.Close()
+        Catch
+            proxy.Abort()
+            Throw
+        End Try
         For Each dto In dtoList
             NewHQVendor(False).LoadDataFromDto(dto)
         Next
@@ -69,8 +75,14 @@ Public Class HQVendorCollection
     Public Overrides Sub LoadDataWithDetails(ByVal Id As Decimal)
         Me.ClearItems()
         Dim proxy As PosBeServiceClient = m_DataManager.DataService
-        Dim dtoList() As PosCommon.dtoHQVendor = proxy.GetHQVendorWithDetails(Id, m_DataManager.UserAuth)
-        proxy.Close()
+        Dim dtoList() As PosCommon.dtoHQVendor = Nothing
+        Try
+            dtoList = proxy.GetHQVendorWithDetails(Id, m_DataManager.UserAuth)
+            proxy.Close()
+        Catch
+            proxy.Abort()
+            Throw
+        End Try
         For Each dto In dtoList
             NewHQVendor(False).LoadDataFromDto(dto)
         Next
@@ -84,8 +96,14 @@ Public Class HQVendorCollection
 
         Dim proxy As PosBeServiceClient = m_DataManager.DataService
 
-        Dim dtoList() As PosCommon.dtoHQVendor = proxy.UpdateHQVendors(updateDtos.ToArray, m_DataManager.UserAuth)
-        proxy.Close()
+        Dim dtoList() As PosCommon.dtoHQVendor = Nothing
+        Try
+            dtoList = proxy.UpdateHQVendors(updateDtos.ToArray, m_DataManager.UserAuth)
+            proxy.Close()
+        Catch
+            proxy.Abort()
+            Throw
+        End Try
         ' A row the service returns that the list never sent is appended, so the reply can add
         ' rows as well as update them.
         MergeDtos(dtoList)
