@@ -64,12 +64,15 @@ Public Class HQVendorPartNoCollection
 
         ' Only the DataService path exists here. The proxy is closed after each single call.
         Dim mds = m_DataManager.DataService
-        Dim rc = mds.GetHQVendorPartNos(Me.Query.DataQuery, m_DataManager.UserAuth)
-        mds.Close()
+        Try
+            Dim rc = mds.GetHQVendorPartNos(Me.Query.DataQuery, m_DataManager.UserAuth)
 
-        For Each dto In rc
-            NewHQVendorPartNo(False).LoadDataFromDto(dto)
-        Next
+            For Each dto In rc
+                NewHQVendorPartNo(False).LoadDataFromDto(dto)
+            Next
+        Finally
+            mds.Close()
+        End Try
     End Sub
 
     ''' <summary>
@@ -79,12 +82,15 @@ Public Class HQVendorPartNoCollection
         Me.ClearItems()
 
         Dim mds = m_DataManager.DataService
-        Dim rc = mds.GetHQVendorPartNoWithDetails(Id, m_DataManager.UserAuth)
-        mds.Close()
+        Try
+            Dim rc = mds.GetHQVendorPartNoWithDetails(Id, m_DataManager.UserAuth)
 
-        For Each dto In rc
-            NewHQVendorPartNo(False).LoadDataFromDto(dto)
-        Next
+            For Each dto In rc
+                NewHQVendorPartNo(False).LoadDataFromDto(dto)
+            Next
+        Finally
+            mds.Close()
+        End Try
     End Sub
 
     Public Overrides Sub Update()
@@ -97,11 +103,14 @@ Public Class HQVendorPartNoCollection
 
         Dim mds = m_DataManager.DataService
 
-        Dim rList = mds.UpdateHQVendorPartNos(changes.ToArray(), m_DataManager.UserAuth)
-        mds.Close()
+        Try
+            Dim rList = mds.UpdateHQVendorPartNos(changes.ToArray(), m_DataManager.UserAuth)
 
-        ' The reply is matched back by DtoGUID. Rows the server did not return stay as they are.
-        MergeDtos(rList)
+            ' The reply is matched back by DtoGUID. Rows the server did not return stay as they are.
+            MergeDtos(rList)
+        Finally
+            mds.Close()
+        End Try
 
 
     End Sub
