@@ -71,8 +71,11 @@ Public Class ImportCollection
             rc = eds.GetImports(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray()
         Else
             Dim mds = m_DataManager.DataService
-            rc = mds.GetImports(Me.Query.DataQuery, m_DataManager.UserAuth)
-            mds.Close()
+            Try
+                rc = mds.GetImports(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                mds.Close()
+            End Try
         End If
 
         For Each dto In rc
@@ -95,8 +98,11 @@ Public Class ImportCollection
             rc = eds.GetImportWithDetails(Id, m_DataManager.UserAuth).ToArray()
         Else
             Dim mds = m_DataManager.DataService
-            rc = mds.GetImportWithDetails(Id, m_DataManager.UserAuth)
-            mds.Close()
+            Try
+                rc = mds.GetImportWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                mds.Close()
+            End Try
         End If
 
         For Each dto In rc
@@ -120,8 +126,11 @@ Public Class ImportCollection
             rList = eds.UpdateImports(changes.ToArray(), m_DataManager.UserAuth).ToArray()
         Else
             Dim mds = m_DataManager.DataService
-            rList = mds.UpdateImports(changes.ToArray(), m_DataManager.UserAuth)
-            mds.Close()
+            Try
+                rList = mds.UpdateImports(changes.ToArray(), m_DataManager.UserAuth)
+            Finally
+                mds.Close()
+            End Try
 
         End If
 
