@@ -135,8 +135,15 @@ Public Class InventoryAdjustDtl
                     Dim service As PosBeServiceClient = Me.ParentList.DataManager.DataService
                     ' Cost is assigned through the property, not the field, so listeners see a
                     ' Cost_NR change just as they would for a user edit.
-                    Cost_NR = service.GetLastCostOrCatCost(Item_ID, Me.ParentList.DataManager.UserAuth)
-                    service.Close()
+                    Try
+                        Cost_NR = service.GetLastCostOrCatCost(Item_ID, Me.ParentList.DataManager.UserAuth)
+                    Finally
+                        If service.State = System.ServiceModel.CommunicationState.Faulted Then
+                            service.Abort()
+                        Else
+                            service.Close()
+                        End If
+                    End Try
                 End If
             End If
         End If
