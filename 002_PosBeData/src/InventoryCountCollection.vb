@@ -90,8 +90,11 @@ Public Class InventoryCountCollection
             dtoList = ds.GetInventoryCounts(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = m_DataManager.DataService
-            dtoList = svc.GetInventoryCounts(Query.DataQuery, m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                dtoList = svc.GetInventoryCounts(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
         For Each dto As dtoInventoryCount In dtoList
@@ -107,8 +110,11 @@ Public Class InventoryCountCollection
             dtoList = ds.GetInventoryCountWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = m_DataManager.DataService
-            dtoList = svc.GetInventoryCountWithDetails(Id, m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                dtoList = svc.GetInventoryCountWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
         For Each dto As dtoInventoryCount In dtoList
@@ -136,8 +142,11 @@ Public Class InventoryCountCollection
             cachedList = ds.UpdateInventoryCounts(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = m_DataManager.DataService
-            cachedList = svc.UpdateInventoryCounts(dtoList.ToArray, m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                cachedList = svc.UpdateInventoryCounts(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
         MergeDtos(cachedList)
@@ -192,8 +201,11 @@ Public Class InventoryCountCollection
 
         Dim svc As PosBeServiceClient = m_DataManager.DataService
         Dim cacheList() As dtoInventoryCount
-        cacheList = svc.UpdateInventoryCountsForce(dtoList.ToArray, m_DataManager.UserAuth)
-        svc.Close()
+        Try
+            cacheList = svc.UpdateInventoryCountsForce(dtoList.ToArray, m_DataManager.UserAuth)
+        Finally
+            svc.Close()
+        End Try
 
         MergeDtos(cacheList)
     End Sub
