@@ -24,8 +24,7 @@ Public Class InventoryCountDtlCollection
     End Sub
 
     ''' <summary>
-    ''' Leaves m_DataManager unset. The load and update methods read that field directly, so they
-    ''' need the DataManager constructor.
+    ''' Leaves m_DataManager unset, so the DataManager property takes it from the parent's list.
     ''' </summary>
     Sub New(ByVal parentO As InventoryCount)
         m_ParentInventoryCount = parentO
@@ -103,14 +102,17 @@ Public Class InventoryCountDtlCollection
     Public Sub LoadDataUsingQuery()
         ' Clears first, so a query replaces the lines rather than appending to them.
         ClearItems()
-        Dim ds As EmitterDataService = m_DataManager.EmitterDataService
+        Dim ds As EmitterDataService = DataManager.EmitterDataService
         Dim dtoList() As dtoInventoryCountDtl
         If ds IsNot Nothing Then
-            dtoList = ds.GetInventoryCountDtls(Query.DataQuery, m_DataManager.UserAuth).ToArray
+            dtoList = ds.GetInventoryCountDtls(Query.DataQuery, DataManager.UserAuth).ToArray
         Else
-            Dim svc As PosBeServiceClient = m_DataManager.DataService
-            dtoList = svc.GetInventoryCountDtls(Query.DataQuery, m_DataManager.UserAuth)
-            svc.Close()
+            Dim svc As PosBeServiceClient = DataManager.DataService
+            Try
+                dtoList = svc.GetInventoryCountDtls(Query.DataQuery, DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
         For Each dto As dtoInventoryCountDtl In dtoList
@@ -120,14 +122,17 @@ Public Class InventoryCountDtlCollection
 
     Public Overrides Sub LoadDataWithDetails(ByVal Id As Decimal)
         ClearItems()
-        Dim ds As EmitterDataService = m_DataManager.EmitterDataService
+        Dim ds As EmitterDataService = DataManager.EmitterDataService
         Dim dtoList() As dtoInventoryCountDtl
         If ds IsNot Nothing Then
-            dtoList = ds.GetInventoryCountDtlWithDetails(Id, m_DataManager.UserAuth).ToArray
+            dtoList = ds.GetInventoryCountDtlWithDetails(Id, DataManager.UserAuth).ToArray
         Else
-            Dim svc As PosBeServiceClient = m_DataManager.DataService
-            dtoList = svc.GetInventoryCountDtlWithDetails(Id, m_DataManager.UserAuth)
-            svc.Close()
+            Dim svc As PosBeServiceClient = DataManager.DataService
+            Try
+                dtoList = svc.GetInventoryCountDtlWithDetails(Id, DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
         For Each dto As dtoInventoryCountDtl In dtoList
@@ -149,14 +154,17 @@ Public Class InventoryCountDtlCollection
 
         dtoList.AddRange(From dBo In DeletedItems Select dBo.GetDto)
 
-        Dim ds As EmitterDataService = m_DataManager.EmitterDataService
+        Dim ds As EmitterDataService = DataManager.EmitterDataService
         Dim cachedList() As dtoInventoryCountDtl
         If ds IsNot Nothing Then
-            cachedList = ds.UpdateInventoryCountDtls(dtoList.ToArray, m_DataManager.UserAuth).ToArray
+            cachedList = ds.UpdateInventoryCountDtls(dtoList.ToArray, DataManager.UserAuth).ToArray
         Else
-            Dim svc As PosBeServiceClient = m_DataManager.DataService
-            cachedList = svc.UpdateInventoryCountDtls(dtoList.ToArray, m_DataManager.UserAuth)
-            svc.Close()
+            Dim svc As PosBeServiceClient = DataManager.DataService
+            Try
+                cachedList = svc.UpdateInventoryCountDtls(dtoList.ToArray, DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
         MergeDtos(cachedList)
