@@ -84,8 +84,11 @@ Public Class InventoryInCollection
         Else
 
             Dim c As PosBeServiceClient = m_DataManager.DataService
-            dList = c.GetInventoryIns(Query.DataQuery, m_DataManager.UserAuth)
-            c.Close()
+            Try
+                dList = c.GetInventoryIns(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                c.Close()
+            End Try
         End If
 
 
@@ -107,8 +110,11 @@ Public Class InventoryInCollection
         Else
 
             Dim c As PosBeServiceClient = m_DataManager.DataService
-            dList = c.GetInventoryInWithDetails(Id, m_DataManager.UserAuth)
-            c.Close()
+            Try
+                dList = c.GetInventoryInWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                c.Close()
+            End Try
         End If
 
         For Each dtoInventoryIn As dtoInventoryIn In dList
@@ -129,8 +135,11 @@ Public Class InventoryInCollection
             retList = ds.UpdateInventoryIns(Updates.ToArray(), m_DataManager.UserAuth).ToArray()
         Else
             Dim ServiceClient As PosBeServiceClient = m_DataManager.DataService
-            retList = ServiceClient.UpdateInventoryIns(Updates.ToArray(), m_DataManager.UserAuth)
-            ServiceClient.Close()
+            Try
+                retList = ServiceClient.UpdateInventoryIns(Updates.ToArray(), m_DataManager.UserAuth)
+            Finally
+                ServiceClient.Close()
+            End Try
         End If
         MergeDtos(retList)
     End Sub
