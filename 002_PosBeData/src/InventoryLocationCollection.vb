@@ -84,8 +84,13 @@ Public Class InventoryLocationCollection
         Else        
         
             Dim c As PosBeServiceClient = m_DataManager.DataService
-            dList = c.GetInventoryLocations(Query.DataQuery, m_DataManager.UserAuth)        
-            c.Close()
+            Try
+                dList = c.GetInventoryLocations(Query.DataQuery, m_DataManager.UserAuth)
+                c.Close()
+            Catch
+                c.Abort()
+                Throw
+            End Try
         End If
     
             
@@ -107,8 +112,13 @@ Public Class InventoryLocationCollection
         Else
 
         Dim c As PosBeServiceClient = m_DataManager.DataService
-        dList = c.GetInventoryLocationWithDetails(Id, m_DataManager.UserAuth)
-        c.Close()
+        Try
+            dList = c.GetInventoryLocationWithDetails(Id, m_DataManager.UserAuth)
+            c.Close()
+        Catch
+            c.Abort()
+            Throw
+        End Try
         End If
 
         For Each dtoInventoryLocation As dtoInventoryLocation In dList
@@ -129,8 +139,13 @@ Public Class InventoryLocationCollection
             retList = ds.UpdateInventoryLocations(Updates.ToArray(), m_DataManager.UserAuth).ToArray()        
         Else
             Dim ServiceClient As PosBeServiceClient = m_DataManager.DataService        
-            retList = ServiceClient.UpdateInventoryLocations(Updates.ToArray(), m_DataManager.UserAuth)
-            ServiceClient.Close()
+            Try
+                retList = ServiceClient.UpdateInventoryLocations(Updates.ToArray(), m_DataManager.UserAuth)
+                ServiceClient.Close()
+            Catch
+                ServiceClient.Abort()
+                Throw
+            End Try
         End If        
         MergeDtos(retList)        
     End Sub
