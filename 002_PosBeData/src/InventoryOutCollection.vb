@@ -83,8 +83,11 @@ Public Class InventoryOutCollection
         Else        
         
             Dim c As PosBeServiceClient = m_DataManager.DataService
-            dList = c.GetInventoryOuts(Query.DataQuery, m_DataManager.UserAuth)        
-            c.Close()
+            Try
+                dList = c.GetInventoryOuts(Query.DataQuery, m_DataManager.UserAuth)        
+            Finally
+                c.Close()
+            End Try
         End If
     
             
@@ -106,8 +109,11 @@ Public Class InventoryOutCollection
         Else
 
         Dim c As PosBeServiceClient = m_DataManager.DataService
-        dList = c.GetInventoryOutWithDetails(Id, m_DataManager.UserAuth)
-        c.Close()
+        Try
+            dList = c.GetInventoryOutWithDetails(Id, m_DataManager.UserAuth)
+        Finally
+            c.Close()
+        End Try
         End If
 
         For Each dtoInventoryOut As dtoInventoryOut In dList
@@ -128,8 +134,11 @@ Public Class InventoryOutCollection
             retList = ds.UpdateInventoryOuts(Updates.ToArray(), m_DataManager.UserAuth).ToArray()        
         Else
             Dim ServiceClient As PosBeServiceClient = m_DataManager.DataService        
-            retList = ServiceClient.UpdateInventoryOuts(Updates.ToArray(), m_DataManager.UserAuth)
-            ServiceClient.Close()
+            Try
+                retList = ServiceClient.UpdateInventoryOuts(Updates.ToArray(), m_DataManager.UserAuth)
+            Finally
+                ServiceClient.Close()
+            End Try
         End If        
         MergeDtos(retList)        
     End Sub
