@@ -130,9 +130,9 @@ Public Class InventoryReceiveCollection
         If emitterDs IsNot Nothing Then
             dtoList = emitterDs.UpdateInventoryReceives(DtoToUpdateList.ToArray(), m_DataManager.UserAuth).ToArray()
         Else
-            Dim ds = Me.m_DataManager.DataService
-            dtoList = ds.UpdateInventoryReceives(DtoToUpdateList.ToArray(), m_DataManager.UserAuth)
-            ds.Close()
+            Using ds = Me.m_DataManager.DataService
+                dtoList = ds.UpdateInventoryReceives(DtoToUpdateList.ToArray(), m_DataManager.UserAuth)
+            End Using
         End If
 
         Me.MergeDtos(dtoList)
