@@ -19,7 +19,7 @@ Public Class InventoryReceiveDtl
             ' example, PO 100 with received 30 and Qty_NR 20 leaves 50. The result is not clamped
             ' and goes below zero when more than the ordered amount is counted: 100 − 80 − 40 =
             ' −20.
-            Dim dAvailableQty As Decimal = PO_Qty
+            Dim dAvailableQty As Decimal = PO_Qty.GetValueOrDefault()
             If Received_Qty IsNot Nothing AndAlso Received_Qty > 0 Then dAvailableQty -= Received_Qty
             If Qty_NR IsNot Nothing AndAlso Qty_NR > 0 Then dAvailableQty -= Qty_NR
             Return dAvailableQty
