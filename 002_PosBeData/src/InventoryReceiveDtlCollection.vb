@@ -88,13 +88,13 @@ Public Class InventoryReceiveDtlCollection
         ' Existing lines are dropped first, so each load replaces the list.
         Me.ClearItems()
         Dim dtosList As dtoInventoryReceiveDtl()
-        Dim emitterDs = Me.m_DataManager.EmitterDataService
+        Dim emitterDs = Me.DataManager.EmitterDataService
         If emitterDs IsNot Nothing Then
-            dtosList = emitterDs.GetInventoryReceiveDtls(Me.Query.DataQuery, Me.m_DataManager.UserAuth).ToArray()
+            dtosList = emitterDs.GetInventoryReceiveDtls(Me.Query.DataQuery, Me.DataManager.UserAuth).ToArray()
 
         Else
-            Using ds = Me.m_DataManager.DataService
-                dtosList = ds.GetInventoryReceiveDtls(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+            Using ds = Me.DataManager.DataService
+                dtosList = ds.GetInventoryReceiveDtls(Me.Query.DataQuery, Me.DataManager.UserAuth)
             End Using
         End If
 
@@ -108,9 +108,9 @@ Public Class InventoryReceiveDtlCollection
 
         Me.ClearItems()
         Dim dtosList As dtoInventoryReceiveDtl()
-        Dim emitterDs = Me.m_DataManager.EmitterDataService
+        Dim emitterDs = Me.DataManager.EmitterDataService
         If emitterDs IsNot Nothing Then
-            dtosList = emitterDs.GetInventoryReceiveDtlWithDetails(Id, Me.m_DataManager.UserAuth).ToArray()
+            dtosList = emitterDs.GetInventoryReceiveDtlWithDetails(Id, Me.DataManager.UserAuth).ToArray()
 
         Else
             Using ds = Me.DataManager.DataService
@@ -135,14 +135,17 @@ Public Class InventoryReceiveDtlCollection
         DtoToUpdateList.AddRange(From dBo In DeletedItems Select dBo.GetDto())
 
         Dim du As dtoInventoryReceiveDtl()
-        Dim emitterDs = Me.m_DataManager.EmitterDataService
+        Dim emitterDs = Me.DataManager.EmitterDataService
         If emitterDs IsNot Nothing Then
-            du = emitterDs.UpdateInventoryReceiveDtls(DtoToUpdateList.ToArray(), Me.m_DataManager.UserAuth).ToArray()
+            du = emitterDs.UpdateInventoryReceiveDtls(DtoToUpdateList.ToArray(), Me.DataManager.UserAuth).ToArray()
 
         Else
-            Dim ds = Me.m_DataManager.DataService
-            du = ds.UpdateInventoryReceiveDtls(DtoToUpdateList.ToArray(), Me.m_DataManager.UserAuth)
-            ds.Close()
+            Dim ds = Me.DataManager.DataService
+            Try
+                du = ds.UpdateInventoryReceiveDtls(DtoToUpdateList.ToArray(), Me.DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
 
