@@ -249,9 +249,12 @@ Public Class Invoice
             Dim Proxy As PosBeServiceClient = ParentList.DataManager.DataService
             ' The number is the settings prefix followed by the next number from the service, so
             ' the prefix "INV" and 1042 give "INV1042". Each call here draws one number.
-            InvoiceNo_TX = ParentList.DataManager.Settings.Invoice_Prefix & CType(Proxy.GetNextInvoiceNum(ParentList.DataManager.UserAuth), String)
-            ' The proxy is closed right after the single call it serves.
-            Proxy.Close()
+            Try
+                InvoiceNo_TX = ParentList.DataManager.Settings.Invoice_Prefix & CType(Proxy.GetNextInvoiceNum(ParentList.DataManager.UserAuth), String)
+            Finally
+                ' The proxy is closed right after the single call it serves, whether or not it succeeds.
+                Proxy.Close()
+            End Try
             Store_ID = ParentList.DataManager.UserInfo.Store_ID
             EnteredBy_User_ID = ParentList.DataManager.UserInfo.UserId
         End If
