@@ -129,8 +129,11 @@ Public Class InvoiceCollection
             dtoList = emitterDs.UpdateInvoices(DtoToUpdateList.ToArray(), m_DataManager.UserAuth).ToArray()
         Else
             Dim ds = Me.m_DataManager.DataService
-            dtoList = ds.UpdateInvoices(DtoToUpdateList.ToArray(), m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtoList = ds.UpdateInvoices(DtoToUpdateList.ToArray(), m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         Me.MergeDtos(dtoList)
