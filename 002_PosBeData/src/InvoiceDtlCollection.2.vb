@@ -413,10 +413,13 @@ Partial Public Class InvoiceDtl
     ''' </summary>
     Public Sub UpdateItemTags()
         Try
-            ' With no tags at all, only the tag text is cleared. The item name keeps any option
-            ' text already in it.
+            ' With no tags at all, the tag text is cleared and any option text is dropped from the
+            ' item name.
             If InvoiceDtlItemTags Is Nothing OrElse InvoiceDtlItemTags.Count = 0 Then
                 Item_Tags_TX = String.Empty
+                If Item_Name_TX IsNot Nothing AndAlso Item_Name_TX.Contains(" -- ") Then
+                    Item_Name_TX = Item_Name_TX.Remove(Item_Name_TX.IndexOf(" -- "))
+                End If
                 Exit Sub
             End If
 
@@ -565,34 +568,37 @@ Partial Public Class InvoiceDtl
                     ' The kit's values replace the tokens, and DataTable.Compute evaluates the
                     ' resulting text. With the formula "@PRICE*0.9" and a detail price of 20, the
                     ' text becomes "20*0.9" and the stored price is 18.00. Decimals are turned
-                    ' into text with the current culture.
+                    ' into text with the invariant culture.
                     If formula <> String.Empty Then
-                        Dim regionformula As String = formula
+                        Dim regionformula As String = formula.ToUpperInvariant
                         If lKit.Reg_Kit_Dtl_Price_NR.HasValue Then
-                            ' The formula is upper-cased only in this branch. When the kit has no
-                            ' detail price, @REGPRICE and @CATCOST are replaced only if the
-                            ' formula already writes them in upper case. A token whose kit value
-                            ' is null stays in the text as written and reaches Compute unchanged.
-                            regionformula = regionformula.ToUpper.Replace("@PRICE", lKit.Reg_Kit_Dtl_Price_NR.Value)
+                            ' The formula is upper-cased before any replacement, so tokens match
+                            ' in any case. When a token's kit value is null, the token stays in
+                            ' the text and the catalog detail price is copied as is.
+                            regionformula = regionformula.Replace("@PRICE", lKit.Reg_Kit_Dtl_Price_NR.Value.ToString(System.Globalization.CultureInfo.InvariantCulture))
                         End If
 
                         ' "@REGPRICE" does not contain "@PRICE", so the earlier @PRICE replacement
                         ' cannot touch this token and the order of the three replacements does not
                         ' matter.
                         If lKit.Reg_Price_NR.HasValue Then
-                            regionformula = regionformula.Replace("@REGPRICE", lKit.Reg_Price_NR.Value)
+                            regionformula = regionformula.Replace("@REGPRICE", lKit.Reg_Price_NR.Value.ToString(System.Globalization.CultureInfo.InvariantCulture))
                         End If
 
                         If lKit.Cost_NR.HasValue Then
-                            regionformula = regionformula.Replace("@CATCOST", lKit.Cost_NR.Value)
+                            regionformula = regionformula.Replace("@CATCOST", lKit.Cost_NR.Value.ToString(System.Globalization.CultureInfo.InvariantCulture))
                         End If
 
-                        Dim dt As New DataTable
-                        ' An empty DataTable is enough because the expression only uses literals.
-                        ' The result must convert to Double.
-                        Dim calc As Double = dt.Compute(regionformula, Nothing)
+                        If regionformula.Contains("@") Then
+                            idtlKit.Reg_Kit_Dtl_Price_NR = lKit.Reg_Kit_Dtl_Price_NR
+                        Else
+                            Dim dt As New DataTable
+                            ' An empty DataTable is enough because the expression only uses literals.
+                            ' The result must convert to Double.
+                            Dim calc As Double = dt.Compute(regionformula, Nothing)
 
-                        idtlKit.Reg_Kit_Dtl_Price_NR = Math.Round(calc, 2, MidpointRounding.AwayFromZero)
+                            idtlKit.Reg_Kit_Dtl_Price_NR = Math.Round(calc, 2, MidpointRounding.AwayFromZero)
+                        End If
                     Else
                         ' Without a formula, the catalog detail price is copied as is.
                         idtlKit.Reg_Kit_Dtl_Price_NR = lKit.Reg_Kit_Dtl_Price_NR
