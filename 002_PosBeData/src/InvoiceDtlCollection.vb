@@ -82,16 +82,21 @@ Public Class InvoiceDtlCollection
     Public Sub LoadDataUsingQuery()
         ' Reloading replaces the whole contents.
         Me.ClearItems()
-        Dim ds As EmitterDataService = m_DataManager.EmitterDataService
+        Dim ds As EmitterDataService = Me.DataManager.EmitterDataService
         Dim dtoList As dtoInvoiceDtl()
         ' A local emitter service is used when present. Otherwise one WCF client is opened per
         ' call and closed afterwards.
         If Not ds Is Nothing Then
-            dtoList = ds.GetInvoiceDtls(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
+            dtoList = ds.GetInvoiceDtls(Me.Query.DataQuery, Me.DataManager.UserAuth).ToArray
         Else
-            Dim client As PosBeServiceClient = m_DataManager.DataService
-            dtoList = client.GetInvoiceDtls(Me.Query.DataQuery, m_DataManager.UserAuth)
-            client.Close()
+            Dim client As PosBeServiceClient = Me.DataManager.DataService
+            Try
+                dtoList = client.GetInvoiceDtls(Me.Query.DataQuery, Me.DataManager.UserAuth)
+                client.Close()
+            Catch
+                client.Abort()
+                Throw
+            End Try
         End If
         For Each dto As dtoInvoiceDtl In dtoList
             Me.NewInvoiceDtl(False).LoadDataFromDto(dto)
@@ -99,14 +104,19 @@ Public Class InvoiceDtlCollection
     End Sub
     Public Overrides Sub LoadDataWithDetails(ByVal Id As Decimal)
         Me.ClearItems()
-        Dim ds As EmitterDataService = m_DataManager.EmitterDataService
+        Dim ds As EmitterDataService = Me.DataManager.EmitterDataService
         Dim dtoList As dtoInvoiceDtl()
         If Not ds Is Nothing Then
-            dtoList = ds.GetInvoiceDtlWithDetails(Id, m_DataManager.UserAuth).ToArray
+            dtoList = ds.GetInvoiceDtlWithDetails(Id, Me.DataManager.UserAuth).ToArray
         Else
-            Dim client As PosBeServiceClient = m_DataManager.DataService
-            dtoList = client.GetInvoiceDtlWithDetails(Id, m_DataManager.UserAuth)
-            client.Close()
+            Dim client As PosBeServiceClient = Me.DataManager.DataService
+            Try
+                dtoList = client.GetInvoiceDtlWithDetails(Id, Me.DataManager.UserAuth)
+                client.Close()
+            Catch
+                client.Abort()
+                Throw
+            End Try
         End If
         For Each dto As dtoInvoiceDtl In dtoList
             Me.NewInvoiceDtl(False).LoadDataFromDto(dto)
@@ -119,14 +129,19 @@ Public Class InvoiceDtlCollection
         ' Inserts, changes and deletions go in one batch, so the service sees them together.
         dtoList.AddRange(From s In Me Where s.HasChanges Or s.IsInserted Select s.GetDto())
         dtoList.AddRange(DeletedItems.Select(Function(dBo) dBo.GetDto))
-        Dim ds As EmitterDataService = m_DataManager.EmitterDataService
+        Dim ds As EmitterDataService = Me.DataManager.EmitterDataService
         Dim retDtos() As dtoInvoiceDtl
         If Not ds Is Nothing Then
-            retDtos = ds.UpdateInvoiceDtls(dtoList.ToArray, m_DataManager.UserAuth).ToArray
+            retDtos = ds.UpdateInvoiceDtls(dtoList.ToArray, Me.DataManager.UserAuth).ToArray
         Else
-            Dim client As PosBeServiceClient = m_DataManager.DataService
-            retDtos = client.UpdateInvoiceDtls(dtoList.ToArray, m_DataManager.UserAuth)
-            client.Close()
+            Dim client As PosBeServiceClient = Me.DataManager.DataService
+            Try
+                retDtos = client.UpdateInvoiceDtls(dtoList.ToArray, Me.DataManager.UserAuth)
+                client.Close()
+            Catch
+                client.Abort()
+                Throw
+            End Try
         End If
 
 
