@@ -75,16 +75,19 @@ Public Class InvoiceDtlKitCollection
     Public Sub LoadDataUsingQuery()
         ' A load always replaces the current contents.
         Me.ClearItems()
-        Dim ds As EmitterDataService = m_DataManager.EmitterDataService
+        Dim ds As EmitterDataService = Me.DataManager.EmitterDataService
         Dim dtoList As dtoInvoiceDtlKit()
         ' Prefers the local emitter service. Otherwise a WCF client serves this one call and is
         ' closed.
         If Not ds Is Nothing Then
-            dtoList = ds.GetInvoiceDtlKits(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
+            dtoList = ds.GetInvoiceDtlKits(Me.Query.DataQuery, Me.DataManager.UserAuth).ToArray
         Else
-            Dim client As PosBeServiceClient = m_DataManager.DataService
-            dtoList = client.GetInvoiceDtlKits(Me.Query.DataQuery, m_DataManager.UserAuth)
-            client.Close()
+            Dim client As PosBeServiceClient = Me.DataManager.DataService
+            Try
+                dtoList = client.GetInvoiceDtlKits(Me.Query.DataQuery, Me.DataManager.UserAuth)
+            Finally
+                client.Close()
+            End Try
         End If
         For Each dto As dtoInvoiceDtlKit In dtoList
             Me.NewInvoiceDtlKit(False).LoadDataFromDto(dto)
@@ -92,14 +95,17 @@ Public Class InvoiceDtlKitCollection
     End Sub
     Public Overrides Sub LoadDataWithDetails(ByVal Id As Decimal)
         Me.ClearItems()
-        Dim ds As EmitterDataService = m_DataManager.EmitterDataService
+        Dim ds As EmitterDataService = Me.DataManager.EmitterDataService
         Dim dtoList As dtoInvoiceDtlKit()
         If Not ds Is Nothing Then
-            dtoList = ds.GetInvoiceDtlKitWithDetails(Id, m_DataManager.UserAuth).ToArray
+            dtoList = ds.GetInvoiceDtlKitWithDetails(Id, Me.DataManager.UserAuth).ToArray
         Else
-            Dim client As PosBeServiceClient = m_DataManager.DataService
-            dtoList = client.GetInvoiceDtlKitWithDetails(Id, m_DataManager.UserAuth)
-            client.Close()
+            Dim client As PosBeServiceClient = Me.DataManager.DataService
+            Try
+                dtoList = client.GetInvoiceDtlKitWithDetails(Id, Me.DataManager.UserAuth)
+            Finally
+                client.Close()
+            End Try
         End If
         For Each dto As dtoInvoiceDtlKit In dtoList
             Me.NewInvoiceDtlKit(False).LoadDataFromDto(dto)
@@ -112,14 +118,17 @@ Public Class InvoiceDtlKitCollection
         ' Changed, inserted and deleted components go in a single request.
         dtoList.AddRange(From s In Me Where s.HasChanges Or s.IsInserted Select s.GetDto())
         dtoList.AddRange(DeletedItems.Select(Function(dBo) dBo.GetDto))
-        Dim ds As EmitterDataService = m_DataManager.EmitterDataService
+        Dim ds As EmitterDataService = Me.DataManager.EmitterDataService
         Dim retDtos() As dtoInvoiceDtlKit
         If Not ds Is Nothing Then
-            retDtos = ds.UpdateInvoiceDtlKits(dtoList.ToArray, m_DataManager.UserAuth).ToArray
+            retDtos = ds.UpdateInvoiceDtlKits(dtoList.ToArray, Me.DataManager.UserAuth).ToArray
         Else
-            Dim client As PosBeServiceClient = m_DataManager.DataService
-            retDtos = client.UpdateInvoiceDtlKits(dtoList.ToArray, m_DataManager.UserAuth)
-            client.Close()
+            Dim client As PosBeServiceClient = Me.DataManager.DataService
+            Try
+                retDtos = client.UpdateInvoiceDtlKits(dtoList.ToArray, Me.DataManager.UserAuth)
+            Finally
+                client.Close()
+            End Try
         End If
 
 
