@@ -248,11 +248,14 @@ Public Class InvoiceLoc
         ' validation of InvoiceNo_TX then reports the number as invalid.
         If ParentList.DataManager IsNot Nothing Then
             Dim service = ParentList.DataManager.DataService
-            ' Assigned through the property, so a change notification is raised for the new
-            ' number.
-            InvoiceNo_TX = ParentList.DataManager.Settings.Invoice_Prefix & service.GetNextInvoiceNum(ParentList.DataManager.UserAuth)
-            ' Closed as soon as the number has been fetched; nothing below uses the service.
-            service.Close()
+            Try
+                ' Assigned through the property, so a change notification is raised for the new
+                ' number.
+                InvoiceNo_TX = ParentList.DataManager.Settings.Invoice_Prefix & service.GetNextInvoiceNum(ParentList.DataManager.UserAuth)
+            Finally
+                ' Closed once the number has been fetched or the call fails; nothing below uses the service.
+                service.Close()
+            End Try
             ' Store and entering user are taken from UserInfo on the same data manager that
             ' supplied the number.
             Store_ID = ParentList.DataManager.UserInfo.Store_ID
