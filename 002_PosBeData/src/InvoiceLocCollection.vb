@@ -70,8 +70,11 @@ Public Class InvoiceLocCollection
             rc = eds.GetInvoiceLocs(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray()
         Else
             Dim mds = m_DataManager.DataService
-            rc = mds.GetInvoiceLocs(Me.Query.DataQuery, m_DataManager.UserAuth)
-            mds.Close()
+            Try
+                rc = mds.GetInvoiceLocs(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                mds.Close()
+            End Try
         End If
 
         For Each dto In rc
@@ -95,8 +98,11 @@ Public Class InvoiceLocCollection
             rList = eds.UpdateInvoiceLocs(changes.ToArray(), m_DataManager.UserAuth).ToArray()
         Else
             Dim mds = m_DataManager.DataService
-            rList = mds.UpdateInvoiceLocs(changes.ToArray(), m_DataManager.UserAuth)
-            mds.Close()
+            Try
+                rList = mds.UpdateInvoiceLocs(changes.ToArray(), m_DataManager.UserAuth)
+            Finally
+                mds.Close()
+            End Try
 
         End If
 
