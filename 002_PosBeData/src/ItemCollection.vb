@@ -74,8 +74,13 @@ Public Class ItemCollection
             dtoList = ds.GetItems(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim client As PosBeServiceClient = m_DataManager.DataService
-            dtoList = client.GetItems(Me.Query.DataQuery, m_DataManager.UserAuth)
-            client.Close()
+            Try
+                dtoList = client.GetItems(Me.Query.DataQuery, m_DataManager.UserAuth)
+                client.Close()
+            Catch
+                client.Abort()
+                Throw
+            End Try
         End If
         For Each dto As dtoItem In dtoList
             Me.NewItem(False).LoadDataFromDto(dto)
@@ -89,8 +94,13 @@ Public Class ItemCollection
             dtoList = ds.GetItemWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim client As PosBeServiceClient = m_DataManager.DataService
-            dtoList = client.GetItemWithDetails(Id, m_DataManager.UserAuth)
-            client.Close()
+            Try
+                dtoList = client.GetItemWithDetails(Id, m_DataManager.UserAuth)
+                client.Close()
+            Catch
+                client.Abort()
+                Throw
+            End Try
         End If
         For Each dto As dtoItem In dtoList
             Me.NewItem(False).LoadDataFromDto(dto)
@@ -109,8 +119,13 @@ Public Class ItemCollection
             retDtos = ds.UpdateItems(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim client As PosBeServiceClient = m_DataManager.DataService
-            retDtos = client.UpdateItems(dtoList.ToArray, m_DataManager.UserAuth)
-            client.Close()
+            Try
+                retDtos = client.UpdateItems(dtoList.ToArray, m_DataManager.UserAuth)
+                client.Close()
+            Catch
+                client.Abort()
+                Throw
+            End Try
         End If
 
 
