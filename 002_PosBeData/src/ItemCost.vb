@@ -224,6 +224,9 @@ Public Class ItemCost
     ''' </summary>
     Public Property Inventory_In_DT() As System.DateTime
         Get
+            If String.IsNullOrEmpty(m_Inventory_In_DT) Then
+                Return Nothing
+            End If
             Return CType(m_Inventory_In_DT, Date)
         End Get
         Set(ByVal Value As System.DateTime)
@@ -382,8 +385,15 @@ Public Class ItemCost
         Cost_NR = dto.Cost_NR
         Warehouse_ID = dto.Warehouse_ID
         ' The DTO carries the date as text; it is converted to a Date here to match the property
-        ' type.
-        Inventory_In_DT = CType(dto.Inventory_In_DT, Date)
+        ' type, and empty text is kept as it is.
+        If String.IsNullOrEmpty(dto.Inventory_In_DT) Then
+            If Not String.IsNullOrEmpty(m_Inventory_In_DT) Then
+                m_Inventory_In_DT = dto.Inventory_In_DT
+                NotifyPropertyChanged("Inventory_In_DT")
+            End If
+        Else
+            Inventory_In_DT = CType(dto.Inventory_In_DT, Date)
+        End If
         Inventory_In_ID = dto.Inventory_In_ID
         Location_ID = dto.Location_ID
         Serial_TX = dto.Serial_TX
@@ -410,8 +420,8 @@ Public Class ItemCost
         m_Dto.Qty_NR = Qty_NR
         m_Dto.Cost_NR = Cost_NR
         m_Dto.Warehouse_ID = Warehouse_ID
-        ' Converted back to text to match the DTO field.
-        m_Dto.Inventory_In_DT = CType(Inventory_In_DT, String)
+        ' The stored text is passed as is to the DTO field.
+        m_Dto.Inventory_In_DT = m_Inventory_In_DT
         m_Dto.Inventory_In_ID = Inventory_In_ID
         m_Dto.Location_ID = Location_ID
         m_Dto.Serial_TX = Serial_TX
@@ -429,7 +439,7 @@ Public Class ItemCost
             .Qty_NR = Qty_NR,
             .Cost_NR = Cost_NR,
             .Warehouse_ID = Warehouse_ID,
-            .Inventory_In_DT = Inventory_In_DT,
+            .m_Inventory_In_DT = m_Inventory_In_DT,
             .Inventory_In_ID = Inventory_In_ID,
             .Location_ID = Location_ID,
             .Serial_TX = Serial_TX
