@@ -80,8 +80,11 @@ Public Class ItemCostCollection
             _list = ts.GetItemCosts(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             With m_DataManager.DataService
-                _list = .GetItemCosts(Query.DataQuery, m_DataManager.UserAuth)
-                .Close()
+                Try
+                    _list = .GetItemCosts(Query.DataQuery, m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 
@@ -99,8 +102,11 @@ Public Class ItemCostCollection
             With m_DataManager.DataService
                 ' CInt rounds half to even and throws past the Int32 range, so 2.5 becomes 2; the
                 ' other path passes the Decimal unchanged.
-                _list = .GetItemCostWithDetails(CInt(Id), m_DataManager.UserAuth)
-                .Close()
+                Try
+                    _list = .GetItemCostWithDetails(CInt(Id), m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 
@@ -122,8 +128,11 @@ Public Class ItemCostCollection
             dtos = ts.UpdateItemCosts(_list.ToArray, m_DataManager.UserAuth).ToArray
         Else
             With m_DataManager.DataService
-                dtos = .UpdateItemCosts(_list.ToArray, m_DataManager.UserAuth)
-                .Close()
+                Try
+                    dtos = .UpdateItemCosts(_list.ToArray, m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         MergeDtos(dtos)
