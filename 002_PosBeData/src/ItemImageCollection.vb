@@ -85,14 +85,17 @@ Public Class ItemImageCollection
     Public Sub LoadDataUsingQuery()
         ' Clearing first means a failed call leaves the list empty.
         Me.ClearItems()
-        Dim ts As EmitterDataService = m_DataManager.EmitterDataService
+        Dim ts As EmitterDataService = DataManager.EmitterDataService
         Dim _list() As dtoItemImage
         If ts IsNot Nothing Then
-            _list = ts.GetItemImages(Query.DataQuery, m_DataManager.UserAuth).ToArray
+            _list = ts.GetItemImages(Query.DataQuery, DataManager.UserAuth).ToArray
         Else
-            With m_DataManager.DataService
-                _list = .GetItemImages(Query.DataQuery, m_DataManager.UserAuth)
-                .Close()
+            With DataManager.DataService
+                Try
+                    _list = .GetItemImages(Query.DataQuery, DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 
@@ -102,15 +105,18 @@ Public Class ItemImageCollection
     End Sub
     Public Overrides Sub LoadDataWithDetails(Id As Decimal)
         Me.ClearItems()
-        Dim ts As EmitterDataService = m_DataManager.EmitterDataService
+        Dim ts As EmitterDataService = DataManager.EmitterDataService
         Dim _list() As dtoItemImage
         If ts IsNot Nothing Then
-            _list = ts.GetItemImageWithDetails(Id, m_DataManager.UserAuth).ToArray
+            _list = ts.GetItemImageWithDetails(Id, DataManager.UserAuth).ToArray
         Else
-            With m_DataManager.DataService
+            With DataManager.DataService
                 ' CInt rounds half to even and throws above the Int32 range, so 3.5 becomes 4.
-                _list = .GetItemImageWithDetails(CInt(Id), m_DataManager.UserAuth)
-                .Close()
+                Try
+                    _list = .GetItemImageWithDetails(CInt(Id), DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 
@@ -125,14 +131,17 @@ Public Class ItemImageCollection
         Dim _list As New List(Of dtoItemImage)
         _list.AddRange((From s In Me Where s.HasChanges Or s.IsInserted Select s.GetDto))
         _list.AddRange(Me.DeletedItems.Select(Function(dBo) dBo.GetDto()))
-        Dim ts As EmitterDataService = m_DataManager.EmitterDataService
+        Dim ts As EmitterDataService = DataManager.EmitterDataService
         Dim dtos() As dtoItemImage
         If ts IsNot Nothing Then
-            dtos = ts.UpdateItemImages(_list.ToArray, m_DataManager.UserAuth).ToArray
+            dtos = ts.UpdateItemImages(_list.ToArray, DataManager.UserAuth).ToArray
         Else
-            With m_DataManager.DataService
-                dtos = .UpdateItemImages(_list.ToArray, m_DataManager.UserAuth)
-                .Close()
+            With DataManager.DataService
+                Try
+                    dtos = .UpdateItemImages(_list.ToArray, DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         MergeDtos(dtos)
