@@ -84,14 +84,17 @@ Public Class ItemLocationCollection
     Public Sub LoadDataUsingQuery()
         ' Because the list is cleared before the call, an error leaves it empty.
         Me.ClearItems()
-        Dim ts As EmitterDataService = m_DataManager.EmitterDataService
+        Dim ts As EmitterDataService = DataManager.EmitterDataService
         Dim _list() As dtoItemLocation
         If ts IsNot Nothing Then
-            _list = ts.GetItemLocations(Query.DataQuery, m_DataManager.UserAuth).ToArray
+            _list = ts.GetItemLocations(Query.DataQuery, DataManager.UserAuth).ToArray
         Else
-            With m_DataManager.DataService
-                _list = .GetItemLocations(Query.DataQuery, m_DataManager.UserAuth)
-                .Close()
+            With DataManager.DataService
+                Try
+                    _list = .GetItemLocations(Query.DataQuery, DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 
@@ -101,15 +104,18 @@ Public Class ItemLocationCollection
     End Sub
     Public Overrides Sub LoadDataWithDetails(Id As Decimal)
         Me.ClearItems()
-        Dim ts As EmitterDataService = m_DataManager.EmitterDataService
+        Dim ts As EmitterDataService = DataManager.EmitterDataService
         Dim _list() As dtoItemLocation
         If ts IsNot Nothing Then
-            _list = ts.GetItemLocationWithDetails(Id, m_DataManager.UserAuth).ToArray
+            _list = ts.GetItemLocationWithDetails(Id, DataManager.UserAuth).ToArray
         Else
-            With m_DataManager.DataService
+            With DataManager.DataService
                 ' CInt rounds half to even and throws outside the Int32 range, so 4.5 becomes 4.
-                _list = .GetItemLocationWithDetails(CInt(Id), m_DataManager.UserAuth)
-                .Close()
+                Try
+                    _list = .GetItemLocationWithDetails(CInt(Id), DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 
@@ -124,14 +130,17 @@ Public Class ItemLocationCollection
         Dim _list As New List(Of dtoItemLocation)
         _list.AddRange((From s In Me Where s.HasChanges Or s.IsInserted Select s.GetDto))
         _list.AddRange(Me.DeletedItems.Select(Function(dBo) dBo.GetDto()))
-        Dim ts As EmitterDataService = m_DataManager.EmitterDataService
+        Dim ts As EmitterDataService = DataManager.EmitterDataService
         Dim dtos() As dtoItemLocation
         If ts IsNot Nothing Then
-            dtos = ts.UpdateItemLocations(_list.ToArray, m_DataManager.UserAuth).ToArray
+            dtos = ts.UpdateItemLocations(_list.ToArray, DataManager.UserAuth).ToArray
         Else
-            With m_DataManager.DataService
-                dtos = .UpdateItemLocations(_list.ToArray, m_DataManager.UserAuth)
-                .Close()
+            With DataManager.DataService
+                Try
+                    dtos = .UpdateItemLocations(_list.ToArray, DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         MergeDtos(dtos)
