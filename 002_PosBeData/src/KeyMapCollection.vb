@@ -83,8 +83,11 @@ Public Class KeyMapCollection
             dtoList = ds.GetKeyMaps(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             With m_DataManager.DataService
-                dtoList = .GetKeyMaps(Query.DataQuery, m_DataManager.UserAuth)
-                .Close()
+                Try
+                    dtoList = .GetKeyMaps(Query.DataQuery, m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 
@@ -103,8 +106,11 @@ Public Class KeyMapCollection
             With m_DataManager.DataService
                 ' The remote call takes an Integer. CInt rounds half to even (2.5 becomes 2)
                 ' and throws OverflowException outside the Int32 range.
-                dtoList = .GetKeyMapWithDetails(CInt(Id), m_DataManager.UserAuth)
-                .Close()
+                Try
+                    dtoList = .GetKeyMapWithDetails(CInt(Id), m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 
@@ -128,8 +134,11 @@ Public Class KeyMapCollection
             clrUpdatedOrNew = ds.UpdateKeyMaps(clrDto.ToArray, m_DataManager.UserAuth).ToArray
         Else
             With m_DataManager.DataService
-                clrUpdatedOrNew = .UpdateKeyMaps(clrDto.ToArray, m_DataManager.UserAuth)
-                .Close()
+                Try
+                    clrUpdatedOrNew = .UpdateKeyMaps(clrDto.ToArray, m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 
