@@ -215,8 +215,8 @@ Public Class DeptCollection
                 'create new
                 Dim createdDept As Dept = NewDept()
                 createdDept.Activ_YN = "Y"
-                ' The new dept stores Name_Tx exactly as passed, untrimmed.
-                createdDept.Name_TX = Name_Tx
+                ' The new dept stores the trimmed name, as used by the search.
+                createdDept.Name_TX = Name_Tx.Trim
                 ' Saves every changed or inserted dept here plus anything still in DeletedItems.
                 ' The returned record is merged into createdDept through its DtoGUID.
                 Me.Update()

@@ -163,7 +163,7 @@ Public Class RefUnitCollection
             Else
                 Dim env = NewRefUnit()
                 env.Activ_YN = "Y"
-                env.Unit_Name_TX = Name_Tx
+                env.Unit_Name_TX = Name_Tx.Trim
                 ' MergeDtos finds env again by the DtoGUID NewRefUnit gave it, so env returns with
                 ' the service's values.
                 Update()

@@ -255,7 +255,7 @@ Public Class SubCategoryCollection
             Else
                 Dim Newcat As SubCategory = NewSubCategory()
                 Newcat.Activ_YN = "Y"
-                Newcat.Name_TX = Name_Tx
+                Newcat.Name_TX = Name_Tx.Trim
                 Newcat.Category_ID = CategoryId
                 ' If the reply keeps the new member's DtoGUID, the merge loads it into Newcat, so
                 ' the returned object reflects the saved record.

@@ -224,7 +224,7 @@ Public Class V_VendorMfgCollection
          Else
             Dim NewDbo As V_VendorMfg = NewV_VendorMfg()
             NewDbo.Activ_YN = "Y"
-            NewDbo.Vendor_Name_TX = Name_Tx
+            NewDbo.Vendor_Name_TX = Name_Tx.Trim
             NewDbo.Mfg_YN = "Y"
             ' Update sends the new record as an insert, and MergeDtos refreshes NewDbo from the
             ' returned DTO through its GUID.
@@ -258,7 +258,7 @@ Public Class V_VendorMfgCollection
          Else
             Dim NewDbo As V_VendorMfg = NewV_VendorMfg()
             NewDbo.Activ_YN = "Y"
-            NewDbo.Vendor_Name_TX = Name_Tx
+            NewDbo.Vendor_Name_TX = Name_Tx.Trim
             NewDbo.Vendor_YN = "Y"
             Update()
             m_DataManager.BoLov.ReloadVVendorLOVs()
