@@ -57,13 +57,13 @@ Public Class V_User
          ' m_ErrorList unchanged.
          If Me.ParentList.DataManager.UserAuth.Hash <> "admin" Then
             ' This loads every stored user whose UserNum equals the current value exactly as
-            ' given, with no trimming or case folding here. A match on any row, whatever its
-            ' UserId, sets the error.
+            ' given, with no trimming or case folding here. A match on any row but the user's own
+            ' saved row sets the error.
             Dim l As New V_UserCollection(Me.ParentList.DataManager)
             l.Query.SetWhere_UserNum_Equals(Me.UserNum)
             l.LoadDataUsingQuery()
 
-            If l.Count > 0 Then
+            If l.Any(Function(u) Not (Me.UserId.HasValue AndAlso Me.UserId.Equals(u.UserId))) Then
                ' Remove runs before Add, so repeated validation replaces the message instead of
                ' adding the key a second time.
                m_ErrorList.Remove("UserNum")
@@ -81,7 +81,7 @@ Public Class V_User
             l.Query.SetWhere_UserName_Equals(Me.UserName)
             l.LoadDataUsingQuery()
 
-            If l.Count > 0 Then
+            If l.Any(Function(u) Not (Me.UserId.HasValue AndAlso Me.UserId.Equals(u.UserId))) Then
                m_ErrorList.Remove("UserName")
                m_ErrorList.Add("UserName", "Username Already Exists")
             Else
