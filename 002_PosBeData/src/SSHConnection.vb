@@ -15,7 +15,11 @@ Public Class SSHConnection
         ' DecryptData returns a SecureString here; the BSTR copy turns it into the plain string
         ' that SshClient needs.
         Dim pwd As IntPtr = Marshal.SecureStringToBSTR(ds.DecryptData(l.RemoteAccessPassword))
-        Return New SshClient(l.RemoteAccessServerAddress, l.RemoteAccessUsername, CType(Marshal.PtrToStringUni(pwd), String))
+        Try
+            Return New SshClient(l.RemoteAccessServerAddress, l.RemoteAccessUsername, CType(Marshal.PtrToStringUni(pwd), String))
+        Finally
+            Marshal.ZeroFreeBSTR(pwd)
+        End Try
     End Function
 
 End Class

@@ -85,7 +85,11 @@ Partial Public Class Settings
                 ' decryption or marshalling step returns an empty string after logging, so callers
                 ' cannot tell a missing credential from an unreadable one.
                 Dim ptr As IntPtr = Runtime.InteropServices.Marshal.SecureStringToBSTR(securesettings.DecryptData(GetSetting("NETUSERNAME", Nothing, -1D).Value_TX))
-                Return Runtime.InteropServices.Marshal.PtrToStringUni(ptr)
+                Try
+                    Return Runtime.InteropServices.Marshal.PtrToStringUni(ptr)
+                Finally
+                    Runtime.InteropServices.Marshal.ZeroFreeBSTR(ptr)
+                End Try
             Catch ex As Exception
                 Logging.WriteException("NetUsername setting not found", ex, m_DataManager)
                 Return String.Empty
@@ -100,7 +104,11 @@ Partial Public Class Settings
                 ' Same decrypt-and-marshal sequence as NetUsername. From here on the password is
                 ' an ordinary managed string.
                 Dim ptr As IntPtr = Runtime.InteropServices.Marshal.SecureStringToBSTR(securesettings.DecryptData(GetSetting("NETPASSWORD", Nothing, -1D).Value_TX))
-                Return Runtime.InteropServices.Marshal.PtrToStringUni(ptr)
+                Try
+                    Return Runtime.InteropServices.Marshal.PtrToStringUni(ptr)
+                Finally
+                    Runtime.InteropServices.Marshal.ZeroFreeBSTR(ptr)
+                End Try
             Catch ex As Exception
                 Logging.WriteException("NetPassword setting not found", ex, m_DataManager)
                 Return String.Empty

@@ -574,7 +574,13 @@ Partial Public Class Settings
                 ' copy is turned back into a plain managed string. Any failure in these steps
                 ' returns String.Empty.
                 secureString = dataSecurity.DecryptData(GetSetting("QBOCLIENTID", Nothing, -1).Value_TX)
-                Dim returnString As String = System.Runtime.InteropServices.Marshal.PtrToStringUni(System.Runtime.InteropServices.Marshal.SecureStringToBSTR(secureString))
+                Dim ptr As IntPtr = System.Runtime.InteropServices.Marshal.SecureStringToBSTR(secureString)
+                Dim returnString As String
+                Try
+                    returnString = System.Runtime.InteropServices.Marshal.PtrToStringUni(ptr)
+                Finally
+                    System.Runtime.InteropServices.Marshal.ZeroFreeBSTR(ptr)
+                End Try
                 Return returnString
             Catch ex As Exception
                 WriteException("QBOClientID setting not found", ex, m_DataManager)
@@ -590,7 +596,13 @@ Partial Public Class Settings
                 ' Decoded the same way as QBOClientID. Any failure returns String.Empty and is
                 ' logged.
                 secureString = dataSecurity.DecryptData(GetSetting("QBOCLIENTIDPASSWORD", Nothing, -1).Value_TX)
-                Dim returnString As String = System.Runtime.InteropServices.Marshal.PtrToStringUni(System.Runtime.InteropServices.Marshal.SecureStringToBSTR(secureString))
+                Dim ptr As IntPtr = System.Runtime.InteropServices.Marshal.SecureStringToBSTR(secureString)
+                Dim returnString As String
+                Try
+                    returnString = System.Runtime.InteropServices.Marshal.PtrToStringUni(ptr)
+                Finally
+                    System.Runtime.InteropServices.Marshal.ZeroFreeBSTR(ptr)
+                End Try
                 Return returnString
             Catch ex As Exception
                 WriteException("QBOClientID setting not found", ex, m_DataManager)
