@@ -210,13 +210,12 @@ Public Class AuthorizeDotNetHelper
                 Return "The PaymentUrl POS Setting is null. Please provide a PaymentUrl setting."
             End If
             Dim myWebClient As New WebClient()
-            ' ASCIIEncoding.Default is Encoding.Default, the system code page. The response is
-            ' decoded with the same encoding.
-            Dim postArray As Byte() = System.Text.ASCIIEncoding.Default.GetBytes(request)
+            ' The body is encoded as UTF-8, and the response is decoded the same way.
+            Dim postArray As Byte() = System.Text.Encoding.UTF8.GetBytes(request)
 
             Dim responseBytes As Byte() = myWebClient.UploadData(setting.Value_TX, postArray)
 
-            Return System.Text.Encoding.Default.GetString(responseBytes)
+            Return System.Text.Encoding.UTF8.GetString(responseBytes)
         Catch ex As Exception
             Return ex.Message
         End Try
@@ -583,10 +582,8 @@ Public Class AuthorizeDotNetHelper
         request = Await SendRequest(request)
 
         If Not String.IsNullOrEmpty(request) AndAlso request.Contains("transId") Then
-            If request.StartsWith("ï»¿") Then
-                ' Removes the three-character prefix so deserialization starts at the JSON.
-                request = request.Substring(3)
-            End If
+            ' Removes the byte order mark so deserialization starts at the JSON.
+            request = request.TrimStart(ChrW(&HFEFF))
             Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of TransactionsResponse)(request)
         End If
         Return Nothing

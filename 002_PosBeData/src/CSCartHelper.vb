@@ -129,7 +129,7 @@ Public Class CSCartHelper
 						json = json.Substring(0, json.Length - 1)
 						json &= ",""products"":" & ProductJSON & "}"
 
-						Dim data As Byte() = Encoding.Default.GetBytes(json)
+						Dim data As Byte() = Encoding.UTF8.GetBytes(json)
 						Dim reply() As Byte = client.UploadData(m_Datamanager.Settings.WebCartUrl(m_WebIntegration) & "/stores/1/shipments", "POST", data)
 						Dim uploadReply As String
 						uploadReply = (New UTF8Encoding).GetString(reply)
@@ -187,7 +187,7 @@ Public Class CSCartHelper
 						If Invoices(0).Web_Status_CD.ToUpper <> CSOrder.status.ToUpper Then
 							'*Update Status 
 							Dim json As String = "{""status"":""" & Invoices(0).Web_Status_CD.ToUpper & """}"
-							Dim data As Byte() = Encoding.Default.GetBytes(json)
+							Dim data As Byte() = Encoding.UTF8.GetBytes(json)
 							client.Headers.Add("Content-Type", "application/json")
 							Dim reply() As Byte = client.UploadData(m_Datamanager.Settings.WebCartUrl(m_WebIntegration) & "/stores/1/orders/" & CSOrder.order_id, "PUT", data)
 							Dim uploadReply As String
@@ -664,7 +664,7 @@ Public Class CSCartHelper
 			End If
 
 			Dim json As String = JsonConvert.SerializeObject(ToServer)
-			Dim data As Byte() = Encoding.Default.GetBytes(json)
+			Dim data As Byte() = Encoding.UTF8.GetBytes(json)
 			Dim reply() As Byte = client.UploadData(m_Datamanager.Settings.WebCartUrl(m_WebIntegration) & "/stores/1/products", "POST", data)
 			Dim uploadReply As String
 			uploadReply = (New UTF8Encoding).GetString(reply)
@@ -703,7 +703,7 @@ Public Class CSCartHelper
 
 
 			Dim json As String = JsonConvert.SerializeObject(ToServer)
-			Dim data As Byte() = Encoding.Default.GetBytes(json)
+			Dim data As Byte() = Encoding.UTF8.GetBytes(json)
 			Dim reply() As Byte = client.UploadData(m_Datamanager.Settings.WebCartUrl(m_WebIntegration) & "/stores/1/products/" & Item_ID, "PUT", data)
 			Dim uploadReply As String
 			uploadReply = (New UTF8Encoding).GetString(reply)
