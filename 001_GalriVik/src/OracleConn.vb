@@ -23,9 +23,12 @@ Public Class OracleConn : Implements IDBConn
     End Sub
 
     Private Sub SetConn(ByVal user As String, ByVal pass As String, ByVal host As String, ByVal SId As String)
-        m_conn = New OracleConnection("data source=" & host & ";port = 1521;" & _
-        "SID=" & SId & "; Direct=true; user id=" & _
-        user & "; password=" & pass & ";")
+        Dim csb As New DbConnectionStringBuilder()
+        csb.ConnectionString = "data source=" & host & ";port = 1521;" & _
+        "SID=" & SId & "; Direct=true;"
+        csb("user id") = user
+        csb("password") = pass
+        m_conn = New OracleConnection(csb.ConnectionString)
 
     End Sub
 

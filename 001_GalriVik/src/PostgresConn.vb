@@ -38,7 +38,10 @@ Public Class PostgresConn
             m_conn = New NpgsqlConnection("Server=" & host)
         Else
             ' The port is fixed at 5432 and pooling is off, so Close ends the server session.
-            m_conn = New NpgsqlConnection("Server=" & host & ";Port=5432;User Id=" & user & ";Password=" & pass & ";Database=" & Database & ";Pooling=False;")
+            Dim csb As New NpgsqlConnectionStringBuilder("Server=" & host & ";Port=5432;Database=" & Database & ";Pooling=False;")
+            csb.Username = user
+            csb.Password = pass
+            m_conn = New NpgsqlConnection(csb.ConnectionString)
         End If
     End Sub
 

@@ -43,13 +43,19 @@ Public Class SqlCeConn
             Else
                 ' Persist Security Info=True leaves the password readable in ConnectionString
                 ' after Open.
-                m_conn = New SqlCeConnection("Data Source=" & host & "; Password=" & pass & "; Persist Security Info=True; SSCE:Max Buffer Size=8192; Max Database Size=4000; Mode = Exclusive;")
+                Dim csb As New DbConnectionStringBuilder()
+                csb.ConnectionString = "Data Source=" & host & "; Persist Security Info=True; SSCE:Max Buffer Size=8192; Max Database Size=4000; Mode = Exclusive;"
+                csb("Password") = pass
+                m_conn = New SqlCeConnection(csb.ConnectionString)
             End If
         Else
             If pass Is Nothing Or pass = String.Empty Then
                 m_conn = New SqlCeConnection("Data Source=" & host & "; SSCE:Max Buffer Size=8192; Max Database Size=4000;")
             Else
-                m_conn = New SqlCeConnection("Data Source=" & host & "; Password=" & pass & "; Persist Security Info=True; SSCE:Max Buffer Size=8192; Max Database Size=4000;")
+                Dim csb As New DbConnectionStringBuilder()
+                csb.ConnectionString = "Data Source=" & host & "; Persist Security Info=True; SSCE:Max Buffer Size=8192; Max Database Size=4000;"
+                csb("Password") = pass
+                m_conn = New SqlCeConnection(csb.ConnectionString)
             End If
         End If
 

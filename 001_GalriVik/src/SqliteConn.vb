@@ -36,7 +36,9 @@ Public Class SqliteConn
         Else
             ' With a password, System.Data.SQLite treats the file as encrypted, so the same
             ' password must be given on every open.
-            m_conn = New SQLiteConnection("Data Source=" & host & ";Password=" & pass & ";Version=3")
+            Dim csb As New SQLiteConnectionStringBuilder("Data Source=" & host & ";Version=3")
+            csb.Password = pass
+            m_conn = New SQLiteConnection(csb.ConnectionString)
         End If
     End Sub
 
