@@ -32,10 +32,14 @@ Public Class SqlCeBaseQuery
                 cmd.Connection.Open()
                 connopened = False
             End If
-            Dim ret As String = CType(cmd.ExecuteScalar, String)
-            If Not connopened Then
-                cmd.Connection.Close()
-            End If
+            Dim ret As String
+            Try
+                ret = CType(cmd.ExecuteScalar, String)
+            Finally
+                If Not connopened Then
+                    cmd.Connection.Close()
+                End If
+            End Try
 
             Return ret
 
