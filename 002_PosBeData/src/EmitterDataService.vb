@@ -89,9 +89,9 @@ Partial Public Class EmitterDataService
                                                                End Sub)
     End Sub
     Private Function GetClientKey() As String
-        ' The seed is the current millisecond, 0-999, plus ClientKeyCounter. Two calls in the same
-        ' millisecond with the same counter produce the same random parts.
-        Dim rndgen As New Random(CInt(Now.Millisecond + m_DataManager.ClientKeyCounter))
+        ' The seed comes from a new Guid, so two clients in the same millisecond get different
+        ' random parts.
+        Dim rndgen As New Random(Guid.NewGuid().GetHashCode())
         ' The key is a five-digit random number, then month, day and four-digit year, then
         ' hour:minute:second:millisecond on the 24-hour clock, then an eight-digit random number.
         ' Next(99999) yields 0 to 99998, and Next(99999999) yields 0 to 99999998.
