@@ -80,10 +80,10 @@ Public Class SqlCeQueryGenerator : Inherits BaseQueryGenerator
     End Sub
 
     Protected Overrides Sub AddGreaterThanCondition(dq As DataQueryCriteria, paramnumber As Integer)
-        ' This means strictly after about 23:59:59.14 on the value's day.
+        ' This means from the next midnight on, after the whole of the value's day.
         If dq.TruncDate Then
             ' use between clause to allow us to get rid of time
-            m_QueryString &= " " & dq.GetFullColumnName & " > cast(floor(cast(" & m_ParamPrefix & paramnumber.ToString & " as float)) as datetime) + .99999"
+            m_QueryString &= " " & dq.GetFullColumnName & " >= cast(floor(cast(" & m_ParamPrefix & paramnumber.ToString & " as float)) as datetime) + 1"
             AddParam(paramnumber, dq.value, SqlDbType.DateTime)
         Else
             MyBase.AddGreaterThanCondition(dq, paramnumber)
@@ -99,7 +99,7 @@ Public Class SqlCeQueryGenerator : Inherits BaseQueryGenerator
         ' Excludes the value's whole day. It binds two parameters, as the equals case does.
         If dq.TruncDate Then
             ' use between clause to allow us to get rid of time
-            m_QueryString &= " " & dq.GetFullColumnName & " not between cast(floor(cast(" & m_ParamPrefix & paramnumber.ToString & " as float)) as datetime) and cast(floor(cast(" & m_ParamPrefix & (paramnumber + 1).ToString & " as float)) as datetime) + .99999 "
+            m_QueryString &= " (" & dq.GetFullColumnName & " < cast(floor(cast(" & m_ParamPrefix & paramnumber.ToString & " as float)) as datetime) or " & dq.GetFullColumnName & " >= cast(floor(cast(" & m_ParamPrefix & (paramnumber + 1).ToString & " as float)) as datetime) + 1) "
             AddParam(paramnumber, dq.value, SqlDbType.DateTime)
             m_ParamNumber += 1
             AddParam(m_ParamNumber, dq.value, SqlDbType.DateTime)
@@ -115,10 +115,10 @@ Public Class SqlCeQueryGenerator : Inherits BaseQueryGenerator
     ''' <param name="paramnumber">The current ParamNumber</param>
     Protected Overrides Sub AddBetweenCondition(dq As DataQueryCriteria, paramnumber As Integer)
         ' Value binds @Pn and Endvalue binds @Pn+1. The range runs from midnight of the first day
-        ' to about 23:59:59.14 on Endvalue's day.
+        ' up to, but not including, the midnight after Endvalue's day.
         If dq.TruncDate Then
-            ' use between clause to allow us to get rid of time
-            m_QueryString &= " " & dq.GetFullColumnName & " between cast(floor(cast(" & m_ParamPrefix & paramnumber.ToString & " as float)) as datetime) and cast(floor(cast(" & m_ParamPrefix & (paramnumber + 1).ToString & " as float)) as datetime) + .99999 "
+            ' use a half-open range to allow us to get rid of time
+            m_QueryString &= " (" & dq.GetFullColumnName & " >= cast(floor(cast(" & m_ParamPrefix & paramnumber.ToString & " as float)) as datetime) and " & dq.GetFullColumnName & " < cast(floor(cast(" & m_ParamPrefix & (paramnumber + 1).ToString & " as float)) as datetime) + 1) "
             AddParam(paramnumber, dq.value, SqlDbType.DateTime)
             m_ParamNumber += 1
             AddParam(m_ParamNumber, dq.Endvalue, SqlDbType.DateTime)
@@ -139,10 +139,10 @@ Public Class SqlCeQueryGenerator : Inherits BaseQueryGenerator
     End Sub
 
     Protected Overrides Sub AddLessThanOrEqualToCondition(dq As DataQueryCriteria, paramnumber As Integer)
-        ' Matches up to about 23:59:59.14 on the value's day.
+        ' Matches up to, but not including, the midnight after the value's day.
         If dq.TruncDate Then
             ' use between clause to allow us to get rid of time
-            m_QueryString &= " " & dq.GetFullColumnName & " <= cast(floor(cast(" & m_ParamPrefix & paramnumber.ToString & " as float)) as datetime) + .99999"
+            m_QueryString &= " " & dq.GetFullColumnName & " < cast(floor(cast(" & m_ParamPrefix & paramnumber.ToString & " as float)) as datetime) + 1"
             AddParam(paramnumber, dq.value, SqlDbType.DateTime)
         Else
             MyBase.AddLessThanOrEqualToCondition(dq, paramnumber)
