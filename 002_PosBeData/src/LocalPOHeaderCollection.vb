@@ -131,11 +131,14 @@ Public Class LocalPOHeaderCollection
         Next
         Dim poNo As Integer
         Dim client As PosBeServiceClient = m_DataManager.DataService
-        ' The next number is issued by the service for the current user, and the client is closed
-        ' once the number is read.
-        poNo = client.GetNextPONum(m_DataManager.UserAuth)
-        col(0).PO_No_TX = poNo
-        client.Close()
+        Try
+            ' The next number is issued by the service for the current user, and the client is closed
+            ' once the number is read.
+            poNo = client.GetNextPONum(m_DataManager.UserAuth)
+            col(0).PO_No_TX = poNo
+        Finally
+            client.Close()
+        End Try
         ' The copy does not carry the source order's PO_ID.
         col(0).PO_ID = Nothing
         col(0).Ref_PO_Sts_CD = "OPEN"

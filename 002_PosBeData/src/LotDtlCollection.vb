@@ -90,8 +90,11 @@ Public Class LotDtlCollection
             dtoList = eSvc.GetLotDtls(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim dSvc = m_DataManager.DataService
-            dtoList = dSvc.GetLotDtls(Query.DataQuery, m_DataManager.UserAuth)
-            dSvc.Close()
+            Try
+                dtoList = dSvc.GetLotDtls(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                dSvc.Close()
+            End Try
         End If
         For Each dto In dtoList
             NewLotDtl(False).LoadDataFromDto(dto)
@@ -109,8 +112,11 @@ Public Class LotDtlCollection
             ' Convert.ToInt32 rounds half to even (2.5 gives 2, 3.5 gives 4) and throws
             ' OverflowException outside the Int32 range. The emitter path gets the Decimal
             ' unchanged.
-            dtoList = dSvc.GetLotDtlWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
-            dSvc.Close()
+            Try
+                dtoList = dSvc.GetLotDtlWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
+            Finally
+                dSvc.Close()
+            End Try
         End If
         For Each dto In dtoList
             NewLotDtl(False).LoadDataFromDto(dto)
@@ -126,8 +132,11 @@ Public Class LotDtlCollection
             dtoArr = eSvc.UpdateLotDtls(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim dSvc = m_DataManager.DataService
-            dtoArr = dSvc.UpdateLotDtls(dtoList.ToArray, m_DataManager.UserAuth)
-            dSvc.Close()
+            Try
+                dtoArr = dSvc.UpdateLotDtls(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                dSvc.Close()
+            End Try
         End If
         MergeDtos(dtoArr)
     End Sub

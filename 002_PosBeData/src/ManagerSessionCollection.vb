@@ -77,8 +77,11 @@ Public Class ManagerSessionCollection
                 dtoList = eSvc.GetManagerSessions(Query.DataQuery, m_DataManager.UserAuth).ToArray
             Else
                 Dim dSvc = m_DataManager.DataService
-                dtoList = dSvc.GetManagerSessions(Query.DataQuery, m_DataManager.UserAuth)
-                dSvc.Close()
+                Try
+                    dtoList = dSvc.GetManagerSessions(Query.DataQuery, m_DataManager.UserAuth)
+                Finally
+                    dSvc.Close()
+                End Try
             End If
             For Each dto In dtoList
                 NewManagerSession(False).LoadDataFromDto(dto)
@@ -94,8 +97,11 @@ Public Class ManagerSessionCollection
             dtoList = eSvc.GetManagerSessionWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim dSvc = m_DataManager.DataService
-            dtoList = dSvc.GetManagerSessionWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
-            dSvc.Close()
+            Try
+                dtoList = dSvc.GetManagerSessionWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
+            Finally
+                dSvc.Close()
+            End Try
         End If
         For Each dto In dtoList
             NewManagerSession(False).LoadDataFromDto(dto)
@@ -115,8 +121,11 @@ Public Class ManagerSessionCollection
             dtoArr = eSvc.UpdateManagerSessions(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim dSvc = m_DataManager.DataService
-            dtoArr = dSvc.UpdateManagerSessions(dtoList.ToArray, m_DataManager.UserAuth)
-            dSvc.Close()
+            Try
+                dtoArr = dSvc.UpdateManagerSessions(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                dSvc.Close()
+            End Try
         End If
         MergeDtos(dtoArr)
     End Sub

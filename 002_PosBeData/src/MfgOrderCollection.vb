@@ -73,9 +73,12 @@ Public Class MfgOrderCollection
             dtoList = eSvc.GetMfgOrders(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim dSvc = m_DataManager.DataService
-            dtoList = dSvc.GetMfgOrders(Query.DataQuery, m_DataManager.UserAuth)
-            ' The data service client is closed right after its single call.
-            dSvc.Close()
+            Try
+                dtoList = dSvc.GetMfgOrders(Query.DataQuery, m_DataManager.UserAuth)
+                ' The data service client is closed right after its single call.
+            Finally
+                dSvc.Close()
+            End Try
         End If
         For Each dto In dtoList
             NewMfgOrder(False).LoadDataFromDto(dto)
@@ -90,8 +93,11 @@ Public Class MfgOrderCollection
             dtoList = eSvc.GetMfgOrderWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim dSvc = m_DataManager.DataService
-            dtoList = dSvc.GetMfgOrderWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
-            dSvc.Close()
+            Try
+                dtoList = dSvc.GetMfgOrderWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
+            Finally
+                dSvc.Close()
+            End Try
         End If
         For Each dto In dtoList
             NewMfgOrder(False).LoadDataFromDto(dto)
@@ -108,8 +114,11 @@ Public Class MfgOrderCollection
             dtoArr = eSvc.UpdateMfgOrders(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim dSvc = m_DataManager.DataService
-            dtoArr = dSvc.UpdateMfgOrders(dtoList.ToArray, m_DataManager.UserAuth)
-            dSvc.Close()
+            Try
+                dtoArr = dSvc.UpdateMfgOrders(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                dSvc.Close()
+            End Try
         End If
         MergeDtos(dtoArr)
     End Sub

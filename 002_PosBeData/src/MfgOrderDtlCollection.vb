@@ -92,8 +92,11 @@ Public Class MfgOrderDtlCollection
             searchResults = es.GetMfgOrderDtls(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim ds As PosBeServiceClient = m_DataManager.DataService
-            searchResults = ds.GetMfgOrderDtls(Query.DataQuery, m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                searchResults = ds.GetMfgOrderDtls(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
         For Each Item As dtoMfgOrderDtl In searchResults
             NewMfgOrderDtl(False).LoadDataFromDto(Item)
@@ -108,8 +111,11 @@ Public Class MfgOrderDtlCollection
             searchResults = es.GetMfgOrderDtlWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim ds As PosBeServiceClient = m_DataManager.DataService
-            searchResults = ds.GetMfgOrderDtlWithDetails(Id, m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                searchResults = ds.GetMfgOrderDtlWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
         For Each Item As dtoMfgOrderDtl In searchResults
             NewMfgOrderDtl(False).LoadDataFromDto(Item)
@@ -127,8 +133,11 @@ Public Class MfgOrderDtlCollection
             searchResults = es.UpdateMfgOrderDtls(SaveList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ds As PosBeServiceClient = m_DataManager.DataService
-            searchResults = ds.UpdateMfgOrderDtls(SaveList.ToArray, m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                searchResults = ds.UpdateMfgOrderDtls(SaveList.ToArray, m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
         ' Returned dtos are matched back to rows by GUID.
         MergeDtos(searchResults)

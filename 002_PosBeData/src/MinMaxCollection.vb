@@ -79,8 +79,11 @@ Public Class MinMaxCollection
             searchResults = es.GetMinMaxs(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim ds As PosBeServiceClient = m_DataManager.DataService
-            searchResults = ds.GetMinMaxs(Query.DataQuery, m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                searchResults = ds.GetMinMaxs(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
         For Each Item As dtoMinMax In searchResults
             NewMinMax(False).LoadDataFromDto(Item)
@@ -95,8 +98,11 @@ Public Class MinMaxCollection
             searchResults = es.GetMinMaxWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim ds As PosBeServiceClient = m_DataManager.DataService
-            searchResults = ds.GetMinMaxWithDetails(Id, m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                searchResults = ds.GetMinMaxWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
         For Each Item As dtoMinMax In searchResults
             NewMinMax(False).LoadDataFromDto(Item)
@@ -114,8 +120,11 @@ Public Class MinMaxCollection
             searchResults = es.UpdateMinMaxs(SaveList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ds As PosBeServiceClient = m_DataManager.DataService
-            searchResults = ds.UpdateMinMaxs(SaveList.ToArray, m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                searchResults = ds.UpdateMinMaxs(SaveList.ToArray, m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
         ' The service's results are merged back by GUID.
         MergeDtos(searchResults)

@@ -79,8 +79,11 @@ Public Class MixMatchCollection
             searchResults = es.GetMixMatchs(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim ds As PosBeServiceClient = m_DataManager.DataService
-            searchResults = ds.GetMixMatchs(Query.DataQuery, m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                searchResults = ds.GetMixMatchs(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
         For Each Item As dtoMixMatch In searchResults
             NewMixMatch(False).LoadDataFromDto(Item)
@@ -95,8 +98,11 @@ Public Class MixMatchCollection
             searchResults = es.GetMixMatchWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim ds As PosBeServiceClient = m_DataManager.DataService
-            searchResults = ds.GetMixMatchWithDetails(Id, m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                searchResults = ds.GetMixMatchWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
         For Each Item As dtoMixMatch In searchResults
             NewMixMatch(False).LoadDataFromDto(Item)
@@ -114,8 +120,11 @@ Public Class MixMatchCollection
             searchResults = es.UpdateMixMatchs(SaveList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ds As PosBeServiceClient = m_DataManager.DataService
-            searchResults = ds.UpdateMixMatchs(SaveList.ToArray, m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                searchResults = ds.UpdateMixMatchs(SaveList.ToArray, m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
         ' Each returned dto is merged back by its GUID.
         MergeDtos(searchResults)

@@ -124,8 +124,11 @@ Public Class OptionsCategoryCollection
             dtoList = DS.GetOptionsCategorys(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim svcClient As PosBeServiceClient = m_DataManager.DataService
-            dtoList = svcClient.GetOptionsCategorys(Query.DataQuery, m_DataManager.UserAuth)
-            svcClient.Close()
+            Try
+                dtoList = svcClient.GetOptionsCategorys(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                svcClient.Close()
+            End Try
         End If
 
         For Each dto As PosCommon.dtoOptionsCategory In dtoList
@@ -154,8 +157,11 @@ Public Class OptionsCategoryCollection
             Dim svcClient As PosBeServiceClient = m_DataManager.DataService
             ' Convert.ToInt32 rounds a fractional Id to even (2.5 becomes 2) and throws
             ' OverflowException outside the Int32 range.
-            dtoList = svcClient.GetOptionsCategoryWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
-            svcClient.Close()
+            Try
+                dtoList = svcClient.GetOptionsCategoryWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
+            Finally
+                svcClient.Close()
+            End Try
         End If
 
         For Each dto As PosCommon.dtoOptionsCategory In dtoList
@@ -184,8 +190,11 @@ Public Class OptionsCategoryCollection
             dtoListInserted = DS.UpdateOptionsCategorys(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim svcClient As PosBeServiceClient = m_DataManager.DataService
-            dtoListInserted = svcClient.UpdateOptionsCategorys(dtoList.ToArray, m_DataManager.UserAuth)
-            svcClient.Close()
+            Try
+                dtoListInserted = svcClient.UpdateOptionsCategorys(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                svcClient.Close()
+            End Try
         End If
         ' Without this merge, inserted records keep their pre-save values and deleted records stay
         ' pending in DeletedItems.

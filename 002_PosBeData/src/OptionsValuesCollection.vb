@@ -124,8 +124,11 @@ Public Class OptionsValuesCollection
             dtoList = DS.GetOptionsValuess(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim svcClient As PosBeServiceClient = m_DataManager.DataService
-            dtoList = svcClient.GetOptionsValuess(Query.DataQuery, m_DataManager.UserAuth)
-            svcClient.Close()
+            Try
+                dtoList = svcClient.GetOptionsValuess(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                svcClient.Close()
+            End Try
         End If
 
         For Each dto As PosCommon.dtoOptionsValues In dtoList
@@ -154,8 +157,11 @@ Public Class OptionsValuesCollection
             Dim svcClient As PosBeServiceClient = m_DataManager.DataService
             ' Convert.ToInt32 rounds a fractional Id to even (2.5 becomes 2) and throws
             ' OverflowException outside the Int32 range.
-            dtoList = svcClient.GetOptionsValuesWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
-            svcClient.Close()
+            Try
+                dtoList = svcClient.GetOptionsValuesWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
+            Finally
+                svcClient.Close()
+            End Try
         End If
 
         For Each dto As PosCommon.dtoOptionsValues In dtoList
@@ -184,8 +190,11 @@ Public Class OptionsValuesCollection
             dtoListInserted = DS.UpdateOptionsValuess(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim svcClient As PosBeServiceClient = m_DataManager.DataService
-            dtoListInserted = svcClient.UpdateOptionsValuess(dtoList.ToArray, m_DataManager.UserAuth)
-            svcClient.Close()
+            Try
+                dtoListInserted = svcClient.UpdateOptionsValuess(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                svcClient.Close()
+            End Try
         End If
         ' Without this merge, inserted records keep their pre-save values and deleted records stay
         ' pending in DeletedItems.

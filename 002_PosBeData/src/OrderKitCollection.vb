@@ -125,8 +125,11 @@ Public Class OrderKitCollection
             dtoList = DS.GetOrderKits(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim svcClient As PosBeServiceClient = m_DataManager.DataService
-            dtoList = svcClient.GetOrderKits(Query.DataQuery, m_DataManager.UserAuth)
-            svcClient.Close()
+            Try
+                dtoList = svcClient.GetOrderKits(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                svcClient.Close()
+            End Try
         End If
 
         For Each dto As PosCommon.dtoOrderKit In dtoList
@@ -155,8 +158,11 @@ Public Class OrderKitCollection
             Dim svcClient As PosBeServiceClient = m_DataManager.DataService
             ' Convert.ToInt32 rounds a fractional Id to even (2.5 becomes 2) and throws
             ' OverflowException outside the Int32 range.
-            dtoList = svcClient.GetOrderKitWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
-            svcClient.Close()
+            Try
+                dtoList = svcClient.GetOrderKitWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
+            Finally
+                svcClient.Close()
+            End Try
         End If
 
         For Each dto As PosCommon.dtoOrderKit In dtoList
@@ -185,8 +191,11 @@ Public Class OrderKitCollection
             dtoListInserted = DS.UpdateOrderKits(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim svcClient As PosBeServiceClient = m_DataManager.DataService
-            dtoListInserted = svcClient.UpdateOrderKits(dtoList.ToArray, m_DataManager.UserAuth)
-            svcClient.Close()
+            Try
+                dtoListInserted = svcClient.UpdateOrderKits(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                svcClient.Close()
+            End Try
         End If
         ' Without this merge, inserted records keep their pre-save values and deleted records stay
         ' pending in DeletedItems.

@@ -70,8 +70,12 @@ Public Class POS_Ref_PymtCollection
     ' them.
     Me.ClearItems()
     Dim client As PosBeServiceClient = m_DataManager.DataService
-    Dim coll As dtoPOS_Ref_Pymt() = client.GetPOS_Ref_Pymts(Me.Query.DataQuery, m_DataManager.UserAuth)
-    client.Close()
+    Dim coll As dtoPOS_Ref_Pymt() = Nothing
+    Try
+        coll = client.GetPOS_Ref_Pymts(Me.Query.DataQuery, m_DataManager.UserAuth)
+    Finally
+        client.Close()
+    End Try
     For Each dto As dtoPOS_Ref_Pymt In coll
       Me.NewPOS_Ref_Pymt(False).LoadDataFromDto(dto)
     Next
@@ -80,8 +84,12 @@ Public Class POS_Ref_PymtCollection
   Public Overloads Overrides Sub LoadDataWithDetails(ByVal Id As String)
     Me.ClearItems()
     Dim client As PosBeServiceClient = m_DataManager.DataService
-    Dim coll As dtoPOS_Ref_Pymt() = client.GetPOS_Ref_PymtWithDetails(Id, m_DataManager.UserAuth)
-    client.Close()
+    Dim coll As dtoPOS_Ref_Pymt() = Nothing
+    Try
+        coll = client.GetPOS_Ref_PymtWithDetails(Id, m_DataManager.UserAuth)
+    Finally
+        client.Close()
+    End Try
     For Each dto As dtoPOS_Ref_Pymt In coll
       Me.NewPOS_Ref_Pymt(False).LoadDataFromDto(dto)
     Next
@@ -96,8 +104,12 @@ Public Class POS_Ref_PymtCollection
     dtoList.AddRange((From s In Me Where s.HasChanges Or s.IsInserted Select s.GetDto))
     dtoList.AddRange((From dBo In Me.DeletedItems Select dBo.GetDto))
     Dim client As PosBeServiceClient = m_DataManager.DataService
-    Dim rDtoList As dtoPOS_Ref_Pymt() = client.UpdatePOS_Ref_Pymts(dtoList.ToArray, m_DataManager.UserAuth)
-    client.Close()
+    Dim rDtoList As dtoPOS_Ref_Pymt() = Nothing
+    Try
+        rDtoList = client.UpdatePOS_Ref_Pymts(dtoList.ToArray, m_DataManager.UserAuth)
+    Finally
+        client.Close()
+    End Try
     MergeDtos(rDtoList)
   End Sub
 

@@ -84,8 +84,11 @@ Public Class PosAdminSettingCollection
 			dtos = dsv.GetPosAdminSettings(Query.DataQuery(), m_DataManager.UserAuth).ToArray
 		Else
 			Dim ds As PosBeServiceClient = m_DataManager.DataService
-			dtos = ds.GetPosAdminSettings(Query.DataQuery(), m_DataManager.UserAuth)
-			ds.Close()
+			Try
+			    dtos = ds.GetPosAdminSettings(Query.DataQuery(), m_DataManager.UserAuth)
+			Finally
+			    ds.Close()
+			End Try
 		End If
 
 		For Each dto As dtoPosAdminSetting In dtos
@@ -104,8 +107,11 @@ Public Class PosAdminSettingCollection
 			dtos = dsv.GetPosAdminSettingWithDetails(Id, m_DataManager.UserAuth).ToArray
 		Else
 			Dim ds As PosBeServiceClient = m_DataManager.DataService
-			dtos = ds.GetPosAdminSettingWithDetails(Id, m_DataManager.UserAuth)
-			ds.Close()
+			Try
+			    dtos = ds.GetPosAdminSettingWithDetails(Id, m_DataManager.UserAuth)
+			Finally
+			    ds.Close()
+			End Try
 		End If
 
 		For Each dto As dtoPosAdminSetting In dtos
@@ -139,8 +145,11 @@ Public Class PosAdminSettingCollection
 			updatedDtos = dsv.UpdatePosAdminSettings(dtos.ToArray, m_DataManager.UserAuth).ToArray
 		Else
 			Dim ds As PosBeServiceClient = m_DataManager.DataService
-			updatedDtos = ds.UpdatePosAdminSettings(dtos.ToArray, m_DataManager.UserAuth)
-			ds.Close()
+			Try
+			    updatedDtos = ds.UpdatePosAdminSettings(dtos.ToArray, m_DataManager.UserAuth)
+			Finally
+			    ds.Close()
+			End Try
 		End If
 		' Reply entries update the matching local item in place by DtoGUID, so a locally inserted
 		' item is not added twice.

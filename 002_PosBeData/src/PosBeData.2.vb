@@ -76,8 +76,11 @@ Public Class RefAdjustStsCollection : Inherits GalriVik.BindingListView(Of RefAd
             l = s.GetRefAdjustStss(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim ws As PosBeServiceClient = m_DataManager.DataService
-            l = ws.GetRefAdjustStss(Me.Query.DataQuery, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                l = ws.GetRefAdjustStss(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
         For Each dto As dtoRefAdjustSts In l
             Me.NewRefAdjustSts(False).LoadDataFromDto(dto)
@@ -88,8 +91,12 @@ Public Class RefAdjustStsCollection : Inherits GalriVik.BindingListView(Of RefAd
         Dim ws As PosBeServiceClient = m_DataManager.DataService
         ' CType turns the String Id into an Integer and throws when Id is not numeric. For
         ' example, "12" works but "12a" fails.
-        Dim l() As dtoRefAdjustSts = ws.GetRefAdjustStsWithDetails(CType(Id, Integer), m_DataManager.UserAuth)
-        ws.Close()
+        Dim l() As dtoRefAdjustSts = Nothing
+        Try
+            l = ws.GetRefAdjustStsWithDetails(CType(Id, Integer), m_DataManager.UserAuth)
+        Finally
+            ws.Close()
+        End Try
         For Each dto As dtoRefAdjustSts In l
             Me.NewRefAdjustSts(False).LoadDataFromDto(dto)
         Next
@@ -110,8 +117,11 @@ Public Class RefAdjustStsCollection : Inherits GalriVik.BindingListView(Of RefAd
             dtoArr = es.UpdateRefAdjustStss(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ws As PosBeServiceClient = m_DataManager.DataService
-            dtoArr = ws.UpdateRefAdjustStss(dtoList.ToArray, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                dtoArr = ws.UpdateRefAdjustStss(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
         MergeDtos(dtoArr)
     End Sub
@@ -229,8 +239,11 @@ Public Class RefArchiveDBCollection : Inherits GalriVik.BindingListView(Of RefAr
             l = s.GetRefArchiveDBs(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim ws As PosBeServiceClient = m_DataManager.DataService
-            l = ws.GetRefArchiveDBs(Me.Query.DataQuery, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                l = ws.GetRefArchiveDBs(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
         For Each dto As dtoRefArchiveDB In l
             Me.NewRefArchiveDB(False).LoadDataFromDto(dto)
@@ -249,8 +262,11 @@ Public Class RefArchiveDBCollection : Inherits GalriVik.BindingListView(Of RefAr
             Dim ws As PosBeServiceClient = m_DataManager.DataService
             ' The web path converts with CInt, which rounds half to even: 2.5 becomes 2 and 3.5
             ' becomes 4. The local path passes the Decimal unchanged.
-            l = ws.GetRefArchiveDBWithDetails(CInt(Id), m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                l = ws.GetRefArchiveDBWithDetails(CInt(Id), m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
         For Each dto As dtoRefArchiveDB In l
             Me.NewRefArchiveDB(False).LoadDataFromDto(dto)
@@ -269,8 +285,11 @@ Public Class RefArchiveDBCollection : Inherits GalriVik.BindingListView(Of RefAr
             dtoArr = es.UpdateRefArchiveDBs(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ws As PosBeServiceClient = m_DataManager.DataService
-            dtoArr = ws.UpdateRefArchiveDBs(dtoList.ToArray, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                dtoArr = ws.UpdateRefArchiveDBs(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
         MergeDtos(dtoArr)
     End Sub
@@ -379,8 +398,11 @@ Public Class RefCardCoCollection
             l = s.GetRefCardCos(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim ws As PosBeServiceClient = m_DataManager.DataService
-            l = ws.GetRefCardCos(Me.Query.DataQuery, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                l = ws.GetRefCardCos(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
         For Each dto As dtoRefCardCo In l
             Me.NewRefCardCo(False).LoadDataFromDto(dto)

@@ -81,8 +81,11 @@ Partial Public Class V_InventoryAdjustDtlReportCollection
             dtos = EmitterDB.GetV_InventoryAdjustDtlReports(Me.Query.DataQuery, dm.UserAuth).ToArray
         Else
             Dim st = Me.DataManager.DataService
-            dtos = st.GetV_InventoryAdjustDtlReports(Me.Query.DataQuery, dm.UserAuth)
-            st.Close()
+            Try
+                dtos = st.GetV_InventoryAdjustDtlReports(Me.Query.DataQuery, dm.UserAuth)
+            Finally
+                st.Close()
+            End Try
         End If
         For Each dto As dtoV_InventoryAdjustDtlReport In dtos
             ' False skips the new GUID and defaults, because LoadDataFromDto supplies the
@@ -108,8 +111,11 @@ Partial Public Class V_InventoryAdjustDtlReportCollection
             dtos = EmitterDb.UpdateV_InventoryAdjustDtlReports(dtoList.ToArray, dm.UserAuth).ToArray
         Else
             Dim st = Me.DataManager.DataService
-            dtos = st.UpdateV_InventoryAdjustDtlReports(dtoList.ToArray, dm.UserAuth)
-            st.Close()
+            Try
+                dtos = st.UpdateV_InventoryAdjustDtlReports(dtoList.ToArray, dm.UserAuth)
+            Finally
+                st.Close()
+            End Try
         End If
         ' The service is called even when nothing changed, in which case it receives an empty
         ' array.
@@ -231,8 +237,11 @@ Partial Public Class V_InventoryAdjustmentReportCollection
             dtos = EmitterDB.GetV_InventoryAdjustmentReports(Me.Query.DataQuery, dm.UserAuth).ToArray
         Else
             Dim st = Me.DataManager.DataService
-            dtos = st.GetV_InventoryAdjustmentReports(Me.Query.DataQuery, dm.UserAuth)
-            st.Close()
+            Try
+                dtos = st.GetV_InventoryAdjustmentReports(Me.Query.DataQuery, dm.UserAuth)
+            Finally
+                st.Close()
+            End Try
         End If
         For Each dto As dtoV_InventoryAdjustmentReport In dtos
             NewV_InventoryAdjustmentReport(False).LoadDataFromDto(dto)
@@ -253,8 +262,11 @@ Partial Public Class V_InventoryAdjustmentReportCollection
             dtos = EmitterDB.GetV_InventoryAdjustmentReportWithDetails(Id, dm.UserAuth).ToArray
         Else
             Dim st = Me.DataManager.DataService
-            dtos = st.GetV_InventoryAdjustmentReportWithDetails(Convert.ToInt32(Id), dm.UserAuth)
-            st.Close()
+            Try
+                dtos = st.GetV_InventoryAdjustmentReportWithDetails(Convert.ToInt32(Id), dm.UserAuth)
+            Finally
+                st.Close()
+            End Try
         End If
         ' Each returned dto becomes one row, loaded with its stored GUID and values.
         For Each dto As dtoV_InventoryAdjustmentReport In dtos
@@ -273,8 +285,11 @@ Partial Public Class V_InventoryAdjustmentReportCollection
             dtos = EmitterDb.UpdateV_InventoryAdjustmentReports(dtoList.ToArray, dm.UserAuth).ToArray
         Else
             Dim st = Me.DataManager.DataService
-            dtos = st.UpdateV_InventoryAdjustmentReports(dtoList.ToArray, dm.UserAuth)
-            st.Close()
+            Try
+                dtos = st.UpdateV_InventoryAdjustmentReports(dtoList.ToArray, dm.UserAuth)
+            Finally
+                st.Close()
+            End Try
         End If
         Me.MergeDtos(dtos)
     End Sub

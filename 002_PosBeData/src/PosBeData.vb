@@ -97,8 +97,11 @@ Public Class InventoryAdjustCollection
             dtoList = eds.GetInventoryAdjusts(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim ts As PosBeServiceClient = m_DataManager.DataService
-            dtoList = ts.GetInventoryAdjusts(Query.DataQuery, m_DataManager.UserAuth)
-            ts.Close()
+            Try
+                dtoList = ts.GetInventoryAdjusts(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ts.Close()
+            End Try
         End If
 
         ' The list was cleared first, so an empty result leaves it empty.
@@ -125,8 +128,11 @@ Public Class InventoryAdjustCollection
             ' CInt rounds a fractional Id to the nearest even integer, so 2.5 becomes 2 and 3.5
             ' becomes 4, and values outside the Int32 range throw OverflowException; the emitter
             ' path passes the Decimal unchanged.
-            dtoList = ts.GetInventoryAdjustWithDetails(CInt(Id), m_DataManager.UserAuth)
-            ts.Close()
+            Try
+                dtoList = ts.GetInventoryAdjustWithDetails(CInt(Id), m_DataManager.UserAuth)
+            Finally
+                ts.Close()
+            End Try
         End If
         For Each dto In dtoList
             Dim newDBO As InventoryAdjust = Me.NewInventoryAdjust(False)
@@ -149,8 +155,11 @@ Public Class InventoryAdjustCollection
             dtoList = eds.UpdateInventoryAdjusts(uplist.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ts As PosBeServiceClient = m_DataManager.DataService
-            dtoList = ts.UpdateInventoryAdjusts(uplist.ToArray, m_DataManager.UserAuth)
-            ts.Close()
+            Try
+                dtoList = ts.UpdateInventoryAdjusts(uplist.ToArray, m_DataManager.UserAuth)
+            Finally
+                ts.Close()
+            End Try
         End If
         ' Results are matched back by DtoGUID, so the GUIDs sent must be the ones the service
         ' returns.
@@ -322,8 +331,11 @@ Public Class InventoryAdjustDtlCollection
             dtoList = eds.GetInventoryAdjustDtls(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim ts As PosBeServiceClient = m_DataManager.DataService
-            dtoList = ts.GetInventoryAdjustDtls(Query.DataQuery, m_DataManager.UserAuth)
-            ts.Close()
+            Try
+                dtoList = ts.GetInventoryAdjustDtls(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ts.Close()
+            End Try
         End If
 
         For Each dto In dtoList
@@ -349,8 +361,11 @@ Public Class InventoryAdjustDtlCollection
             ' CInt rounds a fractional Id to the nearest even integer, so 2.5 becomes 2 and 3.5
             ' becomes 4, and values outside the Int32 range throw OverflowException; the emitter
             ' path passes the Decimal unchanged.
-            dtoList = ts.GetInventoryAdjustDtlWithDetails(CInt(Id), m_DataManager.UserAuth)
-            ts.Close()
+            Try
+                dtoList = ts.GetInventoryAdjustDtlWithDetails(CInt(Id), m_DataManager.UserAuth)
+            Finally
+                ts.Close()
+            End Try
         End If
         For Each dto In dtoList
             Dim newDBO As InventoryAdjustDtl = Me.NewInventoryAdjustDtl(False)
@@ -373,8 +388,11 @@ Public Class InventoryAdjustDtlCollection
             dtoList = eds.UpdateInventoryAdjustDtls(uplist.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ts As PosBeServiceClient = m_DataManager.DataService
-            dtoList = ts.UpdateInventoryAdjustDtls(uplist.ToArray, m_DataManager.UserAuth)
-            ts.Close()
+            Try
+                dtoList = ts.UpdateInventoryAdjustDtls(uplist.ToArray, m_DataManager.UserAuth)
+            Finally
+                ts.Close()
+            End Try
         End If
         ' Results are matched back by DtoGUID, so the GUIDs sent must be the ones the service
         ' returns.

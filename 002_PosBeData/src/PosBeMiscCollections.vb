@@ -82,8 +82,11 @@ Public Class TabletInventoryCountCollection
         Dim dtoList() As PosCommon.dtoTabletInventoryCount
         If emitterService Is Nothing Then
             Dim s = m_DataManager.DataService
-            dtoList = s.GetTabletInventoryCounts(Me.Query.DataQuery(), m_DataManager.UserAuth)
-            s.Close()
+            Try
+                dtoList = s.GetTabletInventoryCounts(Me.Query.DataQuery(), m_DataManager.UserAuth)
+            Finally
+                s.Close()
+            End Try
         Else
             dtoList = emitterService.GetTabletInventoryCounts(Me.Query.DataQuery(), m_DataManager.UserAuth).ToArray
         End If
@@ -104,8 +107,11 @@ Public Class TabletInventoryCountCollection
         Dim dtoList() As PosCommon.dtoTabletInventoryCount
         If emitterService Is Nothing Then
             Dim s = m_DataManager.DataService
-            dtoList = s.GetTabletInventoryCountWithDetails(Id, m_DataManager.UserAuth)
-            s.Close()
+            Try
+                dtoList = s.GetTabletInventoryCountWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                s.Close()
+            End Try
         Else
             dtoList = emitterService.GetTabletInventoryCountWithDetails(Id, m_DataManager.UserAuth).ToArray
         End If
@@ -131,8 +137,11 @@ Public Class TabletInventoryCountCollection
         emitterService = m_DataManager.EmitterDataService
         If emitterService Is Nothing Then
             Dim s = m_DataManager.DataService
-            dtoList = s.UpdateTabletInventoryCounts(ChangeList.ToArray, m_DataManager.UserAuth)
-            s.Close()
+            Try
+                dtoList = s.UpdateTabletInventoryCounts(ChangeList.ToArray, m_DataManager.UserAuth)
+            Finally
+                s.Close()
+            End Try
         Else
             dtoList = emitterService.UpdateTabletInventoryCounts(ChangeList.ToArray, m_DataManager.UserAuth).ToArray
         End If
@@ -265,8 +274,11 @@ Public Class TabletInventoryCountDtlCollection
         Dim dtoList() As PosCommon.dtoTabletInventoryCountDtl
         If emitterService Is Nothing Then
             Dim s = m_DataManager.DataService
-            dtoList = s.GetTabletInventoryCountDtls(Me.Query.DataQuery(), m_DataManager.UserAuth)
-            s.Close()
+            Try
+                dtoList = s.GetTabletInventoryCountDtls(Me.Query.DataQuery(), m_DataManager.UserAuth)
+            Finally
+                s.Close()
+            End Try
         Else
             dtoList = emitterService.GetTabletInventoryCountDtls(Me.Query.DataQuery(), m_DataManager.UserAuth).ToArray
         End If
@@ -282,8 +294,11 @@ Public Class TabletInventoryCountDtlCollection
         Dim dtoList() As PosCommon.dtoTabletInventoryCountDtl
         If emitterService Is Nothing Then
             Dim s = m_DataManager.DataService
-            dtoList = s.GetTabletInventoryCountDtlWithDetails(Id, m_DataManager.UserAuth)
-            s.Close()
+            Try
+                dtoList = s.GetTabletInventoryCountDtlWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                s.Close()
+            End Try
         Else
             dtoList = emitterService.GetTabletInventoryCountDtlWithDetails(Id, m_DataManager.UserAuth).ToArray
         End If
@@ -306,8 +321,11 @@ Public Class TabletInventoryCountDtlCollection
         emitterService = m_DataManager.EmitterDataService
         If emitterService Is Nothing Then
             Dim s = m_DataManager.DataService
-            dtoList = s.UpdateTabletInventoryCountDtls(ChangeList.ToArray, m_DataManager.UserAuth)
-            s.Close()
+            Try
+                dtoList = s.UpdateTabletInventoryCountDtls(ChangeList.ToArray, m_DataManager.UserAuth)
+            Finally
+                s.Close()
+            End Try
         Else
             dtoList = emitterService.UpdateTabletInventoryCountDtls(ChangeList.ToArray, m_DataManager.UserAuth).ToArray
         End If
@@ -432,8 +450,11 @@ Public Class TabletItemCollection
         Dim dtoList() As PosCommon.dtoTabletItem
         If emitterService Is Nothing Then
             Dim s = m_DataManager.DataService
-            dtoList = s.GetTabletItems(Me.Query.DataQuery(), m_DataManager.UserAuth)
-            s.Close()
+            Try
+                dtoList = s.GetTabletItems(Me.Query.DataQuery(), m_DataManager.UserAuth)
+            Finally
+                s.Close()
+            End Try
         Else
             dtoList = emitterService.GetTabletItems(Me.Query.DataQuery(), m_DataManager.UserAuth).ToArray
         End If
@@ -449,8 +470,11 @@ Public Class TabletItemCollection
         Dim dtoList() As PosCommon.dtoTabletItem
         If emitterService Is Nothing Then
             Dim s = m_DataManager.DataService
-            dtoList = s.GetTabletItemWithDetails(Id, m_DataManager.UserAuth)
-            s.Close()
+            Try
+                dtoList = s.GetTabletItemWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                s.Close()
+            End Try
         Else
             dtoList = emitterService.GetTabletItemWithDetails(Id, m_DataManager.UserAuth).ToArray
         End If
@@ -473,8 +497,11 @@ Public Class TabletItemCollection
         emitterService = m_DataManager.EmitterDataService
         If emitterService Is Nothing Then
             Dim s = m_DataManager.DataService
-            dtoList = s.UpdateTabletItems(ChangeList.ToArray, m_DataManager.UserAuth)
-            s.Close()
+            Try
+                dtoList = s.UpdateTabletItems(ChangeList.ToArray, m_DataManager.UserAuth)
+            Finally
+                s.Close()
+            End Try
         Else
             dtoList = emitterService.UpdateTabletItems(ChangeList.ToArray, m_DataManager.UserAuth).ToArray
         End If

@@ -81,8 +81,12 @@ Public Class AccountingBatchCollection
     Me.ClearItems()
     Dim c As PosBeServiceClient
     c = m_DataManager.DataService
-    Dim list As dtoAccountingBatch() = c.GetAccountingBatchs(Query.DataQuery, m_DataManager.UserAuth)
-    c.Close()
+    Dim list As dtoAccountingBatch() = Nothing
+    Try
+        list = c.GetAccountingBatchs(Query.DataQuery, m_DataManager.UserAuth)
+    Finally
+        c.Close()
+    End Try
     For Each dto As dtoAccountingBatch In list
       Me.NewAccountingBatch(False).LoadDataFromDto(dto)
     Next
@@ -95,8 +99,12 @@ Public Class AccountingBatchCollection
     c = m_DataManager.DataService
     ' CInt rounds the Decimal to the nearest integer, halves to even, so 2.5 becomes 2 and 3.5
     ' becomes 4; values beyond Int32 throw OverflowException.
-    Dim list As dtoAccountingBatch() = c.GetAccountingBatchWithDetails(CInt(Id), m_DataManager.UserAuth)
-    c.Close()
+    Dim list As dtoAccountingBatch() = Nothing
+    Try
+        list = c.GetAccountingBatchWithDetails(CInt(Id), m_DataManager.UserAuth)
+    Finally
+        c.Close()
+    End Try
     For Each dto As dtoAccountingBatch In list
       Me.NewAccountingBatch(False).LoadDataFromDto(dto)
     Next
@@ -107,8 +115,12 @@ Public Class AccountingBatchCollection
     Me.ClearItems()
     Dim c As PosBeServiceClient
     c = m_DataManager.DataService
-    Dim list As dtoAccountingBatch() = c.GetAccountingBatchesWithDetails(Query.DataQuery, m_DataManager.UserAuth)
-    c.Close()
+    Dim list As dtoAccountingBatch() = Nothing
+    Try
+        list = c.GetAccountingBatchesWithDetails(Query.DataQuery, m_DataManager.UserAuth)
+    Finally
+        c.Close()
+    End Try
     For Each dto As dtoAccountingBatch In list
       Me.NewAccountingBatch(False).LoadDataFromDto(dto)
     Next
@@ -123,8 +135,12 @@ Public Class AccountingBatchCollection
 
     Dim c As PosBeServiceClient
     c = m_DataManager.DataService
-    Dim list As dtoAccountingBatch() = c.UpdateAccountingBatchs(WorkList.ToArray, m_DataManager.UserAuth)
-    c.Close()
+    Dim list As dtoAccountingBatch() = Nothing
+    Try
+        list = c.UpdateAccountingBatchs(WorkList.ToArray, m_DataManager.UserAuth)
+    Finally
+        c.Close()
+    End Try
     Me.MergeDtos(list)
 
   End Sub
@@ -139,8 +155,12 @@ Public Class AccountingBatchCollection
 
     Dim c As PosBeServiceClient
     c = m_DataManager.DataService
-    Dim list As dtoAccountingBatch() = c.UpdateAccountingBatchs(WorkList.ToArray, m_DataManager.UserAuth)
-    c.Close()
+    Dim list As dtoAccountingBatch() = Nothing
+    Try
+        list = c.UpdateAccountingBatchs(WorkList.ToArray, m_DataManager.UserAuth)
+    Finally
+        c.Close()
+    End Try
     Me.MergeDtos(list)
 
   End Sub
@@ -275,8 +295,11 @@ Public Class AccountingDeptCollection
     Else
       Dim c As PosBeServiceClient
       c = m_DataManager.DataService
-      list = c.GetAccountingDepts(Query.DataQuery, m_DataManager.UserAuth)
-      c.Close()
+      Try
+          list = c.GetAccountingDepts(Query.DataQuery, m_DataManager.UserAuth)
+      Finally
+          c.Close()
+      End Try
     End If
     For Each dto As dtoAccountingDept In list
       Me.NewAccountingDept(False).LoadDataFromDto(dto)
@@ -294,8 +317,11 @@ Public Class AccountingDeptCollection
     Else
       Dim c As PosBeServiceClient
       c = m_DataManager.DataService
-      list = c.GetAccountingDeptWithDetails(CInt(Id), m_DataManager.UserAuth)
-      c.Close()
+      Try
+          list = c.GetAccountingDeptWithDetails(CInt(Id), m_DataManager.UserAuth)
+      Finally
+          c.Close()
+      End Try
     End If
     For Each dto As dtoAccountingDept In list
       Me.NewAccountingDept(False).LoadDataFromDto(dto)
@@ -317,8 +343,11 @@ Public Class AccountingDeptCollection
     Else
       Dim c As PosBeServiceClient
       c = m_DataManager.DataService
-      list = c.UpdateAccountingDepts(WorkList.ToArray, m_DataManager.UserAuth)
-      c.Close()
+      Try
+          list = c.UpdateAccountingDepts(WorkList.ToArray, m_DataManager.UserAuth)
+      Finally
+          c.Close()
+      End Try
     End If
 
     Me.MergeDtos(list)

@@ -103,8 +103,11 @@ Public Class PriceCollection
 			dtos = dsv.GetPrices(Query.DataQuery(), m_DataManager.UserAuth).ToArray
 		Else
 			Dim ds As PosBeServiceClient = m_DataManager.DataService
-			dtos = ds.GetPrices(Query.DataQuery(), m_DataManager.UserAuth)
-			ds.Close()
+			Try
+			    dtos = ds.GetPrices(Query.DataQuery(), m_DataManager.UserAuth)
+			Finally
+			    ds.Close()
+			End Try
 		End If
 
 		For Each dto As dtoPrice In dtos
@@ -123,8 +126,11 @@ Public Class PriceCollection
 			dtos = dsv.GetPriceWithDetails(Id, m_DataManager.UserAuth).ToArray
 		Else
 			Dim ds As PosBeServiceClient = m_DataManager.DataService
-			dtos = ds.GetPriceWithDetails(Id, m_DataManager.UserAuth)
-			ds.Close()
+			Try
+			    dtos = ds.GetPriceWithDetails(Id, m_DataManager.UserAuth)
+			Finally
+			    ds.Close()
+			End Try
 		End If
 
 		For Each dto As dtoPrice In dtos
@@ -157,8 +163,11 @@ Public Class PriceCollection
 			updatedDtos = dsv.UpdatePrices(dtos.ToArray, m_DataManager.UserAuth).ToArray
 		Else
 			Dim ds As PosBeServiceClient = m_DataManager.DataService
-			updatedDtos = ds.UpdatePrices(dtos.ToArray, m_DataManager.UserAuth)
-			ds.Close()
+			Try
+			    updatedDtos = ds.UpdatePrices(dtos.ToArray, m_DataManager.UserAuth)
+			Finally
+			    ds.Close()
+			End Try
 		End If
 		' Matching by DtoGUID updates existing rows in place. Deleted entries leave DeletedItems,
 		' so they are not sent again.

@@ -79,8 +79,11 @@ Public Class PromoCollection
 			dtos = dsv.GetPromos(Query.DataQuery(), m_DataManager.UserAuth).ToArray
 		Else
 			Dim ds As PosBeServiceClient = m_DataManager.DataService
-			dtos = ds.GetPromos(Query.DataQuery(), m_DataManager.UserAuth)
-			ds.Close()
+			Try
+			    dtos = ds.GetPromos(Query.DataQuery(), m_DataManager.UserAuth)
+			Finally
+			    ds.Close()
+			End Try
 		End If
 
 		For Each dto As dtoPromo In dtos
@@ -99,8 +102,11 @@ Public Class PromoCollection
 			dtos = dsv.GetPromoWithDetails(Id, m_DataManager.UserAuth).ToArray
 		Else
 			Dim ds As PosBeServiceClient = m_DataManager.DataService
-			dtos = ds.GetPromoWithDetails(Id, m_DataManager.UserAuth)
-			ds.Close()
+			Try
+			    dtos = ds.GetPromoWithDetails(Id, m_DataManager.UserAuth)
+			Finally
+			    ds.Close()
+			End Try
 		End If
 
 		For Each dto As dtoPromo In dtos
@@ -130,8 +136,11 @@ Public Class PromoCollection
 			updatedDtos = dsv.UpdatePromos(dtos.ToArray, m_DataManager.UserAuth).ToArray
 		Else
 			Dim ds As PosBeServiceClient = m_DataManager.DataService
-			updatedDtos = ds.UpdatePromos(dtos.ToArray, m_DataManager.UserAuth)
-			ds.Close()
+			Try
+			    updatedDtos = ds.UpdatePromos(dtos.ToArray, m_DataManager.UserAuth)
+			Finally
+			    ds.Close()
+			End Try
 		End If
 		' Deleted reply entries drop out of DeletedItems. Other entries update or add items by
 		' DtoGUID.

@@ -96,8 +96,11 @@ Public Class PromoItemCollection
             dtoList = eds.GetPromoItems(Me.Query.DataQuery, DataManager.UserAuth).ToArray
         Else
             ds = DataManager.DataService
-            dtoList = ds.GetPromoItems(Me.Query.DataQuery, DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtoList = ds.GetPromoItems(Me.Query.DataQuery, DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         For Each dto In dtoList
@@ -118,8 +121,11 @@ Public Class PromoItemCollection
             ds = DataManager.DataService
             ' The remote service takes an Int32, so a fractional Id is rounded to even (12.5
             ' becomes 12), and an Id outside Int32 range throws.
-            dtoList = ds.GetPromoItemWithDetails(Convert.ToInt32(Id), DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtoList = ds.GetPromoItemWithDetails(Convert.ToInt32(Id), DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
 
         End If
 
@@ -143,8 +149,11 @@ Public Class PromoItemCollection
             retList = eds.UpdatePromoItems(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             ds = m_DataManager.DataService
-            retList = ds.UpdatePromoItems(dtoList.ToArray, m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                retList = ds.UpdatePromoItems(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
         MergeDtos(retList)
 

@@ -76,8 +76,11 @@ Public Class PunchCollection
             dtoList = eds.GetPunchs(Me.Query.DataQuery, DataManager.UserAuth).ToArray
         Else
             ds = DataManager.DataService
-            dtoList = ds.GetPunchs(Me.Query.DataQuery, DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtoList = ds.GetPunchs(Me.Query.DataQuery, DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         For Each dto In dtoList
@@ -98,8 +101,11 @@ Public Class PunchCollection
             ds = DataManager.DataService
             ' The remote service takes an Int32, so a fractional Id is rounded to even (7.5
             ' becomes 8).
-            dtoList = ds.GetPunchWithDetails(Convert.ToInt32(Id), DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtoList = ds.GetPunchWithDetails(Convert.ToInt32(Id), DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
 
         End If
 
@@ -123,8 +129,11 @@ Public Class PunchCollection
             retList = eds.UpdatePunchs(dtoList.ToArray, DataManager.UserAuth).ToArray
         Else
             ds = DataManager.DataService
-            retList = ds.UpdatePunchs(dtoList.ToArray, DataManager.UserAuth)
-            ds.Close()
+            Try
+                retList = ds.UpdatePunchs(dtoList.ToArray, DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
         MergeDtos(retList)
 

@@ -74,8 +74,11 @@ Public Class PurchaseOrderCollection
             dtoList = svc.GetPurchaseOrders(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim s = m_DataManager.DataService
-            dtoList = s.GetPurchaseOrders(Query.DataQuery, m_DataManager.UserAuth)
-            s.Close()
+            Try
+                dtoList = s.GetPurchaseOrders(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                s.Close()
+            End Try
         End If
 
         For Each dto As dtoPurchaseOrder In dtoList
@@ -94,8 +97,11 @@ Public Class PurchaseOrderCollection
             dtoList = svc.GetPurchaseOrderWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim s = m_DataManager.DataService
-            dtoList = s.GetPurchaseOrderWithDetails(Id, m_DataManager.UserAuth)
-            s.Close()
+            Try
+                dtoList = s.GetPurchaseOrderWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                s.Close()
+            End Try
         End If
 
 
@@ -119,8 +125,11 @@ Public Class PurchaseOrderCollection
             dtoList = svc.UpdatePurchaseOrders(l.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim s = m_DataManager.DataService
-            dtoList = s.UpdatePurchaseOrders(l.ToArray, m_DataManager.UserAuth)
-            s.Close()
+            Try
+                dtoList = s.UpdatePurchaseOrders(l.ToArray, m_DataManager.UserAuth)
+            Finally
+                s.Close()
+            End Try
 
         End If
 
@@ -144,8 +153,12 @@ Public Class PurchaseOrderCollection
     Public Function UpdateNoReload(UpdateList As List(Of dtoPurchaseOrder)) As dtoPurchaseOrder()
         Dim s = m_DataManager.DataService
 
-        Dim dtoList = s.UpdatePurchaseOrders(UpdateList.ToArray, m_DataManager.UserAuth)
-        s.Close()
+        Dim dtoList As PosCommon.dtoPurchaseOrder() = Nothing
+        Try
+            dtoList = s.UpdatePurchaseOrders(UpdateList.ToArray, m_DataManager.UserAuth)
+        Finally
+            s.Close()
+        End Try
         Return dtoList
     End Function
 
@@ -157,8 +170,12 @@ Public Class PurchaseOrderCollection
         l.AddRange(From s In Me Where (s.HasChanges Or s.IsInserted) Select s.GetDto)
         l.AddRange(From dBo In DeletedItems Select dBo.GetDto)
         Dim ds = m_DataManager.DataService
-        Dim dtoList = ds.UpdatePurchaseOrdersForce(l.ToArray, m_DataManager.UserAuth)
-        ds.Close()
+        Dim dtoList As PosCommon.dtoPurchaseOrder() = Nothing
+        Try
+            dtoList = ds.UpdatePurchaseOrdersForce(l.ToArray, m_DataManager.UserAuth)
+        Finally
+            ds.Close()
+        End Try
 
         MergeDtos(dtoList)
     End Sub
@@ -230,10 +247,14 @@ Public Class PurchaseOrderCollection
             ' LoadDefaults runs before the assignments below, so they override anything it sets.
             p.LoadDefaults()
             Dim s = m_DataManager.DataService
-            ' The server is asked for one new number per copied order.
-            Dim n As Integer = s.GetNextPONum(m_DataManager.UserAuth)
-            p.PO_No_TX = n
-            s.Close()
+            Dim n As Integer = Nothing
+            Try
+                ' The server is asked for one new number per copied order.
+                n = s.GetNextPONum(m_DataManager.UserAuth)
+                p.PO_No_TX = n
+            Finally
+                s.Close()
+            End Try
             p.PO_ID = Nothing
             p.Ref_PO_Sts_CD = "OPEN"
             p.PO_DT = Today

@@ -86,8 +86,11 @@ Public Class PurchaseOrderDtlCollection
             dtoList = svc.GetPurchaseOrderDtls(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim s = m_DataManager.DataService
-            dtoList = s.GetPurchaseOrderDtls(Query.DataQuery, m_DataManager.UserAuth)
-            s.Close()
+            Try
+                dtoList = s.GetPurchaseOrderDtls(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                s.Close()
+            End Try
         End If
 
         For Each dto As dtoPurchaseOrderDtl In dtoList
@@ -106,8 +109,11 @@ Public Class PurchaseOrderDtlCollection
             dtoList = svc.GetPurchaseOrderDtlWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim s = m_DataManager.DataService
-            dtoList = s.GetPurchaseOrderDtlWithDetails(Id, m_DataManager.UserAuth)
-            s.Close()
+            Try
+                dtoList = s.GetPurchaseOrderDtlWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                s.Close()
+            End Try
         End If
 
 
@@ -130,8 +136,11 @@ Public Class PurchaseOrderDtlCollection
             dtoList = svc.UpdatePurchaseOrderDtls(l.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim s = m_DataManager.DataService
-            dtoList = s.UpdatePurchaseOrderDtls(l.ToArray, m_DataManager.UserAuth)
-            s.Close()
+            Try
+                dtoList = s.UpdatePurchaseOrderDtls(l.ToArray, m_DataManager.UserAuth)
+            Finally
+                s.Close()
+            End Try
 
         End If
 

@@ -248,10 +248,13 @@ Public Class PurchaseToolWarehouseDtl
 
         ' With no service client, Order_Qty keeps its previous value.
         If Posbe IsNot Nothing Then
-            Me.Order_Qty = Posbe.GetOnOrderQty(Item_ID.Value, Warehouse_ID.Value, ParentList.DataManager.UserAuth)
-            ' The client is closed after the single call, so each load uses a client from
-            ' DataService.
-            Posbe.Close()
+            Try
+                Me.Order_Qty = Posbe.GetOnOrderQty(Item_ID.Value, Warehouse_ID.Value, ParentList.DataManager.UserAuth)
+            Finally
+                ' The client is closed after the single call, so each load uses a client from
+                ' DataService.
+                Posbe.Close()
+            End Try
         End If
     End Sub
 

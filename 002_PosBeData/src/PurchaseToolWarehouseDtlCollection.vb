@@ -85,8 +85,11 @@ Public Class PurchaseToolWarehouseDtlCollection
             oDtoList = oEDS.GetPurchaseToolWarehouseDtls(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = m_DataManager.DataService()
-            oDtoList = svc.GetPurchaseToolWarehouseDtls(Me.Query.DataQuery, m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                oDtoList = svc.GetPurchaseToolWarehouseDtls(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
         For Each aDto As dtoPurchaseToolWarehouseDtl In oDtoList
@@ -111,8 +114,11 @@ Public Class PurchaseToolWarehouseDtlCollection
             Dim svc As PosBeServiceClient = m_DataManager.DataService()
             ' CInt rounds a fractional Id to the nearest even number (2.5 gives 2) and throws
             ' OverflowException outside the Int32 range. The local call gets the Decimal as is.
-            oDtoList = svc.GetPurchaseToolWarehouseDtlWithDetails(CInt(Id), m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                oDtoList = svc.GetPurchaseToolWarehouseDtlWithDetails(CInt(Id), m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
         For Each aDto As dtoPurchaseToolWarehouseDtl In oDtoList
@@ -134,8 +140,11 @@ Public Class PurchaseToolWarehouseDtlCollection
             ret = oEDS.UpdatePurchaseToolWarehouseDtls(oDtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = m_DataManager.DataService()
-            ret = svc.UpdatePurchaseToolWarehouseDtls(oDtoList.ToArray, m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                ret = svc.UpdatePurchaseToolWarehouseDtls(oDtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
         MergeDtos(ret)
     End Sub

@@ -85,8 +85,11 @@ Public Class PymtCollection
             oDtoList = oEDS.GetPymts(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = m_DataManager.DataService()
-            oDtoList = svc.GetPymts(Me.Query.DataQuery, m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                oDtoList = svc.GetPymts(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
         For Each aDto As dtoPymt In oDtoList
@@ -111,8 +114,11 @@ Public Class PymtCollection
             Dim svc As PosBeServiceClient = m_DataManager.DataService()
             ' CInt rounds a fractional Id to the nearest even number (3.5 gives 4) and throws
             ' OverflowException beyond Int32. The local call keeps the Decimal.
-            oDtoList = svc.GetPymtWithDetails(CInt(Id), m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                oDtoList = svc.GetPymtWithDetails(CInt(Id), m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
         For Each aDto As dtoPymt In oDtoList
@@ -133,8 +139,11 @@ Public Class PymtCollection
             ret = oEDS.UpdatePymts(oDtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = m_DataManager.DataService()
-            ret = svc.UpdatePymts(oDtoList.ToArray, m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                ret = svc.UpdatePymts(oDtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
         MergeDtos(ret)
     End Sub

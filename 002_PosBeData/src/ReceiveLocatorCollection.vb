@@ -76,8 +76,11 @@ Public Class ReceiveLocatorCollection
             oDtoList = oEDS.GetReceiveLocators(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = m_DataManager.DataService()
-            oDtoList = svc.GetReceiveLocators(Me.Query.DataQuery, m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                oDtoList = svc.GetReceiveLocators(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
         For Each aDto As dtoReceiveLocator In oDtoList
@@ -100,8 +103,11 @@ Public Class ReceiveLocatorCollection
             ret = oEDS.UpdateReceiveLocators(oDtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = m_DataManager.DataService()
-            ret = svc.UpdateReceiveLocators(oDtoList.ToArray, m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                ret = svc.UpdateReceiveLocators(oDtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
         MergeDtos(ret)
     End Sub

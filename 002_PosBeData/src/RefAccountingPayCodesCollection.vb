@@ -94,8 +94,11 @@ Public Class RefAccountingPayCodesCollection
         Else
             Dim ds = m_DataManager.DataService
 
-            dtolist = ds.GetRefAccountingPayCodess(Me.Query.DataQuery, m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtolist = ds.GetRefAccountingPayCodess(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         For Each dto In dtolist
@@ -118,8 +121,11 @@ Public Class RefAccountingPayCodesCollection
 
             Dim ds = m_DataManager.DataService
 
-            dtolist = ds.GetRefAccountingPayCodesWithDetails(CInt(Id), m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtolist = ds.GetRefAccountingPayCodesWithDetails(CInt(Id), m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         For Each dto In dtolist
@@ -140,8 +146,11 @@ Public Class RefAccountingPayCodesCollection
             dtoresult = es.UpdateRefAccountingPayCodess(dtolist.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ds = m_DataManager.DataService
-            dtoresult = ds.UpdateRefAccountingPayCodess(dtolist.ToArray, m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtoresult = ds.UpdateRefAccountingPayCodess(dtolist.ToArray, m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
 

@@ -94,8 +94,11 @@ Public Class RefAddressCollection
         Else
             Dim ds = m_DataManager.DataService
 
-            dtolist = ds.GetRefAddresss(Me.Query.DataQuery, m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtolist = ds.GetRefAddresss(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         For Each dto In dtolist
@@ -110,8 +113,12 @@ Public Class RefAddressCollection
     Public Overrides Sub LoadDataWithDetails(ByVal Id As String)
         Me.ClearItems()
         Dim ds = m_DataManager.DataService
-        Dim dtolist As PosCommon.dtoRefAddress() = ds.GetRefAddressWithDetails(CInt(Id), m_DataManager.UserAuth)
-        ds.Close()
+        Dim dtolist As PosCommon.dtoRefAddress() = Nothing
+        Try
+            dtolist = ds.GetRefAddressWithDetails(CInt(Id), m_DataManager.UserAuth)
+        Finally
+            ds.Close()
+        End Try
         For Each dto In dtolist
             Dim dbo = Me.NewRefAddress(False)
             dbo.LoadDataFromDto(dto)
@@ -131,8 +138,11 @@ Public Class RefAddressCollection
             dtoresult = es.UpdateRefAddresss(dtolist.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ds = m_DataManager.DataService
-            dtoresult = ds.UpdateRefAddresss(dtolist.ToArray, m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtoresult = ds.UpdateRefAddresss(dtolist.ToArray, m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         ' The merge keys on DtoGUID, so every DTO sent must keep its item's GUID to update that

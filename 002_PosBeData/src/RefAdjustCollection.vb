@@ -93,8 +93,11 @@ Public Class RefAdjustCollection
         Else
             Dim ds = m_DataManager.DataService
 
-            dtolist = ds.GetRefAdjusts(Me.Query.DataQuery, m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtolist = ds.GetRefAdjusts(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         For Each dto In dtolist
@@ -109,8 +112,12 @@ Public Class RefAdjustCollection
     Public Overrides Sub LoadDataWithDetails(ByVal Id As String)
         Me.ClearItems()
         Dim ds = m_DataManager.DataService
-        Dim dtolist As PosCommon.dtoRefAdjust() = ds.GetRefAdjustWithDetails(CInt(Id), m_DataManager.UserAuth)
-        ds.Close()
+        Dim dtolist As PosCommon.dtoRefAdjust() = Nothing
+        Try
+            dtolist = ds.GetRefAdjustWithDetails(CInt(Id), m_DataManager.UserAuth)
+        Finally
+            ds.Close()
+        End Try
         For Each dto In dtolist
             Dim dbo = Me.NewRefAdjust(False)
             dbo.LoadDataFromDto(dto)
@@ -129,8 +136,11 @@ Public Class RefAdjustCollection
             dtoresult = es.UpdateRefAdjusts(dtolist.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ds = m_DataManager.DataService
-            dtoresult = ds.UpdateRefAdjusts(dtolist.ToArray, m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtoresult = ds.UpdateRefAdjusts(dtolist.ToArray, m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
 

@@ -83,8 +83,11 @@ Public Class RefCountStsCollection
             RefCountStss = emitterDataService.GetRefCountStss(Me.Query.DataQuery, Me.DataManager.UserAuth).ToArray()
         Else
             Dim serviceClient As PosBeServiceClient = Me.DataManager.DataService
-            RefCountStss = serviceClient.GetRefCountStss(Me.Query.DataQuery, Me.DataManager.UserAuth)
-            serviceClient.Close()
+            Try
+                RefCountStss = serviceClient.GetRefCountStss(Me.Query.DataQuery, Me.DataManager.UserAuth)
+            Finally
+                serviceClient.Close()
+            End Try
         End If
 
         'Populate BO list
@@ -100,8 +103,12 @@ Public Class RefCountStsCollection
         'Perform Remote Call
         Dim serviceClient As PosBeServiceClient = Me.DataManager.DataService
         ' This list has no emitter path here. CInt throws if Id is not numeric.
-        Dim RefCountStss() As dtoRefCountSts = serviceClient.GetRefCountStsWithDetails(CInt(Id), Me.DataManager.UserAuth)
-        serviceClient.Close()
+        Dim RefCountStss() As dtoRefCountSts = Nothing
+        Try
+            RefCountStss = serviceClient.GetRefCountStsWithDetails(CInt(Id), Me.DataManager.UserAuth)
+        Finally
+            serviceClient.Close()
+        End Try
 
         'Populate BO list
         For Each dto As dtoRefCountSts In RefCountStss
@@ -129,8 +136,11 @@ Public Class RefCountStsCollection
         Else
             Dim serviceClient As PosBeServiceClient = Me.DataManager.DataService
 
-            dtoList = serviceClient.UpdateRefCountStss(dtoListToUpdate.ToArray, Me.DataManager.UserAuth)
-            serviceClient.Close()
+            Try
+                dtoList = serviceClient.UpdateRefCountStss(dtoListToUpdate.ToArray, Me.DataManager.UserAuth)
+            Finally
+                serviceClient.Close()
+            End Try
         End If
 
         'After Update

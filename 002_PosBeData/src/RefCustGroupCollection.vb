@@ -83,8 +83,11 @@ Public Class RefCustGroupCollection
             RefCustGroups = emitterDataService.GetRefCustGroups(Me.Query.DataQuery, Me.DataManager.UserAuth).ToArray()
         Else
             Dim serviceClient As PosBeServiceClient = Me.DataManager.DataService
-            RefCustGroups = serviceClient.GetRefCustGroups(Me.Query.DataQuery, Me.DataManager.UserAuth)
-            serviceClient.Close()
+            Try
+                RefCustGroups = serviceClient.GetRefCustGroups(Me.Query.DataQuery, Me.DataManager.UserAuth)
+            Finally
+                serviceClient.Close()
+            End Try
         End If
 
         'Populate BO list
@@ -106,8 +109,11 @@ Public Class RefCustGroupCollection
             RefCustGroups = emitterDataService.GetRefCustGroupWithDetails(Id, Me.DataManager.UserAuth).ToArray()
         Else
             Dim serviceClient As PosBeServiceClient = Me.DataManager.DataService
-            RefCustGroups = serviceClient.GetRefCustGroupWithDetails(CInt(Id), Me.DataManager.UserAuth)
-            serviceClient.Close()
+            Try
+                RefCustGroups = serviceClient.GetRefCustGroupWithDetails(CInt(Id), Me.DataManager.UserAuth)
+            Finally
+                serviceClient.Close()
+            End Try
         End If
 
         'Populate BO list
@@ -136,8 +142,11 @@ Public Class RefCustGroupCollection
         Else
             Dim serviceClient As PosBeServiceClient = Me.DataManager.DataService
 
-            dtoList = serviceClient.UpdateRefCustGroups(dtoListToUpdate.ToArray, Me.DataManager.UserAuth)
-            serviceClient.Close()
+            Try
+                dtoList = serviceClient.UpdateRefCustGroups(dtoListToUpdate.ToArray, Me.DataManager.UserAuth)
+            Finally
+                serviceClient.Close()
+            End Try
         End If
 
         'After Update

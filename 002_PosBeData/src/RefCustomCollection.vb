@@ -83,8 +83,11 @@ Public Class RefCustomCollection
             RefCustoms = emitterDataService.GetRefCustoms(Me.Query.DataQuery, Me.DataManager.UserAuth).ToArray()
         Else
             Dim serviceClient As PosBeServiceClient = Me.DataManager.DataService
-            RefCustoms = serviceClient.GetRefCustoms(Me.Query.DataQuery, Me.DataManager.UserAuth)
-            serviceClient.Close()
+            Try
+                RefCustoms = serviceClient.GetRefCustoms(Me.Query.DataQuery, Me.DataManager.UserAuth)
+            Finally
+                serviceClient.Close()
+            End Try
         End If
 
         'Populate BO list
@@ -106,8 +109,11 @@ Public Class RefCustomCollection
             RefCustoms = emitterDataService.GetRefCustomWithDetails(Id, Me.DataManager.UserAuth).ToArray()
         Else
             Dim serviceClient As PosBeServiceClient = Me.DataManager.DataService
-            RefCustoms = serviceClient.GetRefCustomWithDetails(CInt(Id), Me.DataManager.UserAuth)
-            serviceClient.Close()
+            Try
+                RefCustoms = serviceClient.GetRefCustomWithDetails(CInt(Id), Me.DataManager.UserAuth)
+            Finally
+                serviceClient.Close()
+            End Try
         End If
 
         'Populate BO list
@@ -136,8 +142,11 @@ Public Class RefCustomCollection
         Else
             Dim serviceClient As PosBeServiceClient = Me.DataManager.DataService
 
-            dtoList = serviceClient.UpdateRefCustoms(dtoListToUpdate.ToArray, Me.DataManager.UserAuth)
-            serviceClient.Close()
+            Try
+                dtoList = serviceClient.UpdateRefCustoms(dtoListToUpdate.ToArray, Me.DataManager.UserAuth)
+            Finally
+                serviceClient.Close()
+            End Try
         End If
 
         'After Update

@@ -107,8 +107,11 @@ Public Class RefCustomLabelNameCollection
             dtoArray = dataService.GetRefCustomLabelNames(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim ds As PosBeServiceClient = m_DataManager.DataService
-            dtoArray = ds.GetRefCustomLabelNames(Me.Query.DataQuery, m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtoArray = ds.GetRefCustomLabelNames(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         For Each dto As PosCommon.dtoRefCustomLabelName In dtoArray
@@ -124,8 +127,12 @@ Public Class RefCustomLabelNameCollection
         Dim ds As PosBeServiceClient = m_DataManager.DataService
         ' Id must be an Integer string. CInt("abc") throws, and CInt("3.5") gives 4. This path
         ' always uses the service client.
-        Dim dtoArray As PosCommon.dtoRefCustomLabelName() = ds.GetRefCustomLabelNameWithDetails(CInt(Id), m_DataManager.UserAuth)
-        ds.Close()
+        Dim dtoArray As PosCommon.dtoRefCustomLabelName() = Nothing
+        Try
+            dtoArray = ds.GetRefCustomLabelNameWithDetails(CInt(Id), m_DataManager.UserAuth)
+        Finally
+            ds.Close()
+        End Try
         For Each dto As PosCommon.dtoRefCustomLabelName In dtoArray
             Call Me.NewRefCustomLabelName(False).LoadDataFromDto(dto)
         Next
@@ -151,8 +158,11 @@ Public Class RefCustomLabelNameCollection
             newDtos = dataService.UpdateRefCustomLabelNames(dtoList.ToArray(), m_DataManager.UserAuth).ToArray()
         Else
             Dim ds As PosBeServiceClient = m_DataManager.DataService
-            newDtos = ds.UpdateRefCustomLabelNames(dtoList.ToArray(), m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                newDtos = ds.UpdateRefCustomLabelNames(dtoList.ToArray(), m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
         ' The returned DTOs are matched back by GUID, so existing items are updated in place and
         ' unknown GUIDs become new items.

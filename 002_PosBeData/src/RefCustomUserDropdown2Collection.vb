@@ -83,8 +83,11 @@ Public Class RefCustomUserDropdown2Collection
 
         If lrefCustomUserDropdown2 Is Nothing Then
             Dim myDataService As PosBeServiceClient = Me.m_DataManager.DataService
-            lrefCustomUserDropdown2 = myDataService.GetRefCustomUserDropdown2s(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
-            myDataService.Close()
+            Try
+                lrefCustomUserDropdown2 = myDataService.GetRefCustomUserDropdown2s(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+            Finally
+                myDataService.Close()
+            End Try
         End If
 
         For Each lrefCustomUserDropdown2Dto In lrefCustomUserDropdown2
@@ -97,8 +100,12 @@ Public Class RefCustomUserDropdown2Collection
         Dim myDataService As PosBeServiceClient = Me.m_DataManager.DataService
         ' CInt rounds to even, so "12.5" becomes 12 and "13.5" becomes 14, and text that is not a
         ' number throws. Details are always fetched through the WCF client.
-        Dim lrefCustomUserDropdown2 As PosCommon.dtoRefCustomUserDropdown2() = myDataService.GetRefCustomUserDropdown2WithDetails(CInt(Id), Me.m_DataManager.UserAuth)
-        myDataService.Close()
+        Dim lrefCustomUserDropdown2 As PosCommon.dtoRefCustomUserDropdown2() = Nothing
+        Try
+            lrefCustomUserDropdown2 = myDataService.GetRefCustomUserDropdown2WithDetails(CInt(Id), Me.m_DataManager.UserAuth)
+        Finally
+            myDataService.Close()
+        End Try
         For Each lrefCustomUserDropdown2Dto In lrefCustomUserDropdown2
             Me.NewRefCustomUserDropdown2(False).LoadDataFromDto(lrefCustomUserDropdown2Dto)
         Next
@@ -122,8 +129,11 @@ Public Class RefCustomUserDropdown2Collection
         Else
             'perform a ria service update
             Dim myDataService As PosBeServiceClient = Me.m_DataManager.DataService
-            lDtoArray = myDataService.UpdateRefCustomUserDropdown2s(lDtoList.ToArray, Me.m_DataManager.UserAuth)
-            myDataService.Close()
+            Try
+                lDtoArray = myDataService.UpdateRefCustomUserDropdown2s(lDtoList.ToArray, Me.m_DataManager.UserAuth)
+            Finally
+                myDataService.Close()
+            End Try
         End If
         ' The reply is merged into the current entries rather than reloaded, so bound objects keep
         ' the same instances.

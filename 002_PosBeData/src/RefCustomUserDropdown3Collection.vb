@@ -178,8 +178,11 @@ Public Class RefCustomUserDropdown3Collection
             result = Me.DataManager.EmitterDataService.UpdateRefCustomUserDropdown3s(allDtos.ToArray(), Me.DataManager.UserAuth).ToArray()
         Else
             Dim ctx As PosBeServiceClient = Me.DataManager.DataService
-            result = ctx.UpdateRefCustomUserDropdown3s(allDtos.ToArray(), Me.DataManager.UserAuth)
-            ctx.Close()
+            Try
+                result = ctx.UpdateRefCustomUserDropdown3s(allDtos.ToArray(), Me.DataManager.UserAuth)
+            Finally
+                ctx.Close()
+            End Try
         End If
         ' update dto identity, merge the returning result
         MergeDtos(result)

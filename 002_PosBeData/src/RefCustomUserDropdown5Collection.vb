@@ -101,8 +101,11 @@ Public Class RefCustomUserDropdown5Collection
             aDtoArray = CType(objDataService.GetRefCustomUserDropdown5s(Query.DataQuery, DataManager.UserAuth).ToArray, PosCommon.dtoRefCustomUserDropdown5())
         Else
             Dim objService = DataManager.DataService
-            aDtoArray = CType(objService.GetRefCustomUserDropdown5s(Query.DataQuery, DataManager.UserAuth), PosCommon.dtoRefCustomUserDropdown5())
-            objService.Close()
+            Try
+                aDtoArray = CType(objService.GetRefCustomUserDropdown5s(Query.DataQuery, DataManager.UserAuth), PosCommon.dtoRefCustomUserDropdown5())
+            Finally
+                objService.Close()
+            End Try
         End If
 
         ' A reply of Nothing leaves the list empty. ClearItems above has already dropped any
@@ -123,10 +126,14 @@ Public Class RefCustomUserDropdown5Collection
         '  Access the Dataservice
         Dim objDataService = DataManager.DataService
 
-        ' Id must convert to Integer, or CInt throws before any service call.
-        Dim aDtoArray As PosCommon.dtoRefCustomUserDropdown5() = objDataService.GetRefCustomUserDropdown5WithDetails(CInt(Id), DataManager.UserAuth)
+        Dim aDtoArray As PosCommon.dtoRefCustomUserDropdown5() = Nothing
+        Try
+            ' Id must convert to Integer, or CInt throws before any service call.
+            aDtoArray = objDataService.GetRefCustomUserDropdown5WithDetails(CInt(Id), DataManager.UserAuth)
 
-        objDataService.Close()
+        Finally
+            objDataService.Close()
+        End Try
 
         If aDtoArray IsNot Nothing Then
             For Each aDto As PosCommon.dtoRefCustomUserDropdown5 In aDtoArray
@@ -152,8 +159,11 @@ Public Class RefCustomUserDropdown5Collection
             aDtoArray = CType(objDataService.UpdateRefCustomUserDropdown5s(aDtoList.ToArray, DataManager.UserAuth).ToArray(), PosCommon.dtoRefCustomUserDropdown5())
         Else
             Dim objService = DataManager.DataService
-            aDtoArray = CType(objService.UpdateRefCustomUserDropdown5s(aDtoList.ToArray, DataManager.UserAuth), PosCommon.dtoRefCustomUserDropdown5())
-            objService.Close()
+            Try
+                aDtoArray = CType(objService.UpdateRefCustomUserDropdown5s(aDtoList.ToArray, DataManager.UserAuth), PosCommon.dtoRefCustomUserDropdown5())
+            Finally
+                objService.Close()
+            End Try
         End If
 
         ' Merge returned DTO collection

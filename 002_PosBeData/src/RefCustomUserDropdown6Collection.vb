@@ -101,8 +101,11 @@ Public Class RefCustomUserDropdown6Collection
             aDtoArray = CType(objDataService.GetRefCustomUserDropdown6s(Query.DataQuery, DataManager.UserAuth).ToArray, PosCommon.dtoRefCustomUserDropdown6())
         Else
             Dim objService = DataManager.DataService
-            aDtoArray = CType(objService.GetRefCustomUserDropdown6s(Query.DataQuery, DataManager.UserAuth), PosCommon.dtoRefCustomUserDropdown6())
-            objService.Close()
+            Try
+                aDtoArray = CType(objService.GetRefCustomUserDropdown6s(Query.DataQuery, DataManager.UserAuth), PosCommon.dtoRefCustomUserDropdown6())
+            Finally
+                objService.Close()
+            End Try
         End If
 
         ' A reply of Nothing leaves the list empty. ClearItems above has already dropped any
@@ -123,10 +126,14 @@ Public Class RefCustomUserDropdown6Collection
         '  Access the Dataservice
         Dim objDataService = DataManager.DataService
 
-        ' Id must convert to Integer, or CInt throws before any service call.
-        Dim aDtoArray As PosCommon.dtoRefCustomUserDropdown6() = objDataService.GetRefCustomUserDropdown6WithDetails(CInt(Id), DataManager.UserAuth)
+        Dim aDtoArray As PosCommon.dtoRefCustomUserDropdown6() = Nothing
+        Try
+            ' Id must convert to Integer, or CInt throws before any service call.
+            aDtoArray = objDataService.GetRefCustomUserDropdown6WithDetails(CInt(Id), DataManager.UserAuth)
 
-        objDataService.Close()
+        Finally
+            objDataService.Close()
+        End Try
 
         If aDtoArray IsNot Nothing Then
             For Each aDto As PosCommon.dtoRefCustomUserDropdown6 In aDtoArray
@@ -152,8 +159,11 @@ Public Class RefCustomUserDropdown6Collection
             aDtoArray = CType(objDataService.UpdateRefCustomUserDropdown6s(aDtoList.ToArray, DataManager.UserAuth).ToArray(), PosCommon.dtoRefCustomUserDropdown6())
         Else
             Dim objService = DataManager.DataService
-            aDtoArray = CType(objService.UpdateRefCustomUserDropdown6s(aDtoList.ToArray, DataManager.UserAuth), PosCommon.dtoRefCustomUserDropdown6())
-            objService.Close()
+            Try
+                aDtoArray = CType(objService.UpdateRefCustomUserDropdown6s(aDtoList.ToArray, DataManager.UserAuth), PosCommon.dtoRefCustomUserDropdown6())
+            Finally
+                objService.Close()
+            End Try
         End If
 
         ' Merge returned DTO collection

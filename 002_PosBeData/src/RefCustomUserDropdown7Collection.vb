@@ -73,8 +73,11 @@ Public Class RefCustomUserDropdown7Collection
             dtos = ds.GetRefCustomUserDropdown7s(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim cli As PosBeServiceClient = Me.m_DataManager.DataService
-            dtos = cli.GetRefCustomUserDropdown7s(Me.Query.DataQuery, m_DataManager.UserAuth)
-            cli.Close()
+            Try
+                dtos = cli.GetRefCustomUserDropdown7s(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                cli.Close()
+            End Try
         End If
 
         For Each dto In dtos
@@ -90,8 +93,12 @@ Public Class RefCustomUserDropdown7Collection
         Me.ClearItems()
 
         Dim cli As PosBeServiceClient = Me.m_DataManager.DataService
-        Dim dtos() As PosCommon.dtoRefCustomUserDropdown7 = cli.GetRefCustomUserDropdown7WithDetails(CType(Id, Integer), m_DataManager.UserAuth)
-        cli.Close()
+        Dim dtos() As PosCommon.dtoRefCustomUserDropdown7 = Nothing
+        Try
+            dtos = cli.GetRefCustomUserDropdown7WithDetails(CType(Id, Integer), m_DataManager.UserAuth)
+        Finally
+            cli.Close()
+        End Try
         For Each dto In dtos
             Me.NewRefCustomUserDropdown7(False).LoadDataFromDto(dto)
         Next
@@ -111,8 +118,11 @@ Public Class RefCustomUserDropdown7Collection
             returndtos = ds.UpdateRefCustomUserDropdown7s(dtos.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim cli As PosBeServiceClient = Me.m_DataManager.DataService
-            returndtos = cli.UpdateRefCustomUserDropdown7s(dtos.ToArray, m_DataManager.UserAuth)
-            cli.Close()
+            Try
+                returndtos = cli.UpdateRefCustomUserDropdown7s(dtos.ToArray, m_DataManager.UserAuth)
+            Finally
+                cli.Close()
+            End Try
         End If
 
         Me.MergeDtos(returndtos)

@@ -73,8 +73,11 @@ Public Class RefCustomUserDropdown8Collection
             dtos = ds.GetRefCustomUserDropdown8s(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim cli As PosBeServiceClient = Me.m_DataManager.DataService
-            dtos = cli.GetRefCustomUserDropdown8s(Me.Query.DataQuery, m_DataManager.UserAuth)
-            cli.Close()
+            Try
+                dtos = cli.GetRefCustomUserDropdown8s(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                cli.Close()
+            End Try
         End If
 
         For Each dto In dtos
@@ -90,8 +93,12 @@ Public Class RefCustomUserDropdown8Collection
         Me.ClearItems()
 
         Dim cli As PosBeServiceClient = Me.m_DataManager.DataService
-        Dim dtos() As PosCommon.dtoRefCustomUserDropdown8 = cli.GetRefCustomUserDropdown8WithDetails(CType(Id, Integer), m_DataManager.UserAuth)
-        cli.Close()
+        Dim dtos() As PosCommon.dtoRefCustomUserDropdown8 = Nothing
+        Try
+            dtos = cli.GetRefCustomUserDropdown8WithDetails(CType(Id, Integer), m_DataManager.UserAuth)
+        Finally
+            cli.Close()
+        End Try
         For Each dto In dtos
             Me.NewRefCustomUserDropdown8(False).LoadDataFromDto(dto)
         Next
@@ -112,8 +119,11 @@ Public Class RefCustomUserDropdown8Collection
             returndtos = ds.UpdateRefCustomUserDropdown8s(dtos.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim cli As PosBeServiceClient = Me.m_DataManager.DataService
-            returndtos = cli.UpdateRefCustomUserDropdown8s(dtos.ToArray, m_DataManager.UserAuth)
-            cli.Close()
+            Try
+                returndtos = cli.UpdateRefCustomUserDropdown8s(dtos.ToArray, m_DataManager.UserAuth)
+            Finally
+                cli.Close()
+            End Try
         End If
 
         Me.MergeDtos(returndtos)

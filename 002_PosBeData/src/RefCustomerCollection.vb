@@ -105,8 +105,11 @@ Public Class RefCustomerCollection
             dtoArray = dataService.GetRefCustomers(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim ds As PosBeServiceClient = m_DataManager.DataService
-            dtoArray = ds.GetRefCustomers(Me.Query.DataQuery, m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtoArray = ds.GetRefCustomers(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         For Each dto As PosCommon.dtoRefCustomer In dtoArray
@@ -122,8 +125,12 @@ Public Class RefCustomerCollection
         Dim ds As PosBeServiceClient = m_DataManager.DataService
         ' Id must be an Integer string. CInt("abc") throws, and CInt("2.5") gives 2. This path
         ' always uses the service client.
-        Dim dtoArray As PosCommon.dtoRefCustomer() = ds.GetRefCustomerWithDetails(CInt(Id), m_DataManager.UserAuth)
-        ds.Close()
+        Dim dtoArray As PosCommon.dtoRefCustomer() = Nothing
+        Try
+            dtoArray = ds.GetRefCustomerWithDetails(CInt(Id), m_DataManager.UserAuth)
+        Finally
+            ds.Close()
+        End Try
         For Each dto As PosCommon.dtoRefCustomer In dtoArray
             Call Me.NewRefCustomer(False).LoadDataFromDto(dto)
         Next
@@ -149,8 +156,11 @@ Public Class RefCustomerCollection
             newDtos = dataService.UpdateRefCustomers(dtoList.ToArray(), m_DataManager.UserAuth).ToArray()
         Else
             Dim ds As PosBeServiceClient = m_DataManager.DataService
-            newDtos = ds.UpdateRefCustomers(dtoList.ToArray(), m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                newDtos = ds.UpdateRefCustomers(dtoList.ToArray(), m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
         ' The returned DTOs are matched back by GUID, so existing items are updated in place
         ' rather than replaced.

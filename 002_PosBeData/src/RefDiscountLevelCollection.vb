@@ -71,8 +71,11 @@ Public Class RefDiscountLevelCollection
             dtos = ds.GetRefDiscountLevels(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim cli As PosBeServiceClient = Me.m_DataManager.DataService
-            dtos = cli.GetRefDiscountLevels(Me.Query.DataQuery, m_DataManager.UserAuth)
-            cli.Close()
+            Try
+                dtos = cli.GetRefDiscountLevels(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                cli.Close()
+            End Try
         End If
 
         For Each dto In dtos
@@ -92,8 +95,11 @@ Public Class RefDiscountLevelCollection
             Dim cli As PosBeServiceClient = Me.m_DataManager.DataService
             ' The remote call takes CInt(Id), which rounds half to even: 2.5 becomes 2 and 3.5
             ' becomes 4. The local service gets the Decimal unchanged.
-            dtos = cli.GetRefDiscountLevelWithDetails(CInt(Id), m_DataManager.UserAuth)
-            cli.Close()
+            Try
+                dtos = cli.GetRefDiscountLevelWithDetails(CInt(Id), m_DataManager.UserAuth)
+            Finally
+                cli.Close()
+            End Try
         End If
 
         For Each dto In dtos
@@ -115,8 +121,11 @@ Public Class RefDiscountLevelCollection
             returndtos = ds.UpdateRefDiscountLevels(dtos.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim cli As PosBeServiceClient = Me.m_DataManager.DataService
-            returndtos = cli.UpdateRefDiscountLevels(dtos.ToArray, m_DataManager.UserAuth)
-            cli.Close()
+            Try
+                returndtos = cli.UpdateRefDiscountLevels(dtos.ToArray, m_DataManager.UserAuth)
+            Finally
+                cli.Close()
+            End Try
         End If
 
         Me.MergeDtos(returndtos)

@@ -79,8 +79,11 @@ Public Class RefDiscountTypeCollection
         Else
 
             Dim DataService As PosBeServiceClient = Me.DataManager.DataService
-            dtoList = DataService.GetRefDiscountTypes(Me.Query.DataQuery, DataManager.UserAuth)
-            DataService.Close()
+            Try
+                dtoList = DataService.GetRefDiscountTypes(Me.Query.DataQuery, DataManager.UserAuth)
+            Finally
+                DataService.Close()
+            End Try
         End If
         For Each myDto As Object In dtoList
 
@@ -94,8 +97,12 @@ Public Class RefDiscountTypeCollection
 
         ' Always uses the service client, even when an emitter service is set.
         Dim ds = Me.DataManager.DataService
-        Dim dtoList = ds.GetRefDiscountTypeWithDetails(Id, DataManager.UserAuth)
-        ds.Close()
+        Dim dtoList As PosCommon.dtoRefDiscountType() = Nothing
+        Try
+            dtoList = ds.GetRefDiscountTypeWithDetails(Id, DataManager.UserAuth)
+        Finally
+            ds.Close()
+        End Try
 
         For Each myDto As Object In dtoList
             Dim m As RefDiscountType = Me.NewRefDiscountType(False)
@@ -121,8 +128,11 @@ Public Class RefDiscountTypeCollection
         Else
 
             Dim DataService As PosBeServiceClient = Me.DataManager.DataService
-            retDtoList = DataService.UpdateRefDiscountTypes(dtoList.ToArray(), DataManager.UserAuth)
-            DataService.Close()
+            Try
+                retDtoList = DataService.UpdateRefDiscountTypes(dtoList.ToArray(), DataManager.UserAuth)
+            Finally
+                DataService.Close()
+            End Try
 
         End If
         Me.MergeDtos(retDtoList)

@@ -78,8 +78,11 @@ Public Class RefImportTypeCollection
         Else
 
             Dim DataService As PosBeServiceClient = Me.DataManager.DataService
-            dtoList = DataService.GetRefImportTypes(Me.Query.DataQuery, DataManager.UserAuth)
-            DataService.Close()
+            Try
+                dtoList = DataService.GetRefImportTypes(Me.Query.DataQuery, DataManager.UserAuth)
+            Finally
+                DataService.Close()
+            End Try
         End If
         For Each myDto As Object In dtoList
 
@@ -93,8 +96,12 @@ Public Class RefImportTypeCollection
 
         ' This path ignores the emitter service and always calls the service client.
         Dim ds = Me.DataManager.DataService
-        Dim dtoList = ds.GetRefImportTypeWithDetails(Id, DataManager.UserAuth)
-        ds.Close()
+        Dim dtoList As PosCommon.dtoRefImportType() = Nothing
+        Try
+            dtoList = ds.GetRefImportTypeWithDetails(Id, DataManager.UserAuth)
+        Finally
+            ds.Close()
+        End Try
 
         For Each myDto As Object In dtoList
             Dim m As RefImportType = Me.NewRefImportType(False)
@@ -120,8 +127,11 @@ Public Class RefImportTypeCollection
         Else
 
             Dim DataService As PosBeServiceClient = Me.DataManager.DataService
-            retDtoList = DataService.UpdateRefImportTypes(dtoList.ToArray(), DataManager.UserAuth)
-            DataService.Close()
+            Try
+                retDtoList = DataService.UpdateRefImportTypes(dtoList.ToArray(), DataManager.UserAuth)
+            Finally
+                DataService.Close()
+            End Try
 
         End If
         Me.MergeDtos(retDtoList)

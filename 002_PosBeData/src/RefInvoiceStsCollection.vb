@@ -79,8 +79,11 @@ Public Class RefInvoiceStsCollection
         Else
 
             Dim DataService As PosBeServiceClient = Me.DataManager.DataService
-            dtoList = DataService.GetRefInvoiceStss(Me.Query.DataQuery, DataManager.UserAuth)
-            DataService.Close()
+            Try
+                dtoList = DataService.GetRefInvoiceStss(Me.Query.DataQuery, DataManager.UserAuth)
+            Finally
+                DataService.Close()
+            End Try
         End If
         For Each myDto As Object In dtoList
 
@@ -94,8 +97,12 @@ Public Class RefInvoiceStsCollection
 
         ' Goes through the service client even when an emitter service is set.
         Dim ds = Me.DataManager.DataService
-        Dim dtoList = ds.GetRefInvoiceStsWithDetails(Id, DataManager.UserAuth)
-        ds.Close()
+        Dim dtoList As PosCommon.dtoRefInvoiceSts() = Nothing
+        Try
+            dtoList = ds.GetRefInvoiceStsWithDetails(Id, DataManager.UserAuth)
+        Finally
+            ds.Close()
+        End Try
 
         For Each myDto As Object In dtoList
             Dim m As RefInvoiceSts = Me.NewRefInvoiceSts(False)
@@ -121,8 +128,11 @@ Public Class RefInvoiceStsCollection
         Else
 
             Dim DataService As PosBeServiceClient = Me.DataManager.DataService
-            retDtoList = DataService.UpdateRefInvoiceStss(dtoList.ToArray(), DataManager.UserAuth)
-            DataService.Close()
+            Try
+                retDtoList = DataService.UpdateRefInvoiceStss(dtoList.ToArray(), DataManager.UserAuth)
+            Finally
+                DataService.Close()
+            End Try
 
         End If
         Me.MergeDtos(retDtoList)

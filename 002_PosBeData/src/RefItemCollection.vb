@@ -95,8 +95,11 @@ Public Class RefItemCollection
 
             Dim s As PosBeServiceClient = m_DataManager.DataService
 
-            dtoL = s.GetRefItems(Query.DataQuery, m_DataManager.UserAuth)
-            s.Close()
+            Try
+                dtoL = s.GetRefItems(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                s.Close()
+            End Try
         End If
 
         For Each dto As dtoRefItem In dtoL
@@ -117,8 +120,12 @@ Public Class RefItemCollection
         Me.Clear()
         Dim s As PosBeServiceClient = m_DataManager.DataService
 
-        Dim dtoL() As dtoRefItem = s.GetRefItemWithDetails(CType(Id, Integer), m_DataManager.UserAuth)
-        s.Close()
+        Dim dtoL() As dtoRefItem = Nothing
+        Try
+            dtoL = s.GetRefItemWithDetails(CType(Id, Integer), m_DataManager.UserAuth)
+        Finally
+            s.Close()
+        End Try
         For Each dto As dtoRefItem In dtoL
 
             'create a new return item, but don't set default values, because we'll finish populating it here.
@@ -152,8 +159,11 @@ Public Class RefItemCollection
         Else
             Dim s As PosBeServiceClient = m_DataManager.DataService
 
-            dtol = s.UpdateRefItems(DataList.ToArray(), m_DataManager.UserAuth)
-            s.Close()
+            Try
+                dtol = s.UpdateRefItems(DataList.ToArray(), m_DataManager.UserAuth)
+            Finally
+                s.Close()
+            End Try
         End If
         MergeDtos(dtol)
 

@@ -98,8 +98,11 @@ Public Class RefKeyActionCollection
 
             Dim s As PosBeServiceClient = m_DataManager.DataService
 
-            dtoL = s.GetRefKeyActions(Query.DataQuery, m_DataManager.UserAuth)
-            s.Close()
+            Try
+                dtoL = s.GetRefKeyActions(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                s.Close()
+            End Try
         End If
 
         For Each dto As dtoRefKeyAction In dtoL
@@ -127,8 +130,11 @@ Public Class RefKeyActionCollection
         Else
             Dim s As PosBeServiceClient = m_DataManager.DataService
 
-            dtoL = s.GetRefKeyActionWithDetails(CType(Id, Integer), m_DataManager.UserAuth)
-            s.Close()
+            Try
+                dtoL = s.GetRefKeyActionWithDetails(CType(Id, Integer), m_DataManager.UserAuth)
+            Finally
+                s.Close()
+            End Try
         End If
 
         For Each dto As dtoRefKeyAction In dtoL
@@ -164,8 +170,11 @@ Public Class RefKeyActionCollection
         Else
             Dim s As PosBeServiceClient = m_DataManager.DataService
 
-            dtoL = s.UpdateRefKeyActions(DataList.ToArray(), m_DataManager.UserAuth)
-            s.Close()
+            Try
+                dtoL = s.UpdateRefKeyActions(DataList.ToArray(), m_DataManager.UserAuth)
+            Finally
+                s.Close()
+            End Try
         End If
         MergeDtos(dtoL)
 

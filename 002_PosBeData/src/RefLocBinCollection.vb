@@ -95,8 +95,11 @@ Public Class RefLocBinCollection
 
             Dim s As PosBeServiceClient = m_DataManager.DataService
 
-            dtoL = s.GetRefLocBins(Query.DataQuery, m_DataManager.UserAuth)
-            s.Close()
+            Try
+                dtoL = s.GetRefLocBins(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                s.Close()
+            End Try
         End If
 
         For Each dto As dtoRefLocBin In dtoL
@@ -124,8 +127,11 @@ Public Class RefLocBinCollection
         Else
             Dim s As PosBeServiceClient = m_DataManager.DataService
 
-            dtoL = s.GetRefLocBinWithDetails(CType(Id, Integer), m_DataManager.UserAuth)
-            s.Close()
+            Try
+                dtoL = s.GetRefLocBinWithDetails(CType(Id, Integer), m_DataManager.UserAuth)
+            Finally
+                s.Close()
+            End Try
         End If
 
         For Each dto As dtoRefLocBin In dtoL
@@ -159,8 +165,11 @@ Public Class RefLocBinCollection
         Else
             Dim s As PosBeServiceClient = m_DataManager.DataService
 
-            dtoL = s.UpdateRefLocBins(DataList.ToArray(), m_DataManager.UserAuth)
-            s.Close()
+            Try
+                dtoL = s.UpdateRefLocBins(DataList.ToArray(), m_DataManager.UserAuth)
+            Finally
+                s.Close()
+            End Try
         End If
         MergeDtos(dtoL)
 

@@ -81,8 +81,11 @@ Public Class RefLocLevelCollection
             ary = ds.GetRefLocLevels(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim r As PosBeServiceClient = m_DataManager.DataService
-            ary = r.GetRefLocLevels(Me.Query.DataQuery, m_DataManager.UserAuth)
-            r.Close()
+            Try
+                ary = r.GetRefLocLevels(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                r.Close()
+            End Try
         End If
 
         For Each dt As PosCommon.dtoRefLocLevel In ary
@@ -99,8 +102,11 @@ Public Class RefLocLevelCollection
             ary = ds.GetRefLocLevelWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim r As PosBeServiceClient = m_DataManager.DataService
-            ary = r.GetRefLocLevelWithDetails(Id, m_DataManager.UserAuth)
-            r.Close()
+            Try
+                ary = r.GetRefLocLevelWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                r.Close()
+            End Try
         End If
 
         For Each dt As PosCommon.dtoRefLocLevel In ary
@@ -120,8 +126,11 @@ Public Class RefLocLevelCollection
             ary = ds.UpdateRefLocLevels(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim r As PosBeServiceClient = m_DataManager.DataService
-            ary = r.UpdateRefLocLevels(dtoList.ToArray, m_DataManager.UserAuth)
-            r.Close()
+            Try
+                ary = r.UpdateRefLocLevels(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                r.Close()
+            End Try
         End If
         MergeDtos(ary)
    End Sub

@@ -79,8 +79,11 @@ Public Class RefLocRowCollection
             ary = ds.GetRefLocRows(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim r As PosBeServiceClient = m_DataManager.DataService
-            ary = r.GetRefLocRows(Me.Query.DataQuery, m_DataManager.UserAuth)
-            r.Close()
+            Try
+                ary = r.GetRefLocRows(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                r.Close()
+            End Try
         End If
 
         For Each dt As PosCommon.dtoRefLocRow In ary
@@ -97,8 +100,11 @@ Public Class RefLocRowCollection
             ary = ds.GetRefLocRowWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim r As PosBeServiceClient = m_DataManager.DataService
-            ary = r.GetRefLocRowWithDetails(Id, m_DataManager.UserAuth)
-            r.Close()
+            Try
+                ary = r.GetRefLocRowWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                r.Close()
+            End Try
         End If
 
         For Each dt As PosCommon.dtoRefLocRow In ary
@@ -118,8 +124,11 @@ Public Class RefLocRowCollection
             ary = ds.UpdateRefLocRows(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim r As PosBeServiceClient = m_DataManager.DataService
-            ary = r.UpdateRefLocRows(dtoList.ToArray, m_DataManager.UserAuth)
-            r.Close()
+            Try
+                ary = r.UpdateRefLocRows(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                r.Close()
+            End Try
         End If
         MergeDtos(ary)
    End Sub

@@ -72,8 +72,12 @@ Public Class RefLotStsCollection
         ' Cleared first, so a throwing service call leaves the list empty.
         Me.ClearItems()
         Dim service As PosBeServiceClient = m_DataManager.DataService
-        Dim ary As PosCommon.dtoRefLotSts() = service.GetRefLotStss(Me.Query.DataQuery, m_DataManager.UserAuth)
-        service.Close()
+        Dim ary As PosCommon.dtoRefLotSts() = Nothing
+        Try
+            ary = service.GetRefLotStss(Me.Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            service.Close()
+        End Try
         For Each dt As PosCommon.dtoRefLotSts In ary
             NewRefLotSts(False).LoadDataFromDto(dt)
         Next
@@ -85,8 +89,12 @@ Public Class RefLotStsCollection
    Public Overrides Sub LoadDataWithDetails(ByVal Id As String)
         Me.ClearItems()
         Dim service As PosBeServiceClient = m_DataManager.DataService
-        Dim ary As PosCommon.dtoRefLotSts() = service.GetRefLotStsWithDetails(Id, m_DataManager.UserAuth)
-        service.Close()
+        Dim ary As PosCommon.dtoRefLotSts() = Nothing
+        Try
+            ary = service.GetRefLotStsWithDetails(Id, m_DataManager.UserAuth)
+        Finally
+            service.Close()
+        End Try
         For Each dt As PosCommon.dtoRefLotSts In ary
             NewRefLotSts(False).LoadDataFromDto(dt)
         Next
@@ -98,8 +106,12 @@ Public Class RefLotStsCollection
         dtoList.AddRange(From s In Me Where s.HasChanges = True Or s.IsInserted = True Select s.GetDto())
         dtoList.AddRange((From dBo In Me.DeletedItems Select dBo.GetDto()))
         Dim service As PosBeServiceClient = m_DataManager.DataService
-        Dim ary As PosCommon.dtoRefLotSts() = service.UpdateRefLotStss(dtoList.ToArray, m_DataManager.UserAuth)
-        service.Close()
+        Dim ary As PosCommon.dtoRefLotSts() = Nothing
+        Try
+            ary = service.UpdateRefLotStss(dtoList.ToArray, m_DataManager.UserAuth)
+        Finally
+            service.Close()
+        End Try
         MergeDtos(ary)
    End Sub
 

@@ -152,8 +152,11 @@ Public Class RefMfgOrderStsCollection
 			results = emitterService.UpdateRefMfgOrderStss(dtoList.ToArray, m_DataManager.UserAuth).ToArray
 		Else
 			Dim client As PosBeServiceClient = m_DataManager.DataService
-			results = client.UpdateRefMfgOrderStss(dtoList.ToArray, m_DataManager.UserAuth)
-			client.Close()
+			Try
+			    results = client.UpdateRefMfgOrderStss(dtoList.ToArray, m_DataManager.UserAuth)
+			Finally
+			    client.Close()
+			End Try
 		End If
 		' Merging the reply writes the service's values back onto rows matched by GUID.
 		MergeDtos(results)

@@ -153,8 +153,11 @@ Public Class RefMfgTypeCollection
 			results = emitterService.UpdateRefMfgTypes(dtoList.ToArray, m_DataManager.UserAuth).ToArray
 		Else
 			Dim client As PosBeServiceClient = m_DataManager.DataService
-			results = client.UpdateRefMfgTypes(dtoList.ToArray, m_DataManager.UserAuth)
-			client.Close()
+			Try
+			    results = client.UpdateRefMfgTypes(dtoList.ToArray, m_DataManager.UserAuth)
+			Finally
+			    client.Close()
+			End Try
 		End If
 		' Merging the reply writes the service's values back onto rows matched by GUID.
 		MergeDtos(results)

@@ -152,8 +152,11 @@ Public Class RefMixMatchCollection
 			results = emitterService.UpdateRefMixMatchs(dtoList.ToArray, m_DataManager.UserAuth).ToArray
 		Else
 			Dim client As PosBeServiceClient = m_DataManager.DataService
-			results = client.UpdateRefMixMatchs(dtoList.ToArray, m_DataManager.UserAuth)
-			client.Close()
+			Try
+			    results = client.UpdateRefMixMatchs(dtoList.ToArray, m_DataManager.UserAuth)
+			Finally
+			    client.Close()
+			End Try
 		End If
 		' Merging the reply writes the service's values back onto rows matched by GUID.
 		MergeDtos(results)

@@ -82,8 +82,11 @@ Public Class RefMixMatchCriteriaCollection
             dtos = dmes.GetRefMixMatchCriterias(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim ic As PosBeServiceClient = m_DataManager.DataService
-            dtos = ic.GetRefMixMatchCriterias(Me.Query.DataQuery, m_DataManager.UserAuth)
-            ic.Close()
+            Try
+                dtos = ic.GetRefMixMatchCriterias(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ic.Close()
+            End Try
         End If
 
         For Each dto In dtos
@@ -97,8 +100,12 @@ Public Class RefMixMatchCriteriaCollection
     Public Overrides Sub LoadDataWithDetails(Id As String)
         Me.ClearItems()
         Dim ic As PosBeServiceClient = m_DataManager.DataService
-        Dim dtos() As PosCommon.dtoRefMixMatchCriteria = ic.GetRefMixMatchCriteriaWithDetails(Id, m_DataManager.UserAuth)
-        ic.Close()
+        Dim dtos() As PosCommon.dtoRefMixMatchCriteria = Nothing
+        Try
+            dtos = ic.GetRefMixMatchCriteriaWithDetails(Id, m_DataManager.UserAuth)
+        Finally
+            ic.Close()
+        End Try
         For Each dto In dtos
             Me.NewRefMixMatchCriteria(False).LoadDataFromDto(dto)
         Next
@@ -118,8 +125,11 @@ Public Class RefMixMatchCriteriaCollection
             dtos = dmes.UpdateRefMixMatchCriterias(dtoList.ToArray, m_DataManager.UserAuth).ToArray()
         Else
             Dim ic As PosBeServiceClient = m_DataManager.DataService
-            dtos = ic.UpdateRefMixMatchCriterias(dtoList.ToArray, m_DataManager.UserAuth)
-            ic.Close()
+            Try
+                dtos = ic.UpdateRefMixMatchCriterias(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                ic.Close()
+            End Try
         End If
         MergeDtos(dtos)
     End Sub

@@ -78,8 +78,11 @@ Public Class RefNutritionFactsCollection
             dtos = dmes.GetRefNutritionFactss(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim ic As PosBeServiceClient = m_DataManager.DataService
-            dtos = ic.GetRefNutritionFactss(Me.Query.DataQuery, m_DataManager.UserAuth)
-            ic.Close()
+            Try
+                dtos = ic.GetRefNutritionFactss(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ic.Close()
+            End Try
         End If
         For Each dto In dtos
             Me.NewRefNutritionFacts(False).LoadDataFromDto(dto)
@@ -98,8 +101,11 @@ Public Class RefNutritionFactsCollection
             dtos = dmes.GetRefNutritionFactsWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim ic As PosBeServiceClient = m_DataManager.DataService
-            dtos = ic.GetRefNutritionFactsWithDetails(CInt(Id), m_DataManager.UserAuth)
-            ic.Close()
+            Try
+                dtos = ic.GetRefNutritionFactsWithDetails(CInt(Id), m_DataManager.UserAuth)
+            Finally
+                ic.Close()
+            End Try
         End If
         For Each dto In dtos
             Me.NewRefNutritionFacts(False).LoadDataFromDto(dto)
@@ -119,8 +125,11 @@ Public Class RefNutritionFactsCollection
             dtos = dmes.UpdateRefNutritionFactss(dtoList.ToArray, m_DataManager.UserAuth).ToArray()
         Else
             Dim ic As PosBeServiceClient = m_DataManager.DataService
-            dtos = ic.UpdateRefNutritionFactss(dtoList.ToArray, m_DataManager.UserAuth)
-            ic.Close()
+            Try
+                dtos = ic.UpdateRefNutritionFactss(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                ic.Close()
+            End Try
         End If
         MergeDtos(dtos)
     End Sub

@@ -80,8 +80,11 @@ Public Class RefPOSAdminSettingCollection
             dtos = dmes.GetRefPOSAdminSettings(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim ic As PosBeServiceClient = m_DataManager.DataService
-            dtos = ic.GetRefPOSAdminSettings(Me.Query.DataQuery, m_DataManager.UserAuth)
-            ic.Close()
+            Try
+                dtos = ic.GetRefPOSAdminSettings(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ic.Close()
+            End Try
         End If
 
         For Each dto In dtos
@@ -95,8 +98,12 @@ Public Class RefPOSAdminSettingCollection
     Public Overrides Sub LoadDataWithDetails(Id As String)
         Me.ClearItems()
         Dim ic As PosBeServiceClient = m_DataManager.DataService
-        Dim dtos() As PosCommon.dtoRefPOSAdminSetting = ic.GetRefPOSAdminSettingWithDetails(Id, m_DataManager.UserAuth)
-        ic.Close()
+        Dim dtos() As PosCommon.dtoRefPOSAdminSetting = Nothing
+        Try
+            dtos = ic.GetRefPOSAdminSettingWithDetails(Id, m_DataManager.UserAuth)
+        Finally
+            ic.Close()
+        End Try
         For Each dto In dtos
             Me.NewRefPOSAdminSetting(False).LoadDataFromDto(dto)
         Next
@@ -118,8 +125,11 @@ Public Class RefPOSAdminSettingCollection
         Else
 
             Dim ic As PosBeServiceClient = m_DataManager.DataService
-            dtos = ic.UpdateRefPOSAdminSettings(dtoList.ToArray, m_DataManager.UserAuth)
-            ic.Close()
+            Try
+                dtos = ic.UpdateRefPOSAdminSettings(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                ic.Close()
+            End Try
         End If
 
         MergeDtos(dtos)

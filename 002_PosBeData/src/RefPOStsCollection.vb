@@ -82,8 +82,11 @@ Public Class RefPOStsCollection
             dtos = eds.GetRefPOStss(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim client = m_DataManager.DataService
-            dtos = client.GetRefPOStss(Query.DataQuery, m_DataManager.UserAuth)
-            client.Close()
+            Try
+                dtos = client.GetRefPOStss(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                client.Close()
+            End Try
         End If
 
         For Each dto As dtoRefPOSts In dtos
@@ -99,8 +102,11 @@ Public Class RefPOStsCollection
         Dim client = m_DataManager.DataService
         ' Id must convert to Integer, since CInt throws on non-numeric text. This path always uses
         ' the service client, even when an emitter service exists.
-        dtos = client.GetRefPOStsWithDetails(CInt(Id), m_DataManager.UserAuth)
-        client.Close()
+        Try
+            dtos = client.GetRefPOStsWithDetails(CInt(Id), m_DataManager.UserAuth)
+        Finally
+            client.Close()
+        End Try
         For Each dto As dtoRefPOSts In dtos
             NewRefPOSts(False).LoadDataFromDto(dto)
         Next
@@ -121,8 +127,11 @@ Public Class RefPOStsCollection
             resultDtos = eds.UpdateRefPOStss(dtoList.ToArray(), m_DataManager.UserAuth).ToArray
         Else
             Dim client = m_DataManager.DataService()
-            resultDtos = client.UpdateRefPOStss(dtoList.ToArray(), m_DataManager.UserAuth)
-            client.Close()
+            Try
+                resultDtos = client.UpdateRefPOStss(dtoList.ToArray(), m_DataManager.UserAuth)
+            Finally
+                client.Close()
+            End Try
         End If
 
         MergeDtos(resultDtos)

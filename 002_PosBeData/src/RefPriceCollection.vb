@@ -81,8 +81,11 @@ Public Class RefPriceCollection
             dtos = eds.GetRefPrices(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim client = m_DataManager.DataService
-            dtos = client.GetRefPrices(Query.DataQuery, m_DataManager.UserAuth)
-            client.Close()
+            Try
+                dtos = client.GetRefPrices(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                client.Close()
+            End Try
         End If
 
         For Each dto As dtoRefPrice In dtos
@@ -98,8 +101,11 @@ Public Class RefPriceCollection
         Dim client = m_DataManager.DataService
         ' Id must convert to Integer, since CInt throws on non-numeric text. This path always uses
         ' the service client, even when an emitter service exists.
-        dtos = client.GetRefPriceWithDetails(CInt(Id), m_DataManager.UserAuth)
-        client.Close()
+        Try
+            dtos = client.GetRefPriceWithDetails(CInt(Id), m_DataManager.UserAuth)
+        Finally
+            client.Close()
+        End Try
         For Each dto As dtoRefPrice In dtos
             NewRefPrice(False).LoadDataFromDto(dto)
         Next
@@ -120,8 +126,11 @@ Public Class RefPriceCollection
             resultDtos = eds.UpdateRefPrices(dtoList.ToArray(), m_DataManager.UserAuth).ToArray
         Else
             Dim client = m_DataManager.DataService()
-            resultDtos = client.UpdateRefPrices(dtoList.ToArray(), m_DataManager.UserAuth)
-            client.Close()
+            Try
+                resultDtos = client.UpdateRefPrices(dtoList.ToArray(), m_DataManager.UserAuth)
+            Finally
+                client.Close()
+            End Try
         End If
 
         MergeDtos(resultDtos)

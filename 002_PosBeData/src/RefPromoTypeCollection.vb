@@ -83,8 +83,11 @@ Public Class RefPromoTypeCollection
             dtos = eds.GetRefPromoTypes(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim client = m_DataManager.DataService
-            dtos = client.GetRefPromoTypes(Query.DataQuery, m_DataManager.UserAuth)
-            client.Close()
+            Try
+                dtos = client.GetRefPromoTypes(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                client.Close()
+            End Try
         End If
 
         For Each dto As dtoRefPromoType In dtos
@@ -100,8 +103,11 @@ Public Class RefPromoTypeCollection
         Dim client = m_DataManager.DataService
         ' Id must convert to Integer, since CInt throws on non-numeric text. This path always uses
         ' the service client, even when an emitter service exists.
-        dtos = client.GetRefPromoTypeWithDetails(CInt(Id), m_DataManager.UserAuth)
-        client.Close()
+        Try
+            dtos = client.GetRefPromoTypeWithDetails(CInt(Id), m_DataManager.UserAuth)
+        Finally
+            client.Close()
+        End Try
         For Each dto As dtoRefPromoType In dtos
             NewRefPromoType(False).LoadDataFromDto(dto)
         Next
@@ -122,8 +128,11 @@ Public Class RefPromoTypeCollection
             resultDtos = eds.UpdateRefPromoTypes(dtoList.ToArray(), m_DataManager.UserAuth).ToArray
         Else
             Dim client = m_DataManager.DataService()
-            resultDtos = client.UpdateRefPromoTypes(dtoList.ToArray(), m_DataManager.UserAuth)
-            client.Close()
+            Try
+                resultDtos = client.UpdateRefPromoTypes(dtoList.ToArray(), m_DataManager.UserAuth)
+            Finally
+                client.Close()
+            End Try
         End If
 
         MergeDtos(resultDtos)

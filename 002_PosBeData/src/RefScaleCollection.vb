@@ -77,8 +77,12 @@ Public Class RefScaleCollection
     Public Sub LoadDataUsingQuery()
         Me.ClearItems()
         Dim Svc = Me.m_DataManager.DataService
-        Dim dtoList As PosCommon.dtoRefScale() = Svc.GetRefScales(Query.DataQuery, Me.m_DataManager.UserAuth)
-        Svc.Close()
+        Dim dtoList As PosCommon.dtoRefScale() = Nothing
+        Try
+            dtoList = Svc.GetRefScales(Query.DataQuery, Me.m_DataManager.UserAuth)
+        Finally
+            Svc.Close()
+        End Try
 
         For Each dto In dtoList
             NewRefScale(False).LoadDataFromDto(dto)
@@ -92,8 +96,12 @@ Public Class RefScaleCollection
     Public Overrides Sub LoadDataWithDetails(ByVal Id As String)
         Me.ClearItems()
         Dim Svc = Me.m_DataManager.DataService
-        Dim dtoList As PosCommon.dtoRefScale() = Svc.GetRefScaleWithDetails(CInt(Id), Me.m_DataManager.UserAuth)
-        Svc.Close()
+        Dim dtoList As PosCommon.dtoRefScale() = Nothing
+        Try
+            dtoList = Svc.GetRefScaleWithDetails(CInt(Id), Me.m_DataManager.UserAuth)
+        Finally
+            Svc.Close()
+        End Try
 
         For Each dto In dtoList
             NewRefScale(False).LoadDataFromDto(dto)
@@ -110,8 +118,12 @@ Public Class RefScaleCollection
         Dtos.AddRange((From s In Me Where s.HasChanges Or s.IsInserted Select s.GetDto).ToList)
         Dtos.AddRange((From dBo In Me.DeletedItems Select dBo.GetDto).ToList)
         Dim Svc = Me.m_DataManager.DataService
-        Dim updatedDtos As PosCommon.dtoRefScale() = Svc.UpdateRefScales(Dtos.ToArray, Me.m_DataManager.UserAuth)
-        Svc.Close()
+        Dim updatedDtos As PosCommon.dtoRefScale() = Nothing
+        Try
+            updatedDtos = Svc.UpdateRefScales(Dtos.ToArray, Me.m_DataManager.UserAuth)
+        Finally
+            Svc.Close()
+        End Try
         MergeDtos(updatedDtos)
     End Sub
 
@@ -241,8 +253,11 @@ Public Class RefScaleDeptCollection
             dtoList = Svc.GetRefScaleDepts(Query.DataQuery, Me.m_DataManager.UserAuth).ToArray
         Else
             Dim DataSvc = Me.m_DataManager.DataService
-            dtoList = DataSvc.GetRefScaleDepts(Query.DataQuery, Me.m_DataManager.UserAuth)
-            DataSvc.Close()
+            Try
+                dtoList = DataSvc.GetRefScaleDepts(Query.DataQuery, Me.m_DataManager.UserAuth)
+            Finally
+                DataSvc.Close()
+            End Try
         End If
 
 		For Each dto In dtoList
@@ -262,8 +277,11 @@ Public Class RefScaleDeptCollection
             dtoList = Svc.GetRefScaleDeptWithDetails(Id, Me.m_DataManager.UserAuth).ToArray
         Else
             Dim DataSvc = Me.m_DataManager.DataService
-            dtoList = DataSvc.GetRefScaleDeptWithDetails(CInt(Id), Me.m_DataManager.UserAuth)
-            DataSvc.Close()
+            Try
+                dtoList = DataSvc.GetRefScaleDeptWithDetails(CInt(Id), Me.m_DataManager.UserAuth)
+            Finally
+                DataSvc.Close()
+            End Try
         End If
 
 		For Each dto In dtoList
@@ -285,8 +303,11 @@ Public Class RefScaleDeptCollection
             updatedDtos = Svc.UpdateRefScaleDepts(Dtos.ToArray, Me.m_DataManager.UserAuth).ToArray
         Else
             Dim DataSvc = Me.m_DataManager.DataService
-            updatedDtos = DataSvc.UpdateRefScaleDepts(Dtos.ToArray, Me.m_DataManager.UserAuth)
-            DataSvc.Close()
+            Try
+                updatedDtos = DataSvc.UpdateRefScaleDepts(Dtos.ToArray, Me.m_DataManager.UserAuth)
+            Finally
+                DataSvc.Close()
+            End Try
         End If
 		MergeDtos(updatedDtos)
     End Sub
@@ -405,8 +426,11 @@ Public Class RefScaleLocationTypeCollection
             dtoList = Svc.GetRefScaleLocationTypes(Query.DataQuery, Me.m_DataManager.UserAuth).ToArray
         Else
             Dim DataSvc = Me.m_DataManager.DataService
-            dtoList = DataSvc.GetRefScaleLocationTypes(Query.DataQuery, Me.m_DataManager.UserAuth)
-            DataSvc.Close()
+            Try
+                dtoList = DataSvc.GetRefScaleLocationTypes(Query.DataQuery, Me.m_DataManager.UserAuth)
+            Finally
+                DataSvc.Close()
+            End Try
         End If
 
 		For Each dto In dtoList
@@ -421,8 +445,12 @@ Public Class RefScaleLocationTypeCollection
     Public Overrides Sub LoadDataWithDetails(ByVal Id As String)
         Me.ClearItems()
         Dim Svc = Me.m_DataManager.DataService
-        Dim dtoList As PosCommon.dtoRefScaleLocationType() = Svc.GetRefScaleLocationTypeWithDetails(CInt(Id), Me.m_DataManager.UserAuth)
-        Svc.Close()
+        Dim dtoList As PosCommon.dtoRefScaleLocationType() = Nothing
+        Try
+            dtoList = Svc.GetRefScaleLocationTypeWithDetails(CInt(Id), Me.m_DataManager.UserAuth)
+        Finally
+            Svc.Close()
+        End Try
 
         For Each dto In dtoList
             NewRefScaleLocationType(False).LoadDataFromDto(dto)
@@ -440,8 +468,11 @@ Public Class RefScaleLocationTypeCollection
             updatedDtos = Svc.UpdateRefScaleLocationTypes(Dtos.ToArray, Me.m_DataManager.UserAuth).ToArray
         Else
             Dim DataSvc = Me.m_DataManager.DataService
-            updatedDtos = DataSvc.UpdateRefScaleLocationTypes(Dtos.ToArray, Me.m_DataManager.UserAuth)
-            DataSvc.Close()
+            Try
+                updatedDtos = DataSvc.UpdateRefScaleLocationTypes(Dtos.ToArray, Me.m_DataManager.UserAuth)
+            Finally
+                DataSvc.Close()
+            End Try
         End If
 		MergeDtos(updatedDtos)
     End Sub

@@ -79,8 +79,11 @@ Partial Public Class RefSecurityTypeCollection
 			dtol = es.GetRefSecurityTypes(Query.DataQuery, m_DataManager.UserAuth).ToArray()
 		Else
 			Dim bes As PosBeServiceClient = m_DataManager.DataService
-			dtol = bes.GetRefSecurityTypes(Query.DataQuery, m_DataManager.UserAuth)
-			bes.Close()
+			Try
+			    dtol = bes.GetRefSecurityTypes(Query.DataQuery, m_DataManager.UserAuth)
+			Finally
+			    bes.Close()
+			End Try
 		End If
 
 		For Each dto In dtol
@@ -99,8 +102,11 @@ Partial Public Class RefSecurityTypeCollection
 			Dim bes As PosBeServiceClient = m_DataManager.DataService
 			' The client takes Int32. Convert.ToInt32 rounds halves to even (2.5 becomes 2) and
 			' throws OverflowException outside Int32 range.
-			dtol = bes.GetRefSecurityTypeWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
-			bes.Close()
+			Try
+			    dtol = bes.GetRefSecurityTypeWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
+			Finally
+			    bes.Close()
+			End Try
 		End If
 
 		For Each dto In dtol
@@ -123,8 +129,11 @@ Partial Public Class RefSecurityTypeCollection
 			dtol = es.UpdateRefSecurityTypes(updList.ToArray(), m_DataManager.UserAuth).ToArray()
 		Else
 			Dim bes As PosBeServiceClient = m_DataManager.DataService
-			dtol = bes.UpdateRefSecurityTypes(updList.ToArray(), m_DataManager.UserAuth)
-			bes.Close()
+			Try
+			    dtol = bes.UpdateRefSecurityTypes(updList.ToArray(), m_DataManager.UserAuth)
+			Finally
+			    bes.Close()
+			End Try
 		End If
 
 		MergeDtos(dtol)

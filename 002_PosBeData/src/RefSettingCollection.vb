@@ -76,8 +76,11 @@ Partial Public Class RefSettingCollection
 			dtol = es.GetRefSettings(Query.DataQuery, m_DataManager.UserAuth).ToArray()
 		Else
 			Dim bes As PosBeServiceClient = m_DataManager.DataService
-			dtol = bes.GetRefSettings(Query.DataQuery, m_DataManager.UserAuth)
-			bes.Close()
+			Try
+			    dtol = bes.GetRefSettings(Query.DataQuery, m_DataManager.UserAuth)
+			Finally
+			    bes.Close()
+			End Try
 		End If
 
 		For Each dto In dtol
@@ -94,8 +97,11 @@ Partial Public Class RefSettingCollection
 		Dim dtol As dtoRefSetting()
 
 		Dim bes As PosBeServiceClient = m_DataManager.DataService
-		dtol = bes.GetRefSettingWithDetails(CInt(Id), m_DataManager.UserAuth)
-		bes.Close()
+		Try
+		    dtol = bes.GetRefSettingWithDetails(CInt(Id), m_DataManager.UserAuth)
+		Finally
+		    bes.Close()
+		End Try
 
 		For Each dto In dtol
 			NewRefSetting(False).LoadDataFromDto(dto)
@@ -116,8 +122,11 @@ Partial Public Class RefSettingCollection
 			dtol = es.UpdateRefSettings(updList.ToArray(), m_DataManager.UserAuth).ToArray()
 		Else
 			Dim bes As PosBeServiceClient = m_DataManager.DataService
-			dtol = bes.UpdateRefSettings(updList.ToArray(), m_DataManager.UserAuth)
-			bes.Close()
+			Try
+			    dtol = bes.UpdateRefSettings(updList.ToArray(), m_DataManager.UserAuth)
+			Finally
+			    bes.Close()
+			End Try
 		End If
 
 		MergeDtos(dtol)

@@ -72,8 +72,12 @@ Partial Public Class RefSettingsTypeCollection
 		' Every call in this class goes through the service client, closed right after; there is
 		' no emitter path.
 		Dim bes As PosBeServiceClient = m_DataManager.DataService
-		Dim dtol As dtoRefSettingsType() = bes.GetRefSettingsTypes(Query.DataQuery, m_DataManager.UserAuth)
-		bes.Close()
+		Dim dtol As dtoRefSettingsType() = Nothing
+		Try
+		    dtol = bes.GetRefSettingsTypes(Query.DataQuery, m_DataManager.UserAuth)
+		Finally
+		    bes.Close()
+		End Try
 
 		For Each dto In dtol
 			NewRefSettingsType(False).LoadDataFromDto(dto)
@@ -85,8 +89,12 @@ Partial Public Class RefSettingsTypeCollection
 
 		Dim bes As PosBeServiceClient = m_DataManager.DataService
 		' CInt throws if Id is not numeric.
-		Dim dtol As dtoRefSettingsType() = bes.GetRefSettingsTypeWithDetails(CInt(Id), m_DataManager.UserAuth)
-		bes.Close()
+		Dim dtol As dtoRefSettingsType() = Nothing
+		Try
+		    dtol = bes.GetRefSettingsTypeWithDetails(CInt(Id), m_DataManager.UserAuth)
+		Finally
+		    bes.Close()
+		End Try
 
 		For Each dto In dtol
 			NewRefSettingsType(False).LoadDataFromDto(dto)
@@ -103,8 +111,12 @@ Partial Public Class RefSettingsTypeCollection
 		updList.AddRange((From dbo As RefSettingsType In DeletedItems Select dbo.GetDto()))
 
 		Dim bes As PosBeServiceClient = m_DataManager.DataService
-		Dim dtol As dtoRefSettingsType() = bes.UpdateRefSettingsTypes(updList.ToArray(), m_DataManager.UserAuth)
-		bes.Close()
+		Dim dtol As dtoRefSettingsType() = Nothing
+		Try
+		    dtol = bes.UpdateRefSettingsTypes(updList.ToArray(), m_DataManager.UserAuth)
+		Finally
+		    bes.Close()
+		End Try
 
 		MergeDtos(dtol)
 

@@ -80,8 +80,11 @@ Public Class RefShipTypeCollection
             dtoList = EDS.GetRefShipTypes(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = m_DataManager.DataService
-            dtoList = svc.GetRefShipTypes(Query.DataQuery, m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                dtoList = svc.GetRefShipTypes(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
         For Each i In dtoList
             Me.NewRefShipType(False).LoadDataFromDto(i)
@@ -93,8 +96,11 @@ Public Class RefShipTypeCollection
         Dim dtoList() As PosCommon.dtoRefShipType
         ' CInt throws on non-numeric text and rounds halves to even, so "2.5" loads id 2. This
         ' load always uses the service client.
-        dtoList = svc.GetRefShipTypeWithDetails(CInt(Id), m_DataManager.UserAuth)
-        svc.Close()
+        Try
+            dtoList = svc.GetRefShipTypeWithDetails(CInt(Id), m_DataManager.UserAuth)
+        Finally
+            svc.Close()
+        End Try
         For Each i In dtoList
             Me.NewRefShipType(False).LoadDataFromDto(i)
         Next
@@ -115,8 +121,11 @@ Public Class RefShipTypeCollection
             dtoList = EDS.UpdateRefShipTypes(upd.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = m_DataManager.DataService
-            dtoList = svc.UpdateRefShipTypes(upd.ToArray, m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                dtoList = svc.UpdateRefShipTypes(upd.ToArray, m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
         Me.MergeDtos(dtoList)

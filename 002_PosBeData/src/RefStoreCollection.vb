@@ -80,8 +80,11 @@ Public Class RefStoreCollection
             dtoList = EDS.GetRefStores(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = m_DataManager.DataService
-            dtoList = svc.GetRefStores(Query.DataQuery, m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                dtoList = svc.GetRefStores(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
         For Each i In dtoList
             Me.NewRefStore(False).LoadDataFromDto(i)
@@ -97,8 +100,11 @@ Public Class RefStoreCollection
             dtoList = EDS.GetRefStoreWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = m_DataManager.DataService
-            dtoList = svc.GetRefStoreWithDetails(CInt(Id), m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                dtoList = svc.GetRefStoreWithDetails(CInt(Id), m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
         For Each i In dtoList
             Me.NewRefStore(False).LoadDataFromDto(i)
@@ -119,8 +125,11 @@ Public Class RefStoreCollection
             dtoList = EDS.UpdateRefStores(upd.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = m_DataManager.DataService
-            dtoList = svc.UpdateRefStores(upd.ToArray, m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                dtoList = svc.UpdateRefStores(upd.ToArray, m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
         Me.MergeDtos(dtoList)

@@ -75,8 +75,11 @@ Public Class RefTaxCodeCollection
         Me.ClearItems()
         Dim svc As PosBeServiceClient = m_DataManager.DataService
         Dim dtoList() As PosCommon.dtoRefTaxCode
-        dtoList = svc.GetRefTaxCodes(Query.DataQuery, m_DataManager.UserAuth)
-        svc.Close()
+        Try
+            dtoList = svc.GetRefTaxCodes(Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            svc.Close()
+        End Try
         For Each i In dtoList
             Me.NewRefTaxCode(False).LoadDataFromDto(i)
         Next
@@ -86,8 +89,11 @@ Public Class RefTaxCodeCollection
         Dim svc As PosBeServiceClient = m_DataManager.DataService
         Dim dtoList() As PosCommon.dtoRefTaxCode
         ' CInt rounds halves to even, so an id of 2.5 requests 2 and 3.5 requests 4.
-        dtoList = svc.GetRefTaxCodeWithDetails(CInt(Id), m_DataManager.UserAuth)
-        svc.Close()
+        Try
+            dtoList = svc.GetRefTaxCodeWithDetails(CInt(Id), m_DataManager.UserAuth)
+        Finally
+            svc.Close()
+        End Try
         For Each i In dtoList
             Me.NewRefTaxCode(False).LoadDataFromDto(i)
         Next
@@ -103,8 +109,11 @@ Public Class RefTaxCodeCollection
 
         Dim svc As PosBeServiceClient = m_DataManager.DataService
         Dim dtoList() As PosCommon.dtoRefTaxCode
-        dtoList = svc.UpdateRefTaxCodes(upd.ToArray, m_DataManager.UserAuth)
-        svc.Close()
+        Try
+            dtoList = svc.UpdateRefTaxCodes(upd.ToArray, m_DataManager.UserAuth)
+        Finally
+            svc.Close()
+        End Try
 
         Me.MergeDtos(dtoList)
     End Sub

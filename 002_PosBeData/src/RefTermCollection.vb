@@ -103,8 +103,11 @@ Partial Public Class RefTermCollection
 			lList = lService.GetRefTerms(Query.DataQuery, m_DataManager.UserAuth).ToArray
 		Else
 			Dim lProxy As PosBeServiceClient = m_DataManager.DataService
-			lList = lProxy.GetRefTerms(Query.DataQuery, m_DataManager.UserAuth)
-			lProxy.Close()
+			Try
+			    lList = lProxy.GetRefTerms(Query.DataQuery, m_DataManager.UserAuth)
+			Finally
+			    lProxy.Close()
+			End Try
 		End If
 
 		For Each lDto In lList
@@ -127,8 +130,11 @@ Partial Public Class RefTermCollection
             Dim lProxy As PosBeServiceClient = m_DataManager.DataService
             ' CInt rounds half to even, so an Id of 2.5 is sent as 2 and 3.5 as 4; the local
             ' service gets the Decimal unchanged.
-            lList = lProxy.GetRefTermWithDetails(CInt(Id), m_DataManager.UserAuth)
-            lProxy.Close()
+            Try
+                lList = lProxy.GetRefTermWithDetails(CInt(Id), m_DataManager.UserAuth)
+            Finally
+                lProxy.Close()
+            End Try
         End If
 
         For Each lDto In lList
@@ -158,8 +164,11 @@ Partial Public Class RefTermCollection
 			lUpdatedDtos = lService.UpdateRefTerms(lList.ToArray, m_DataManager.UserAuth).ToArray
 		Else
 			Dim lProxy As PosBeServiceClient = m_DataManager.DataService
-			lUpdatedDtos = lProxy.UpdateRefTerms(lList.ToArray, m_DataManager.UserAuth)
-			lProxy.Close()
+			Try
+			    lUpdatedDtos = lProxy.UpdateRefTerms(lList.ToArray, m_DataManager.UserAuth)
+			Finally
+			    lProxy.Close()
+			End Try
 		End If
 		Me.MergeDtos(lUpdatedDtos)
 	End Sub

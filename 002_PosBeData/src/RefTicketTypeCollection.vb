@@ -98,8 +98,11 @@ Partial Public Class RefTicketTypeCollection
 			lList = lService.GetRefTicketTypes(Query.DataQuery, m_DataManager.UserAuth).ToArray
 		Else
 			Dim lProxy As PosBeServiceClient = m_DataManager.DataService
-			lList = lProxy.GetRefTicketTypes(Query.DataQuery, m_DataManager.UserAuth)
-			lProxy.Close()
+			Try
+			    lList = lProxy.GetRefTicketTypes(Query.DataQuery, m_DataManager.UserAuth)
+			Finally
+			    lProxy.Close()
+			End Try
 		End If
 
 		For Each lDto In lList
@@ -118,8 +121,12 @@ Partial Public Class RefTicketTypeCollection
 		Me.ClearItems()
 
 		Dim lProxy As PosBeServiceClient = m_DataManager.DataService
-		Dim lList As dtoRefTicketType() = lProxy.GetRefTicketTypeWithDetails(CInt(Id), m_DataManager.UserAuth)
-		lProxy.Close()
+		Dim lList As dtoRefTicketType() = Nothing
+		Try
+		    lList = lProxy.GetRefTicketTypeWithDetails(CInt(Id), m_DataManager.UserAuth)
+		Finally
+		    lProxy.Close()
+		End Try
 
 
 		For Each lDto In lList
@@ -148,8 +155,11 @@ Partial Public Class RefTicketTypeCollection
 			lUpdatedDtos = lService.UpdateRefTicketTypes(lList.ToArray, m_DataManager.UserAuth).ToArray
 		Else
 			Dim lProxy As PosBeServiceClient = m_DataManager.DataService
-			lUpdatedDtos = lProxy.UpdateRefTicketTypes(lList.ToArray, m_DataManager.UserAuth)
-			lProxy.Close()
+			Try
+			    lUpdatedDtos = lProxy.UpdateRefTicketTypes(lList.ToArray, m_DataManager.UserAuth)
+			Finally
+			    lProxy.Close()
+			End Try
 		End If
 		' The returned records, not the sent ones, update the list, matched by GUID.
 		Me.MergeDtos(lUpdatedDtos)

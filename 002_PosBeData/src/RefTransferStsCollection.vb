@@ -104,8 +104,11 @@ Partial Public Class RefTransferStsCollection
             lList = lService.GetRefTransferStss(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim lProxy As PosBeServiceClient = m_DataManager.DataService
-            lList = lProxy.GetRefTransferStss(Query.DataQuery, m_DataManager.UserAuth)
-            lProxy.Close()
+            Try
+                lList = lProxy.GetRefTransferStss(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                lProxy.Close()
+            End Try
         End If
 
         For Each lDto In lList
@@ -124,8 +127,12 @@ Partial Public Class RefTransferStsCollection
         Me.ClearItems()
 
         Dim lProxy As PosBeServiceClient = m_DataManager.DataService
-        Dim lList As dtoRefTransferSts() = lProxy.GetRefTransferStsWithDetails(CInt(Id), m_DataManager.UserAuth)
-        lProxy.Close()
+        Dim lList As dtoRefTransferSts() = Nothing
+        Try
+            lList = lProxy.GetRefTransferStsWithDetails(CInt(Id), m_DataManager.UserAuth)
+        Finally
+            lProxy.Close()
+        End Try
 
 
         For Each lDto In lList
@@ -155,8 +162,11 @@ Partial Public Class RefTransferStsCollection
             lUpdatedDtos = lService.UpdateRefTransferStss(lList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim lProxy As PosBeServiceClient = m_DataManager.DataService
-            lUpdatedDtos = lProxy.UpdateRefTransferStss(lList.ToArray, m_DataManager.UserAuth)
-            lProxy.Close()
+            Try
+                lUpdatedDtos = lProxy.UpdateRefTransferStss(lList.ToArray, m_DataManager.UserAuth)
+            Finally
+                lProxy.Close()
+            End Try
         End If
         Me.MergeDtos(lUpdatedDtos)
     End Sub

@@ -74,8 +74,11 @@ Public Class RefUPCCollection
             data = svc.GetRefUPCs(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim c = m_DataManager.DataService
-            data = c.GetRefUPCs(Query.DataQuery, m_DataManager.UserAuth)
-            c.Close()
+            Try
+                data = c.GetRefUPCs(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                c.Close()
+            End Try
         End If
         For Each dso In data
             NewRefUPC(False).LoadDataFromDto(dso)
@@ -85,8 +88,12 @@ Public Class RefUPCCollection
     Public Overrides Sub LoadDataWithDetails(ByVal Id As String)
         Me.ClearItems()
         Dim c = m_DataManager.DataService
-        Dim data = c.GetRefUPCWithDetails(Id, m_DataManager.UserAuth)
-        c.Close()
+        Dim data As PosCommon.dtoRefUPC() = Nothing
+        Try
+            data = c.GetRefUPCWithDetails(Id, m_DataManager.UserAuth)
+        Finally
+            c.Close()
+        End Try
         For Each dso In data
             NewRefUPC(False).LoadDataFromDto(dso)
         Next
@@ -104,8 +111,11 @@ Public Class RefUPCCollection
             resultDtoList = svc.UpdateRefUPCs(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim c = m_DataManager.DataService
-            resultDtoList = c.UpdateRefUPCs(dtoList.ToArray, m_DataManager.UserAuth)
-            c.Close()
+            Try
+                resultDtoList = c.UpdateRefUPCs(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                c.Close()
+            End Try
         End If
         MergeDtos(resultDtoList)
     End Sub

@@ -69,8 +69,11 @@ Public Class RefUnitCollection
             data = svc.GetRefUnits(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim c = m_DataManager.DataService
-            data = c.GetRefUnits(Query.DataQuery, m_DataManager.UserAuth)
-            c.Close()
+            Try
+                data = c.GetRefUnits(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                c.Close()
+            End Try
         End If
         For Each dso In data
             NewRefUnit(False).LoadDataFromDto(dso)
@@ -85,8 +88,11 @@ Public Class RefUnitCollection
             data = svc.GetRefUnitWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim c = m_DataManager.DataService
-            data = c.GetRefUnitWithDetails(Id, m_DataManager.UserAuth)
-            c.Close()
+            Try
+                data = c.GetRefUnitWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                c.Close()
+            End Try
         End If
         For Each dso In data
             NewRefUnit(False).LoadDataFromDto(dso)
@@ -104,8 +110,11 @@ Public Class RefUnitCollection
             resultDtoList = svc.UpdateRefUnits(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim c = m_DataManager.DataService
-            resultDtoList = c.UpdateRefUnits(dtoList.ToArray, m_DataManager.UserAuth)
-            c.Close()
+            Try
+                resultDtoList = c.UpdateRefUnits(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                c.Close()
+            End Try
         End If
         MergeDtos(resultDtoList)
     End Sub

@@ -73,8 +73,11 @@ Public Class RefVariantTypesCollection
             data = svc.GetRefVariantTypess(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim c = m_DataManager.DataService
-            data = c.GetRefVariantTypess(Query.DataQuery, m_DataManager.UserAuth)
-            c.Close()
+            Try
+                data = c.GetRefVariantTypess(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                c.Close()
+            End Try
         End If
         For Each dso In data
             NewRefVariantTypes(False).LoadDataFromDto(dso)
@@ -89,8 +92,11 @@ Public Class RefVariantTypesCollection
             data = svc.GetRefVariantTypesWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim c = m_DataManager.DataService
-            data = c.GetRefVariantTypesWithDetails(Id, m_DataManager.UserAuth)
-            c.Close()
+            Try
+                data = c.GetRefVariantTypesWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                c.Close()
+            End Try
         End If
         For Each dso In data
             NewRefVariantTypes(False).LoadDataFromDto(dso)
@@ -109,8 +115,11 @@ Public Class RefVariantTypesCollection
             resultDtoList = svc.UpdateRefVariantTypess(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim c = m_DataManager.DataService
-            resultDtoList = c.UpdateRefVariantTypess(dtoList.ToArray, m_DataManager.UserAuth)
-            c.Close()
+            Try
+                resultDtoList = c.UpdateRefVariantTypess(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                c.Close()
+            End Try
         End If
         MergeDtos(resultDtoList)
     End Sub

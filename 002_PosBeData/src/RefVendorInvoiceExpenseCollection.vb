@@ -65,21 +65,27 @@ Inherits BindingListView(Of RefVendorInvoiceExpense)
 			Next
 		Else
 			Dim dc As PosBeServiceClient = m_DataManager.DataService
-			For Each dto As dtoRefVendorInvoiceExpense In dc.GetRefVendorInvoiceExpenses(Me.Query.DataQuery, m_DataManager.UserAuth)
-				NewRefVendorInvoiceExpense(False).LoadDataFromDto(dto)
-			Next
-			dc.Close()
+			Try
+    			For Each dto As dtoRefVendorInvoiceExpense In dc.GetRefVendorInvoiceExpenses(Me.Query.DataQuery, m_DataManager.UserAuth)
+    				NewRefVendorInvoiceExpense(False).LoadDataFromDto(dto)
+    			Next
+			Finally
+			    dc.Close()
+			End Try
 		End If
 	End Sub
 	Public Overrides Sub LoadDataWithDetails(Id As String)
 		MyBase.ClearItems()
 		Dim dc As PosBeServiceClient = m_DataManager.DataService
-		' CInt throws unless Id is numeric; this load always uses the service client, never the
-		' proxy.
-		For Each dto As dtoRefVendorInvoiceExpense In dc.GetRefVendorInvoiceExpenseWithDetails(CInt(Id), m_DataManager.UserAuth)
-			NewRefVendorInvoiceExpense(False).LoadDataFromDto(dto)
-		Next
-		dc.Close()
+		Try
+    		' CInt throws unless Id is numeric; this load always uses the service client, never the
+    		' proxy.
+    		For Each dto As dtoRefVendorInvoiceExpense In dc.GetRefVendorInvoiceExpenseWithDetails(CInt(Id), m_DataManager.UserAuth)
+    			NewRefVendorInvoiceExpense(False).LoadDataFromDto(dto)
+    		Next
+		Finally
+		    dc.Close()
+		End Try
 	End Sub
 	Public Overrides Sub Update()
 		Dim dtoList As New List(Of dtoRefVendorInvoiceExpense)()
@@ -92,8 +98,11 @@ Inherits BindingListView(Of RefVendorInvoiceExpense)
 			updateResultDtos = proxy.UpdateRefVendorInvoiceExpenses(dtoList.ToArray, m_DataManager.UserAuth).ToArray()
 		Else
 			Dim dc As PosBeServiceClient = m_DataManager.DataService
-			updateResultDtos = dc.UpdateRefVendorInvoiceExpenses(dtoList.ToArray, m_DataManager.UserAuth)
-			dc.Close()
+			Try
+			    updateResultDtos = dc.UpdateRefVendorInvoiceExpenses(dtoList.ToArray, m_DataManager.UserAuth)
+			Finally
+			    dc.Close()
+			End Try
 		End If
 		MergeDtos(updateResultDtos)
 	End Sub

@@ -65,21 +65,27 @@ Inherits BindingListView(Of RefVendorInvoiceSts)
 			Next
 		Else
 			Dim dc As PosBeServiceClient = m_DataManager.DataService
-			For Each dto As dtoRefVendorInvoiceSts In dc.GetRefVendorInvoiceStss(Me.Query.DataQuery, m_DataManager.UserAuth)
-				NewRefVendorInvoiceSts(False).LoadDataFromDto(dto)
-			Next
-			dc.Close()
+			Try
+    			For Each dto As dtoRefVendorInvoiceSts In dc.GetRefVendorInvoiceStss(Me.Query.DataQuery, m_DataManager.UserAuth)
+    				NewRefVendorInvoiceSts(False).LoadDataFromDto(dto)
+    			Next
+			Finally
+			    dc.Close()
+			End Try
 		End If
 	End Sub
 	Public Overrides Sub LoadDataWithDetails(Id As String)
 		MyBase.ClearItems()
 		Dim dc As PosBeServiceClient = m_DataManager.DataService
-		' CInt throws unless Id is numeric; this load always uses the service client, never the
-		' proxy.
-		For Each dto As dtoRefVendorInvoiceSts In dc.GetRefVendorInvoiceStsWithDetails(CInt(Id), m_DataManager.UserAuth)
-			NewRefVendorInvoiceSts(False).LoadDataFromDto(dto)
-		Next
-		dc.Close()
+		Try
+    		' CInt throws unless Id is numeric; this load always uses the service client, never the
+    		' proxy.
+    		For Each dto As dtoRefVendorInvoiceSts In dc.GetRefVendorInvoiceStsWithDetails(CInt(Id), m_DataManager.UserAuth)
+    			NewRefVendorInvoiceSts(False).LoadDataFromDto(dto)
+    		Next
+		Finally
+		    dc.Close()
+		End Try
 	End Sub
 	Public Overrides Sub Update()
 		Dim dtoList As New List(Of dtoRefVendorInvoiceSts)()
@@ -93,8 +99,11 @@ Inherits BindingListView(Of RefVendorInvoiceSts)
 			updateResultDtos = proxy.UpdateRefVendorInvoiceStss(dtoList.ToArray, m_DataManager.UserAuth).ToArray()
 		Else
 			Dim dc As PosBeServiceClient = m_DataManager.DataService
-			updateResultDtos = dc.UpdateRefVendorInvoiceStss(dtoList.ToArray, m_DataManager.UserAuth)
-			dc.Close()
+			Try
+			    updateResultDtos = dc.UpdateRefVendorInvoiceStss(dtoList.ToArray, m_DataManager.UserAuth)
+			Finally
+			    dc.Close()
+			End Try
 		End If
 		MergeDtos(updateResultDtos)
 	End Sub

@@ -77,8 +77,12 @@ Public Class RefWebTypeCollection
     ' Replaces the current contents rather than appending to them.
     Me.ClearItems()
     Dim Service = Me.m_DataManager.DataService
-    Dim dtoList = Service.GetRefWebTypes(Query.DataQuery, m_DataManager.UserAuth)
-    Service.Close()
+    Dim dtoList As PosCommon.dtoRefWebType() = Nothing
+    Try
+        dtoList = Service.GetRefWebTypes(Query.DataQuery, m_DataManager.UserAuth)
+    Finally
+        Service.Close()
+    End Try
     For Each dto In dtoList
       Me.NewRefWebType(False).LoadDataFromDto(dto)
     Next
@@ -88,8 +92,12 @@ Public Class RefWebTypeCollection
     Me.ClearItems()
     Dim Service = Me.m_DataManager.DataService
     ' CInt throws on non-numeric text and on values beyond the Integer range; "2.5" rounds to 2.
-    Dim dtoList = Service.GetRefWebTypeWithDetails(CInt(Id), m_DataManager.UserAuth)
-    Service.Close()
+    Dim dtoList As PosCommon.dtoRefWebType() = Nothing
+    Try
+        dtoList = Service.GetRefWebTypeWithDetails(CInt(Id), m_DataManager.UserAuth)
+    Finally
+        Service.Close()
+    End Try
     For Each dto In dtoList
       Me.NewRefWebType(False).LoadDataFromDto(dto)
     Next
@@ -102,8 +110,12 @@ Public Class RefWebTypeCollection
     UpdateList.AddRange(From s In Me Where s.HasChanges = True Or s.IsInserted = True Select s.GetDto)
     UpdateList.AddRange(From dBo In Me.DeletedItems Select dBo.GetDto)
     Dim Service = Me.m_DataManager.DataService
-    Dim updatedDtos = Service.UpdateRefWebTypes(UpdateList.ToArray, m_DataManager.UserAuth)
-    Service.Close()
+    Dim updatedDtos As PosCommon.dtoRefWebType() = Nothing
+    Try
+        updatedDtos = Service.UpdateRefWebTypes(UpdateList.ToArray, m_DataManager.UserAuth)
+    Finally
+        Service.Close()
+    End Try
     Me.MergeDtos(updatedDtos)
   End Sub
   Public Sub MergeDtos(dtoList As PosCommon.dtoRefWebType())

@@ -82,8 +82,11 @@ Public Class RefZoneCollection
       dtoList = Service.GetRefZones(Query.DataQuery, m_DataManager.UserAuth).ToArray
     Else
       Dim posBeService = Me.m_DataManager.DataService
-      dtoList = posBeService.GetRefZones(Query.DataQuery, m_DataManager.UserAuth)
-      posBeService.Close()
+      Try
+          dtoList = posBeService.GetRefZones(Query.DataQuery, m_DataManager.UserAuth)
+      Finally
+          posBeService.Close()
+      End Try
     End If
     For Each dto In dtoList
       Me.NewRefZone(False).LoadDataFromDto(dto)
@@ -101,8 +104,11 @@ Public Class RefZoneCollection
       dtoList = Service.GetRefZoneWithDetails(CInt(Id), m_DataManager.UserAuth).ToArray
     Else
       Dim posBeService = Me.m_DataManager.DataService
-      dtoList = posBeService.GetRefZoneWithDetails(CInt(Id), m_DataManager.UserAuth)
-      posBeService.Close()
+      Try
+          dtoList = posBeService.GetRefZoneWithDetails(CInt(Id), m_DataManager.UserAuth)
+      Finally
+          posBeService.Close()
+      End Try
     End If
     For Each dto In dtoList
       Me.NewRefZone(False).LoadDataFromDto(dto)
@@ -123,8 +129,11 @@ Public Class RefZoneCollection
       updatedDtos = Service.UpdateRefZones(UpdateList.ToArray, m_DataManager.UserAuth).ToArray
     Else
       Dim PosBeService = Me.m_DataManager.DataService
-      updatedDtos = PosBeService.UpdateRefZones(UpdateList.ToArray, m_DataManager.UserAuth)
-      PosBeService.Close()
+      Try
+          updatedDtos = PosBeService.UpdateRefZones(UpdateList.ToArray, m_DataManager.UserAuth)
+      Finally
+          PosBeService.Close()
+      End Try
     End If
     Me.MergeDtos(updatedDtos)
   End Sub

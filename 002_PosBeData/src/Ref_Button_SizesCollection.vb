@@ -70,8 +70,12 @@ Public Class Ref_Button_SizesCollection
     ' Earlier rows are cleared first, so the list holds exactly the returned records, or none.
     Me.ClearItems()
     Dim client As PosBeServiceClient = m_DataManager.DataService
-    Dim coll As dtoRef_Button_Sizes() = client.GetRef_Button_Sizess(Me.Query.DataQuery, m_DataManager.UserAuth)
-    client.Close()
+    Dim coll As dtoRef_Button_Sizes() = Nothing
+    Try
+        coll = client.GetRef_Button_Sizess(Me.Query.DataQuery, m_DataManager.UserAuth)
+    Finally
+        client.Close()
+    End Try
     For Each dto As dtoRef_Button_Sizes In coll
       Me.NewRef_Button_Sizes(False).LoadDataFromDto(dto)
     Next
@@ -80,8 +84,12 @@ Public Class Ref_Button_SizesCollection
   Public Overloads Overrides Sub LoadDataWithDetails(ByVal Id As String)
     Me.ClearItems()
     Dim client As PosBeServiceClient = m_DataManager.DataService
-    Dim coll As dtoRef_Button_Sizes() = client.GetRef_Button_SizesWithDetails(Id, m_DataManager.UserAuth)
-    client.Close()
+    Dim coll As dtoRef_Button_Sizes() = Nothing
+    Try
+        coll = client.GetRef_Button_SizesWithDetails(Id, m_DataManager.UserAuth)
+    Finally
+        client.Close()
+    End Try
     For Each dto As dtoRef_Button_Sizes In coll
       Me.NewRef_Button_Sizes(False).LoadDataFromDto(dto)
     Next
@@ -96,8 +104,12 @@ Public Class Ref_Button_SizesCollection
     dtoList.AddRange((From s In Me Where s.HasChanges Or s.IsInserted Select s.GetDto))
     dtoList.AddRange((From dBo In Me.DeletedItems Select dBo.GetDto))
     Dim client As PosBeServiceClient = m_DataManager.DataService
-    Dim rDtoList As dtoRef_Button_Sizes() = client.UpdateRef_Button_Sizess(dtoList.ToArray, m_DataManager.UserAuth)
-    client.Close()
+    Dim rDtoList As dtoRef_Button_Sizes() = Nothing
+    Try
+        rDtoList = client.UpdateRef_Button_Sizess(dtoList.ToArray, m_DataManager.UserAuth)
+    Finally
+        client.Close()
+    End Try
     MergeDtos(rDtoList)
   End Sub
 

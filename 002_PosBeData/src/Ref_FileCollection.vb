@@ -75,9 +75,13 @@ Public Class Ref_FileCollection
   Public Overloads Sub LoadDataUsingQuery()
     Me.ClearItems()
     Dim Service = Me.m_DataManager.DataService
-    Dim dtoList = Service.GetRef_Files(Query.DataQuery, m_DataManager.UserAuth)
-    ' The service is closed before items are built, as the records are already returned.
-    Service.Close()
+    Dim dtoList As PosCommon.dtoRef_File() = Nothing
+    Try
+        dtoList = Service.GetRef_Files(Query.DataQuery, m_DataManager.UserAuth)
+        ' The service is closed before items are built, as the records are already returned.
+    Finally
+        Service.Close()
+    End Try
     For Each dto In dtoList
       Me.NewRef_File(False).LoadDataFromDto(dto)
     Next
@@ -87,8 +91,12 @@ Public Class Ref_FileCollection
     Me.ClearItems()
     Dim Service = Me.m_DataManager.DataService
     ' CInt rounds Id with halves to even (2.5 gives 2) and overflows beyond the Integer range.
-    Dim dtoList = Service.GetRef_FileWithDetails(CInt(Id), m_DataManager.UserAuth)
-    Service.Close()
+    Dim dtoList As PosCommon.dtoRef_File() = Nothing
+    Try
+        dtoList = Service.GetRef_FileWithDetails(CInt(Id), m_DataManager.UserAuth)
+    Finally
+        Service.Close()
+    End Try
     For Each dto In dtoList
       Me.NewRef_File(False).LoadDataFromDto(dto)
     Next
@@ -101,8 +109,12 @@ Public Class Ref_FileCollection
     UpdateList.AddRange(From s In Me Where s.HasChanges = True Or s.IsInserted = True Select s.GetDto)
     UpdateList.AddRange(From dBo In Me.DeletedItems Select dBo.GetDto)
     Dim Service = Me.m_DataManager.DataService
-    Dim updatedDtos = Service.UpdateRef_Files(UpdateList.ToArray, m_DataManager.UserAuth)
-    Service.Close()
+    Dim updatedDtos As PosCommon.dtoRef_File() = Nothing
+    Try
+        updatedDtos = Service.UpdateRef_Files(UpdateList.ToArray, m_DataManager.UserAuth)
+    Finally
+        Service.Close()
+    End Try
     Me.MergeDtos(updatedDtos)
   End Sub
   Public Sub MergeDtos(dtoList As PosCommon.dtoRef_File())

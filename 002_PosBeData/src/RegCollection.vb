@@ -112,8 +112,11 @@ Public Class RegCollection
             retDtoList = m_DataManager.EmitterDataService.UpdateRegs(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ws As PosBeServiceClient = m_DataManager.DataService
-            retDtoList = ws.UpdateRegs(dtoList.ToArray, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                retDtoList = ws.UpdateRegs(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
         MergeDtos(retDtoList)
     End Sub

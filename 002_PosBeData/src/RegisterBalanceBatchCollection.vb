@@ -91,9 +91,12 @@ Public Class RegBalBatchDepositCollection
       objDtoArr = eds.GetRegBalBatchDeposits(Me.Query.DataQuery, Me.m_DataManager.UserAuth).ToArray
     Else
       Dim ds As PosBeServiceClient = Me.m_DataManager.DataService
-      objDtoArr = ds.GetRegBalBatchDeposits(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
-      ' The client is closed once the single call returns.
-      ds.Close()
+      Try
+          objDtoArr = ds.GetRegBalBatchDeposits(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+          ' The client is closed once the single call returns.
+      Finally
+          ds.Close()
+      End Try
     End If
 
     For Each objDto As PosCommon.dtoRegBalBatchDeposit In objDtoArr
@@ -119,8 +122,11 @@ Public Class RegBalBatchDepositCollection
       savedDtos = eds.UpdateRegBalBatchDeposits(updateDtos.ToArray, Me.m_DataManager.UserAuth).ToArray
     Else
       Dim ds As PosBeServiceClient = Me.m_DataManager.DataService
-      savedDtos = ds.UpdateRegBalBatchDeposits(updateDtos.ToArray, Me.m_DataManager.UserAuth)
-      ds.Close()
+      Try
+          savedDtos = ds.UpdateRegBalBatchDeposits(updateDtos.ToArray, Me.m_DataManager.UserAuth)
+      Finally
+          ds.Close()
+      End Try
     End If
 
     ' Saved DTOs are matched by DtoGUID, so existing items are refreshed in place with server
@@ -266,8 +272,11 @@ Public Class RegBalBatchSettleCollection
       objDtoArr = eds.GetRegBalBatchSettles(Me.Query.DataQuery, Me.m_DataManager.UserAuth).ToArray
     Else
       Dim ds As PosBeServiceClient = Me.m_DataManager.DataService
-      objDtoArr = ds.GetRegBalBatchSettles(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
-      ds.Close()
+      Try
+          objDtoArr = ds.GetRegBalBatchSettles(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+      Finally
+          ds.Close()
+      End Try
     End If
 
     For Each objDto As PosCommon.dtoRegBalBatchSettle In objDtoArr
@@ -293,8 +302,11 @@ Public Class RegBalBatchSettleCollection
       savedDtos = eds.UpdateRegBalBatchSettles(updateDtos.ToArray, Me.m_DataManager.UserAuth).ToArray
     Else
       Dim ds As PosBeServiceClient = Me.m_DataManager.DataService
-      savedDtos = ds.UpdateRegBalBatchSettles(updateDtos.ToArray, Me.m_DataManager.UserAuth)
-      ds.Close()
+      Try
+          savedDtos = ds.UpdateRegBalBatchSettles(updateDtos.ToArray, Me.m_DataManager.UserAuth)
+      Finally
+          ds.Close()
+      End Try
     End If
 
     Me.MergeDtos(savedDtos)
@@ -443,8 +455,11 @@ Public Class RegBalBatchSetupCollection
       objDtoArr = eds.GetRegBalBatchSetups(Me.Query.DataQuery, Me.m_DataManager.UserAuth).ToArray
     Else
       Dim ds As PosBeServiceClient = Me.m_DataManager.DataService
-      objDtoArr = ds.GetRegBalBatchSetups(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
-      ds.Close()
+      Try
+          objDtoArr = ds.GetRegBalBatchSetups(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+      Finally
+          ds.Close()
+      End Try
     End If
 
     For Each objDto As PosCommon.dtoRegBalBatchSetup In objDtoArr
@@ -467,8 +482,11 @@ Public Class RegBalBatchSetupCollection
       ' The remote client takes an Integer, so Id is rounded with banker's rounding (2.5 becomes
       ' 2, 3.5 becomes 4), and an Id outside the Integer range throws OverflowException. The
       ' local service gets the Decimal unchanged.
-      objDtoArr = ds.GetRegBalBatchSetupWithDetails(CInt(Id), Me.m_DataManager.UserAuth)
-      ds.Close()
+      Try
+          objDtoArr = ds.GetRegBalBatchSetupWithDetails(CInt(Id), Me.m_DataManager.UserAuth)
+      Finally
+          ds.Close()
+      End Try
     End If
 
     For Each objDto As PosCommon.dtoRegBalBatchSetup In objDtoArr
@@ -494,8 +512,11 @@ Public Class RegBalBatchSetupCollection
       savedDtos = eds.UpdateRegBalBatchSetups(updateDtos.ToArray, Me.m_DataManager.UserAuth).ToArray
     Else
       Dim ds As PosBeServiceClient = Me.m_DataManager.DataService
-      savedDtos = ds.UpdateRegBalBatchSetups(updateDtos.ToArray, Me.m_DataManager.UserAuth)
-      ds.Close()
+      Try
+          savedDtos = ds.UpdateRegBalBatchSetups(updateDtos.ToArray, Me.m_DataManager.UserAuth)
+      Finally
+          ds.Close()
+      End Try
     End If
 
     Me.MergeDtos(savedDtos)

@@ -108,8 +108,11 @@ Public Class ReportCategoryCollection
             retDtoList = m_DataManager.EmitterDataService.UpdateReportCategorys(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ws As PosBeServiceClient = m_DataManager.DataService
-            retDtoList = ws.UpdateReportCategorys(dtoList.ToArray, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                retDtoList = ws.UpdateReportCategorys(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
         ' Merging the reply by DtoGUID brings service-set values back into the local items.
         MergeDtos(retDtoList)

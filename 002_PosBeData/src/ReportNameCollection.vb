@@ -117,8 +117,11 @@ Public Class ReportNameCollection
             retDtoList = m_DataManager.EmitterDataService.UpdateReportNames(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ws As PosBeServiceClient = m_DataManager.DataService
-            retDtoList = ws.UpdateReportNames(dtoList.ToArray, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                retDtoList = ws.UpdateReportNames(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
         ' Reply dtos are merged by DtoGUID. One whose GUID is not in the list becomes a new item.
         MergeDtos(retDtoList)

@@ -85,8 +85,11 @@ Public Class ReportParamCollection
                 aList = r.GetReportParams(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
             Else
                 Dim ds As PosBeServiceClient = m_DataManager.DataService
-                aList = ds.GetReportParams(Me.Query.DataQuery, m_DataManager.UserAuth)
-                ds.Close()
+                Try
+                    aList = ds.GetReportParams(Me.Query.DataQuery, m_DataManager.UserAuth)
+                Finally
+                    ds.Close()
+                End Try
             End If
 
             For Each aa In aList
@@ -105,8 +108,11 @@ Public Class ReportParamCollection
                 Dim ds As PosBeServiceClient = m_DataManager.DataService
                 ' The remote call takes an Integer. CInt rounds to even, so 2.5 becomes 2 and 3.5
                 ' becomes 4. An Id outside the Int32 range throws OverflowException.
-                aList = ds.GetReportParamWithDetails(CInt(Id), m_DataManager.UserAuth)
-                ds.Close()
+                Try
+                    aList = ds.GetReportParamWithDetails(CInt(Id), m_DataManager.UserAuth)
+                Finally
+                    ds.Close()
+                End Try
             End If
 
             For Each aa In aList
@@ -127,8 +133,11 @@ Public Class ReportParamCollection
                 d = r.UpdateReportParams(alist.ToArray, m_DataManager.UserAuth).ToArray
             Else
                 Dim ds As PosBeServiceClient = m_DataManager.DataService
-                d = ds.UpdateReportParams(alist.ToArray, m_DataManager.UserAuth)
-                ds.Close()
+                Try
+                    d = ds.UpdateReportParams(alist.ToArray, m_DataManager.UserAuth)
+                Finally
+                    ds.Close()
+                End Try
             End If
 
             Me.MergeDtos(d)

@@ -78,8 +78,11 @@ Public Class ReportSortParamCollection
                 aList = r.GetReportSortParams(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
             Else
                 Dim ds As PosBeServiceClient = m_DataManager.DataService
-                aList = ds.GetReportSortParams(Me.Query.DataQuery, m_DataManager.UserAuth)
-                ds.Close()
+                Try
+                    aList = ds.GetReportSortParams(Me.Query.DataQuery, m_DataManager.UserAuth)
+                Finally
+                    ds.Close()
+                End Try
             End If
 
             For Each aa In aList
@@ -98,8 +101,11 @@ Public Class ReportSortParamCollection
                 Dim ds As PosBeServiceClient = m_DataManager.DataService
                 ' Id is rounded to Integer for the remote client: 7.5 becomes 8 and 6.5 becomes 6.
                 ' Values beyond the Int32 range throw.
-                aList = ds.GetReportSortParamWithDetails(CInt(Id), m_DataManager.UserAuth)
-                ds.Close()
+                Try
+                    aList = ds.GetReportSortParamWithDetails(CInt(Id), m_DataManager.UserAuth)
+                Finally
+                    ds.Close()
+                End Try
             End If
 
             For Each aa In aList
@@ -116,8 +122,11 @@ Public Class ReportSortParamCollection
                 d = r.UpdateReportSortParams(alist.ToArray, m_DataManager.UserAuth).ToArray
             Else
                 Dim ds As PosBeServiceClient = m_DataManager.DataService
-                d = ds.UpdateReportSortParams(alist.ToArray, m_DataManager.UserAuth)
-                ds.Close()
+                Try
+                    d = ds.UpdateReportSortParams(alist.ToArray, m_DataManager.UserAuth)
+                Finally
+                    ds.Close()
+                End Try
             End If
 
             Me.MergeDtos(d)

@@ -74,8 +74,11 @@ Public Class SaleCollection
                 aList = r.GetSales(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
             Else
                 Dim ds As PosBeServiceClient = m_DataManager.DataService
-                aList = ds.GetSales(Me.Query.DataQuery, m_DataManager.UserAuth)
-                ds.Close()
+                Try
+                    aList = ds.GetSales(Me.Query.DataQuery, m_DataManager.UserAuth)
+                Finally
+                    ds.Close()
+                End Try
             End If
 
             For Each aa In aList
@@ -96,8 +99,11 @@ Public Class SaleCollection
                 aList = r.GetSaleWithDetails(Id, m_DataManager.UserAuth).ToArray
             Else
                 Dim ds As PosBeServiceClient = m_DataManager.DataService
-                aList = ds.GetSaleWithDetails(CInt(Id), m_DataManager.UserAuth)
-                ds.Close()
+                Try
+                    aList = ds.GetSaleWithDetails(CInt(Id), m_DataManager.UserAuth)
+                Finally
+                    ds.Close()
+                End Try
             End If
 
             For Each aa In aList
@@ -116,8 +122,11 @@ Public Class SaleCollection
                 d = r.UpdateSales(alist.ToArray, m_DataManager.UserAuth).ToArray
             Else
                 Dim ds As PosBeServiceClient = m_DataManager.DataService
-                d = ds.UpdateSales(alist.ToArray, m_DataManager.UserAuth)
-                ds.Close()
+                Try
+                    d = ds.UpdateSales(alist.ToArray, m_DataManager.UserAuth)
+                Finally
+                    ds.Close()
+                End Try
             End If
 
             Me.MergeDtos(d)

@@ -109,8 +109,11 @@ Public Class SaleDtlCollection
             dtoList = eds.GetSaleDtls(Query.DataQuery, DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = DataManager.DataService
-            dtoList = svc.GetSaleDtls(Query.DataQuery, DataManager.UserAuth)
-            svc.Close()
+            Try
+                dtoList = svc.GetSaleDtls(Query.DataQuery, DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
         For Each dto In dtoList
@@ -129,8 +132,11 @@ Public Class SaleDtlCollection
             dtoList = eds.GetSaleDtlWithDetails(Id, DataManager.UserAuth).ToArray
         Else
             Dim Svc As PosBeServiceClient = DataManager.DataService
-            dtoList = Svc.GetSaleDtlWithDetails(Id, DataManager.UserAuth)
-            Svc.Close()
+            Try
+                dtoList = Svc.GetSaleDtlWithDetails(Id, DataManager.UserAuth)
+            Finally
+                Svc.Close()
+            End Try
         End If
 
         For Each dto In dtoList
@@ -153,8 +159,11 @@ Public Class SaleDtlCollection
             res = eds.UpdateSaleDtls(UpdateDtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = m_DataManager.DataService
-            res = svc.UpdateSaleDtls(UpdateDtoList.ToArray, m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                res = svc.UpdateSaleDtls(UpdateDtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
 

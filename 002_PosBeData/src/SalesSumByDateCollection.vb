@@ -95,8 +95,11 @@ Public Class SalesSumByDateCollection
             dtoList = eds.GetSalesSumByDates(Query.DataQuery, DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = DataManager.DataService
-            dtoList = svc.GetSalesSumByDates(Query.DataQuery, DataManager.UserAuth)
-            svc.Close()
+            Try
+                dtoList = svc.GetSalesSumByDates(Query.DataQuery, DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
         For Each dto In dtoList
@@ -115,8 +118,11 @@ Public Class SalesSumByDateCollection
             dtoList = eds.GetSalesSumByDateWithDetails(Id, DataManager.UserAuth).ToArray
         Else
             Dim Svc As PosBeServiceClient = DataManager.DataService
-            dtoList = Svc.GetSalesSumByDateWithDetails(Id, DataManager.UserAuth)
-            Svc.Close()
+            Try
+                dtoList = Svc.GetSalesSumByDateWithDetails(Id, DataManager.UserAuth)
+            Finally
+                Svc.Close()
+            End Try
         End If
 
         For Each dto In dtoList
@@ -139,8 +145,11 @@ Public Class SalesSumByDateCollection
             res = eds.UpdateSalesSumByDates(UpdateDtoList.ToArray, DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = DataManager.DataService
-            res = svc.UpdateSalesSumByDates(UpdateDtoList.ToArray, DataManager.UserAuth)
-            svc.Close()
+            Try
+                res = svc.UpdateSalesSumByDates(UpdateDtoList.ToArray, DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
 

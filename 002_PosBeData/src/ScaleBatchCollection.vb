@@ -92,8 +92,11 @@ Public Class ScaleBatchCollection
             dtoList = eds.GetScaleBatchs(Query.DataQuery, DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = DataManager.DataService
-            dtoList = svc.GetScaleBatchs(Query.DataQuery, DataManager.UserAuth)
-            svc.Close()
+            Try
+                dtoList = svc.GetScaleBatchs(Query.DataQuery, DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
         For Each dto In dtoList
@@ -112,8 +115,11 @@ Public Class ScaleBatchCollection
             dtoList = eds.GetScaleBatchWithDetails(Id, DataManager.UserAuth).ToArray
         Else
             Dim Svc As PosBeServiceClient = DataManager.DataService
-            dtoList = Svc.GetScaleBatchWithDetails(Id, DataManager.UserAuth)
-            Svc.Close()
+            Try
+                dtoList = Svc.GetScaleBatchWithDetails(Id, DataManager.UserAuth)
+            Finally
+                Svc.Close()
+            End Try
         End If
 
         For Each dto In dtoList
@@ -136,8 +142,11 @@ Public Class ScaleBatchCollection
             res = eds.UpdateScaleBatchs(UpdateDtoList.ToArray, DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = DataManager.DataService
-            res = svc.UpdateScaleBatchs(UpdateDtoList.ToArray, DataManager.UserAuth)
-            svc.Close()
+            Try
+                res = svc.UpdateScaleBatchs(UpdateDtoList.ToArray, DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
 

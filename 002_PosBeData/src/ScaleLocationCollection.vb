@@ -78,8 +78,11 @@ Public Class ScaleLocationCollection
             dtos = eds.GetScaleLocations(Me.Query.DataQuery, Me.m_DataManager.UserAuth).ToArray
         Else
             Dim ds As PosBeServiceClient = Me.m_DataManager.DataService
-            dtos = ds.GetScaleLocations(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtos = ds.GetScaleLocations(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         For Each dto In dtos
@@ -96,8 +99,11 @@ Public Class ScaleLocationCollection
         Else
 
             Dim ds As PosBeServiceClient = Me.m_DataManager.DataService
-            dtos = ds.GetScaleLocationWithDetails(Id, Me.m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtos = ds.GetScaleLocationWithDetails(Id, Me.m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         For Each dto In dtos
@@ -111,8 +117,11 @@ Public Class ScaleLocationCollection
         If eds Is Nothing Then
             Dim ds As PosBeServiceClient = Me.m_DataManager.DataService
 
-            dtos = ds.GetAllScaleLocationsWithDetails(Me.m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtos = ds.GetAllScaleLocationsWithDetails(Me.m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
         If dtos IsNot Nothing Then
             For Each dto In dtos
@@ -132,8 +141,11 @@ Public Class ScaleLocationCollection
             returnDtos = eds.UpdateScaleLocations(dtos.ToArray, Me.m_DataManager.UserAuth).ToArray
         Else
             Dim ds As PosBeServiceClient = Me.m_DataManager.DataService
-            returnDtos = ds.UpdateScaleLocations(dtos.ToArray, Me.m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                returnDtos = ds.UpdateScaleLocations(dtos.ToArray, Me.m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         MergeDtos(returnDtos)

@@ -78,8 +78,11 @@ Public Class SecurityLogCollection
         Else
             ' The remote client is closed right after the single call.
             Dim ds As PosBeServiceClient = Me.m_DataManager.DataService
-            dtos = ds.GetSecurityLogs(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtos = ds.GetSecurityLogs(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         For Each dto In dtos
@@ -96,8 +99,11 @@ Public Class SecurityLogCollection
         Else
 
             Dim ds As PosBeServiceClient = Me.m_DataManager.DataService
-            dtos = ds.GetSecurityLogWithDetails(Id, Me.m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtos = ds.GetSecurityLogWithDetails(Id, Me.m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         For Each dto In dtos
@@ -115,8 +121,11 @@ Public Class SecurityLogCollection
             returnDtos = eds.UpdateSecurityLogs(dtos.ToArray, Me.m_DataManager.UserAuth).ToArray
         Else
             Dim ds As PosBeServiceClient = Me.m_DataManager.DataService
-            returnDtos = ds.UpdateSecurityLogs(dtos.ToArray, Me.m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                returnDtos = ds.UpdateSecurityLogs(dtos.ToArray, Me.m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         MergeDtos(returnDtos)

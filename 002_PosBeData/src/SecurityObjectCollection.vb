@@ -78,8 +78,11 @@ Public Class SecurityObjectCollection
         Else
             ' The remote client returns an array and is closed once the call completes.
             Dim ds As PosBeServiceClient = Me.m_DataManager.DataService
-            dtos = ds.GetSecurityObjects(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtos = ds.GetSecurityObjects(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         For Each dto In dtos
@@ -96,8 +99,11 @@ Public Class SecurityObjectCollection
         Else
 
             Dim ds As PosBeServiceClient = Me.m_DataManager.DataService
-            dtos = ds.GetSecurityObjectWithDetails(Id, Me.m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtos = ds.GetSecurityObjectWithDetails(Id, Me.m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         For Each dto In dtos
@@ -117,8 +123,11 @@ Public Class SecurityObjectCollection
         Else
 
             Dim ds As PosBeServiceClient = Me.m_DataManager.DataService
-            returnDtos = ds.UpdateSecurityObjects(dtos.ToArray, Me.m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                returnDtos = ds.UpdateSecurityObjects(dtos.ToArray, Me.m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         MergeDtos(returnDtos)

@@ -70,8 +70,11 @@ Public Class SettingCollection
         Dim dtoList() As PosCommon.dtoSetting
         If edv Is Nothing Then
             Dim service As PosBeServiceClient = m_DataManager.DataService
-            dtoList = service.GetSettings(Query.DataQuery, m_DataManager.UserAuth)
-            service.Close()
+            Try
+                dtoList = service.GetSettings(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                service.Close()
+            End Try
         Else
             dtoList = edv.GetSettings(Query.DataQuery, m_DataManager.UserAuth).ToArray
         End If
@@ -90,8 +93,11 @@ Public Class SettingCollection
         Dim dtoList() As PosCommon.dtoSetting
         If edv Is Nothing Then
             Dim service As PosBeServiceClient = m_DataManager.DataService
-            dtoList = service.GetSettingWithDetails(id, m_DataManager.UserAuth)
-            service.Close()
+            Try
+                dtoList = service.GetSettingWithDetails(id, m_DataManager.UserAuth)
+            Finally
+                service.Close()
+            End Try
         Else
             dtoList = edv.GetSettingWithDetails(id, m_DataManager.UserAuth).ToArray
         End If
@@ -112,8 +118,11 @@ Public Class SettingCollection
         Dim edv As EmitterDataService = m_DataManager.EmitterDataService
         If edv Is Nothing Then
             Dim service As PosBeServiceClient = m_DataManager.DataService
-            dtoList = service.UpdateSettings(lst.ToArray, m_DataManager.UserAuth)
-            service.Close()
+            Try
+                dtoList = service.UpdateSettings(lst.ToArray, m_DataManager.UserAuth)
+            Finally
+                service.Close()
+            End Try
         Else
             dtoList = edv.UpdateSettings(lst.ToArray, m_DataManager.UserAuth).ToArray
         End If
@@ -135,8 +144,11 @@ Public Class SettingCollection
         Dim edv As EmitterDataService = m_DataManager.EmitterDataService
         If edv Is Nothing Then
             Dim service As PosBeServiceClient = m_DataManager.DataService
-            dtoList = service.UpdateSettingsForce(lst.ToArray, m_DataManager.UserAuth)
-            service.Close()
+            Try
+                dtoList = service.UpdateSettingsForce(lst.ToArray, m_DataManager.UserAuth)
+            Finally
+                service.Close()
+            End Try
         Else
             dtoList = edv.UpdateSettings(lst.ToArray, m_DataManager.UserAuth).ToArray
         End If

@@ -74,8 +74,11 @@ Public Class ShipmentsCollection
         Dim dtoList() As PosCommon.dtoShipments
         If edv Is Nothing Then
             Dim service As PosBeServiceClient = m_DataManager.DataService
-            dtoList = service.GetShipmentss(Query.DataQuery, m_DataManager.UserAuth)
-            service.Close()
+            Try
+                dtoList = service.GetShipmentss(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                service.Close()
+            End Try
         Else
             dtoList = edv.GetShipmentss(Query.DataQuery, m_DataManager.UserAuth).ToArray
         End If
@@ -92,8 +95,11 @@ Public Class ShipmentsCollection
         Dim dtoList() As PosCommon.dtoShipments
         If edv Is Nothing Then
             Dim service As PosBeServiceClient = m_DataManager.DataService
-            dtoList = service.GetShipmentsWithDetails(id, m_DataManager.UserAuth)
-            service.Close()
+            Try
+                dtoList = service.GetShipmentsWithDetails(id, m_DataManager.UserAuth)
+            Finally
+                service.Close()
+            End Try
         Else
             dtoList = edv.GetShipmentsWithDetails(id, m_DataManager.UserAuth).ToArray
         End If
@@ -113,8 +119,11 @@ Public Class ShipmentsCollection
         Dim edv As EmitterDataService = m_DataManager.EmitterDataService
         If edv Is Nothing Then
             Dim service As PosBeServiceClient = m_DataManager.DataService
-            dtoList = service.UpdateShipmentss(lst.ToArray, m_DataManager.UserAuth)
-            service.Close()
+            Try
+                dtoList = service.UpdateShipmentss(lst.ToArray, m_DataManager.UserAuth)
+            Finally
+                service.Close()
+            End Try
         Else
             dtoList = edv.UpdateShipmentss(lst.ToArray, m_DataManager.UserAuth).ToArray
         End If

@@ -66,8 +66,12 @@ Public Class StoreCatalogCollection
         ' Clearing first makes a reload replace the items instead of appending to them.
         Me.Clear()
         Dim service As PosBeServiceClient = m_DataManager.DataService
-        Dim dtoList() As PosCommon.dtoStoreCatalog = service.GetStoreCatalogs(Query.DataQuery, m_DataManager.UserAuth)
-        service.Close()
+        Dim dtoList() As PosCommon.dtoStoreCatalog = Nothing
+        Try
+            dtoList = service.GetStoreCatalogs(Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            service.Close()
+        End Try
         For Each dto As dtoStoreCatalog In dtoList
             NewStoreCatalog(False).LoadDataFromDto(dto)
         Next
@@ -76,8 +80,12 @@ Public Class StoreCatalogCollection
     Public Overrides Sub LoadDataWithDetails(id As Decimal)
         Me.Clear()
         Dim service As PosBeServiceClient = m_DataManager.DataService
-        Dim dtoList() As PosCommon.dtoStoreCatalog = service.GetStoreCatalogWithDetails(id, m_DataManager.UserAuth)
-        service.Close()
+        Dim dtoList() As PosCommon.dtoStoreCatalog = Nothing
+        Try
+            dtoList = service.GetStoreCatalogWithDetails(id, m_DataManager.UserAuth)
+        Finally
+            service.Close()
+        End Try
         For Each dto As dtoStoreCatalog In dtoList
             NewStoreCatalog(False).LoadDataFromDto(dto)
         Next
@@ -91,8 +99,12 @@ Public Class StoreCatalogCollection
         lst.AddRange(From s As StoreCatalog In Me Where s.HasChanges Or s.IsInserted Select s.GetDto)
         lst.AddRange(From dBo As StoreCatalog In DeletedItems Select dBo.GetDto)
         Dim service As PosBeServiceClient = m_DataManager.DataService
-        Dim dtoList() As PosCommon.dtoStoreCatalog = service.UpdateStoreCatalogs(lst.ToArray, m_DataManager.UserAuth)
-        service.Close()
+        Dim dtoList() As PosCommon.dtoStoreCatalog = Nothing
+        Try
+            dtoList = service.UpdateStoreCatalogs(lst.ToArray, m_DataManager.UserAuth)
+        Finally
+            service.Close()
+        End Try
         ' Merging by GUID updates the items already held and appends any record the list did not
         ' have.
         MergeDtos(dtoList)

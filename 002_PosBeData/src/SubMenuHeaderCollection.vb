@@ -86,8 +86,11 @@ Public Class SubMenuHeaderCollection
             dtoList = cds.GetSubMenuHeaders(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim sds As PosBeServiceClient = m_DataManager.DataService
-            dtoList = sds.GetSubMenuHeaders(Query.DataQuery, m_DataManager.UserAuth)
-            sds.Close()
+            Try
+                dtoList = sds.GetSubMenuHeaders(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                sds.Close()
+            End Try
         End If
 
         For Each lDto As dtoSubMenuHeader In dtoList
@@ -105,8 +108,11 @@ Public Class SubMenuHeaderCollection
             Dim sds As PosBeServiceClient = m_DataManager.DataService
             ' The remote call takes an Int32. Convert.ToInt32 rounds halves to even (2.5 becomes
             ' 2) and throws OverflowException outside the Int32 range.
-            dtoList = sds.GetSubMenuHeaderWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
-            sds.Close()
+            Try
+                dtoList = sds.GetSubMenuHeaderWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
+            Finally
+                sds.Close()
+            End Try
         End If
 
         For Each lDto As dtoSubMenuHeader In dtoList
@@ -131,8 +137,11 @@ Public Class SubMenuHeaderCollection
             dataList = cds.UpdateSubMenuHeaders(dataListToSave.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim sds As PosBeServiceClient = m_DataManager.DataService
-            dataList = sds.UpdateSubMenuHeaders(dataListToSave.ToArray, m_DataManager.UserAuth)
-            sds.Close()
+            Try
+                dataList = sds.UpdateSubMenuHeaders(dataListToSave.ToArray, m_DataManager.UserAuth)
+            Finally
+                sds.Close()
+            End Try
         End If
 
         ' The service's answer is merged back by GUID, so new items pick up any values it assigns.

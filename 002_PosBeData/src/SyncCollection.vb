@@ -82,8 +82,11 @@ Public Class SyncCollection
             dtoList = cds.GetSyncs(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim sds As PosBeServiceClient = m_DataManager.DataService
-            dtoList = sds.GetSyncs(Query.DataQuery, m_DataManager.UserAuth)
-            sds.Close()
+            Try
+                dtoList = sds.GetSyncs(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                sds.Close()
+            End Try
         End If
 
         For Each lDto As dtoSync In dtoList
@@ -98,8 +101,12 @@ Public Class SyncCollection
     Public Overrides Sub LoadDataWithDetails(ByVal Id As String)
         MyBase.ClearItems()
         Dim sds As PosBeServiceClient = m_DataManager.DataService
-        Dim dtoList = sds.GetSyncWithDetails(CInt(Id), m_DataManager.UserAuth)
-        sds.Close()
+        Dim dtoList As PosCommon.dtoSync() = Nothing
+        Try
+            dtoList = sds.GetSyncWithDetails(CInt(Id), m_DataManager.UserAuth)
+        Finally
+            sds.Close()
+        End Try
 
         For Each lDto As dtoSync In dtoList
             NewSync(False).LoadDataFromDto(lDto)
@@ -121,8 +128,11 @@ Public Class SyncCollection
             dataList = cds.UpdateSyncs(dataListToSave.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim sds As PosBeServiceClient = m_DataManager.DataService
-            dataList = sds.UpdateSyncs(dataListToSave.ToArray, m_DataManager.UserAuth)
-            sds.Close()
+            Try
+                dataList = sds.UpdateSyncs(dataListToSave.ToArray, m_DataManager.UserAuth)
+            Finally
+                sds.Close()
+            End Try
         End If
 
         ' The returned records are merged by GUID.

@@ -84,8 +84,11 @@ Public Class TabletAddressCollection
             dtoList = cds.GetTabletAddresss(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim sds As PosBeServiceClient = m_DataManager.DataService
-            dtoList = sds.GetTabletAddresss(Query.DataQuery, m_DataManager.UserAuth)
-            sds.Close()
+            Try
+                dtoList = sds.GetTabletAddresss(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                sds.Close()
+            End Try
         End If
 
         For Each lDto As dtoTabletAddress In dtoList
@@ -103,8 +106,11 @@ Public Class TabletAddressCollection
             Dim sds As PosBeServiceClient = m_DataManager.DataService
             ' The remote path narrows to Int32. A value such as 3.5 rounds to 4, 2.5 rounds to 2,
             ' and anything beyond the Int32 range throws OverflowException.
-            dtoList = sds.GetTabletAddressWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
-            sds.Close()
+            Try
+                dtoList = sds.GetTabletAddressWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
+            Finally
+                sds.Close()
+            End Try
         End If
 
         For Each lDto As dtoTabletAddress In dtoList
@@ -128,8 +134,11 @@ Public Class TabletAddressCollection
             dataList = cds.UpdateTabletAddresss(dataListToSave.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim sds As PosBeServiceClient = m_DataManager.DataService
-            dataList = sds.UpdateTabletAddresss(dataListToSave.ToArray, m_DataManager.UserAuth)
-            sds.Close()
+            Try
+                dataList = sds.UpdateTabletAddresss(dataListToSave.ToArray, m_DataManager.UserAuth)
+            Finally
+                sds.Close()
+            End Try
         End If
 
         ' The service's records are merged back by GUID.

@@ -91,8 +91,11 @@ Public Class TabletPriceCollection
             dtoList = eds.GetTabletPrices(Query.DataQuery, Me.DataManager.UserAuth).ToArray()
         Else
             Dim dss As PosBeServiceClient = Me.DataManager.DataService
-            dtoList = dss.GetTabletPrices(Query.DataQuery, Me.DataManager.UserAuth)
-            dss.Close()
+            Try
+                dtoList = dss.GetTabletPrices(Query.DataQuery, Me.DataManager.UserAuth)
+            Finally
+                dss.Close()
+            End Try
         End If
         For Each dto In dtoList
             NewTabletPrice(False).LoadDataFromDto(dto)
@@ -108,8 +111,11 @@ Public Class TabletPriceCollection
             dtoList = eds.GetTabletPriceWithDetails(Id, Me.DataManager.UserAuth).ToArray()
         Else
             Dim dss As PosBeServiceClient = Me.DataManager.DataService
-            dtoList = dss.GetTabletPriceWithDetails(Id, Me.DataManager.UserAuth)
-            dss.Close()
+            Try
+                dtoList = dss.GetTabletPriceWithDetails(Id, Me.DataManager.UserAuth)
+            Finally
+                dss.Close()
+            End Try
         End If
         For Each dto In dtoList
             NewTabletPrice(False).LoadDataFromDto(dto)
@@ -128,8 +134,11 @@ Public Class TabletPriceCollection
             dtoArr = eds.UpdateTabletPrices(dtoList.ToArray, Me.DataManager.UserAuth).ToArray()
         Else
             Dim dss As PosBeServiceClient = Me.DataManager.DataService
-            dtoArr = dss.UpdateTabletPrices(dtoList.ToArray, Me.DataManager.UserAuth)
-            dss.Close()
+            Try
+                dtoArr = dss.UpdateTabletPrices(dtoList.ToArray, Me.DataManager.UserAuth)
+            Finally
+                dss.Close()
+            End Try
         End If
         MergeDtos(dtoArr)
     End Sub

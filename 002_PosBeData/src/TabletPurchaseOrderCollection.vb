@@ -88,8 +88,11 @@ Public Class TabletPurchaseOrderCollection
             dtoList = eds.GetTabletPurchaseOrders(Query.DataQuery, Me.DataManager.UserAuth).ToArray()
         Else
             Dim dss As PosBeServiceClient = Me.DataManager.DataService
-            dtoList = dss.GetTabletPurchaseOrders(Query.DataQuery, Me.DataManager.UserAuth)
-            dss.Close()
+            Try
+                dtoList = dss.GetTabletPurchaseOrders(Query.DataQuery, Me.DataManager.UserAuth)
+            Finally
+                dss.Close()
+            End Try
         End If
         For Each dto In dtoList
             NewTabletPurchaseOrder(False).LoadDataFromDto(dto)
@@ -105,8 +108,11 @@ Public Class TabletPurchaseOrderCollection
             dtoList = eds.GetTabletPurchaseOrderWithDetails(Id, Me.DataManager.UserAuth).ToArray()
         Else
             Dim dss As PosBeServiceClient = Me.DataManager.DataService
-            dtoList = dss.GetTabletPurchaseOrderWithDetails(Id, Me.DataManager.UserAuth)
-            dss.Close()
+            Try
+                dtoList = dss.GetTabletPurchaseOrderWithDetails(Id, Me.DataManager.UserAuth)
+            Finally
+                dss.Close()
+            End Try
         End If
         For Each dto In dtoList
             NewTabletPurchaseOrder(False).LoadDataFromDto(dto)
@@ -128,8 +134,11 @@ Public Class TabletPurchaseOrderCollection
             dtoArr = eds.UpdateTabletPurchaseOrders(dtoList.ToArray, Me.DataManager.UserAuth).ToArray()
         Else
             Dim dss As PosBeServiceClient = Me.DataManager.DataService
-            dtoArr = dss.UpdateTabletPurchaseOrders(dtoList.ToArray, Me.DataManager.UserAuth)
-            dss.Close()
+            Try
+                dtoArr = dss.UpdateTabletPurchaseOrders(dtoList.ToArray, Me.DataManager.UserAuth)
+            Finally
+                dss.Close()
+            End Try
         End If
         MergeDtos(dtoArr)
     End Sub

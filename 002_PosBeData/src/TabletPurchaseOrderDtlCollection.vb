@@ -86,8 +86,11 @@ Public Class TabletPurchaseOrderDtlCollection
             dtoList = eds.GetTabletPurchaseOrderDtls(Query.DataQuery, Me.DataManager.UserAuth).ToArray()
         Else
             Dim dss As PosBeServiceClient = Me.DataManager.DataService
-            dtoList = dss.GetTabletPurchaseOrderDtls(Query.DataQuery, Me.DataManager.UserAuth)
-            dss.Close()
+            Try
+                dtoList = dss.GetTabletPurchaseOrderDtls(Query.DataQuery, Me.DataManager.UserAuth)
+            Finally
+                dss.Close()
+            End Try
         End If
         For Each dto In dtoList
             NewTabletPurchaseOrderDtl(False).LoadDataFromDto(dto)
@@ -107,8 +110,11 @@ Public Class TabletPurchaseOrderDtlCollection
             dtoList = eds.GetTabletPurchaseOrderDtlWithDetails(Id, Me.DataManager.UserAuth).ToArray()
         Else
             Dim dss As PosBeServiceClient = Me.DataManager.DataService
-            dtoList = dss.GetTabletPurchaseOrderDtlWithDetails(Id, Me.DataManager.UserAuth)
-            dss.Close()
+            Try
+                dtoList = dss.GetTabletPurchaseOrderDtlWithDetails(Id, Me.DataManager.UserAuth)
+            Finally
+                dss.Close()
+            End Try
         End If
         For Each dto In dtoList
             NewTabletPurchaseOrderDtl(False).LoadDataFromDto(dto)
@@ -131,8 +137,11 @@ Public Class TabletPurchaseOrderDtlCollection
             dtoArr = eds.UpdateTabletPurchaseOrderDtls(dtoList.ToArray, Me.DataManager.UserAuth).ToArray()
         Else
             Dim dss As PosBeServiceClient = Me.DataManager.DataService
-            dtoArr = dss.UpdateTabletPurchaseOrderDtls(dtoList.ToArray, Me.DataManager.UserAuth)
-            dss.Close()
+            Try
+                dtoArr = dss.UpdateTabletPurchaseOrderDtls(dtoList.ToArray, Me.DataManager.UserAuth)
+            Finally
+                dss.Close()
+            End Try
         End If
         MergeDtos(dtoArr)
     End Sub

@@ -98,8 +98,11 @@ Public Class TabletWarehouseCollection
         Else
             ' Call the dataservice to load up the Dto's
             Dim dataService As PosBeServiceClient = m_DataManager.DataService
-            dtoarray = dataService.GetTabletWarehouses(Me.Query.DataQuery, m_DataManager.UserAuth)
-            dataService.Close()
+            Try
+                dtoarray = dataService.GetTabletWarehouses(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                dataService.Close()
+            End Try
         End If
         For Each dto As PosCommon.dtoTabletWarehouse In dtoarray
             ' Passing False skips the new GUID and the defaults, so the identity and values come
@@ -128,8 +131,11 @@ Public Class TabletWarehouseCollection
         Else
             ' Call the dataservice to load up the Dto's
             Dim dataservice As PosBeServiceClient = m_DataManager.DataService
-            dtoarray = dataservice.GetTabletWarehouseWithDetails(CInt(Id), DataManager.UserAuth)
-            dataservice.Close()
+            Try
+                dtoarray = dataservice.GetTabletWarehouseWithDetails(CInt(Id), DataManager.UserAuth)
+            Finally
+                dataservice.Close()
+            End Try
         End If
         For Each dto As PosCommon.dtoTabletWarehouse In dtoarray
             Me.NewTabletWarehouse(False).LoadDataFromDto(dto)
@@ -161,8 +167,11 @@ Public Class TabletWarehouseCollection
             ' Call the dataservice to apply the update to the database.
             ' This will get updated Dto's for all Inserts or updates
             Dim dataservice As PosBeServiceClient = m_DataManager.DataService
-            dtoarray = dataservice.UpdateTabletWarehouses(dtoList.ToArray, DataManager.UserAuth)
-            dataservice.Close()
+            Try
+                dtoarray = dataservice.UpdateTabletWarehouses(dtoList.ToArray, DataManager.UserAuth)
+            Finally
+                dataservice.Close()
+            End Try
         End If
         Me.MergeDtos(dtoarray)
 

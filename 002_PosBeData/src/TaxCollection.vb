@@ -97,8 +97,11 @@ Public Class TaxCollection
         Else
             ' Call the dataservice to load up the Dto's
             Dim dataService As PosBeServiceClient = m_DataManager.DataService
-            dtoarray = dataService.GetTaxs(Me.Query.DataQuery, m_DataManager.UserAuth)
-            dataService.Close()
+            Try
+                dtoarray = dataService.GetTaxs(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                dataService.Close()
+            End Try
         End If
         ' If the service returns nothing, the list is left empty.
         If dtoarray IsNot Nothing Then
@@ -128,8 +131,11 @@ Public Class TaxCollection
         Else
             ' Call the dataservice to load up the Dto's
             Dim dataservice As PosBeServiceClient = m_DataManager.DataService
-            dtoarray = dataservice.GetTaxWithDetails(CInt(Id), DataManager.UserAuth)
-            dataservice.Close()
+            Try
+                dtoarray = dataservice.GetTaxWithDetails(CInt(Id), DataManager.UserAuth)
+            Finally
+                dataservice.Close()
+            End Try
         End If
         For Each dto As PosCommon.dtoTax In dtoarray
             Me.NewTax(False).LoadDataFromDto(dto)
@@ -162,8 +168,11 @@ Public Class TaxCollection
             ' Call the dataservice to apply the update to the database.
             ' This will get updated Dto's for all Inserts or updates
             Dim dataservice As PosBeServiceClient = m_DataManager.DataService
-            dtoarray = dataservice.UpdateTaxs(dtoList.ToArray, DataManager.UserAuth)
-            dataservice.Close()
+            Try
+                dtoarray = dataservice.UpdateTaxs(dtoList.ToArray, DataManager.UserAuth)
+            Finally
+                dataservice.Close()
+            End Try
         End If
         Me.MergeDtos(dtoarray)
 

@@ -75,8 +75,11 @@ Public Class TaxStoreCollection
 		Dim svc As PosBeServiceClient = m_DataManager.DataService
 
         Dim rspObjs() As PosCommon.dtoTaxStore
-		rspObjs = svc.GetTaxStores(Query.DataQuery, m_DataManager.UserAuth)
-        svc.Close()
+		Try
+		    rspObjs = svc.GetTaxStores(Query.DataQuery, m_DataManager.UserAuth)
+		Finally
+		    svc.Close()
+		End Try
 
         For Each dto In rspObjs
 			NewTaxStore(False).LoadDataFromDto(dto)
@@ -91,8 +94,12 @@ Public Class TaxStoreCollection
 		dtoList.AddRange(From dBo In DeletedItems Select dBo.GetDto())
 		' send the updates to the server
 		Dim svc As PosBeServiceClient = m_DataManager.DataService
-		Dim updDtos() As PosCommon.dtoTaxStore = svc.UpdateTaxStores(dtoList.ToArray, m_DataManager.UserAuth)
-		svc.Close()
+		Dim updDtos() As PosCommon.dtoTaxStore = Nothing
+		Try
+		    updDtos = svc.UpdateTaxStores(dtoList.ToArray, m_DataManager.UserAuth)
+		Finally
+		    svc.Close()
+		End Try
 		MergeDtos(updDtos)
 	End Sub
 

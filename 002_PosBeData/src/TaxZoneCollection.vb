@@ -94,8 +94,11 @@ Public Class TaxZoneCollection
         Else
             ' Call the dataservice to load up the Dto's
             Dim dataService As PosBeServiceClient = m_DataManager.DataService
-            dtoarray = dataService.GetTaxZones(Me.Query.DataQuery, m_DataManager.UserAuth)
-            dataService.Close()
+            Try
+                dtoarray = dataService.GetTaxZones(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                dataService.Close()
+            End Try
         End If
         For Each dto As PosCommon.dtoTaxZone In dtoarray
             Me.NewTaxZone(False).LoadDataFromDto(dto)
@@ -121,8 +124,11 @@ Public Class TaxZoneCollection
         Else
             ' Call the dataservice to load up the Dto's
             Dim dataservice As PosBeServiceClient = m_DataManager.DataService
-            dtoarray = dataservice.GetTaxZoneWithDetails(CInt(Id), DataManager.UserAuth)
-            dataservice.Close()
+            Try
+                dtoarray = dataservice.GetTaxZoneWithDetails(CInt(Id), DataManager.UserAuth)
+            Finally
+                dataservice.Close()
+            End Try
         End If
         For Each dto As PosCommon.dtoTaxZone In dtoarray
             Me.NewTaxZone(False).LoadDataFromDto(dto)
@@ -154,8 +160,11 @@ Public Class TaxZoneCollection
             ' Call the dataservice to apply the update to the database.
             ' This will get updated Dto's for all Inserts or updates
             Dim dataservice As PosBeServiceClient = m_DataManager.DataService
-            dtoarray = dataservice.UpdateTaxZones(dtoList.ToArray, DataManager.UserAuth)
-            dataservice.Close()
+            Try
+                dtoarray = dataservice.UpdateTaxZones(dtoList.ToArray, DataManager.UserAuth)
+            Finally
+                dataservice.Close()
+            End Try
         End If
         Me.MergeDtos(dtoarray)
 

@@ -121,8 +121,11 @@ Public Class UPCSearchCollection
 		Else
 			' Only ever one user so we can safely just open a new dataService.
 			Dim ds As PosBeServiceClient = m_DataManager.DataService
-			dtos = ds.UpdateUPCSearchs(t.ToArray, Me.m_DataManager.UserAuth)
-			ds.Close()
+			Try
+			    dtos = ds.UpdateUPCSearchs(t.ToArray, Me.m_DataManager.UserAuth)
+			Finally
+			    ds.Close()
+			End Try
 		End If
 
            MergeDtos(dtos)

@@ -135,8 +135,11 @@ Partial Public Class UserActionCollection
         Else
             ' Only ever one user so we can safely just open a new dataService.
             Dim ds As PosBeServiceClient = m_DataManager.DataService
-            dtos = ds.UpdateUserActions(t.ToArray, Me.m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtos = ds.UpdateUserActions(t.ToArray, Me.m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
 

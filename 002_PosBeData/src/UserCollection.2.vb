@@ -229,8 +229,11 @@ Else
         Else
             ' Only ever one user so we can safely just open a new dataService.
             Dim ds As PosBeServiceClient = m_DataManager.DataService
-            dtos = ds.UpdateUsers(t.ToArray, Me.m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtos = ds.UpdateUsers(t.ToArray, Me.m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         ' Returned DTOs are merged back by GUID. Users the service returns that are not in the

@@ -126,8 +126,11 @@ Public Class UserObjectCollection
         Else
             Dim dataSvc = m_DataManager.DataService
 
-            DtosToMerge = dataSvc.UpdateUserObjects(dtoList.ToArray, m_DataManager.UserAuth)
-            dataSvc.Close()
+            Try
+                DtosToMerge = dataSvc.UpdateUserObjects(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                dataSvc.Close()
+            End Try
         End If
 
         'loop through the dtocollection that may have been reset. look for items that were inserted and need to update their primary keys into the dbo.
@@ -349,8 +352,11 @@ Public Class UserPasswordCollection
         Else
             Dim dataSvc = m_DataManager.DataService
 
-            DtosToMerge = dataSvc.UpdateUserPasswords(dtoList.ToArray, m_DataManager.UserAuth)
-            dataSvc.Close()
+            Try
+                DtosToMerge = dataSvc.UpdateUserPasswords(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                dataSvc.Close()
+            End Try
         End If
 
         'loop through the dtocollection that may have been reset. look for items that were inserted and need to update their primary keys into the dbo.
@@ -373,8 +379,11 @@ Public Class UserPasswordCollection
         Else
             Dim dataSvc = m_DataManager.DataService
 
-            DtosToMerge = dataSvc.UpdateUserPasswordsSalt(dtoList.ToArray, "YOUR_UPDATE_SALT_KEY")
-            dataSvc.Close()
+            Try
+                DtosToMerge = dataSvc.UpdateUserPasswordsSalt(dtoList.ToArray, "YOUR_UPDATE_SALT_KEY")
+            Finally
+                dataSvc.Close()
+            End Try
         End If
 
         'loop through the dtocollection that may have been reset. look for items that were inserted and need to update their primary keys into the dbo.
@@ -568,8 +577,11 @@ Public Class VendorAddressCollection
         Else
             Dim dataSvc = m_DataManager.DataService
 
-            DtosToMerge = dataSvc.UpdateVendorAddresss(dtoList.ToArray, m_DataManager.UserAuth)
-            dataSvc.Close()
+            Try
+                DtosToMerge = dataSvc.UpdateVendorAddresss(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                dataSvc.Close()
+            End Try
         End If
 
         'loop through the dtocollection that may have been reset. look for items that were inserted and need to update their primary keys into the dbo.

@@ -114,8 +114,11 @@ Public Class V_AccountingBatchInvoiceCollection
             dtoList = eds.GetV_AccountingBatchInvoices(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim ws = m_DataManager.DataService
-            dtoList = ws.GetV_AccountingBatchInvoices(Me.Query.DataQuery, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                dtoList = ws.GetV_AccountingBatchInvoices(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
         For Each dto In dtoList
             Me.NewV_AccountingBatchInvoice(False).LoadDataFromDto(dto)
@@ -132,8 +135,11 @@ Public Class V_AccountingBatchInvoiceCollection
             dtoList = eds.GetV_AccountingBatchInvoiceWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim ws = m_DataManager.DataService
-            dtoList = ws.GetV_AccountingBatchInvoiceWithDetails(Id, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                dtoList = ws.GetV_AccountingBatchInvoiceWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
         For Each dto In dtoList
             Me.NewV_AccountingBatchInvoice(False).LoadDataFromDto(dto)
@@ -154,8 +160,11 @@ Public Class V_AccountingBatchInvoiceCollection
             rDtos = eds.UpdateV_AccountingBatchInvoices(dtos.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ws = m_DataManager.DataService
-            rDtos = ws.UpdateV_AccountingBatchInvoices(dtos.ToArray, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                rDtos = ws.UpdateV_AccountingBatchInvoices(dtos.ToArray, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
 
         MergeDtos(rDtos)

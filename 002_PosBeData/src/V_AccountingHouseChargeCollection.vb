@@ -112,8 +112,11 @@ Public Class V_AccountingHouseChargeCollection
             dtoList = datasvc.GetV_AccountingHouseCharges(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim ws As PosBeServiceClient = m_DataManager.DataService
-            dtoList = ws.GetV_AccountingHouseCharges(Me.Query.DataQuery, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                dtoList = ws.GetV_AccountingHouseCharges(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
 
 
@@ -139,8 +142,11 @@ Public Class V_AccountingHouseChargeCollection
             dtolist_out = datasvc.UpdateV_AccountingHouseCharges(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ws As PosBeServiceClient = m_DataManager.DataService
-            dtolist_out = ws.UpdateV_AccountingHouseCharges(dtoList.ToArray, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                dtolist_out = ws.UpdateV_AccountingHouseCharges(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
 
         MergeDtos(dtolist_out)

@@ -113,8 +113,11 @@ Public Class V_AccountingInventoryAdjustCollection
             dtoList = datasvc.GetV_AccountingInventoryAdjusts(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim ws As PosBeServiceClient = m_DataManager.DataService
-            dtoList = ws.GetV_AccountingInventoryAdjusts(Me.Query.DataQuery, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                dtoList = ws.GetV_AccountingInventoryAdjusts(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
 
 
@@ -140,8 +143,11 @@ Public Class V_AccountingInventoryAdjustCollection
             dtolist_out = datasvc.UpdateV_AccountingInventoryAdjusts(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ws As PosBeServiceClient = m_DataManager.DataService
-            dtolist_out = ws.UpdateV_AccountingInventoryAdjusts(dtoList.ToArray, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                dtolist_out = ws.UpdateV_AccountingInventoryAdjusts(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
 
         MergeDtos(dtolist_out)

@@ -75,8 +75,12 @@ Public Class V_AccountingObjectsCollection
     Me.ClearItems()
 
     Dim ds As PosBeServiceClient = m_DataManager.DataService
-    Dim dtoList() As PosCommon.dtoV_AccountingObjects = ds.GetV_AccountingObjectss(Me.Query.DataQuery, m_DataManager.UserAuth)
-    ds.Close()
+    Dim dtoList() As PosCommon.dtoV_AccountingObjects = Nothing
+    Try
+        dtoList = ds.GetV_AccountingObjectss(Me.Query.DataQuery, m_DataManager.UserAuth)
+    Finally
+        ds.Close()
+    End Try
 
     For Each dto As PosCommon.dtoV_AccountingObjects In dtoList
       NewV_AccountingObjects(False).LoadDataFromDto(dto)
@@ -94,8 +98,11 @@ Public Class V_AccountingObjectsCollection
 
 
     Dim ds As PosBeServiceClient = m_DataManager.DataService
-    dtos = ds.UpdateV_AccountingObjectss(dtoList.ToArray, m_DataManager.UserAuth)
-    ds.Close()
+    Try
+        dtos = ds.UpdateV_AccountingObjectss(dtoList.ToArray, m_DataManager.UserAuth)
+    Finally
+        ds.Close()
+    End Try
 
     MergeDtos(dtos)
 

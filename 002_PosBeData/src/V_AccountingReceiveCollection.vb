@@ -82,8 +82,11 @@ Public Class V_AccountingReceiveCollection
       dtoList = m_DataManager.EmitterDataService.GetV_AccountingReceives(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
     Else
       Dim ds As PosBeServiceClient = m_DataManager.DataService
-      dtoList = ds.GetV_AccountingReceives(Me.Query.DataQuery, m_DataManager.UserAuth)
-      ds.Close()
+      Try
+          dtoList = ds.GetV_AccountingReceives(Me.Query.DataQuery, m_DataManager.UserAuth)
+      Finally
+          ds.Close()
+      End Try
     End If
 
     For Each dto As PosCommon.dtoV_AccountingReceive In dtoList
@@ -104,8 +107,11 @@ Public Class V_AccountingReceiveCollection
       dtos = m_DataManager.EmitterDataService.UpdateV_AccountingReceives(dtoList.ToArray, m_DataManager.UserAuth).ToArray
     Else
       Dim ds As PosBeServiceClient = m_DataManager.DataService
-      dtos = ds.UpdateV_AccountingReceives(dtoList.ToArray, m_DataManager.UserAuth)
-      ds.Close()
+      Try
+          dtos = ds.UpdateV_AccountingReceives(dtoList.ToArray, m_DataManager.UserAuth)
+      Finally
+          ds.Close()
+      End Try
     End If
 
     MergeDtos(dtos)

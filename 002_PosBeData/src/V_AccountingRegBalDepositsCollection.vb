@@ -80,8 +80,11 @@ Public Class V_AccountingRegBalDepositsCollection
       dtoList = m_DataManager.EmitterDataService.GetV_AccountingRegBalDepositss(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
     Else
       Dim ds As PosBeServiceClient = m_DataManager.DataService
-      dtoList = ds.GetV_AccountingRegBalDepositss(Me.Query.DataQuery, m_DataManager.UserAuth)
-      ds.Close()
+      Try
+          dtoList = ds.GetV_AccountingRegBalDepositss(Me.Query.DataQuery, m_DataManager.UserAuth)
+      Finally
+          ds.Close()
+      End Try
     End If
 
     For Each dto As PosCommon.dtoV_AccountingRegBalDeposits In dtoList
@@ -106,8 +109,11 @@ Public Class V_AccountingRegBalDepositsCollection
       ' The remote client takes an Integer: CInt rounds half to even, so 12.5 becomes 12 and
       ' 13.5 becomes 14, and a value outside the Integer range throws OverflowException. The
       ' emitter gets Id unchanged.
-      dtoList = ds.GetV_AccountingRegBalDepositsWithDetails(CInt(Id), m_DataManager.UserAuth)
-      ds.Close()
+      Try
+          dtoList = ds.GetV_AccountingRegBalDepositsWithDetails(CInt(Id), m_DataManager.UserAuth)
+      Finally
+          ds.Close()
+      End Try
     End If
 
     For Each dto As PosCommon.dtoV_AccountingRegBalDeposits In dtoList
@@ -128,8 +134,11 @@ Public Class V_AccountingRegBalDepositsCollection
       dtos = m_DataManager.EmitterDataService.UpdateV_AccountingRegBalDepositss(dtoList.ToArray, m_DataManager.UserAuth).ToArray
     Else
       Dim ds As PosBeServiceClient = m_DataManager.DataService
-      dtos = ds.UpdateV_AccountingRegBalDepositss(dtoList.ToArray, m_DataManager.UserAuth)
-      ds.Close()
+      Try
+          dtos = ds.UpdateV_AccountingRegBalDepositss(dtoList.ToArray, m_DataManager.UserAuth)
+      Finally
+          ds.Close()
+      End Try
     End If
 
     MergeDtos(dtos)

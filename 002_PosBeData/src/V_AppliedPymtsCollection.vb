@@ -77,8 +77,11 @@ Public Class V_AppliedPymtsCollection
 		Dim svc As PosBeServiceClient = m_DataManager.DataService
 
         Dim rspObjs() As PosCommon.dtoV_AppliedPymts
-		rspObjs = svc.GetV_AppliedPymtss(Query.DataQuery, m_DataManager.UserAuth)
-        svc.Close()
+		Try
+		    rspObjs = svc.GetV_AppliedPymtss(Query.DataQuery, m_DataManager.UserAuth)
+		Finally
+		    svc.Close()
+		End Try
 
         For Each dto In rspObjs
 			NewV_AppliedPymts(False).LoadDataFromDto(dto)
@@ -92,8 +95,12 @@ Public Class V_AppliedPymtsCollection
 		dtoList.AddRange(From dBo In DeletedItems Select dBo.GetDto())
 		' send the updates to the server
 		Dim svc As PosBeServiceClient = m_DataManager.DataService
-		Dim updDtos() As PosCommon.dtoV_AppliedPymts = svc.UpdateV_AppliedPymtss(dtoList.ToArray, m_DataManager.UserAuth)
-		svc.Close()
+		Dim updDtos() As PosCommon.dtoV_AppliedPymts = Nothing
+		Try
+		    updDtos = svc.UpdateV_AppliedPymtss(dtoList.ToArray, m_DataManager.UserAuth)
+		Finally
+		    svc.Close()
+		End Try
 		MergeDtos(updDtos)
 	End Sub
 

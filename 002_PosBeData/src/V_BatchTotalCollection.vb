@@ -105,8 +105,11 @@ Public Class V_BatchTotalCollection
         Else
             Dim client As PosBeServiceClient = Me.m_DataManager.DataService
 
-            RespList = client.GetV_BatchTotals(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
-            client.Close()
+            Try
+                RespList = client.GetV_BatchTotals(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+            Finally
+                client.Close()
+            End Try
         End If
 
         Dim resp As PosCommon.dtoV_BatchTotal
@@ -131,8 +134,11 @@ Public Class V_BatchTotalCollection
             respList = m_DataManager.EmitterDataService.UpdateV_BatchTotals(reqList.ToArray, Me.m_DataManager.UserAuth).ToArray
         Else
             Dim client As PosBeServiceClient = Me.m_DataManager.DataService
-            respList = client.UpdateV_BatchTotals(reqList.ToArray, Me.m_DataManager.UserAuth)
-            client.Close()
+            Try
+                respList = client.UpdateV_BatchTotals(reqList.ToArray, Me.m_DataManager.UserAuth)
+            Finally
+                client.Close()
+            End Try
         End If
         ' The reply is merged into the items already in the list by GUID, so bound objects keep
         ' their identity.

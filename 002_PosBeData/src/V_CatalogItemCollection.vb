@@ -99,8 +99,11 @@ Public Class V_CatalogItemCollection
         Dim RespList As PosCommon.dtoV_CatalogItem()
         ' This class always goes through the WCF client and does not check for an emitter service.
         Dim client As PosBeServiceClient = Me.m_DataManager.DataService
-        RespList = client.GetV_CatalogItems(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
-        client.Close()
+        Try
+            RespList = client.GetV_CatalogItems(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+        Finally
+            client.Close()
+        End Try
 
         Dim resp As PosCommon.dtoV_CatalogItem
         For Each resp In RespList
@@ -116,8 +119,11 @@ Public Class V_CatalogItemCollection
         Dim client As PosBeServiceClient = Me.m_DataManager.DataService
         ' Convert.ToInt32 rounds to even, so 2.5 becomes 2 and 3.5 becomes 4. A value outside the
         ' Int32 range throws OverflowException.
-        RespList = client.GetV_CatalogItemWithDetails(Convert.ToInt32(Id), Me.m_DataManager.UserAuth)
-        client.Close()
+        Try
+            RespList = client.GetV_CatalogItemWithDetails(Convert.ToInt32(Id), Me.m_DataManager.UserAuth)
+        Finally
+            client.Close()
+        End Try
 
         Dim resp As PosCommon.dtoV_CatalogItem
         For Each resp In RespList
@@ -136,8 +142,11 @@ Public Class V_CatalogItemCollection
 
         Dim respList As PosCommon.dtoV_CatalogItem()
         Dim client As PosBeServiceClient = Me.m_DataManager.DataService
-        respList = client.UpdateV_CatalogItems(reqList.ToArray, Me.m_DataManager.UserAuth)
-        client.Close()
+        Try
+            respList = client.UpdateV_CatalogItems(reqList.ToArray, Me.m_DataManager.UserAuth)
+        Finally
+            client.Close()
+        End Try
 
         Me.MergeDtos(respList)
     End Sub

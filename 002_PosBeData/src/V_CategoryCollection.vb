@@ -99,8 +99,11 @@ Public Class V_CategoryCollection
         Dim RespList As PosCommon.dtoV_Category()
         ' This class always goes through the WCF client and does not check for an emitter service.
         Dim client As PosBeServiceClient = Me.m_DataManager.DataService
-        RespList = client.GetV_Categorys(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
-        client.Close()
+        Try
+            RespList = client.GetV_Categorys(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+        Finally
+            client.Close()
+        End Try
 
         Dim resp As PosCommon.dtoV_Category
         For Each resp In RespList
@@ -116,8 +119,11 @@ Public Class V_CategoryCollection
         Dim client As PosBeServiceClient = Me.m_DataManager.DataService
         ' Convert.ToInt32 rounds to even, so 2.5 becomes 2 and 3.5 becomes 4. A value outside the
         ' Int32 range throws OverflowException.
-        RespList = client.GetV_CategoryWithDetails(Convert.ToInt32(Id), Me.m_DataManager.UserAuth)
-        client.Close()
+        Try
+            RespList = client.GetV_CategoryWithDetails(Convert.ToInt32(Id), Me.m_DataManager.UserAuth)
+        Finally
+            client.Close()
+        End Try
 
         Dim resp As PosCommon.dtoV_Category
         For Each resp In RespList
@@ -136,8 +142,11 @@ Public Class V_CategoryCollection
 
         Dim respList As PosCommon.dtoV_Category()
         Dim client As PosBeServiceClient = Me.m_DataManager.DataService
-        respList = client.UpdateV_Categorys(reqList.ToArray, Me.m_DataManager.UserAuth)
-        client.Close()
+        Try
+            respList = client.UpdateV_Categorys(reqList.ToArray, Me.m_DataManager.UserAuth)
+        Finally
+            client.Close()
+        End Try
 
         Me.MergeDtos(respList)
     End Sub

@@ -80,8 +80,11 @@ Public Class V_CostCollection
             cust = service.GetV_Costs(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray()
         Else
             Dim proxy = m_DataManager.DataService
-            cust = proxy.GetV_Costs(Me.Query.DataQuery, m_DataManager.UserAuth)
-            proxy.Close()
+            Try
+                cust = proxy.GetV_Costs(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                proxy.Close()
+            End Try
         End If
         For Each dto In cust
             NewV_Cost(False).LoadDataFromDto(dto)
@@ -98,8 +101,11 @@ Public Class V_CostCollection
             Dim proxy = m_DataManager.DataService
             ' Only the proxy path narrows the id. Convert.ToInt32 rounds to nearest even, so
             ' 2.5 is sent as 2, and values outside the Int32 range throw OverflowException.
-            cust = proxy.GetV_CostWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
-            proxy.Close()
+            Try
+                cust = proxy.GetV_CostWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
+            Finally
+                proxy.Close()
+            End Try
         End If
 
         For Each dto In cust
@@ -118,8 +124,11 @@ Public Class V_CostCollection
             cust = service.UpdateV_Costs(items.ToArray(), m_DataManager.UserAuth).ToArray()
         Else
             Dim proxy = m_DataManager.DataService
-            cust = proxy.UpdateV_Costs(items.ToArray(), m_DataManager.UserAuth)
-            proxy.Close()
+            Try
+                cust = proxy.UpdateV_Costs(items.ToArray(), m_DataManager.UserAuth)
+            Finally
+                proxy.Close()
+            End Try
         End If
         MergeDtos(cust)
     End Sub

@@ -79,8 +79,11 @@ If service IsNot Nothing Then
 cust = service.GetV_CurrentSpecialPricesReports(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray()
 Else
 Dim proxy = m_DataManager.DataService
-cust = proxy.GetV_CurrentSpecialPricesReports(Me.Query.DataQuery, m_DataManager.UserAuth)
-proxy.Close()
+Try
+    cust = proxy.GetV_CurrentSpecialPricesReports(Me.Query.DataQuery, m_DataManager.UserAuth)
+Finally
+    proxy.Close()
+End Try
 End If
         For Each dto In cust
             NewV_CurrentSpecialPricesReport(False).LoadDataFromDto(dto)
@@ -99,8 +102,11 @@ If service IsNot Nothing Then
 cust = service.UpdateV_CurrentSpecialPricesReports(items.ToArray(), m_DataManager.UserAuth).ToArray()
 Else
 Dim proxy = m_DataManager.DataService
-cust = proxy.UpdateV_CurrentSpecialPricesReports(items.ToArray(), m_DataManager.UserAuth)
-proxy.Close()
+Try
+    cust = proxy.UpdateV_CurrentSpecialPricesReports(items.ToArray(), m_DataManager.UserAuth)
+Finally
+    proxy.Close()
+End Try
 End If
         MergeDtos(cust)
     End Sub

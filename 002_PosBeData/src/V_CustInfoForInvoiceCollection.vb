@@ -73,8 +73,12 @@ Public Class V_CustInfoForInvoiceCollection
         Me.ClearItems()
 ' This list always uses the remote proxy. No local service is consulted.
 Dim proxy = m_DataManager.DataService
-        Dim cust = proxy.GetV_CustInfoForInvoices(Me.Query.DataQuery, m_DataManager.UserAuth)
-        proxy.Close()
+        Dim cust As PosCommon.dtoV_CustInfoForInvoice() = Nothing
+        Try
+            cust = proxy.GetV_CustInfoForInvoices(Me.Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            proxy.Close()
+        End Try
         For Each dto In cust
             NewV_CustInfoForInvoice(False).LoadDataFromDto(dto)
         Next
@@ -87,8 +91,12 @@ Dim proxy = m_DataManager.DataService
         items.AddRange((From s In Me Where s.HasChanges Or s.IsInserted Select s.GetDto()))
         items.AddRange((From dBo In Me.DeletedItems Select dBo.GetDto))
 Dim proxy = m_DataManager.DataService
-        Dim cust = proxy.UpdateV_CustInfoForInvoices(items.ToArray(), m_DataManager.UserAuth)
-proxy.Close()
+        Dim cust As PosCommon.dtoV_CustInfoForInvoice() = Nothing
+        Try
+            cust = proxy.UpdateV_CustInfoForInvoices(items.ToArray(), m_DataManager.UserAuth)
+        Finally
+            proxy.Close()
+        End Try
         MergeDtos(cust)
     End Sub
 

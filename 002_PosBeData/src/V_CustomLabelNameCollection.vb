@@ -77,8 +77,11 @@ Public Class V_CustomLabelNameCollection
       dtoList = service.GetV_CustomLabelNames(Query.DataQuery, m_DataManager.UserAuth).ToArray
     Else
       client = m_DataManager.DataService()
-      dtoList = client.GetV_CustomLabelNames(Query.DataQuery, m_DataManager.UserAuth)
-      client.Close()
+      Try
+          dtoList = client.GetV_CustomLabelNames(Query.DataQuery, m_DataManager.UserAuth)
+      Finally
+          client.Close()
+      End Try
     End If
 
     For Each dto As PosCommon.dtoV_CustomLabelName In dtoList
@@ -97,8 +100,11 @@ Public Class V_CustomLabelNameCollection
       client = m_DataManager.DataService()
       ' The remote call takes an Integer. CInt rounds a fractional Id to the nearest integer (ties
       ' to even) and throws OverflowException outside the Integer range.
-      dtoList = client.GetV_CustomLabelNameWithDetails(CInt(Id), m_DataManager.UserAuth)
-      client.Close()
+      Try
+          dtoList = client.GetV_CustomLabelNameWithDetails(CInt(Id), m_DataManager.UserAuth)
+      Finally
+          client.Close()
+      End Try
     End If
 
     For Each dto As PosCommon.dtoV_CustomLabelName In dtoList
@@ -121,8 +127,11 @@ Public Class V_CustomLabelNameCollection
       dl = service.UpdateV_CustomLabelNames(UpdateList.ToArray, m_DataManager.UserAuth).ToArray
     Else
       client = m_DataManager.DataService()
-      dl = client.UpdateV_CustomLabelNames(UpdateList.ToArray, m_DataManager.UserAuth)
-      client.Close()
+      Try
+          dl = client.UpdateV_CustomLabelNames(UpdateList.ToArray, m_DataManager.UserAuth)
+      Finally
+          client.Close()
+      End Try
     End If
     ' Merging the answer puts server-set values into the local rows and removes confirmed deletes
     ' from DeletedItems.

@@ -70,8 +70,11 @@ Public Class V_CustomerAgingReportCollection
         Dim pds As PosBeServiceClient = m_DataManager.DataService
         Dim Arr() As PosCommon.dtoV_CustomerAgingReport
 
-        Arr = pds.GetV_CustomerAgingReports(Query.DataQuery, m_DataManager.UserAuth)
-        pds.Close()
+        Try
+            Arr = pds.GetV_CustomerAgingReports(Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            pds.Close()
+        End Try
 
         For Each i In Arr
             NewV_CustomerAgingReport(False).LoadDataFromDto(i)
@@ -87,8 +90,11 @@ Public Class V_CustomerAgingReportCollection
         dtoList.AddRange((From dBo In DeletedItems() Select dBo.GetDto()))
         Dim pds As PosBeServiceClient = m_DataManager.DataService
         Dim Arr() As PosCommon.dtoV_CustomerAgingReport
-        Arr = pds.UpdateV_CustomerAgingReports(dtoList.ToArray, m_DataManager.UserAuth)
-        pds.Close()
+        Try
+            Arr = pds.UpdateV_CustomerAgingReports(dtoList.ToArray, m_DataManager.UserAuth)
+        Finally
+            pds.Close()
+        End Try
         MergeDtos(Arr)
     End Sub
 

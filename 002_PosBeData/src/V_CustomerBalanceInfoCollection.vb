@@ -72,8 +72,11 @@ Public Class V_CustomerBalanceInfoCollection
         Dim pds As PosBeServiceClient = m_DataManager.DataService
         Dim Arr() As PosCommon.dtoV_CustomerBalanceInfo
 
-        Arr = pds.GetV_CustomerBalanceInfos(Query.DataQuery, m_DataManager.UserAuth)
-        pds.Close()
+        Try
+            Arr = pds.GetV_CustomerBalanceInfos(Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            pds.Close()
+        End Try
 
         For Each i In Arr
             NewV_CustomerBalanceInfo(False).LoadDataFromDto(i)
@@ -88,8 +91,11 @@ Public Class V_CustomerBalanceInfoCollection
 
         ' Id is rounded to Int32 with banker's rounding, so 2.5 becomes 2 and 3.5 becomes 4. A
         ' value outside the Int32 range throws OverflowException.
-        Arr = pds.GetV_CustomerBalanceInfoWithDetails(CInt(Id), m_DataManager.UserAuth)
-        pds.Close()
+        Try
+            Arr = pds.GetV_CustomerBalanceInfoWithDetails(CInt(Id), m_DataManager.UserAuth)
+        Finally
+            pds.Close()
+        End Try
 
         For Each i In Arr
             NewV_CustomerBalanceInfo(False).LoadDataFromDto(i)
@@ -104,8 +110,11 @@ Public Class V_CustomerBalanceInfoCollection
         dtoList.AddRange((From dBo In DeletedItems() Select dBo.GetDto()))
         Dim pds As PosBeServiceClient = m_DataManager.DataService
         Dim Arr() As PosCommon.dtoV_CustomerBalanceInfo
-        Arr = pds.UpdateV_CustomerBalanceInfos(dtoList.ToArray, m_DataManager.UserAuth)
-        pds.Close()
+        Try
+            Arr = pds.UpdateV_CustomerBalanceInfos(dtoList.ToArray, m_DataManager.UserAuth)
+        Finally
+            pds.Close()
+        End Try
         MergeDtos(Arr)
     End Sub
 

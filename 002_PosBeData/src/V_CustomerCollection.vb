@@ -75,8 +75,11 @@ Public Class V_CustomerCollection
             Arr = eds.GetV_Customers(Query.DataQuery, m_DataManager.UserAuth).ToArray()
         Else
             Dim pds As PosBeServiceClient = m_DataManager.DataService
-            Arr = pds.GetV_Customers(Query.DataQuery, m_DataManager.UserAuth)
-            pds.Close()
+            Try
+                Arr = pds.GetV_Customers(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                pds.Close()
+            End Try
         End If
 
         For Each i In Arr
@@ -95,8 +98,11 @@ Public Class V_CustomerCollection
             Arr = eds.GetV_CustomerWithDetails(Id, m_DataManager.UserAuth).ToArray()
         Else
             Dim pds As PosBeServiceClient = m_DataManager.DataService
-            Arr = pds.GetV_CustomerWithDetails(CInt(Id), m_DataManager.UserAuth)
-            pds.Close()
+            Try
+                Arr = pds.GetV_CustomerWithDetails(CInt(Id), m_DataManager.UserAuth)
+            Finally
+                pds.Close()
+            End Try
         End If
 
         For Each i In Arr
@@ -116,8 +122,11 @@ Public Class V_CustomerCollection
             Arr = eds.UpdateV_Customers(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim pds As PosBeServiceClient = m_DataManager.DataService
-            Arr = pds.UpdateV_Customers(dtoList.ToArray, m_DataManager.UserAuth)
-            pds.Close()
+            Try
+                Arr = pds.UpdateV_Customers(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                pds.Close()
+            End Try
         End If
         MergeDtos(Arr)
     End Sub

@@ -78,8 +78,11 @@ Public Class V_CustomerPaymentBalanceReportCollection
             dtoDataList = Me.m_DataManager.EmitterDataService.GetV_CustomerPaymentBalanceReports(Query.DataQuery, Me.m_DataManager.UserAuth).ToArray
         Else
             Dim svc = m_DataManager.DataService
-            dtoDataList = svc.GetV_CustomerPaymentBalanceReports(Query.DataQuery, Me.m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                dtoDataList = svc.GetV_CustomerPaymentBalanceReports(Query.DataQuery, Me.m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
         For Each dtoData In dtoDataList
@@ -95,8 +98,11 @@ Public Class V_CustomerPaymentBalanceReportCollection
             dtoDataList = Me.m_DataManager.EmitterDataService.GetV_CustomerPaymentBalanceReportWithDetails(Id, Me.m_DataManager.UserAuth).ToArray
         Else
             Dim svc = m_DataManager.DataService
-            dtoDataList = svc.GetV_CustomerPaymentBalanceReportWithDetails(Id, Me.m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                dtoDataList = svc.GetV_CustomerPaymentBalanceReportWithDetails(Id, Me.m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
         For Each dtoData In dtoDataList
@@ -116,8 +122,11 @@ Public Class V_CustomerPaymentBalanceReportCollection
             dtoDataList = Me.m_DataManager.EmitterDataService.UpdateV_CustomerPaymentBalanceReports(dtoList.ToArray, Me.m_DataManager.UserAuth).ToArray
         Else
             Dim svc = m_DataManager.DataService
-            dtoDataList = svc.UpdateV_CustomerPaymentBalanceReports(dtoList.ToArray, Me.m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                dtoDataList = svc.UpdateV_CustomerPaymentBalanceReports(dtoList.ToArray, Me.m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
         MergeDtos(dtoDataList)

@@ -143,8 +143,11 @@ Public Class V_CustomerPymtBalanceCollection
             updatedDtoArray = vi.UpdateV_CustomerPymtBalances(dtoList.ToArray(), DataManager.UserAuth).ToArray()
         Else
             Dim Proxy As PosBeServiceClient = DataManager.DataService
-            updatedDtoArray = Proxy.UpdateV_CustomerPymtBalances(dtoList.ToArray(), DataManager.UserAuth)
-            Proxy.Close()
+            Try
+                updatedDtoArray = Proxy.UpdateV_CustomerPymtBalances(dtoList.ToArray(), DataManager.UserAuth)
+            Finally
+                Proxy.Close()
+            End Try
         End If
 
         MergeDtos(updatedDtoArray)

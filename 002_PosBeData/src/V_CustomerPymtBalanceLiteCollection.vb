@@ -119,8 +119,11 @@ Public Class V_CustomerPymtBalanceLiteCollection
             updatedDtoArray = vi.UpdateV_CustomerPymtBalanceLites(dtoList.ToArray(), DataManager.UserAuth).ToArray()
         Else
             Dim Proxy As PosBeServiceClient = DataManager.DataService
-            updatedDtoArray = Proxy.UpdateV_CustomerPymtBalanceLites(dtoList.ToArray(), DataManager.UserAuth)
-            Proxy.Close()
+            Try
+                updatedDtoArray = Proxy.UpdateV_CustomerPymtBalanceLites(dtoList.ToArray(), DataManager.UserAuth)
+            Finally
+                Proxy.Close()
+            End Try
         End If
 
         MergeDtos(updatedDtoArray)

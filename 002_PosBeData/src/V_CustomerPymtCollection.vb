@@ -138,8 +138,11 @@ Public Class V_CustomerPymtCollection
             updatedDtoArray = vi.UpdateV_CustomerPymts(dtoList.ToArray(), DataManager.UserAuth).ToArray()
         Else
             Dim Proxy As PosBeServiceClient = DataManager.DataService
-            updatedDtoArray = Proxy.UpdateV_CustomerPymts(dtoList.ToArray(), DataManager.UserAuth)
-            Proxy.Close()
+            Try
+                updatedDtoArray = Proxy.UpdateV_CustomerPymts(dtoList.ToArray(), DataManager.UserAuth)
+            Finally
+                Proxy.Close()
+            End Try
         End If
 
         MergeDtos(updatedDtoArray)

@@ -84,8 +84,11 @@ Public Class V_CustomerSalesBySalesPersonReportCollection
             dtoList = de.GetV_CustomerSalesBySalesPersonReports(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim s As PosBeServiceClient = m_DataManager.DataService
-            dtoList = s.GetV_CustomerSalesBySalesPersonReports(Me.Query.DataQuery, m_DataManager.UserAuth)
-            s.Close()
+            Try
+                dtoList = s.GetV_CustomerSalesBySalesPersonReports(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                s.Close()
+            End Try
         End If
 
         For Each dto In dtoList
@@ -108,8 +111,11 @@ Public Class V_CustomerSalesBySalesPersonReportCollection
             dtoList = de.UpdateV_CustomerSalesBySalesPersonReports(createUpdateList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim s As PosBeServiceClient = m_DataManager.DataService
-            dtoList = s.UpdateV_CustomerSalesBySalesPersonReports(createUpdateList.ToArray, m_DataManager.UserAuth)
-            s.Close()
+            Try
+                dtoList = s.UpdateV_CustomerSalesBySalesPersonReports(createUpdateList.ToArray, m_DataManager.UserAuth)
+            Finally
+                s.Close()
+            End Try
         End If
 
         ' A deleted row leaves DeletedItems only when the service returns it with IsDeleted set;

@@ -83,8 +83,11 @@ Public Class V_CustomerSalesDetailReportCollection
             dtoList = de.GetV_CustomerSalesDetailReports(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim s As PosBeServiceClient = m_DataManager.DataService
-            dtoList = s.GetV_CustomerSalesDetailReports(Me.Query.DataQuery, m_DataManager.UserAuth)
-            s.Close()
+            Try
+                dtoList = s.GetV_CustomerSalesDetailReports(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                s.Close()
+            End Try
         End If
 
         For Each dto In dtoList
@@ -107,8 +110,11 @@ Public Class V_CustomerSalesDetailReportCollection
             dtoList = de.UpdateV_CustomerSalesDetailReports(createUpdateList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim s As PosBeServiceClient = m_DataManager.DataService
-            dtoList = s.UpdateV_CustomerSalesDetailReports(createUpdateList.ToArray, m_DataManager.UserAuth)
-            s.Close()
+            Try
+                dtoList = s.UpdateV_CustomerSalesDetailReports(createUpdateList.ToArray, m_DataManager.UserAuth)
+            Finally
+                s.Close()
+            End Try
         End If
 
         ' Deleted rows not returned with IsDeleted stay in DeletedItems and are resent on the next

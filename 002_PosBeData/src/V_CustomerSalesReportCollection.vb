@@ -82,8 +82,11 @@ Public Class V_CustomerSalesReportCollection
             dtoList = de.GetV_CustomerSalesReports(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim s As PosBeServiceClient = m_DataManager.DataService
-            dtoList = s.GetV_CustomerSalesReports(Me.Query.DataQuery, m_DataManager.UserAuth)
-            s.Close()
+            Try
+                dtoList = s.GetV_CustomerSalesReports(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                s.Close()
+            End Try
         End If
 
         For Each dto In dtoList
@@ -106,8 +109,11 @@ Public Class V_CustomerSalesReportCollection
             dtoList = de.UpdateV_CustomerSalesReports(createUpdateList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim s As PosBeServiceClient = m_DataManager.DataService
-            dtoList = s.UpdateV_CustomerSalesReports(createUpdateList.ToArray, m_DataManager.UserAuth)
-            s.Close()
+            Try
+                dtoList = s.UpdateV_CustomerSalesReports(createUpdateList.ToArray, m_DataManager.UserAuth)
+            Finally
+                s.Close()
+            End Try
         End If
 
         ' A deleted row stays in DeletedItems until returned with IsDeleted, so otherwise it is

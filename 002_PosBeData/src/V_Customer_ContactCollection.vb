@@ -92,8 +92,11 @@ Public Class V_Customer_ContactCollection
       dtoList = service.GetV_Customer_Contacts(Query.DataQuery, m_DataManager.UserAuth).ToArray
     Else
       client = m_DataManager.DataService()
-      dtoList = client.GetV_Customer_Contacts(Query.DataQuery, m_DataManager.UserAuth)
-      client.Close()
+      Try
+          dtoList = client.GetV_Customer_Contacts(Query.DataQuery, m_DataManager.UserAuth)
+      Finally
+          client.Close()
+      End Try
     End If
 
     For Each dto As PosCommon.dtoV_Customer_Contact In dtoList
@@ -112,8 +115,11 @@ Public Class V_Customer_ContactCollection
       client = m_DataManager.DataService()
       ' The remote call takes an Integer. CInt rounds a fractional Id to the nearest integer (ties
       ' to even) and throws OverflowException outside the Integer range.
-      dtoList = client.GetV_Customer_ContactWithDetails(CInt(Id), m_DataManager.UserAuth)
-      client.Close()
+      Try
+          dtoList = client.GetV_Customer_ContactWithDetails(CInt(Id), m_DataManager.UserAuth)
+      Finally
+          client.Close()
+      End Try
     End If
 
     For Each dto As PosCommon.dtoV_Customer_Contact In dtoList
@@ -136,8 +142,11 @@ Public Class V_Customer_ContactCollection
       dl = service.UpdateV_Customer_Contacts(UpdateList.ToArray, m_DataManager.UserAuth).ToArray
     Else
       client = m_DataManager.DataService()
-      dl = client.UpdateV_Customer_Contacts(UpdateList.ToArray, m_DataManager.UserAuth)
-      client.Close()
+      Try
+          dl = client.UpdateV_Customer_Contacts(UpdateList.ToArray, m_DataManager.UserAuth)
+      Finally
+          client.Close()
+      End Try
     End If
     ' Merging the answer puts server-set values into the local rows and removes confirmed deletes
     ' from DeletedItems.

@@ -68,8 +68,12 @@ Public Class V_DashboardCollection
     Me.ClearItems()
 
     Dim client As PosBeServiceClient = m_DataManager.DataService()
-    Dim dtoList() As PosCommon.dtoV_Dashboard = client.GetV_Dashboards(Query.DataQuery, m_DataManager.UserAuth)
-    client.Close()
+    Dim dtoList() As PosCommon.dtoV_Dashboard = Nothing
+    Try
+        dtoList = client.GetV_Dashboards(Query.DataQuery, m_DataManager.UserAuth)
+    Finally
+        client.Close()
+    End Try
     For Each dto As PosCommon.dtoV_Dashboard In dtoList
       Me.NewV_Dashboard(False).LoadDataFromDto(dto)
     Next
@@ -84,8 +88,12 @@ Public Class V_DashboardCollection
     UpdateList.AddRange(From dBo In DeletedItems Select dBo.GetDto)
     'send the updates to the server. 
     Dim client As PosBeServiceClient = m_DataManager.DataService()
-    Dim dl As PosCommon.dtoV_Dashboard() = client.UpdateV_Dashboards(UpdateList.ToArray, m_DataManager.UserAuth)
-    client.Close()
+    Dim dl As PosCommon.dtoV_Dashboard() = Nothing
+    Try
+        dl = client.UpdateV_Dashboards(UpdateList.ToArray, m_DataManager.UserAuth)
+    Finally
+        client.Close()
+    End Try
     ' Merging the answer puts server-set values into the local rows and removes confirmed deletes
     ' from DeletedItems.
     MergeDtos(dl)

@@ -84,8 +84,11 @@ Public Class V_DeptSalesTotalCollection
             dtoList = emData.GetV_DeptSalesTotals(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim dService As PosBeServiceClient = Me.DataManager.DataService
-            dtoList = dService.GetV_DeptSalesTotals(Me.Query.DataQuery, m_DataManager.UserAuth)
-            dService.Close()
+            Try
+                dtoList = dService.GetV_DeptSalesTotals(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                dService.Close()
+            End Try
         End If
 
         For Each dto In dtoList
@@ -109,8 +112,11 @@ Public Class V_DeptSalesTotalCollection
             updatedList = emData.UpdateV_DeptSalesTotals(updateList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim dService As PosBeServiceClient = Me.DataManager.DataService
-            updatedList = dService.UpdateV_DeptSalesTotals(updateList.ToArray, m_DataManager.UserAuth)
-            dService.Close()
+            Try
+                updatedList = dService.UpdateV_DeptSalesTotals(updateList.ToArray, m_DataManager.UserAuth)
+            Finally
+                dService.Close()
+            End Try
         End If
         ' The returned DTOs are merged back, so returned values overwrite the local rows.
         Me.MergeDtos(updatedList)

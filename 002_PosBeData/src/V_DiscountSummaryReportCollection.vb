@@ -85,8 +85,11 @@ Public Class V_DiscountSummaryReportCollection
             dtoList = emData.GetV_DiscountSummaryReports(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim dService As PosBeServiceClient = Me.DataManager.DataService
-            dtoList = dService.GetV_DiscountSummaryReports(Me.Query.DataQuery, m_DataManager.UserAuth)
-            dService.Close()
+            Try
+                dtoList = dService.GetV_DiscountSummaryReports(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                dService.Close()
+            End Try
         End If
 
         For Each dto In dtoList
@@ -110,8 +113,11 @@ Public Class V_DiscountSummaryReportCollection
             updatedList = emData.UpdateV_DiscountSummaryReports(updateList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim dService As PosBeServiceClient = Me.DataManager.DataService
-            updatedList = dService.UpdateV_DiscountSummaryReports(updateList.ToArray, m_DataManager.UserAuth)
-            dService.Close()
+            Try
+                updatedList = dService.UpdateV_DiscountSummaryReports(updateList.ToArray, m_DataManager.UserAuth)
+            Finally
+                dService.Close()
+            End Try
         End If
         ' The DTOs the service returns are merged back, so returned values overwrite the local
         ' rows.

@@ -93,8 +93,12 @@ Public Class V_GLEntriesReportCollection
 		' Get the data and populate.
 		Dim theService As PosBeServiceClient = Me.m_DataManager.DataService
 		
-		Dim DtoList As dtoV_GLEntriesReport() = theService.GetV_GLEntriesReports(Me.Query.DataQuery,m_DataManager.UserAuth)
-		theService.Close()
+		Dim DtoList As dtoV_GLEntriesReport() = Nothing
+		Try
+		    DtoList = theService.GetV_GLEntriesReports(Me.Query.DataQuery,m_DataManager.UserAuth)
+		Finally
+		    theService.Close()
+		End Try
 
         For Each dtoItem As dtoV_GLEntriesReport In DtoList
             NewV_GLEntriesReport(False).LoadDataFromDto(dtoItem)
@@ -111,8 +115,12 @@ Public Class V_GLEntriesReportCollection
 
         'Get the service client.
         Dim theService As PosBeServiceClient = Me.m_DataManager.DataService
-        Dim returnList As dtoV_GLEntriesReport() = theService.UpdateV_GLEntriesReports(ToUpdate.ToArray,m_DataManager.UserAuth)
-        theService.Close()
+        Dim returnList As dtoV_GLEntriesReport() = Nothing
+        Try
+            returnList = theService.UpdateV_GLEntriesReports(ToUpdate.ToArray,m_DataManager.UserAuth)
+        Finally
+            theService.Close()
+        End Try
 
         'Merge in the changes
         Me.MergeDtos(returnList)

@@ -70,11 +70,14 @@ Public Class V_GiftCardActivityReportCollection
             Next
         Else
             Dim ws As PosBeServiceClient = m_DataManager.DataService
-            For Each dto As dtoV_GiftCardActivityReport In ws.GetV_GiftCardActivityReports(Me.Query.DataQuery, m_DataManager.UserAuth)
-                NewV_GiftCardActivityReport(False).LoadDataFromDto(dto)
-            Next
-            ' Close comes after the loop so every returned row is read first.
-            ws.Close()
+            Try
+                For Each dto As dtoV_GiftCardActivityReport In ws.GetV_GiftCardActivityReports(Me.Query.DataQuery, m_DataManager.UserAuth)
+                    NewV_GiftCardActivityReport(False).LoadDataFromDto(dto)
+                Next
+                ' Close comes after the loop so every returned row is read first.
+            Finally
+                ws.Close()
+            End Try
         End If
 
     End Sub
@@ -93,8 +96,11 @@ Public Class V_GiftCardActivityReportCollection
             retList = es.UpdateV_GiftCardActivityReports(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ws As PosBeServiceClient = m_DataManager.DataService
-            retList = ws.UpdateV_GiftCardActivityReports(dtoList.ToArray, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                retList = ws.UpdateV_GiftCardActivityReports(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
 
         Me.MergeDtos(retList)

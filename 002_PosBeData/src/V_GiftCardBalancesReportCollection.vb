@@ -70,11 +70,13 @@ Public Class V_GiftCardBalancesReportCollection
             Next
         Else
             Dim ws As PosBeServiceClient = m_DataManager.DataService
-            For Each dto As dtoV_GiftCardBalancesReport In ws.GetV_GiftCardBalancesReports(Me.Query.DataQuery, m_DataManager.UserAuth)
-                NewV_GiftCardBalancesReport(False).LoadDataFromDto(dto)
-            Next
-            ' The client closes only after the loop has read every row.
-            ws.Close()
+            Try
+                For Each dto As dtoV_GiftCardBalancesReport In ws.GetV_GiftCardBalancesReports(Me.Query.DataQuery, m_DataManager.UserAuth)
+                    NewV_GiftCardBalancesReport(False).LoadDataFromDto(dto)
+                Next
+            Finally
+                ws.Close()
+            End Try
         End If
 
     End Sub
@@ -93,8 +95,11 @@ Public Class V_GiftCardBalancesReportCollection
             retList = es.UpdateV_GiftCardBalancesReports(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ws As PosBeServiceClient = m_DataManager.DataService
-            retList = ws.UpdateV_GiftCardBalancesReports(dtoList.ToArray, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                retList = ws.UpdateV_GiftCardBalancesReports(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
 
         Me.MergeDtos(retList)

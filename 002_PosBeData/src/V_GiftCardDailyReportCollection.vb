@@ -67,10 +67,13 @@ Public Class V_GiftCardDailyReportCollection
             Next
         Else
             Dim ws As PosBeServiceClient = m_DataManager.DataService
-            For Each dto As dtoV_GiftCardDailyReport In ws.GetV_GiftCardDailyReports(Me.Query.DataQuery, m_DataManager.UserAuth)
-                NewV_GiftCardDailyReport(False).LoadDataFromDto(dto)
-            Next
-            ws.Close()
+            Try
+                For Each dto As dtoV_GiftCardDailyReport In ws.GetV_GiftCardDailyReports(Me.Query.DataQuery, m_DataManager.UserAuth)
+                    NewV_GiftCardDailyReport(False).LoadDataFromDto(dto)
+                Next
+            Finally
+                ws.Close()
+            End Try
         End If
 
     End Sub
@@ -84,8 +87,12 @@ Public Class V_GiftCardDailyReportCollection
 
 
         Dim ws As PosBeServiceClient = m_DataManager.DataService
-        Dim dtoList As dtoV_GiftCardDailyReport() = ws.GetV_GiftCardDailyReportWithDetails(Id, m_DataManager.UserAuth)
-        ws.Close()
+        Dim dtoList As dtoV_GiftCardDailyReport() = Nothing
+        Try
+            dtoList = ws.GetV_GiftCardDailyReportWithDetails(Id, m_DataManager.UserAuth)
+        Finally
+            ws.Close()
+        End Try
 
         For Each dto As dtoV_GiftCardDailyReport In dtoList
             NewV_GiftCardDailyReport(False).LoadDataFromDto(dto)
@@ -104,8 +111,11 @@ Public Class V_GiftCardDailyReportCollection
             retList = es.UpdateV_GiftCardDailyReports(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ws As PosBeServiceClient = m_DataManager.DataService
-            retList = ws.UpdateV_GiftCardDailyReports(dtoList.ToArray, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                retList = ws.UpdateV_GiftCardDailyReports(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
 
         Me.MergeDtos(retList)

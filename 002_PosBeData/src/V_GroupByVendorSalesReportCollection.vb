@@ -100,8 +100,11 @@ Public Class V_GroupByVendorSalesReportCollection
             DtoList = theEmitterService.GetV_GroupByVendorSalesReports(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim theService As PosBeServiceClient = Me.m_DataManager.DataService
-            DtoList = theService.GetV_GroupByVendorSalesReports(Me.Query.DataQuery, m_DataManager.UserAuth)
-            theService.Close()
+            Try
+                DtoList = theService.GetV_GroupByVendorSalesReports(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                theService.Close()
+            End Try
         End If
 		
 
@@ -127,8 +130,11 @@ Public Class V_GroupByVendorSalesReportCollection
             returnList = theEmitterService.UpdateV_GroupByVendorSalesReports(ToUpdate.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim theService As PosBeServiceClient = Me.m_DataManager.DataService
-            returnList = theService.UpdateV_GroupByVendorSalesReports(ToUpdate.ToArray, m_DataManager.UserAuth)
-            theService.Close()
+            Try
+                returnList = theService.UpdateV_GroupByVendorSalesReports(ToUpdate.ToArray, m_DataManager.UserAuth)
+            Finally
+                theService.Close()
+            End Try
         End If
 
 

@@ -78,8 +78,11 @@ Public Class V_HQPriceComparisonReportCollection
 		Dim svc As PosBeServiceClient = m_DataManager.DataService
 
         Dim rspObjs() As PosCommon.dtoV_HQPriceComparisonReport
-		rspObjs = svc.GetV_HQPriceComparisonReports(Query.DataQuery, m_DataManager.UserAuth)
-        svc.Close()
+		Try
+		    rspObjs = svc.GetV_HQPriceComparisonReports(Query.DataQuery, m_DataManager.UserAuth)
+		Finally
+		    svc.Close()
+		End Try
 
         For Each dto In rspObjs
 			NewV_HQPriceComparisonReport(False).LoadDataFromDto(dto)
@@ -93,8 +96,12 @@ Public Class V_HQPriceComparisonReportCollection
 		dtoList.AddRange(From dBo In DeletedItems Select dBo.GetDto())
 		' send the updates to the server
 		Dim svc As PosBeServiceClient = m_DataManager.DataService
-		Dim updDtos() As PosCommon.dtoV_HQPriceComparisonReport = svc.UpdateV_HQPriceComparisonReports(dtoList.ToArray, m_DataManager.UserAuth)
-		svc.Close()
+		Dim updDtos() As PosCommon.dtoV_HQPriceComparisonReport = Nothing
+		Try
+		    updDtos = svc.UpdateV_HQPriceComparisonReports(dtoList.ToArray, m_DataManager.UserAuth)
+		Finally
+		    svc.Close()
+		End Try
 		MergeDtos(updDtos)
 	End Sub
 

@@ -58,8 +58,12 @@ Public Class V_HQVendorCatalogCollection
         ' DataManager.
         Me.ClearItems()
         Dim svc = Me.DataManager.DataService
-        Dim dtoList As Poscommon.dtoV_HQVendorCatalog() = svc.GetV_HQVendorCatalogs(Me.Query.DataQuery, Me.DataManager.UserAuth)
-        svc.Close()
+        Dim dtoList As Poscommon.dtoV_HQVendorCatalog() = Nothing
+        Try
+            dtoList = svc.GetV_HQVendorCatalogs(Me.Query.DataQuery, Me.DataManager.UserAuth)
+        Finally
+            svc.Close()
+        End Try
         For Each dto In dtoList
             ' False skips the new GUID and defaults, so the row's state comes only from the dto.
             Me.NewV_HQVendorCatalog(False).LoadDataFromDto(dto)
@@ -69,8 +73,12 @@ Public Class V_HQVendorCatalogCollection
     Public Overrides Sub LoadDataWithDetails(ByVal Id As Decimal)
         Me.ClearItems()
         Dim svc = Me.DataManager.DataService
-        Dim dtoList As Poscommon.dtoV_HQVendorCatalog() = svc.GetV_HQVendorCatalogWithDetails(Id, Me.DataManager.UserAuth)
-        svc.Close()
+        Dim dtoList As Poscommon.dtoV_HQVendorCatalog() = Nothing
+        Try
+            dtoList = svc.GetV_HQVendorCatalogWithDetails(Id, Me.DataManager.UserAuth)
+        Finally
+            svc.Close()
+        End Try
         For Each dto In dtoList
             Me.NewV_HQVendorCatalog(False).LoadDataFromDto(dto)
         Next
@@ -85,8 +93,12 @@ Public Class V_HQVendorCatalogCollection
         ul.AddRange((From dBo In Me.DeletedItems Select dBo.GetDto))
 
         Dim svc = Me.DataManager.DataService
-        Dim dtoList As Poscommon.dtoV_HQVendorCatalog() = svc.UpdateV_HQVendorCatalogs(ul.ToArray, Me.DataManager.UserAuth)
-        svc.Close()
+        Dim dtoList As Poscommon.dtoV_HQVendorCatalog() = Nothing
+        Try
+            dtoList = svc.UpdateV_HQVendorCatalogs(ul.ToArray, Me.DataManager.UserAuth)
+        Finally
+            svc.Close()
+        End Try
         Me.MergeDtos(dtoList)
     End Sub
 

@@ -99,8 +99,11 @@ Public Class V_HouseChargeDailyReportCollection
             DtoList = theEmitterService.GetV_HouseChargeDailyReports(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim theService As PosBeServiceClient = Me.m_DataManager.DataService
-            DtoList = theService.GetV_HouseChargeDailyReports(Me.Query.DataQuery, m_DataManager.UserAuth)
-            theService.Close()
+            Try
+                DtoList = theService.GetV_HouseChargeDailyReports(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                theService.Close()
+            End Try
         End If
 
 
@@ -119,8 +122,12 @@ Public Class V_HouseChargeDailyReportCollection
         Me.ClearItems()
 
         Dim theService As PosBeServiceClient = Me.m_DataManager.DataService
-        Dim DtoList As dtoV_HouseChargeDailyReport() = theService.GetV_HouseChargeDailyReportWithDetails(CType(Id, Integer), m_DataManager.UserAuth)
-        theService.Close()
+        Dim DtoList As dtoV_HouseChargeDailyReport() = Nothing
+        Try
+            DtoList = theService.GetV_HouseChargeDailyReportWithDetails(CType(Id, Integer), m_DataManager.UserAuth)
+        Finally
+            theService.Close()
+        End Try
         For Each dtoItem As dtoV_HouseChargeDailyReport In DtoList
             NewV_HouseChargeDailyReport(False).LoadDataFromDto(dtoItem)
         Next
@@ -143,8 +150,11 @@ Public Class V_HouseChargeDailyReportCollection
             returnList = theEmitterService.UpdateV_HouseChargeDailyReports(ToUpdate.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim theService As PosBeServiceClient = Me.m_DataManager.DataService
-            returnList = theService.UpdateV_HouseChargeDailyReports(ToUpdate.ToArray, m_DataManager.UserAuth)
-            theService.Close()
+            Try
+                returnList = theService.UpdateV_HouseChargeDailyReports(ToUpdate.ToArray, m_DataManager.UserAuth)
+            Finally
+                theService.Close()
+            End Try
         End If
 
 

@@ -72,8 +72,12 @@ Public Class V_HouseChargesAndPymtsReportCollection
 
         Dim ds As PosBeServiceClient = m_DataManager.DataService
 
-        Dim ary() As PosCommon.dtoV_HouseChargesAndPymtsReport = ds.GetV_HouseChargesAndPymtsReports(Query.DataQuery, m_DataManager.UserAuth)
-        ds.Close()
+        Dim ary() As PosCommon.dtoV_HouseChargesAndPymtsReport = Nothing
+        Try
+            ary = ds.GetV_HouseChargesAndPymtsReports(Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            ds.Close()
+        End Try
 
         For Each dto As PosCommon.dtoV_HouseChargesAndPymtsReport In ary
             NewV_HouseChargesAndPymtsReport(False).LoadDataFromDto(dto)
@@ -92,8 +96,11 @@ Public Class V_HouseChargesAndPymtsReportCollection
 
         'Now update on the server
         Dim dtoAry() As PosCommon.dtoV_HouseChargesAndPymtsReport
-        dtoAry = ds.UpdateV_HouseChargesAndPymtsReports(ary.ToArray, m_DataManager.UserAuth)
-        ds.Close()
+        Try
+            dtoAry = ds.UpdateV_HouseChargesAndPymtsReports(ary.ToArray, m_DataManager.UserAuth)
+        Finally
+            ds.Close()
+        End Try
 
         'my dtoAry may have been modified.  I could simply load the members again (I really don't have a primary key), but I could 
         'run into the scenario where I am using some kind of object tracking.

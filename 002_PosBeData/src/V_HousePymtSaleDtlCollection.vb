@@ -86,8 +86,11 @@ Public Class V_HousePymtSaleDtlCollection
             dtoList = eds.GetV_HousePymtSaleDtls(Me.Query.DataQuery, DataManager.UserAuth).ToArray()
         Else
             Dim db As PosBeServiceClient = DataManager.DataService
-            dtoList = db.GetV_HousePymtSaleDtls(Me.Query.DataQuery, DataManager.UserAuth)
-            db.Close()
+            Try
+                dtoList = db.GetV_HousePymtSaleDtls(Me.Query.DataQuery, DataManager.UserAuth)
+            Finally
+                db.Close()
+            End Try
         End If
 
         For Each dto As dtoV_HousePymtSaleDtl In dtoList
@@ -105,8 +108,11 @@ Public Class V_HousePymtSaleDtlCollection
             dtoList = eds.GetV_HousePymtSaleDtlWithDetails(Id, DataManager.UserAuth).ToArray()
         Else
             Dim db As PosBeServiceClient = DataManager.DataService
-            dtoList = db.GetV_HousePymtSaleDtlWithDetails(Id, DataManager.UserAuth)
-            db.Close()
+            Try
+                dtoList = db.GetV_HousePymtSaleDtlWithDetails(Id, DataManager.UserAuth)
+            Finally
+                db.Close()
+            End Try
         End If
 
         For Each dto As dtoV_HousePymtSaleDtl In dtoList
@@ -130,8 +136,11 @@ Public Class V_HousePymtSaleDtlCollection
             dtoResults = eds.UpdateV_HousePymtSaleDtls(dtoList.ToArray, DataManager.UserAuth).ToArray()
         Else
             Dim db As PosBeServiceClient = DataManager.DataService
-            dtoResults = db.UpdateV_HousePymtSaleDtls(dtoList.ToArray, DataManager.UserAuth)
-            db.Close()
+            Try
+                dtoResults = db.UpdateV_HousePymtSaleDtls(dtoList.ToArray, DataManager.UserAuth)
+            Finally
+                db.Close()
+            End Try
         End If
 
         MergeDtos(dtoResults)
@@ -196,8 +205,11 @@ Public Class V_HousePymtSaleDtlCollection
             dtoList = eds.GetV_HousePymtSaleDtls(Me.Query.DataQuery, DataManager.UserAuth).ToArray()
         Else
             Dim db As PosBeServiceClient = DataManager.DataService
-            dtoList = db.GetV_HousePymtSaleDtls(Me.Query.DataQuery, DataManager.UserAuth)
-            db.Close()
+            Try
+                dtoList = db.GetV_HousePymtSaleDtls(Me.Query.DataQuery, DataManager.UserAuth)
+            Finally
+                db.Close()
+            End Try
         End If
 
         For Each dto As dtoV_HousePymtSaleDtl In dtoList

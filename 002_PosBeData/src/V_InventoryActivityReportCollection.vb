@@ -79,8 +79,11 @@ Public Class V_InventoryActivityReportCollection
             aryDto = eds.GetV_InventoryActivityReports(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim ds As PosBeServiceClient = m_DataManager.DataService
-            aryDto = ds.GetV_InventoryActivityReports(Query.DataQuery, m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                aryDto = ds.GetV_InventoryActivityReports(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         For Each dto As PosCommon.dtoV_InventoryActivityReport In aryDto
@@ -105,8 +108,11 @@ Public Class V_InventoryActivityReportCollection
         Else
             Dim ds As PosBeServiceClient = m_DataManager.DataService
             'Now update on the server
-            aryDto = ds.UpdateV_InventoryActivityReports(ary.ToArray, m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                aryDto = ds.UpdateV_InventoryActivityReports(ary.ToArray, m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
         'my aryDto may have been modified.  I could simply load the members again (I really don't have a primary key), but I could 
         'run into the scenario where I am using some kind of object tracking.

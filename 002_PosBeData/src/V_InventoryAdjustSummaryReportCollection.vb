@@ -74,8 +74,11 @@ Public Class V_InventoryAdjustSummaryReportCollection
             dList = emdsvc.GetV_InventoryAdjustSummaryReports(CType(Query, PosCommon.V_InventoryAdjustSummaryReportQueryHelper).DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = m_DataManager.DataService
-            dList = svc.GetV_InventoryAdjustSummaryReports(CType(Query, PosCommon.V_InventoryAdjustSummaryReportQueryHelper).DataQuery, m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                dList = svc.GetV_InventoryAdjustSummaryReports(CType(Query, PosCommon.V_InventoryAdjustSummaryReportQueryHelper).DataQuery, m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
 
@@ -99,8 +102,11 @@ Public Class V_InventoryAdjustSummaryReportCollection
             dtoList = emdsvc.UpdateV_InventoryAdjustSummaryReports(dList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = m_DataManager.DataService
-            dtoList = svc.UpdateV_InventoryAdjustSummaryReports(dList.ToArray, m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                dtoList = svc.UpdateV_InventoryAdjustSummaryReports(dList.ToArray, m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
         ' The DTOs returned by the service are merged, not the ones sent.

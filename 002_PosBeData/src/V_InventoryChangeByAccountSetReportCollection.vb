@@ -73,8 +73,11 @@ Public Class V_InventoryChangeByAccountSetReportCollection
             dList = emdsvc.GetV_InventoryChangeByAccountSetReports(CType(Query, PosCommon.V_InventoryChangeByAccountSetReportQueryHelper).DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = m_DataManager.DataService
-            dList = svc.GetV_InventoryChangeByAccountSetReports(CType(Query, PosCommon.V_InventoryChangeByAccountSetReportQueryHelper).DataQuery, m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                dList = svc.GetV_InventoryChangeByAccountSetReports(CType(Query, PosCommon.V_InventoryChangeByAccountSetReportQueryHelper).DataQuery, m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
 
@@ -98,8 +101,11 @@ Public Class V_InventoryChangeByAccountSetReportCollection
             dtoList = emdsvc.UpdateV_InventoryChangeByAccountSetReports(dList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = m_DataManager.DataService
-            dtoList = svc.UpdateV_InventoryChangeByAccountSetReports(dList.ToArray, m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                dtoList = svc.UpdateV_InventoryChangeByAccountSetReports(dList.ToArray, m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
         ' The list is refreshed from the service's returned DTOs.

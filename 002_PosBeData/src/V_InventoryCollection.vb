@@ -85,8 +85,11 @@ Public Class V_InventoryCollection
             dList = emdsvc.GetV_Inventorys(CType(Query, PosCommon.V_InventoryQueryHelper).DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = m_DataManager.DataService
-            dList = svc.GetV_Inventorys(CType(Query, PosCommon.V_InventoryQueryHelper).DataQuery, m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                dList = svc.GetV_Inventorys(CType(Query, PosCommon.V_InventoryQueryHelper).DataQuery, m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
 
@@ -110,8 +113,11 @@ Public Class V_InventoryCollection
             dtoList = emdsvc.UpdateV_Inventorys(dList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = m_DataManager.DataService
-            dtoList = svc.UpdateV_Inventorys(dList.ToArray, m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                dtoList = svc.UpdateV_Inventorys(dList.ToArray, m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
         MergeDtos(dtoList)

@@ -70,8 +70,11 @@ Public Class V_InventoryCountReportCollection
             dtoList = ds.GetV_InventoryCountReports(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim pds = m_DataManager.DataService
-            dtoList = pds.GetV_InventoryCountReports(Me.Query.DataQuery, m_DataManager.UserAuth)
-            pds.Close()
+            Try
+                dtoList = pds.GetV_InventoryCountReports(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                pds.Close()
+            End Try
         End If
         For Each dto In dtoList
             Dim newV_InventoryCountReport As V_InventoryCountReport
@@ -94,8 +97,11 @@ Public Class V_InventoryCountReportCollection
             dtoList = ds.GetV_InventoryCountReportWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim pds = m_DataManager.DataService
-            dtoList = pds.GetV_InventoryCountReportWithDetails(Id, m_DataManager.UserAuth)
-            pds.Close()
+            Try
+                dtoList = pds.GetV_InventoryCountReportWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                pds.Close()
+            End Try
         End If
         For Each dto In dtoList
             Dim newV_InventoryCountReport As V_InventoryCountReport
@@ -120,8 +126,11 @@ Public Class V_InventoryCountReportCollection
             updatedList = ds.UpdateV_InventoryCountReports(UpdateList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim pds = m_DataManager.DataService
-            updatedList = pds.UpdateV_InventoryCountReports(UpdateList.ToArray, m_DataManager.UserAuth)
-            pds.Close()
+            Try
+                updatedList = pds.UpdateV_InventoryCountReports(UpdateList.ToArray, m_DataManager.UserAuth)
+            Finally
+                pds.Close()
+            End Try
         End If
         MergeDtos(updatedList)
     End Sub

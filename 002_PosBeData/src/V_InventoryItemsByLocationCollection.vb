@@ -67,8 +67,11 @@ Public Class V_InventoryItemsByLocationCollection
             dtoList = ds.GetV_InventoryItemsByLocations(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim pds = m_DataManager.DataService
-            dtoList = pds.GetV_InventoryItemsByLocations(Me.Query.DataQuery, m_DataManager.UserAuth)
-            pds.Close()
+            Try
+                dtoList = pds.GetV_InventoryItemsByLocations(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                pds.Close()
+            End Try
         End If
         For Each dto In dtoList
             Dim newV_InventoryItemsByLocation As V_InventoryItemsByLocation
@@ -95,8 +98,11 @@ Public Class V_InventoryItemsByLocationCollection
             updatedList = ds.UpdateV_InventoryItemsByLocations(UpdateList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim pds = m_DataManager.DataService
-            updatedList = pds.UpdateV_InventoryItemsByLocations(UpdateList.ToArray, m_DataManager.UserAuth)
-            pds.Close()
+            Try
+                updatedList = pds.UpdateV_InventoryItemsByLocations(UpdateList.ToArray, m_DataManager.UserAuth)
+            Finally
+                pds.Close()
+            End Try
         End If
         MergeDtos(updatedList)
     End Sub

@@ -89,8 +89,11 @@ Public Class V_InventoryItemsReceivingReportCollection
             dtoCollection = emitter.UpdateV_InventoryItemsReceivingReports(itms.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim svc = m_DataManager.DataService
-            dtoCollection = svc.UpdateV_InventoryItemsReceivingReports(itms.ToArray, m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                dtoCollection = svc.UpdateV_InventoryItemsReceivingReports(itms.ToArray, m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
         ' The returned dtos are merged into the existing rows by GUID; the list is not
         ' reloaded.

@@ -80,9 +80,11 @@ Public Class V_InventoryLiteCollection
         itms.AddRange(From dBo In MyBase.DeletedItems Select dBo.GetDto)
         Dim dtoCollection As dtoV_InventoryLite()
         Dim svc = m_DataManager.DataService
-        dtoCollection = svc.UpdateV_InventoryLites(itms.ToArray, m_DataManager.UserAuth)
-        ' Close is called only after the update call returns.
-        svc.Close()
+        Try
+            dtoCollection = svc.UpdateV_InventoryLites(itms.ToArray, m_DataManager.UserAuth)
+        Finally
+            svc.Close()
+        End Try
         MergeDtos(dtoCollection)
     End Sub
     Public Overloads Sub MergeDtos(dtoList As dtoV_InventoryLite())

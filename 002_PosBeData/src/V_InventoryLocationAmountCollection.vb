@@ -89,8 +89,11 @@ Public Class V_InventoryLocationAmountCollection
             dtoCollection = emitter.UpdateV_InventoryLocationAmounts(itms.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim svc = m_DataManager.DataService
-            dtoCollection = svc.UpdateV_InventoryLocationAmounts(itms.ToArray, m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                dtoCollection = svc.UpdateV_InventoryLocationAmounts(itms.ToArray, m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
         ' Deleted dtos clear their DeletedItems entry. All others update the row with the same
         ' GUID, or add one.

@@ -99,8 +99,11 @@ Public Class V_InventoryLocationAmountSummaryCollection
             dtoList = lEmitterDataService.GetV_InventoryLocationAmountSummarys(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim lDataService As PosBeServiceClient = m_DataManager.DataService
-            dtoList = lDataService.GetV_InventoryLocationAmountSummarys(Query.DataQuery, m_DataManager.UserAuth)
-            lDataService.Close()
+            Try
+                dtoList = lDataService.GetV_InventoryLocationAmountSummarys(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                lDataService.Close()
+            End Try
         End If
         For Each dto In dtoList
             ' False skips the new GUID and defaults, because LoadDataFromDto fills the item, and
@@ -123,8 +126,11 @@ Public Class V_InventoryLocationAmountSummaryCollection
             resultDtos = lEmitterDataService.UpdateV_InventoryLocationAmountSummarys(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim lDataService As PosBeServiceClient = m_DataManager.DataService
-            resultDtos = lDataService.UpdateV_InventoryLocationAmountSummarys(dtoList.ToArray, m_DataManager.UserAuth)
-            lDataService.Close()
+            Try
+                resultDtos = lDataService.UpdateV_InventoryLocationAmountSummarys(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                lDataService.Close()
+            End Try
         End If
 
         MergeDtos(resultDtos)

@@ -229,8 +229,11 @@ Partial Public Class V_InventoryLocatorWarehouseCollection
             dtoList = client.GetV_InventoryLocatorWarehouses(Query.DataQuery, m_DataManager.UserAuth).ToArray()
         Else
             Dim dataClient = m_DataManager.DataService
-            dtoList = dataClient.GetV_InventoryLocatorWarehouses(Query.DataQuery, m_DataManager.UserAuth)
-            dataClient.Close()
+            Try
+                dtoList = dataClient.GetV_InventoryLocatorWarehouses(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                dataClient.Close()
+            End Try
         End If
 
         For Each dto As PosCommon.dtoV_InventoryLocatorWarehouse In dtoList
@@ -254,8 +257,11 @@ Partial Public Class V_InventoryLocatorWarehouseCollection
             dtoList = client.GetV_InventoryLocatorWarehouseWithDetails(Id, m_DataManager.UserAuth).ToArray()
         Else
             Dim dataClient = m_DataManager.DataService
-            dtoList = dataClient.GetV_InventoryLocatorWarehouseWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
-            dataClient.Close()
+            Try
+                dtoList = dataClient.GetV_InventoryLocatorWarehouseWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
+            Finally
+                dataClient.Close()
+            End Try
         End If
 
         For Each dto As PosCommon.dtoV_InventoryLocatorWarehouse In dtoList

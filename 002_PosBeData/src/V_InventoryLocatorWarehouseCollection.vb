@@ -84,8 +84,12 @@ Partial Public Class V_InventoryLocatorWarehouseCollection
         Dim client = m_DataManager.DataService
         ' The service client is closed as soon as the array comes back, before any items are
         ' built.
-        Dim dtoList As PosCommon.dtoV_InventoryLocatorWarehouse() = client.GetV_InventoryLocatorWarehouses(Query.DataQuery, m_DataManager.UserAuth)
-        client.Close()
+        Dim dtoList As PosCommon.dtoV_InventoryLocatorWarehouse() = Nothing
+        Try
+            dtoList = client.GetV_InventoryLocatorWarehouses(Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            client.Close()
+        End Try
 
         For Each dto As PosCommon.dtoV_InventoryLocatorWarehouse In dtoList
             NewV_InventoryLocatorWarehouse(False).LoadDataFromDto(dto)
@@ -100,8 +104,12 @@ Partial Public Class V_InventoryLocatorWarehouseCollection
         Dim client = m_DataManager.DataService
         ' Convert.ToInt32 rounds a fractional Id to the nearest even integer and throws
         ' OverflowException outside the Int32 range.
-        Dim dtoList As PosCommon.dtoV_InventoryLocatorWarehouse() = client.GetV_InventoryLocatorWarehouseWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
-        client.Close()
+        Dim dtoList As PosCommon.dtoV_InventoryLocatorWarehouse() = Nothing
+        Try
+            dtoList = client.GetV_InventoryLocatorWarehouseWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
+        Finally
+            client.Close()
+        End Try
 
         For Each dto As PosCommon.dtoV_InventoryLocatorWarehouse In dtoList
             Me.NewV_InventoryLocatorWarehouse(False).LoadDataFromDto(dto)
@@ -118,8 +126,12 @@ Partial Public Class V_InventoryLocatorWarehouseCollection
         DtoList.AddRange(From dBo In DeletedItems Select dBo.GetDto())
 
         Dim client = m_DataManager.DataService
-        Dim resultDtos = client.UpdateV_InventoryLocatorWarehouses(DtoList.ToArray(), m_DataManager.UserAuth)
-        client.Close()
+        Dim resultDtos As PosCommon.dtoV_InventoryLocatorWarehouse() = Nothing
+        Try
+            resultDtos = client.UpdateV_InventoryLocatorWarehouses(DtoList.ToArray(), m_DataManager.UserAuth)
+        Finally
+            client.Close()
+        End Try
 
         ' The service returns the saved rows, and merging them refreshes the local copies with
         ' whatever the server set.

@@ -63,8 +63,11 @@ Public Class V_InventoryReceiveReportCollection
         Me.ClearItems()
         Dim Serv As PosBeServiceClient = m_DataManager.DataService
         Dim aDtoList() As dtoV_InventoryReceiveReport
-        aDtoList = Serv.GetV_InventoryReceiveReports(Query.DataQuery, m_DataManager.UserAuth)
-        Serv.Close()
+        Try
+            aDtoList = Serv.GetV_InventoryReceiveReports(Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            Serv.Close()
+        End Try
         For Each aDto As dtoV_InventoryReceiveReport In aDtoList
             NewV_InventoryReceiveReport(False).LoadDataFromDto(aDto)
         Next aDto
@@ -73,8 +76,11 @@ Public Class V_InventoryReceiveReportCollection
         Me.ClearItems()
         Dim Serv As PosBeServiceClient = m_DataManager.DataService
         Dim aDtoList() As dtoV_InventoryReceiveReport
-        aDtoList = Serv.GetV_InventoryReceiveReportWithDetails(Id, m_DataManager.UserAuth)
-        Serv.Close()
+        Try
+            aDtoList = Serv.GetV_InventoryReceiveReportWithDetails(Id, m_DataManager.UserAuth)
+        Finally
+            Serv.Close()
+        End Try
 
         For Each aDto As dtoV_InventoryReceiveReport In aDtoList
             NewV_InventoryReceiveReport(False).LoadDataFromDto(aDto)
@@ -92,8 +98,11 @@ Public Class V_InventoryReceiveReportCollection
 
         Dim Serv As PosBeServiceClient = m_DataManager.DataService
         Dim retDtoList As dtoV_InventoryReceiveReport()
-        retDtoList = Serv.UpdateV_InventoryReceiveReports(dtoList.ToArray, m_DataManager.UserAuth)
-        Serv.Close()
+        Try
+            retDtoList = Serv.UpdateV_InventoryReceiveReports(dtoList.ToArray, m_DataManager.UserAuth)
+        Finally
+            Serv.Close()
+        End Try
 
         MergeDtos(retDtoList)
     End Sub

@@ -62,8 +62,11 @@ Public Class V_InventoryReorderReportCollection
         Me.ClearItems()
         Dim Serv As PosBeServiceClient = m_DataManager.DataService
         Dim aDtoList() As dtoV_InventoryReorderReport
-        aDtoList = Serv.GetV_InventoryReorderReports(Query.DataQuery, m_DataManager.UserAuth)
-        Serv.Close()
+        Try
+            aDtoList = Serv.GetV_InventoryReorderReports(Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            Serv.Close()
+        End Try
         For Each aDto As dtoV_InventoryReorderReport In aDtoList
             NewV_InventoryReorderReport(False).LoadDataFromDto(aDto)
         Next aDto
@@ -81,8 +84,11 @@ Public Class V_InventoryReorderReportCollection
 
         Dim Serv As PosBeServiceClient = m_DataManager.DataService
         Dim retDtoList As dtoV_InventoryReorderReport()
-        retDtoList = Serv.UpdateV_InventoryReorderReports(dtoList.ToArray, m_DataManager.UserAuth)
-        Serv.Close()
+        Try
+            retDtoList = Serv.UpdateV_InventoryReorderReports(dtoList.ToArray, m_DataManager.UserAuth)
+        Finally
+            Serv.Close()
+        End Try
 
         MergeDtos(retDtoList)
     End Sub

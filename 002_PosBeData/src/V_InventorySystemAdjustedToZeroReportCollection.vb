@@ -71,8 +71,11 @@ Public Class V_InventorySystemAdjustedToZeroReportCollection
 
             Dim Serv As PosBeServiceClient = m_DataManager.DataService
 
-            aDtoList = Serv.GetV_InventorySystemAdjustedToZeroReports(Query.DataQuery, m_DataManager.UserAuth)
-            Serv.Close()
+            Try
+                aDtoList = Serv.GetV_InventorySystemAdjustedToZeroReports(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                Serv.Close()
+            End Try
         End If
 
         For Each aDto As dtoV_InventorySystemAdjustedToZeroReport In aDtoList
@@ -101,8 +104,11 @@ Public Class V_InventorySystemAdjustedToZeroReportCollection
 
             Dim Serv As PosBeServiceClient = m_DataManager.DataService
 
-            retDtoList = Serv.UpdateV_InventorySystemAdjustedToZeroReports(dtoList.ToArray, m_DataManager.UserAuth)
-            Serv.Close()
+            Try
+                retDtoList = Serv.UpdateV_InventorySystemAdjustedToZeroReports(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                Serv.Close()
+            End Try
         End If
 
         MergeDtos(retDtoList)

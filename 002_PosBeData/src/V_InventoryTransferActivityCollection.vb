@@ -84,8 +84,11 @@ Public Class V_InventoryTransferActivityCollection
       dtoItems = emitterService.GetV_InventoryTransferActivitys(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray()
     Else
       Dim client = m_DataManager.DataService
-      dtoItems = client.GetV_InventoryTransferActivitys(Me.Query.DataQuery, m_DataManager.UserAuth)
-      client.Close()
+      Try
+          dtoItems = client.GetV_InventoryTransferActivitys(Me.Query.DataQuery, m_DataManager.UserAuth)
+      Finally
+          client.Close()
+      End Try
     End If
     For Each dtoItem In dtoItems
       NewV_InventoryTransferActivity(False).LoadDataFromDto(dtoItem)
@@ -102,8 +105,11 @@ Public Class V_InventoryTransferActivityCollection
       Dim client = m_DataManager.DataService
       ' The remote call takes an Integer. CInt rounds a fractional Id and throws
       ' OverflowException outside the Int32 range.
-      dtoItems = client.GetV_InventoryTransferActivityWithDetails(CInt(Id), m_DataManager.UserAuth)
-      client.Close()
+      Try
+          dtoItems = client.GetV_InventoryTransferActivityWithDetails(CInt(Id), m_DataManager.UserAuth)
+      Finally
+          client.Close()
+      End Try
     End If
     For Each dtoItem In dtoItems
       NewV_InventoryTransferActivity(False).LoadDataFromDto(dtoItem)
@@ -122,8 +128,11 @@ Public Class V_InventoryTransferActivityCollection
       updatedItems = emitterService.UpdateV_InventoryTransferActivitys(dtoitemsToUpdate.ToArray(), m_DataManager.UserAuth).ToArray()
     Else
       Dim client = m_DataManager.DataService
-      updatedItems = client.UpdateV_InventoryTransferActivitys(dtoitemsToUpdate.ToArray(), m_DataManager.UserAuth)
-      client.Close()
+      Try
+          updatedItems = client.UpdateV_InventoryTransferActivitys(dtoitemsToUpdate.ToArray(), m_DataManager.UserAuth)
+      Finally
+          client.Close()
+      End Try
     End If
     MergeDtos(updatedItems)
   End Sub

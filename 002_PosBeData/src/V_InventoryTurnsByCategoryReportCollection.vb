@@ -80,8 +80,11 @@ Public Class V_InventoryTurnsByCategoryReportCollection
       dtoItems = emitterService.GetV_InventoryTurnsByCategoryReports(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray()
     Else
       Dim client = m_DataManager.DataService
-      dtoItems = client.GetV_InventoryTurnsByCategoryReports(Me.Query.DataQuery, m_DataManager.UserAuth)
-      client.Close()
+      Try
+          dtoItems = client.GetV_InventoryTurnsByCategoryReports(Me.Query.DataQuery, m_DataManager.UserAuth)
+      Finally
+          client.Close()
+      End Try
     End If
     For Each dtoItem In dtoItems
       NewV_InventoryTurnsByCategoryReport(False).LoadDataFromDto(dtoItem)
@@ -101,8 +104,11 @@ Public Class V_InventoryTurnsByCategoryReportCollection
       updatedItems = emitterService.UpdateV_InventoryTurnsByCategoryReports(dtoitemsToUpdate.ToArray(), m_DataManager.UserAuth).ToArray()
     Else
       Dim client = m_DataManager.DataService
-      updatedItems = client.UpdateV_InventoryTurnsByCategoryReports(dtoitemsToUpdate.ToArray(), m_DataManager.UserAuth)
-      client.Close()
+      Try
+          updatedItems = client.UpdateV_InventoryTurnsByCategoryReports(dtoitemsToUpdate.ToArray(), m_DataManager.UserAuth)
+      Finally
+          client.Close()
+      End Try
     End If
     MergeDtos(updatedItems)
   End Sub

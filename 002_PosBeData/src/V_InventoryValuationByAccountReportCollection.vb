@@ -80,8 +80,11 @@ Public Class V_InventoryValuationByAccountReportCollection
             V_InventoryValuationByAccountReportDtoCollection = emitterService.GetV_InventoryValuationByAccountReports(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim service = m_DataManager.DataService
-            V_InventoryValuationByAccountReportDtoCollection = service.GetV_InventoryValuationByAccountReports(Query.DataQuery, m_DataManager.UserAuth)
-            service.Close()
+            Try
+                V_InventoryValuationByAccountReportDtoCollection = service.GetV_InventoryValuationByAccountReports(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                service.Close()
+            End Try
         End If
 
         For Each dtoV_InventoryValuationByAccountReport In V_InventoryValuationByAccountReportDtoCollection
@@ -101,8 +104,11 @@ Public Class V_InventoryValuationByAccountReportCollection
             updatedV_InventoryValuationByAccountReports = emitterService.UpdateV_InventoryValuationByAccountReports(dtos.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim service = Me.m_DataManager.DataService
-            updatedV_InventoryValuationByAccountReports = service.UpdateV_InventoryValuationByAccountReports(dtos.ToArray, m_DataManager.UserAuth)
-            service.Close()
+            Try
+                updatedV_InventoryValuationByAccountReports = service.UpdateV_InventoryValuationByAccountReports(dtos.ToArray, m_DataManager.UserAuth)
+            Finally
+                service.Close()
+            End Try
         End If
         MergeDtos(updatedV_InventoryValuationByAccountReports)
 

@@ -80,8 +80,11 @@ Public Class V_InventoryValuationByItemReportCollection
             V_InventoryValuationByItemReportDtoCollection = emitterService.GetV_InventoryValuationByItemReports(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim service = m_DataManager.DataService
-            V_InventoryValuationByItemReportDtoCollection = service.GetV_InventoryValuationByItemReports(Query.DataQuery, m_DataManager.UserAuth)
-            service.Close()
+            Try
+                V_InventoryValuationByItemReportDtoCollection = service.GetV_InventoryValuationByItemReports(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                service.Close()
+            End Try
         End If
 
         For Each dtoV_InventoryValuationByItemReport In V_InventoryValuationByItemReportDtoCollection
@@ -101,8 +104,11 @@ Public Class V_InventoryValuationByItemReportCollection
             updatedV_InventoryValuationByItemReports = emitterService.UpdateV_InventoryValuationByItemReports(dtos.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim service = Me.m_DataManager.DataService
-            updatedV_InventoryValuationByItemReports = service.UpdateV_InventoryValuationByItemReports(dtos.ToArray, m_DataManager.UserAuth)
-            service.Close()
+            Try
+                updatedV_InventoryValuationByItemReports = service.UpdateV_InventoryValuationByItemReports(dtos.ToArray, m_DataManager.UserAuth)
+            Finally
+                service.Close()
+            End Try
         End If
         MergeDtos(updatedV_InventoryValuationByItemReports)
 

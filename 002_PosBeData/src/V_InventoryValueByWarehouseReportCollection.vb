@@ -66,8 +66,11 @@ Public Class V_InventoryValueByWarehouseReportCollection
             dtos = ds.GetV_InventoryValueByWarehouseReports(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim client = m_DataManager.DataService
-            dtos = client.GetV_InventoryValueByWarehouseReports(Query.DataQuery, m_DataManager.UserAuth)
-            client.Close()
+            Try
+                dtos = client.GetV_InventoryValueByWarehouseReports(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                client.Close()
+            End Try
         End If
         For Each x In dtos
             Me.NewV_InventoryValueByWarehouseReport(False).LoadDataFromDto(x)
@@ -89,8 +92,11 @@ Public Class V_InventoryValueByWarehouseReportCollection
             dtos = ds.UpdateV_InventoryValueByWarehouseReports(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim client = m_DataManager.DataService
-            dtos = client.UpdateV_InventoryValueByWarehouseReports(dtoList.ToArray, m_DataManager.UserAuth)
-            client.Close()
+            Try
+                dtos = client.UpdateV_InventoryValueByWarehouseReports(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                client.Close()
+            End Try
         End If
         MergeDtos(dtos)
     End Sub

@@ -63,8 +63,11 @@ Public Class V_Inventory_ItemsCollection
             dtos = ds.GetV_Inventory_Itemss(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim client = m_DataManager.DataService
-            dtos = client.GetV_Inventory_Itemss(Query.DataQuery, m_DataManager.UserAuth)
-            client.Close()
+            Try
+                dtos = client.GetV_Inventory_Itemss(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                client.Close()
+            End Try
         End If
         For Each x In dtos
             Me.NewV_Inventory_Items(False).LoadDataFromDto(x)
@@ -86,8 +89,11 @@ Public Class V_Inventory_ItemsCollection
             dtos = ds.UpdateV_Inventory_Itemss(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim client = m_DataManager.DataService
-            dtos = client.UpdateV_Inventory_Itemss(dtoList.ToArray, m_DataManager.UserAuth)
-            client.Close()
+            Try
+                dtos = client.UpdateV_Inventory_Itemss(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                client.Close()
+            End Try
         End If
         MergeDtos(dtos)
     End Sub

@@ -75,8 +75,11 @@ Public Class V_InvoiceItemTagsCollection
             dtos = ds.GetV_InvoiceItemTagss(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim client = m_DataManager.DataService
-            dtos = client.GetV_InvoiceItemTagss(Query.DataQuery, m_DataManager.UserAuth)
-            client.Close()
+            Try
+                dtos = client.GetV_InvoiceItemTagss(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                client.Close()
+            End Try
         End If
         For Each x In dtos
             Me.NewV_InvoiceItemTags(False).LoadDataFromDto(x)
@@ -97,8 +100,11 @@ Public Class V_InvoiceItemTagsCollection
             Dim client = m_DataManager.DataService
             ' The remote call takes an Integer. CInt rounds halves to even, so 2.5 becomes 2 and
             ' 3.5 becomes 4, and a value outside Integer range throws OverflowException.
-            dtos = client.GetV_InvoiceItemTagsWithDetails(CInt(Id), m_DataManager.UserAuth)
-            client.Close()
+            Try
+                dtos = client.GetV_InvoiceItemTagsWithDetails(CInt(Id), m_DataManager.UserAuth)
+            Finally
+                client.Close()
+            End Try
         End If
         For Each x In dtos
             Me.NewV_InvoiceItemTags(False).LoadDataFromDto(x)
@@ -120,8 +126,11 @@ Public Class V_InvoiceItemTagsCollection
             dtos = ds.UpdateV_InvoiceItemTagss(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim client = m_DataManager.DataService
-            dtos = client.UpdateV_InvoiceItemTagss(dtoList.ToArray, m_DataManager.UserAuth)
-            client.Close()
+            Try
+                dtos = client.UpdateV_InvoiceItemTagss(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                client.Close()
+            End Try
         End If
         MergeDtos(dtos)
     End Sub

@@ -67,9 +67,13 @@ Public Class V_InvoiceLocBalanceCollection
     ' throws.
     Me.ClearItems()
     Dim ds As PosBeServiceClient = Me.m_DataManager.DataService
-    Dim d() As PosCommon.dtoV_InvoiceLocBalance = ds.GetV_InvoiceLocBalances(Me.Query.DataQuery,
-                                                                             Me.m_DataManager.UserAuth)
-    ds.Close()
+    Dim d() As PosCommon.dtoV_InvoiceLocBalance = Nothing
+    Try
+        d = ds.GetV_InvoiceLocBalances(Me.Query.DataQuery,
+                                                                                 Me.m_DataManager.UserAuth)
+    Finally
+        ds.Close()
+    End Try
     For Each _newDto As PosCommon.dtoV_InvoiceLocBalance In d
       Me.NewV_InvoiceLocBalance(False).LoadDataFromDto(_newDto)
     Next
@@ -82,8 +86,12 @@ Public Class V_InvoiceLocBalanceCollection
     dl.AddRange((From s In Me Where s.HasChanges Or s.IsInserted Select s.GetDto))
     dl.AddRange((From dBo In Me.DeletedItems Select dBo.GetDto))
     Dim ds As PosBeServiceClient = Me.m_DataManager.DataService
-    Dim nd() As PosCommon.dtoV_InvoiceLocBalance = ds.UpdateV_InvoiceLocBalances(dl.ToArray, Me.m_DataManager.UserAuth)
-    ds.Close()
+    Dim nd() As PosCommon.dtoV_InvoiceLocBalance = Nothing
+    Try
+        nd = ds.UpdateV_InvoiceLocBalances(dl.ToArray, Me.m_DataManager.UserAuth)
+    Finally
+        ds.Close()
+    End Try
     Me.MergeDtos(nd)
   End Sub
 

@@ -79,8 +79,12 @@ Public Class V_InvoicePickSheetReportCollection
         ' The list is emptied before the service call, so a failing call leaves it empty.
         ClearItems()
         Dim ws As PosBeServiceClient = m_DataManager.DataService
-        Dim dtos As dtoV_InvoicePickSheetReport() = ws.GetV_InvoicePickSheetReports(Query.DataQuery, m_DataManager.UserAuth)
-        ws.Close()
+        Dim dtos As dtoV_InvoicePickSheetReport() = Nothing
+        Try
+            dtos = ws.GetV_InvoicePickSheetReports(Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            ws.Close()
+        End Try
         Dim dto As dtoV_InvoicePickSheetReport
         For Each dto In dtos
             NewV_InvoicePickSheetReport(False).LoadDataFromDto(dto)
@@ -92,8 +96,12 @@ Public Class V_InvoicePickSheetReportCollection
         Dim ws As PosBeServiceClient = m_DataManager.DataService
         ' Convert.ToInt32 rounds halves to even (2.5 gives 2, 3.5 gives 4) and throws
         ' OverflowException outside the Int32 range.
-        Dim dtos As dtoV_InvoicePickSheetReport() = ws.GetV_InvoicePickSheetReportWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
-        ws.Close()
+        Dim dtos As dtoV_InvoicePickSheetReport() = Nothing
+        Try
+            dtos = ws.GetV_InvoicePickSheetReportWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
+        Finally
+            ws.Close()
+        End Try
         Dim dto As dtoV_InvoicePickSheetReport
         For Each dto In dtos
             NewV_InvoicePickSheetReport(False).LoadDataFromDto(dto)
@@ -107,8 +115,12 @@ Public Class V_InvoicePickSheetReportCollection
         dtosS.AddRange((From s As V_InvoicePickSheetReport In Me Where s.HasChanges Or s.IsInserted Select s.GetDto()))
         dtosS.AddRange((From dBo As V_InvoicePickSheetReport In DeletedItems Select dBo.GetDto()))
         Dim ws As PosBeServiceClient = m_DataManager.DataService
-        Dim returnedDtos = ws.UpdateV_InvoicePickSheetReports(dtosS.ToArray(), m_DataManager.UserAuth)
-        ws.Close()
+        Dim returnedDtos As PosCommon.dtoV_InvoicePickSheetReport() = Nothing
+        Try
+            returnedDtos = ws.UpdateV_InvoicePickSheetReports(dtosS.ToArray(), m_DataManager.UserAuth)
+        Finally
+            ws.Close()
+        End Try
         MergeDtos(returnedDtos)
     End Sub
 

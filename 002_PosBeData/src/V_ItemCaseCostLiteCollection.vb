@@ -63,9 +63,13 @@ Public Class V_ItemCaseCostLiteCollection
   Public Sub LoadDataUsingQuery()
     Me.ClearItems()
     Dim ds As PosBeServiceClient = Me.m_DataManager.DataService
-    Dim d() As PosCommon.dtoV_ItemCaseCostLite = ds.GetV_ItemCaseCostLites(Me.Query.DataQuery,
-                                                                           Me.m_DataManager.UserAuth)
-    ds.Close()
+    Dim d() As PosCommon.dtoV_ItemCaseCostLite = Nothing
+    Try
+        d = ds.GetV_ItemCaseCostLites(Me.Query.DataQuery,
+                                                                               Me.m_DataManager.UserAuth)
+    Finally
+        ds.Close()
+    End Try
     For Each _newDto As PosCommon.dtoV_ItemCaseCostLite In d
       Me.NewV_ItemCaseCostLite(False).LoadDataFromDto(_newDto)
     Next
@@ -76,8 +80,12 @@ Public Class V_ItemCaseCostLiteCollection
     Dim ds As PosBeServiceClient = Me.m_DataManager.DataService
     ' CInt rounds half to even, so 2.5 gives 2 and 3.5 gives 4. Values outside Int32 throw
     ' OverflowException.
-    Dim d() As PosCommon.dtoV_ItemCaseCostLite = ds.GetV_ItemCaseCostLiteWithDetails(CInt(Id), Me.m_DataManager.UserAuth)
-    ds.Close()
+    Dim d() As PosCommon.dtoV_ItemCaseCostLite = Nothing
+    Try
+        d = ds.GetV_ItemCaseCostLiteWithDetails(CInt(Id), Me.m_DataManager.UserAuth)
+    Finally
+        ds.Close()
+    End Try
     For Each _newDto As PosCommon.dtoV_ItemCaseCostLite In d
       Me.NewV_ItemCaseCostLite(False).LoadDataFromDto(_newDto)
     Next
@@ -87,8 +95,12 @@ Public Class V_ItemCaseCostLiteCollection
     dl.AddRange((From s In Me Where s.HasChanges Or s.IsInserted Select s.GetDto))
     dl.AddRange((From dBo In Me.DeletedItems Select dBo.GetDto))
     Dim ds As PosBeServiceClient = Me.m_DataManager.DataService
-    Dim nd() As PosCommon.dtoV_ItemCaseCostLite = ds.UpdateV_ItemCaseCostLites(dl.ToArray, Me.m_DataManager.UserAuth)
-    ds.Close()
+    Dim nd() As PosCommon.dtoV_ItemCaseCostLite = Nothing
+    Try
+        nd = ds.UpdateV_ItemCaseCostLites(dl.ToArray, Me.m_DataManager.UserAuth)
+    Finally
+        ds.Close()
+    End Try
     Me.MergeDtos(nd)
   End Sub
 

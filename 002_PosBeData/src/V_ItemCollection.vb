@@ -65,8 +65,11 @@ Public Class V_ItemCollection
       d = ds.GetV_Items(Me.Query.DataQuery, Me.m_DataManager.UserAuth).ToArray
     Else
       Dim ds1 As PosBeServiceClient = Me.m_DataManager.DataService
-      d = ds1.GetV_Items(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
-      ds1.Close()
+      Try
+          d = ds1.GetV_Items(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+      Finally
+          ds1.Close()
+      End Try
     End If
     For Each _newDto As PosCommon.dtoV_Item In d
       Me.NewV_Item(False).LoadDataFromDto(_newDto)
@@ -88,11 +91,15 @@ Public Class V_ItemCollection
                                            ByVal MultiStore As Boolean)
     Me.ClearItems()
     Dim ds As PosBeServiceClient = Me.m_DataManager.DataService
-    ' CInt rounds half to even, so an Id of 7.5 loads record 8. Values outside Int32 throw
-    ' OverflowException.
-    Dim d() As PosCommon.dtoV_Item = ds.GetV_ItemWithDetails(CInt(Id), Me.m_DataManager.UserAuth,
-                                                             StoreID, MultiStore)
-    ds.Close()
+    Dim d() As PosCommon.dtoV_Item = Nothing
+    Try
+        ' CInt rounds half to even, so an Id of 7.5 loads record 8. Values outside Int32 throw
+        ' OverflowException.
+        d = ds.GetV_ItemWithDetails(CInt(Id), Me.m_DataManager.UserAuth,
+                                                                 StoreID, MultiStore)
+    Finally
+        ds.Close()
+    End Try
     For Each _newDto As PosCommon.dtoV_Item In d
       Me.NewV_Item(False).LoadDataFromDto(_newDto)
     Next
@@ -111,8 +118,11 @@ Public Class V_ItemCollection
       nd = ds.UpdateV_Items(dl.ToArray, Me.m_DataManager.UserAuth).ToArray
     Else
       Dim ds1 As PosBeServiceClient = Me.m_DataManager.DataService
-      nd = ds1.UpdateV_Items(dl.ToArray, Me.m_DataManager.UserAuth)
-      ds1.Close()
+      Try
+          nd = ds1.UpdateV_Items(dl.ToArray, Me.m_DataManager.UserAuth)
+      Finally
+          ds1.Close()
+      End Try
     End If
     Me.MergeDtos(nd)
   End Sub

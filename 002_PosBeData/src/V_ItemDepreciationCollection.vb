@@ -97,8 +97,11 @@ Public Class V_ItemDepreciationCollection
 
         Else
             Dim ds = DataManager.DataService
-            dtoList = ds.GetV_ItemDepreciations(Me.Query.DataQuery, DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtoList = ds.GetV_ItemDepreciations(Me.Query.DataQuery, DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
 
         End If
 
@@ -122,8 +125,11 @@ Public Class V_ItemDepreciationCollection
             Dim ds = DataManager.DataService
             ' The plain service takes an Integer. CInt rounds halves to even (2.5 gives 2) and
             ' throws OverflowException outside the Int32 range.
-            dtoList = ds.GetV_ItemDepreciationWithDetails(CInt(Id), DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtoList = ds.GetV_ItemDepreciationWithDetails(CInt(Id), DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
 
         End If
         For Each dto In dtoList
@@ -151,8 +157,11 @@ Public Class V_ItemDepreciationCollection
 
         Else
             Dim ds = DataManager.DataService
-            dtoArray = ds.UpdateV_ItemDepreciations(DtoList.ToArray, DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtoArray = ds.UpdateV_ItemDepreciations(DtoList.ToArray, DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
 
         End If
         MergeDtos(dtoArray)

@@ -83,8 +83,12 @@ Public Class V_ItemDiscountReportCollection
         MyBase.ClearItems()
         ' This class always uses the plain service client and closes it after the call.
         Dim ds = DataManager.DataService
-        Dim dtoList = ds.GetV_ItemDiscountReports(Me.Query.DataQuery, DataManager.UserAuth)
-        ds.Close()
+        Dim dtoList As PosCommon.dtoV_ItemDiscountReport() = Nothing
+        Try
+            dtoList = ds.GetV_ItemDiscountReports(Me.Query.DataQuery, DataManager.UserAuth)
+        Finally
+            ds.Close()
+        End Try
 
         For Each dto In dtoList
             NewV_ItemDiscountReport(False).LoadDataFromDto(dto)
@@ -104,8 +108,12 @@ Public Class V_ItemDiscountReportCollection
         DtoList.AddRange((From dBo In Me.DeletedItems Select dBo.GetDto))
 
         Dim ds = DataManager.DataService
-        Dim dtoArray = ds.UpdateV_ItemDiscountReports(DtoList.ToArray, DataManager.UserAuth)
-        ds.Close()
+        Dim dtoArray As PosCommon.dtoV_ItemDiscountReport() = Nothing
+        Try
+            dtoArray = ds.UpdateV_ItemDiscountReports(DtoList.ToArray, DataManager.UserAuth)
+        Finally
+            ds.Close()
+        End Try
         MergeDtos(dtoArray)
     End Sub
     ''' <summary>

@@ -96,8 +96,11 @@ Public Class V_ItemInventoryActivityCollection
 
         Else
             Dim ds = DataManager.DataService
-            dtoList = ds.GetV_ItemInventoryActivitys(Me.Query.DataQuery, DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtoList = ds.GetV_ItemInventoryActivitys(Me.Query.DataQuery, DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
 
         End If
 
@@ -126,8 +129,11 @@ Public Class V_ItemInventoryActivityCollection
 
         Else
             Dim ds = DataManager.DataService
-            dtoArray = ds.UpdateV_ItemInventoryActivitys(DtoList.ToArray, DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtoArray = ds.UpdateV_ItemInventoryActivitys(DtoList.ToArray, DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
 
         End If
         MergeDtos(dtoArray)

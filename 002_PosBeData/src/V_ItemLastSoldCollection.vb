@@ -100,8 +100,12 @@ Public Class V_ItemLastSoldCollection
 
         Dim dataService = m_DataManager.DataService
 
-        Dim dtoList() As dtoV_ItemLastSold = dataService.GetV_ItemLastSolds(Query.DataQuery, m_DataManager.UserAuth)
-        dataService.Close()
+        Dim dtoList() As dtoV_ItemLastSold = Nothing
+        Try
+            dtoList = dataService.GetV_ItemLastSolds(Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            dataService.Close()
+        End Try
         'Parse Data into the collection through DTO
         For Each dto As dtoV_ItemLastSold In dtoList
             NewV_ItemLastSold(False).LoadDataFromDto(dto)
@@ -121,8 +125,12 @@ Public Class V_ItemLastSoldCollection
         dtoUpList.AddRange((From dBo In DeletedItems Select dBo.GetDto).ToList)
 
         Dim WcfClient = m_DataManager.DataService
-        Dim retDtos() As dtoV_ItemLastSold = WcfClient.UpdateV_ItemLastSolds(dtoUpList.ToArray, m_DataManager.UserAuth)
-        WcfClient.Close()
+        Dim retDtos() As dtoV_ItemLastSold = Nothing
+        Try
+            retDtos = WcfClient.UpdateV_ItemLastSolds(dtoUpList.ToArray, m_DataManager.UserAuth)
+        Finally
+            WcfClient.Close()
+        End Try
 
         ' The returned DTOs are matched back by GUID, so server values land on the existing
         ' objects.

@@ -79,8 +79,12 @@ Public Class V_ItemLiteCollection
         ' The list is emptied before the service call, so a failing call leaves it empty.
         ClearItems()
         Dim ws As PosBeServiceClient = m_DataManager.DataService
-        Dim dtos As dtoV_ItemLite() = ws.GetV_ItemLites(Query.DataQuery, m_DataManager.UserAuth)
-        ws.Close()
+        Dim dtos As dtoV_ItemLite() = Nothing
+        Try
+            dtos = ws.GetV_ItemLites(Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            ws.Close()
+        End Try
         Dim dto As dtoV_ItemLite
         For Each dto In dtos
             NewV_ItemLite(False).LoadDataFromDto(dto)
@@ -101,8 +105,12 @@ Public Class V_ItemLiteCollection
         ClearItems()
         Dim ws As PosBeServiceClient = m_DataManager.DataService
         ' The service returns one DTO here, not an array, and Id is passed on as a Decimal.
-        Dim dto As dtoV_ItemLite = ws.GetV_ItemLiteWithDetails(Id, m_DataManager.UserAuth)
-        ws.Close()
+        Dim dto As dtoV_ItemLite = Nothing
+        Try
+            dto = ws.GetV_ItemLiteWithDetails(Id, m_DataManager.UserAuth)
+        Finally
+            ws.Close()
+        End Try
         NewV_ItemLite(False).LoadDataFromDto(dto)
     End Sub
 
@@ -113,8 +121,12 @@ Public Class V_ItemLiteCollection
         dtosS.AddRange((From s As V_ItemLite In Me Where s.HasChanges Or s.IsInserted Select s.GetDto()))
         dtosS.AddRange((From dBo As V_ItemLite In DeletedItems Select dBo.GetDto()))
         Dim ws As PosBeServiceClient = m_DataManager.DataService
-        Dim returnedDtos = ws.UpdateV_ItemLites(dtosS.ToArray(), m_DataManager.UserAuth)
-        ws.Close()
+        Dim returnedDtos As PosCommon.dtoV_ItemLite() = Nothing
+        Try
+            returnedDtos = ws.UpdateV_ItemLites(dtosS.ToArray(), m_DataManager.UserAuth)
+        Finally
+            ws.Close()
+        End Try
         MergeDtos(returnedDtos)
     End Sub
 

@@ -78,8 +78,11 @@ Public Class V_ItemLocatorCollection
          dtoList = EmitterDataSrvc.GetV_ItemLocators(Query.DataQuery, m_DataManager.UserAuth).ToArray
       Else
          Dim DataServiceClient As PosBeServiceClient = m_DataManager.DataService
-         dtoList = DataServiceClient.GetV_ItemLocators(Query.DataQuery, m_DataManager.UserAuth)
-         DataServiceClient.Close()
+         Try
+             dtoList = DataServiceClient.GetV_ItemLocators(Query.DataQuery, m_DataManager.UserAuth)
+         Finally
+             DataServiceClient.Close()
+         End Try
       End If
       For Each dto As PosCommon.dtoV_ItemLocator In dtoList
          Me.NewV_ItemLocator(False).LoadDataFromDto(dto)
@@ -95,8 +98,11 @@ Public Class V_ItemLocatorCollection
          DtoList = EmitterDataSrvc.GetV_ItemLocatorWithDetails(Id, m_DataManager.UserAuth).ToArray
       Else
          Dim DataServiceClient As PosBeServiceClient = m_DataManager.DataService
-         DtoList = DataServiceClient.GetV_ItemLocatorWithDetails(Id, m_DataManager.UserAuth)
-         DataServiceClient.Close()
+         Try
+             DtoList = DataServiceClient.GetV_ItemLocatorWithDetails(Id, m_DataManager.UserAuth)
+         Finally
+             DataServiceClient.Close()
+         End Try
       End If
       For Each dto As PosCommon.dtoV_ItemLocator In DtoList
          Me.NewV_ItemLocator(False).LoadDataFromDto(dto)
@@ -116,8 +122,11 @@ Public Class V_ItemLocatorCollection
          dtoList1 = EmitterDataSrvc.UpdateV_ItemLocators(DtoList.ToArray, m_DataManager.UserAuth).ToArray
       Else
          Dim DataServiceClient As PosBeServiceClient = m_DataManager.DataService
-         dtoList1 = DataServiceClient.UpdateV_ItemLocators(DtoList.ToArray, m_DataManager.UserAuth)
-         DataServiceClient.Close()
+         Try
+             dtoList1 = DataServiceClient.UpdateV_ItemLocators(DtoList.ToArray, m_DataManager.UserAuth)
+         Finally
+             DataServiceClient.Close()
+         End Try
       End If
       ' The reply is matched by GUID. Deleted entries leave DeletedItems, and the others refresh
       ' the matching member or are appended.
@@ -145,8 +154,11 @@ Public Class V_ItemLocatorCollection
          End If
       Next
       Dim DataServiceClient As PosBeServiceClient = m_DataManager.DataService
-      DataServiceClient.UpdatePurchaseTool(DtoList.ToArray, m_DataManager.UserAuth)
-      DataServiceClient.Close()
+      Try
+          DataServiceClient.UpdatePurchaseTool(DtoList.ToArray, m_DataManager.UserAuth)
+      Finally
+          DataServiceClient.Close()
+      End Try
       ' Changes are accepted only after the call returns, so if it throws they stay pending. The
       ' reply is not merged back.
       For Each dBo As V_ItemLocator In Me

@@ -69,8 +69,11 @@ Public Class V_ItemMinMaxCollection
          dtoList = EmitterDataSrvc.GetV_ItemMinMaxs(Query.DataQuery, m_DataManager.UserAuth).ToArray
       Else
          Dim DataServiceClient As PosBeServiceClient = m_DataManager.DataService
-         dtoList = DataServiceClient.GetV_ItemMinMaxs(Query.DataQuery, m_DataManager.UserAuth)
-         DataServiceClient.Close()
+         Try
+             dtoList = DataServiceClient.GetV_ItemMinMaxs(Query.DataQuery, m_DataManager.UserAuth)
+         Finally
+             DataServiceClient.Close()
+         End Try
       End If
       For Each dto As PosCommon.dtoV_ItemMinMax In dtoList
          Me.NewV_ItemMinMax(False).LoadDataFromDto(dto)
@@ -86,8 +89,11 @@ Public Class V_ItemMinMaxCollection
          DtoList = EmitterDataSrvc.GetV_ItemMinMaxWithDetails(Id, m_DataManager.UserAuth).ToArray
       Else
          Dim DataServiceClient As PosBeServiceClient = m_DataManager.DataService
-         DtoList = DataServiceClient.GetV_ItemMinMaxWithDetails(Id, m_DataManager.UserAuth)
-         DataServiceClient.Close()
+         Try
+             DtoList = DataServiceClient.GetV_ItemMinMaxWithDetails(Id, m_DataManager.UserAuth)
+         Finally
+             DataServiceClient.Close()
+         End Try
       End If
       For Each dto As PosCommon.dtoV_ItemMinMax In DtoList
          Me.NewV_ItemMinMax(False).LoadDataFromDto(dto)
@@ -107,8 +113,11 @@ Public Class V_ItemMinMaxCollection
          dtoList1 = EmitterDataSrvc.UpdateV_ItemMinMaxs(DtoList.ToArray, m_DataManager.UserAuth).ToArray
       Else
          Dim DataServiceClient As PosBeServiceClient = m_DataManager.DataService
-         dtoList1 = DataServiceClient.UpdateV_ItemMinMaxs(DtoList.ToArray, m_DataManager.UserAuth)
-         DataServiceClient.Close()
+         Try
+             dtoList1 = DataServiceClient.UpdateV_ItemMinMaxs(DtoList.ToArray, m_DataManager.UserAuth)
+         Finally
+             DataServiceClient.Close()
+         End Try
       End If
       Me.MergeDtos(dtoList1)
    End Sub

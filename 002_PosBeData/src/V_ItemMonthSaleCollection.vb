@@ -93,8 +93,11 @@ Public Class V_ItemMonthSaleCollection
             dtoList = eSvc.GetV_ItemMonthSales(Query.DataQuery, DataManager.UserAuth).ToArray()
         Else
             Dim svc As PosBeServiceClient = DataManager.DataService
-            dtoList = svc.GetV_ItemMonthSales(Query.DataQuery, DataManager.UserAuth)
-            svc.Close()
+            Try
+                dtoList = svc.GetV_ItemMonthSales(Query.DataQuery, DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
         For Each dto In dtoList
             NewV_ItemMonthSale(False).LoadDataFromDto(dto)
@@ -113,8 +116,11 @@ Public Class V_ItemMonthSaleCollection
             dtoList = eSvc.GetV_ItemMonthSaleWithDetails(id, DataManager.UserAuth).ToArray()
         Else
             Dim svc As PosBeServiceClient = DataManager.DataService
-            dtoList = svc.GetV_ItemMonthSaleWithDetails(id, DataManager.UserAuth)
-            svc.Close()
+            Try
+                dtoList = svc.GetV_ItemMonthSaleWithDetails(id, DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
         For Each dto In dtoList
             NewV_ItemMonthSale(False).LoadDataFromDto(dto)
@@ -144,8 +150,11 @@ Public Class V_ItemMonthSaleCollection
             dtoList = eSvc.UpdateV_ItemMonthSales(req.ToArray(), DataManager.UserAuth).ToArray()
         Else
             Dim svc As PosBeServiceClient = DataManager.DataService
-            dtoList = svc.UpdateV_ItemMonthSales(req.ToArray(), DataManager.UserAuth)
-            svc.Close()
+            Try
+                dtoList = svc.UpdateV_ItemMonthSales(req.ToArray(), DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
         'Merge the updated data into the list of items
         MergeDtos(dtoList)

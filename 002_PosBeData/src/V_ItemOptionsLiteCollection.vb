@@ -93,8 +93,11 @@ Public Class V_ItemOptionsLiteCollection
             dtoList = eSvc.GetV_ItemOptionsLites(Query.DataQuery, DataManager.UserAuth).ToArray()
         Else
             Dim svc As PosBeServiceClient = DataManager.DataService
-            dtoList = svc.GetV_ItemOptionsLites(Query.DataQuery, DataManager.UserAuth)
-            svc.Close()
+            Try
+                dtoList = svc.GetV_ItemOptionsLites(Query.DataQuery, DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
         For Each dto In dtoList
             NewV_ItemOptionsLite(False).LoadDataFromDto(dto)
@@ -116,8 +119,11 @@ Public Class V_ItemOptionsLiteCollection
             dtoList = eSvc.GetV_ItemOptionsLiteWithDetails(id, DataManager.UserAuth).ToArray()
         Else
             Dim svc As PosBeServiceClient = DataManager.DataService
-            dtoList = svc.GetV_ItemOptionsLiteWithDetails(id, DataManager.UserAuth)
-            svc.Close()
+            Try
+                dtoList = svc.GetV_ItemOptionsLiteWithDetails(id, DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
         For Each dto In dtoList
             NewV_ItemOptionsLite(False).LoadDataFromDto(dto)
@@ -146,8 +152,11 @@ Public Class V_ItemOptionsLiteCollection
             dtoList = eSvc.UpdateV_ItemOptionsLites(req.ToArray(), DataManager.UserAuth).ToArray()
         Else
             Dim svc As PosBeServiceClient = DataManager.DataService
-            dtoList = svc.UpdateV_ItemOptionsLites(req.ToArray(), DataManager.UserAuth)
-            svc.Close()
+            Try
+                dtoList = svc.UpdateV_ItemOptionsLites(req.ToArray(), DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
         'Merge the updated data into the list of items
         MergeDtos(dtoList)

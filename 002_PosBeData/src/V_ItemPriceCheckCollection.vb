@@ -87,8 +87,12 @@ Public Class V_ItemPriceCheckCollection
         ' This list always uses the WCF data service, with no emitter path. One client is opened
         ' per call and closed once the reply arrives.
         Dim svc As PosBeServiceClient = DataManager.DataService
-        Dim dtoList() As dtoV_ItemPriceCheck = svc.GetV_ItemPriceChecks(Query.DataQuery, DataManager.UserAuth)
-        svc.Close()
+        Dim dtoList() As dtoV_ItemPriceCheck = Nothing
+        Try
+            dtoList = svc.GetV_ItemPriceChecks(Query.DataQuery, DataManager.UserAuth)
+        Finally
+            svc.Close()
+        End Try
         For Each dto In dtoList
             NewV_ItemPriceCheck(False).LoadDataFromDto(dto)
         Next
@@ -101,8 +105,12 @@ Public Class V_ItemPriceCheckCollection
         Me.ClearItems()
 
         Dim svc As PosBeServiceClient = DataManager.DataService
-        Dim dtoList() As dtoV_ItemPriceCheck = svc.GetV_ItemPriceCheckWithDetails(id, DataManager.UserAuth)
-        svc.Close()
+        Dim dtoList() As dtoV_ItemPriceCheck = Nothing
+        Try
+            dtoList = svc.GetV_ItemPriceCheckWithDetails(id, DataManager.UserAuth)
+        Finally
+            svc.Close()
+        End Try
         For Each dto In dtoList
             NewV_ItemPriceCheck(False).LoadDataFromDto(dto)
 
@@ -125,8 +133,12 @@ Public Class V_ItemPriceCheckCollection
         'their action to delete
         req.AddRange(From dBo In Me.DeletedItems Select dBo.GetDto)
         Dim svc As PosBeServiceClient = DataManager.DataService
-        Dim dtoList() As dtoV_ItemPriceCheck = svc.UpdateV_ItemPriceChecks(req.ToArray(), DataManager.UserAuth)
-        svc.Close()
+        Dim dtoList() As dtoV_ItemPriceCheck = Nothing
+        Try
+            dtoList = svc.UpdateV_ItemPriceChecks(req.ToArray(), DataManager.UserAuth)
+        Finally
+            svc.Close()
+        End Try
         'Merge the updated data into the list of items
         MergeDtos(dtoList)
 

@@ -84,8 +84,11 @@ Public Class V_ItemSaleCollection
             posDS = eds.GetV_ItemSales(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim ds As PosBeServiceClient = m_DataManager.DataService
-            posDS = ds.GetV_ItemSales(Me.Query.DataQuery, m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                posDS = ds.GetV_ItemSales(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         For Each dto As PosCommon.dtoV_ItemSale In posDS
@@ -106,8 +109,11 @@ Public Class V_ItemSaleCollection
             Dim ds As PosBeServiceClient = m_DataManager.DataService
             ' The remote call takes an Integer, and CInt rounds half to even: Id 7.5 is sent
             ' as 8, and 8.5 also as 8. Values outside the Int32 range throw OverflowException.
-            posDS = ds.GetV_ItemSaleWithDetails(CInt(Id), m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                posDS = ds.GetV_ItemSaleWithDetails(CInt(Id), m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         For Each dto As PosCommon.dtoV_ItemSale In posDS
@@ -129,8 +135,11 @@ Public Class V_ItemSaleCollection
             dtoList = eds.UpdateV_ItemSales(UpdateList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ds As PosBeServiceClient = m_DataManager.DataService
-            dtoList = ds.UpdateV_ItemSales(UpdateList.ToArray, m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtoList = ds.UpdateV_ItemSales(UpdateList.ToArray, m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
         MergeDtos(dtoList)
 

@@ -84,8 +84,11 @@ Public Class V_ItemsByWarehouseLocationReportCollection
             posDS = eds.GetV_ItemsByWarehouseLocationReports(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim ds As PosBeServiceClient = m_DataManager.DataService
-            posDS = ds.GetV_ItemsByWarehouseLocationReports(Me.Query.DataQuery, m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                posDS = ds.GetV_ItemsByWarehouseLocationReports(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         For Each dto As PosCommon.dtoV_ItemsByWarehouseLocationReport In posDS
@@ -108,8 +111,11 @@ Public Class V_ItemsByWarehouseLocationReportCollection
             dtoList = eds.UpdateV_ItemsByWarehouseLocationReports(UpdateList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ds As PosBeServiceClient = m_DataManager.DataService
-            dtoList = ds.UpdateV_ItemsByWarehouseLocationReports(UpdateList.ToArray, m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtoList = ds.UpdateV_ItemsByWarehouseLocationReports(UpdateList.ToArray, m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
         MergeDtos(dtoList)
 

@@ -83,8 +83,11 @@ Public Class V_Last_Order_DateCollection
             posDS = eds.GetV_Last_Order_Dates(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim ds As PosBeServiceClient = m_DataManager.DataService
-            posDS = ds.GetV_Last_Order_Dates(Me.Query.DataQuery, m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                posDS = ds.GetV_Last_Order_Dates(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         For Each dto As PosCommon.dtoV_Last_Order_Date In posDS
@@ -107,8 +110,11 @@ Public Class V_Last_Order_DateCollection
             dtoList = eds.UpdateV_Last_Order_Dates(UpdateList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ds As PosBeServiceClient = m_DataManager.DataService
-            dtoList = ds.UpdateV_Last_Order_Dates(UpdateList.ToArray, m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtoList = ds.UpdateV_Last_Order_Dates(UpdateList.ToArray, m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
         MergeDtos(dtoList)
 

@@ -100,11 +100,13 @@ Public Class V_LotTotalsCollection
         Next
       Else
         Dim service = m_DataManager.DataService
-        For Each dto as dtoV_LotTotals in service.GetV_LotTotalss(Me.Query.DataQuery, m_DataManager.UserAuth)
-          NewV_LotTotals(False).LoadDataFromDto(dto)
-        Next
-        ' Close is reached only after the result has been read in full without an exception.
-        service.Close()
+        Try
+            For Each dto as dtoV_LotTotals in service.GetV_LotTotalss(Me.Query.DataQuery, m_DataManager.UserAuth)
+              NewV_LotTotals(False).LoadDataFromDto(dto)
+            Next
+        Finally
+            service.Close()
+        End Try
       End If
       
 
@@ -126,13 +128,16 @@ Public Class V_LotTotalsCollection
         Next
       Else
         Dim service = m_DataManager.DataService
-        ' Convert.ToInt32 rounds a fractional Id to the nearest even number (2.5 becomes 2, 3.5
-        ' becomes 4) and throws OverflowException outside the Int32 range. The emitter path passes
-        ' the Decimal unchanged.
-        For Each dto as dtoV_LotTotals in service.GetV_LotTotalsWithDetails(System.Convert.ToInt32(Id), m_DataManager.UserAuth)
-          NewV_LotTotals(False).LoadDataFromDto(dto)
-        Next
-        service.Close()
+        Try
+            ' Convert.ToInt32 rounds a fractional Id to the nearest even number (2.5 becomes 2, 3.5
+            ' becomes 4) and throws OverflowException outside the Int32 range. The emitter path passes
+            ' the Decimal unchanged.
+            For Each dto as dtoV_LotTotals in service.GetV_LotTotalsWithDetails(System.Convert.ToInt32(Id), m_DataManager.UserAuth)
+              NewV_LotTotals(False).LoadDataFromDto(dto)
+            Next
+        Finally
+            service.Close()
+        End Try
       End If
     
   End Sub
@@ -163,8 +168,11 @@ Public Class V_LotTotalsCollection
         list = data.UpdateV_LotTotalss(dtoList.ToArray(), m_DataManager.UserAuth).ToArray()
       Else
         Dim service = m_DataManager.DataService
-        list = service.UpdateV_LotTotalss(dtoList.ToArray(), m_DataManager.UserAuth)
-        service.Close()
+        Try
+            list = service.UpdateV_LotTotalss(dtoList.ToArray(), m_DataManager.UserAuth)
+        Finally
+            service.Close()
+        End Try
       End If
 
       MergeDtos(list)

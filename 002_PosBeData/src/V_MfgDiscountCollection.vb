@@ -98,11 +98,13 @@ Public Class V_MfgDiscountCollection
         Next
       Else
         Dim service = m_DataManager.DataService
-        For Each dto as dtoV_MfgDiscount in service.GetV_MfgDiscounts(Me.Query.DataQuery, m_DataManager.UserAuth)
-          NewV_MfgDiscount(False).LoadDataFromDto(dto)
-        Next
-        ' Close is reached only after the whole result is read without an exception.
-        service.Close()
+        Try
+            For Each dto as dtoV_MfgDiscount in service.GetV_MfgDiscounts(Me.Query.DataQuery, m_DataManager.UserAuth)
+              NewV_MfgDiscount(False).LoadDataFromDto(dto)
+            Next
+        Finally
+            service.Close()
+        End Try
       End If
       
 
@@ -135,8 +137,11 @@ Public Class V_MfgDiscountCollection
         list = data.UpdateV_MfgDiscounts(dtoList.ToArray(), m_DataManager.UserAuth).ToArray()
       Else
         Dim service = m_DataManager.DataService
-        list = service.UpdateV_MfgDiscounts(dtoList.ToArray(), m_DataManager.UserAuth)
-        service.Close()
+        Try
+            list = service.UpdateV_MfgDiscounts(dtoList.ToArray(), m_DataManager.UserAuth)
+        Finally
+            service.Close()
+        End Try
       End If
 
       MergeDtos(list)

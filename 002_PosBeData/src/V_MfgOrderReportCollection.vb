@@ -102,11 +102,13 @@ Public Class V_MfgOrderReportCollection
         Next
       Else
         Dim service = m_DataManager.DataService
-        For Each dto as dtoV_MfgOrderReport in service.GetV_MfgOrderReports(Me.Query.DataQuery, m_DataManager.UserAuth)
-          NewV_MfgOrderReport(False).LoadDataFromDto(dto)
-        Next
-        ' Close is reached only after the whole result has been read without an exception.
-        service.Close()
+        Try
+            For Each dto as dtoV_MfgOrderReport in service.GetV_MfgOrderReports(Me.Query.DataQuery, m_DataManager.UserAuth)
+              NewV_MfgOrderReport(False).LoadDataFromDto(dto)
+            Next
+        Finally
+            service.Close()
+        End Try
       End If
       
 
@@ -128,13 +130,16 @@ Public Class V_MfgOrderReportCollection
         Next
       Else
         Dim service = m_DataManager.DataService
-        ' Convert.ToInt32 rounds a fractional Id to the nearest even number (2.5 becomes 2, 3.5
-        ' becomes 4). It throws OverflowException outside the Int32 range. The emitter path gets
-        ' the Decimal unchanged.
-        For Each dto as dtoV_MfgOrderReport in service.GetV_MfgOrderReportWithDetails(System.Convert.ToInt32(Id), m_DataManager.UserAuth)
-          NewV_MfgOrderReport(False).LoadDataFromDto(dto)
-        Next
-        service.Close()
+        Try
+            ' Convert.ToInt32 rounds a fractional Id to the nearest even number (2.5 becomes 2, 3.5
+            ' becomes 4). It throws OverflowException outside the Int32 range. The emitter path gets
+            ' the Decimal unchanged.
+            For Each dto as dtoV_MfgOrderReport in service.GetV_MfgOrderReportWithDetails(System.Convert.ToInt32(Id), m_DataManager.UserAuth)
+              NewV_MfgOrderReport(False).LoadDataFromDto(dto)
+            Next
+        Finally
+            service.Close()
+        End Try
       End If
     
   End Sub
@@ -165,8 +170,11 @@ Public Class V_MfgOrderReportCollection
         list = data.UpdateV_MfgOrderReports(dtoList.ToArray(), m_DataManager.UserAuth).ToArray()
       Else
         Dim service = m_DataManager.DataService
-        list = service.UpdateV_MfgOrderReports(dtoList.ToArray(), m_DataManager.UserAuth)
-        service.Close()
+        Try
+            list = service.UpdateV_MfgOrderReports(dtoList.ToArray(), m_DataManager.UserAuth)
+        Finally
+            service.Close()
+        End Try
       End If
 
       MergeDtos(list)

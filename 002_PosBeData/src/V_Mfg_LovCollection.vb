@@ -96,8 +96,11 @@ Public Class V_Mfg_LovCollection
             arr = m_DataManager.EmitterDataService.GetV_Mfg_Lovs(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray()
         Else
             Dim clt As PosBeServiceClient = m_DataManager.DataService
-            arr = clt.GetV_Mfg_Lovs(Me.Query.DataQuery, m_DataManager.UserAuth)
-            clt.Close()
+            Try
+                arr = clt.GetV_Mfg_Lovs(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                clt.Close()
+            End Try
         End If
         For Each dtoV_Mfg_Lov As PosCommon.dtoV_Mfg_Lov In arr
             Me.NewV_Mfg_Lov(False).LoadDataFromDto(dtoV_Mfg_Lov)
@@ -111,8 +114,11 @@ Public Class V_Mfg_LovCollection
             arr = m_DataManager.EmitterDataService.GetV_Mfg_LovWithDetails(Id, m_DataManager.UserAuth).ToArray()
         Else
             Dim clt As PosBeServiceClient = m_DataManager.DataService
-            arr = clt.GetV_Mfg_LovWithDetails(Id, m_DataManager.UserAuth)
-            clt.Close()
+            Try
+                arr = clt.GetV_Mfg_LovWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                clt.Close()
+            End Try
         End If
         For Each dtoV_Mfg_Lov As PosCommon.dtoV_Mfg_Lov In arr
             Me.NewV_Mfg_Lov(False).LoadDataFromDto(dtoV_Mfg_Lov)
@@ -129,8 +135,11 @@ Public Class V_Mfg_LovCollection
             arrResult = m_DataManager.EmitterDataService.UpdateV_Mfg_Lovs(arrDto.ToArray(), m_DataManager.UserAuth).ToArray()
         Else
             Dim clt As PosBeServiceClient = m_DataManager.DataService
-            arrResult = clt.UpdateV_Mfg_Lovs(arrDto.ToArray(), m_DataManager.UserAuth)
-            clt.Close()
+            Try
+                arrResult = clt.UpdateV_Mfg_Lovs(arrDto.ToArray(), m_DataManager.UserAuth)
+            Finally
+                clt.Close()
+            End Try
         End If
 
         Me.MergeDtos(arrResult)

@@ -96,8 +96,11 @@ Public Class V_MinMaxMassChangeCollection
             arr = m_DataManager.EmitterDataService.GetV_MinMaxMassChanges(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray()
         Else
             Dim clt As PosBeServiceClient = m_DataManager.DataService
-            arr = clt.GetV_MinMaxMassChanges(Me.Query.DataQuery, m_DataManager.UserAuth)
-            clt.Close()
+            Try
+                arr = clt.GetV_MinMaxMassChanges(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                clt.Close()
+            End Try
         End If
         For Each dtoV_MinMaxMassChange As PosCommon.dtoV_MinMaxMassChange In arr
             Me.NewV_MinMaxMassChange(False).LoadDataFromDto(dtoV_MinMaxMassChange)
@@ -112,8 +115,11 @@ Public Class V_MinMaxMassChangeCollection
             arr = m_DataManager.EmitterDataService.GetV_MinMaxMassChangeWithDetails(Id, m_DataManager.UserAuth).ToArray()
         Else
             Dim clt As PosBeServiceClient = m_DataManager.DataService
-            arr = clt.GetV_MinMaxMassChangeWithDetails(Id, m_DataManager.UserAuth)
-            clt.Close()
+            Try
+                arr = clt.GetV_MinMaxMassChangeWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                clt.Close()
+            End Try
         End If
         For Each dtoV_MinMaxMassChange As PosCommon.dtoV_MinMaxMassChange In arr
             Me.NewV_MinMaxMassChange(False).LoadDataFromDto(dtoV_MinMaxMassChange)
@@ -131,8 +137,11 @@ Public Class V_MinMaxMassChangeCollection
             arrResult = m_DataManager.EmitterDataService.UpdateV_MinMaxMassChanges(arrDto.ToArray(), m_DataManager.UserAuth).ToArray()
         Else
             Dim clt As PosBeServiceClient = m_DataManager.DataService
-            arrResult = clt.UpdateV_MinMaxMassChanges(arrDto.ToArray(), m_DataManager.UserAuth)
-            clt.Close()
+            Try
+                arrResult = clt.UpdateV_MinMaxMassChanges(arrDto.ToArray(), m_DataManager.UserAuth)
+            Finally
+                clt.Close()
+            End Try
         End If
 
         Me.MergeDtos(arrResult)

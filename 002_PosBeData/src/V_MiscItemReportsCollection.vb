@@ -96,8 +96,11 @@ Public Class V_MiscItemReportsCollection
             arr = m_DataManager.EmitterDataService.GetV_MiscItemReportss(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray()
         Else
             Dim clt As PosBeServiceClient = m_DataManager.DataService
-            arr = clt.GetV_MiscItemReportss(Me.Query.DataQuery, m_DataManager.UserAuth)
-            clt.Close()
+            Try
+                arr = clt.GetV_MiscItemReportss(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                clt.Close()
+            End Try
         End If
         For Each dtoV_MiscItemReports As PosCommon.dtoV_MiscItemReports In arr
             Me.NewV_MiscItemReports(False).LoadDataFromDto(dtoV_MiscItemReports)
@@ -114,8 +117,11 @@ Public Class V_MiscItemReportsCollection
             arrResult = m_DataManager.EmitterDataService.UpdateV_MiscItemReportss(arrDto.ToArray(), m_DataManager.UserAuth).ToArray()
         Else
             Dim clt As PosBeServiceClient = m_DataManager.DataService
-            arrResult = clt.UpdateV_MiscItemReportss(arrDto.ToArray(), m_DataManager.UserAuth)
-            clt.Close()
+            Try
+                arrResult = clt.UpdateV_MiscItemReportss(arrDto.ToArray(), m_DataManager.UserAuth)
+            Finally
+                clt.Close()
+            End Try
         End If
 
         Me.MergeDtos(arrResult)

@@ -80,8 +80,11 @@ Public Class V_MixMatchCriteriaDtlCollection
             oDto = oS.GetV_MixMatchCriteriaDtls(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim oD = m_DataManager.DataService
-            oDto = oD.GetV_MixMatchCriteriaDtls(Query.DataQuery, m_DataManager.UserAuth)
-            oD.Close()
+            Try
+                oDto = oD.GetV_MixMatchCriteriaDtls(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                oD.Close()
+            End Try
         End If
 
         For Each odt As PosCommon.dtoV_MixMatchCriteriaDtl In oDto
@@ -96,8 +99,11 @@ Public Class V_MixMatchCriteriaDtlCollection
             oDto = oS.GetV_MixMatchCriteriaDtlWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim oD = m_DataManager.DataService
-            oDto = oD.GetV_MixMatchCriteriaDtlWithDetails(Id, m_DataManager.UserAuth)
-            oD.Close()
+            Try
+                oDto = oD.GetV_MixMatchCriteriaDtlWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                oD.Close()
+            End Try
         End If
 
         For Each oV_MixMatchCriteriaDtl As PosCommon.dtoV_MixMatchCriteriaDtl In oDto
@@ -118,8 +124,11 @@ Public Class V_MixMatchCriteriaDtlCollection
             o = oS.UpdateV_MixMatchCriteriaDtls(olstV_MixMatchCriteriaDtlDto.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim oD = m_DataManager.DataService
-            o = oD.UpdateV_MixMatchCriteriaDtls(olstV_MixMatchCriteriaDtlDto.ToArray, m_DataManager.UserAuth)
-            oD.Close()
+            Try
+                o = oD.UpdateV_MixMatchCriteriaDtls(olstV_MixMatchCriteriaDtlDto.ToArray, m_DataManager.UserAuth)
+            Finally
+                oD.Close()
+            End Try
         End If
 
         MergeDtos(o)

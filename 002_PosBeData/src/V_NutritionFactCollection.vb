@@ -104,8 +104,11 @@ Public Class V_NutritionFactCollection
             oDto = oS.GetV_NutritionFacts(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim oD = m_DataManager.DataService
-            oDto = oD.GetV_NutritionFacts(Query.DataQuery, m_DataManager.UserAuth)
-            oD.Close()
+            Try
+                oDto = oD.GetV_NutritionFacts(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                oD.Close()
+            End Try
         End If
 
         For Each odt As PosCommon.dtoV_NutritionFact In oDto
@@ -123,8 +126,11 @@ Public Class V_NutritionFactCollection
             oDto = oS.GetV_NutritionFactWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim oD = m_DataManager.DataService
-            oDto = oD.GetV_NutritionFactWithDetails(Id, m_DataManager.UserAuth)
-            oD.Close()
+            Try
+                oDto = oD.GetV_NutritionFactWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                oD.Close()
+            End Try
         End If
 
         For Each oV_NutritionFact As PosCommon.dtoV_NutritionFact In oDto
@@ -149,8 +155,11 @@ Public Class V_NutritionFactCollection
             o = oS.UpdateV_NutritionFacts(olstV_NutritionFactDto.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim oD = m_DataManager.DataService
-            o = oD.UpdateV_NutritionFacts(olstV_NutritionFactDto.ToArray, m_DataManager.UserAuth)
-            oD.Close()
+            Try
+                o = oD.UpdateV_NutritionFacts(olstV_NutritionFactDto.ToArray, m_DataManager.UserAuth)
+            Finally
+                oD.Close()
+            End Try
         End If
         MergeDtos(o)
 

@@ -80,8 +80,12 @@ Public Class V_OnInvoiceQtyCollection
         ClearItems()
         Dim svc = m_DataManager.DataService
 
-        Dim result = svc.GetV_OnInvoiceQtys(Query.DataQuery, m_DataManager.UserAuth)
-        svc.Close()
+        Dim result As PosCommon.dtoV_OnInvoiceQty() = Nothing
+        Try
+            result = svc.GetV_OnInvoiceQtys(Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            svc.Close()
+        End Try
 
         For Each obj As PosCommon.dtoV_OnInvoiceQty In result
             Me.NewV_OnInvoiceQty(False).LoadDataFromDto(obj)
@@ -97,8 +101,12 @@ Public Class V_OnInvoiceQtyCollection
         listToSave.AddRange(From s As V_OnInvoiceQty In Me Where s.HasChanges Or s.IsInserted Select s.GetDto())
         listToSave.AddRange(Me.DeletedItems.Select(Function(dBo) dBo.GetDto))
         Dim svc = m_DataManager.DataService
-        Dim result = svc.UpdateV_OnInvoiceQtys(listToSave.ToArray, m_DataManager.UserAuth)
-        svc.Close()
+        Dim result As PosCommon.dtoV_OnInvoiceQty() = Nothing
+        Try
+            result = svc.UpdateV_OnInvoiceQtys(listToSave.ToArray, m_DataManager.UserAuth)
+        Finally
+            svc.Close()
+        End Try
             MergeDtos(result)
        
     End Sub

@@ -85,8 +85,11 @@ Public Class V_OpenReceivingDocsCollection
         ' its result is turned into an array.
         If svc Is Nothing Then
             Dim dsvc = m_DataManager.DataService
-            result = dsvc.GetV_OpenReceivingDocss(Query.DataQuery, m_DataManager.UserAuth)
-            dsvc.Close()
+            Try
+                result = dsvc.GetV_OpenReceivingDocss(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                dsvc.Close()
+            End Try
         Else
             result = svc.GetV_OpenReceivingDocss(Query.DataQuery, m_DataManager.UserAuth).ToArray
         End If
@@ -105,8 +108,11 @@ Public Class V_OpenReceivingDocsCollection
         Dim result As PosCommon.dtoV_OpenReceivingDocs()
         If svc Is Nothing Then
             Dim dsvc = m_DataManager.DataService
-            result = dsvc.GetV_OpenReceivingDocsWithDetails(Id, m_DataManager.UserAuth)
-            dsvc.Close()
+            Try
+                result = dsvc.GetV_OpenReceivingDocsWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                dsvc.Close()
+            End Try
 			
         Else
             result = svc.GetV_OpenReceivingDocsWithDetails(Id, m_DataManager.UserAuth).ToArray
@@ -131,9 +137,12 @@ Public Class V_OpenReceivingDocsCollection
 
             Dim dsvc As PosBeServiceClient = m_DataManager.DataService
 
-            result = dsvc.UpdateV_OpenReceivingDocss(listToSave.ToArray, m_DataManager.UserAuth)
+            Try
+                result = dsvc.UpdateV_OpenReceivingDocss(listToSave.ToArray, m_DataManager.UserAuth)
 
-            dsvc.Close()
+            Finally
+                dsvc.Close()
+            End Try
         Else
             result = svc.UpdateV_OpenReceivingDocss(listToSave.ToArray, m_DataManager.UserAuth).ToArray
 

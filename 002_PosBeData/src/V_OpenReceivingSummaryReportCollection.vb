@@ -84,8 +84,11 @@ Public Class V_OpenReceivingSummaryReportCollection
         ' its result is turned into an array.
         If svc Is Nothing Then
             Dim dsvc = m_DataManager.DataService
-            result = dsvc.GetV_OpenReceivingSummaryReports(Query.DataQuery, m_DataManager.UserAuth)
-            dsvc.Close()
+            Try
+                result = dsvc.GetV_OpenReceivingSummaryReports(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                dsvc.Close()
+            End Try
         Else
             result = svc.GetV_OpenReceivingSummaryReports(Query.DataQuery, m_DataManager.UserAuth).ToArray
         End If
@@ -109,9 +112,12 @@ Public Class V_OpenReceivingSummaryReportCollection
 
             Dim dsvc As PosBeServiceClient = m_DataManager.DataService
 
-            result = dsvc.UpdateV_OpenReceivingSummaryReports(listToSave.ToArray, m_DataManager.UserAuth)
+            Try
+                result = dsvc.UpdateV_OpenReceivingSummaryReports(listToSave.ToArray, m_DataManager.UserAuth)
 
-            dsvc.Close()
+            Finally
+                dsvc.Close()
+            End Try
         Else
             result = svc.UpdateV_OpenReceivingSummaryReports(listToSave.ToArray, m_DataManager.UserAuth).ToArray
 

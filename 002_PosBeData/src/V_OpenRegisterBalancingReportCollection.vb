@@ -80,8 +80,11 @@ Public Class V_OpenRegisterBalancingReportCollection
       oDtoList = oClient.GetV_OpenRegisterBalancingReports(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
     Else
       Dim oClient As PosBeServiceClient = m_DataManager.DataService
-      oDtoList = oClient.GetV_OpenRegisterBalancingReports(Me.Query.DataQuery, m_DataManager.UserAuth)
-      oClient.Close()
+      Try
+          oDtoList = oClient.GetV_OpenRegisterBalancingReports(Me.Query.DataQuery, m_DataManager.UserAuth)
+      Finally
+          oClient.Close()
+      End Try
     End If
 
     'With returned data create record objects.
@@ -111,8 +114,11 @@ Public Class V_OpenRegisterBalancingReportCollection
       updatedDtoList = oClient.UpdateV_OpenRegisterBalancingReports(oDtoList.ToArray, m_DataManager.UserAuth).ToArray
     Else
       Dim oClient As PosBeServiceClient = m_DataManager.DataService
-      updatedDtoList = oClient.UpdateV_OpenRegisterBalancingReports(oDtoList.ToArray, m_DataManager.UserAuth)
-      oClient.Close()
+      Try
+          updatedDtoList = oClient.UpdateV_OpenRegisterBalancingReports(oDtoList.ToArray, m_DataManager.UserAuth)
+      Finally
+          oClient.Close()
+      End Try
     End If
     MergeDtos(updatedDtoList)
   End Sub

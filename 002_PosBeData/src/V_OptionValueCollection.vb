@@ -79,8 +79,11 @@ Public Class V_OptionValueCollection
       oDtoList = oClient.GetV_OptionValues(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
     Else
       Dim oClient As PosBeServiceClient = m_DataManager.DataService
-      oDtoList = oClient.GetV_OptionValues(Me.Query.DataQuery, m_DataManager.UserAuth)
-      oClient.Close()
+      Try
+          oDtoList = oClient.GetV_OptionValues(Me.Query.DataQuery, m_DataManager.UserAuth)
+      Finally
+          oClient.Close()
+      End Try
     End If
 
     'With returned data create record objects.
@@ -100,8 +103,11 @@ Public Class V_OptionValueCollection
       oDtoList = oClient.GetV_OptionValueWithDetails(Id, m_DataManager.UserAuth).ToArray
     Else
       Dim oClient As PosBeServiceClient = m_DataManager.DataService
-      oDtoList = oClient.GetV_OptionValueWithDetails(Id, m_DataManager.UserAuth)
-      oClient.Close()
+      Try
+          oDtoList = oClient.GetV_OptionValueWithDetails(Id, m_DataManager.UserAuth)
+      Finally
+          oClient.Close()
+      End Try
     End If
 
     'With returned data create record objects.
@@ -131,8 +137,11 @@ Public Class V_OptionValueCollection
       updatedDtoList = oClient.UpdateV_OptionValues(oDtoList.ToArray, m_DataManager.UserAuth).ToArray
     Else
       Dim oClient As PosBeServiceClient = m_DataManager.DataService
-      updatedDtoList = oClient.UpdateV_OptionValues(oDtoList.ToArray, m_DataManager.UserAuth)
-      oClient.Close()
+      Try
+          updatedDtoList = oClient.UpdateV_OptionValues(oDtoList.ToArray, m_DataManager.UserAuth)
+      Finally
+          oClient.Close()
+      End Try
     End If
     MergeDtos(updatedDtoList)
   End Sub

@@ -83,8 +83,12 @@ Public Class V_POItemsWithLocationsReportCollection
         ' The list is emptied before the service call, so a failing call leaves it empty.
         ClearItems()
         Dim ws As PosBeServiceClient = m_DataManager.DataService
-        Dim dtos As dtoV_POItemsWithLocationsReport() = ws.GetV_POItemsWithLocationsReports(Query.DataQuery, m_DataManager.UserAuth)
-        ws.Close()
+        Dim dtos As dtoV_POItemsWithLocationsReport() = Nothing
+        Try
+            dtos = ws.GetV_POItemsWithLocationsReports(Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            ws.Close()
+        End Try
         Dim dto As dtoV_POItemsWithLocationsReport
         For Each dto In dtos
             NewV_POItemsWithLocationsReport(False).LoadDataFromDto(dto)
@@ -109,8 +113,12 @@ Public Class V_POItemsWithLocationsReportCollection
         dtosS.AddRange((From s As V_POItemsWithLocationsReport In Me Where s.HasChanges Or s.IsInserted Select s.GetDto()))
         dtosS.AddRange((From dBo As V_POItemsWithLocationsReport In DeletedItems Select dBo.GetDto()))
         Dim ws As PosBeServiceClient = m_DataManager.DataService
-        Dim returnedDtos = ws.UpdateV_POItemsWithLocationsReports(dtosS.ToArray(), m_DataManager.UserAuth)
-        ws.Close()
+        Dim returnedDtos As PosCommon.dtoV_POItemsWithLocationsReport() = Nothing
+        Try
+            returnedDtos = ws.UpdateV_POItemsWithLocationsReports(dtosS.ToArray(), m_DataManager.UserAuth)
+        Finally
+            ws.Close()
+        End Try
         MergeDtos(returnedDtos)
     End Sub
 

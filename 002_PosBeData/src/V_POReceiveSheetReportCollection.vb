@@ -81,8 +81,11 @@ Public Class V_POReceiveSheetReportCollection
             ja = q.GetV_POReceiveSheetReports(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim ws = m_DataManager.DataService
-            ja = ws.GetV_POReceiveSheetReports(Me.Query.DataQuery, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                ja = ws.GetV_POReceiveSheetReports(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
 
         For Each dto In ja
@@ -106,8 +109,11 @@ Public Class V_POReceiveSheetReportCollection
             ja = q.GetV_POReceiveSheetReportWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim ws = m_DataManager.DataService
-            ja = ws.GetV_POReceiveSheetReportWithDetails(CInt(Id), m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                ja = ws.GetV_POReceiveSheetReportWithDetails(CInt(Id), m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
 
         For Each dto In ja
@@ -132,8 +138,11 @@ Public Class V_POReceiveSheetReportCollection
             ja = q.UpdateV_POReceiveSheetReports(lst.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ws = m_DataManager.DataService
-            ja = ws.UpdateV_POReceiveSheetReports(lst.ToArray, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                ja = ws.UpdateV_POReceiveSheetReports(lst.ToArray, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
 
         Me.MergeDtos(ja)

@@ -78,8 +78,11 @@ Public Class V_PartsListCollection
       oDtoList = oClient.GetV_PartsLists(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
     Else
       Dim oClient As PosBeServiceClient = m_DataManager.DataService
-      oDtoList = oClient.GetV_PartsLists(Me.Query.DataQuery, m_DataManager.UserAuth)
-      oClient.Close()
+      Try
+          oDtoList = oClient.GetV_PartsLists(Me.Query.DataQuery, m_DataManager.UserAuth)
+      Finally
+          oClient.Close()
+      End Try
     End If
 
     'With returned data create record objects.
@@ -99,8 +102,11 @@ Public Class V_PartsListCollection
       oDtoList = oClient.GetV_PartsListWithDetails(Id, m_DataManager.UserAuth).ToArray
     Else
       Dim oClient As PosBeServiceClient = m_DataManager.DataService
-      oDtoList = oClient.GetV_PartsListWithDetails(Id, m_DataManager.UserAuth)
-      oClient.Close()
+      Try
+          oDtoList = oClient.GetV_PartsListWithDetails(Id, m_DataManager.UserAuth)
+      Finally
+          oClient.Close()
+      End Try
     End If
 
     'With returned data create record objects.
@@ -130,8 +136,11 @@ Public Class V_PartsListCollection
       updatedDtoList = oClient.UpdateV_PartsLists(oDtoList.ToArray, m_DataManager.UserAuth).ToArray
     Else
       Dim oClient As PosBeServiceClient = m_DataManager.DataService
-      updatedDtoList = oClient.UpdateV_PartsLists(oDtoList.ToArray, m_DataManager.UserAuth)
-      oClient.Close()
+      Try
+          updatedDtoList = oClient.UpdateV_PartsLists(oDtoList.ToArray, m_DataManager.UserAuth)
+      Finally
+          oClient.Close()
+      End Try
     End If
     MergeDtos(updatedDtoList)
   End Sub

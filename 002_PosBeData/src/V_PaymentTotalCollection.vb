@@ -76,8 +76,11 @@ Partial Public Class V_PaymentTotalCollection
             dtoList = Service.GetV_PaymentTotals(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim ws = m_DataManager.DataService
-            dtoList = ws.GetV_PaymentTotals(Me.Query.DataQuery, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                dtoList = ws.GetV_PaymentTotals(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
         For Each dto As dtoV_PaymentTotal In dtoList
             Me.NewV_PaymentTotal(False).LoadDataFromDto(dto)
@@ -99,8 +102,11 @@ Partial Public Class V_PaymentTotalCollection
             dtoList = Service.UpdateV_PaymentTotals(Dtos.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ws = m_DataManager.DataService
-            dtoList = ws.UpdateV_PaymentTotals(Dtos.ToArray, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                dtoList = ws.UpdateV_PaymentTotals(Dtos.ToArray, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
 
         Me.MergeDtos(dtoList)

@@ -76,8 +76,11 @@ Partial Public Class V_PaymentsReportCollection
             dtoList = Service.GetV_PaymentsReports(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim ws = m_DataManager.DataService
-            dtoList = ws.GetV_PaymentsReports(Me.Query.DataQuery, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                dtoList = ws.GetV_PaymentsReports(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
         For Each dto As dtoV_PaymentsReport In dtoList
             Me.NewV_PaymentsReport(False).LoadDataFromDto(dto)
@@ -99,8 +102,11 @@ Partial Public Class V_PaymentsReportCollection
             dtoList = Service.UpdateV_PaymentsReports(Dtos.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ws = m_DataManager.DataService
-            dtoList = ws.UpdateV_PaymentsReports(Dtos.ToArray, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                dtoList = ws.UpdateV_PaymentsReports(Dtos.ToArray, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
 
         Me.MergeDtos(dtoList)

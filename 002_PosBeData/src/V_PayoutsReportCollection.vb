@@ -76,8 +76,11 @@ Partial Public Class V_PayoutsReportCollection
             dtoList = Service.GetV_PayoutsReports(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim ws = m_DataManager.DataService
-            dtoList = ws.GetV_PayoutsReports(Me.Query.DataQuery, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                dtoList = ws.GetV_PayoutsReports(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
         For Each dto As dtoV_PayoutsReport In dtoList
             Me.NewV_PayoutsReport(False).LoadDataFromDto(dto)
@@ -98,8 +101,11 @@ Partial Public Class V_PayoutsReportCollection
             dtoList = Service.UpdateV_PayoutsReports(Dtos.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ws = m_DataManager.DataService
-            dtoList = ws.UpdateV_PayoutsReports(Dtos.ToArray, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                dtoList = ws.UpdateV_PayoutsReports(Dtos.ToArray, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
 
         Me.MergeDtos(dtoList)

@@ -78,8 +78,11 @@ Public Class V_PickListDetailCollection
             data = EDS.GetV_PickListDetails(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray()
         Else
             Dim DS = m_DataManager.DataService
-            data = DS.GetV_PickListDetails(Me.Query.DataQuery, m_DataManager.UserAuth)
-            DS.Close()
+            Try
+                data = DS.GetV_PickListDetails(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                DS.Close()
+            End Try
         End If
 
         Dim V_PickListDetail As PosCommon.dtoV_PickListDetail
@@ -99,8 +102,11 @@ Public Class V_PickListDetailCollection
             data = EDS.GetV_PickListDetailWithDetails(Id, m_DataManager.UserAuth).ToArray()
         Else
             Dim DS = m_DataManager.DataService
-            data = DS.GetV_PickListDetailWithDetails(Id, m_DataManager.UserAuth)
-            DS.Close()
+            Try
+                data = DS.GetV_PickListDetailWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                DS.Close()
+            End Try
         End If
 
         Dim V_PickListDetail As PosCommon.dtoV_PickListDetail
@@ -125,8 +131,11 @@ Public Class V_PickListDetailCollection
             data = EDS.UpdateV_PickListDetails(dtoList.ToArray(), m_DataManager.UserAuth).ToArray()
         Else
             Dim DS = m_DataManager.DataService
-            data = DS.UpdateV_PickListDetails(dtoList.ToArray(), m_DataManager.UserAuth)
-            DS.Close()
+            Try
+                data = DS.UpdateV_PickListDetails(dtoList.ToArray(), m_DataManager.UserAuth)
+            Finally
+                DS.Close()
+            End Try
         End If
 
         Me.MergeDtos(data)

@@ -78,8 +78,11 @@ Public Class V_PickListGetItemCollection
             data = EDS.GetV_PickListGetItems(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray()
         Else
             Dim DS = m_DataManager.DataService
-            data = DS.GetV_PickListGetItems(Me.Query.DataQuery, m_DataManager.UserAuth)
-            DS.Close()
+            Try
+                data = DS.GetV_PickListGetItems(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                DS.Close()
+            End Try
         End If
 
         Dim V_PickListGetItem As PosCommon.dtoV_PickListGetItem
@@ -103,8 +106,11 @@ Public Class V_PickListGetItemCollection
             data = EDS.UpdateV_PickListGetItems(dtoList.ToArray(), m_DataManager.UserAuth).ToArray()
         Else
             Dim DS = m_DataManager.DataService
-            data = DS.UpdateV_PickListGetItems(dtoList.ToArray(), m_DataManager.UserAuth)
-            DS.Close()
+            Try
+                data = DS.UpdateV_PickListGetItems(dtoList.ToArray(), m_DataManager.UserAuth)
+            Finally
+                DS.Close()
+            End Try
         End If
 
         ' Returned dtos marked deleted clear the tracker; the rest update the row with the same

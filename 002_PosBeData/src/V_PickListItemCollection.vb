@@ -76,8 +76,11 @@ Public Class V_PickListItemCollection
             data = EDS.GetV_PickListItems(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray()
         Else
             Dim DS = m_DataManager.DataService
-            data = DS.GetV_PickListItems(Me.Query.DataQuery, m_DataManager.UserAuth)
-            DS.Close()
+            Try
+                data = DS.GetV_PickListItems(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                DS.Close()
+            End Try
         End If
 
         Dim V_PickListItem As PosCommon.dtoV_PickListItem
@@ -102,8 +105,11 @@ Public Class V_PickListItemCollection
             data = EDS.UpdateV_PickListItems(dtoList.ToArray(), m_DataManager.UserAuth).ToArray()
         Else
             Dim DS = m_DataManager.DataService
-            data = DS.UpdateV_PickListItems(dtoList.ToArray(), m_DataManager.UserAuth)
-            DS.Close()
+            Try
+                data = DS.UpdateV_PickListItems(dtoList.ToArray(), m_DataManager.UserAuth)
+            Finally
+                DS.Close()
+            End Try
         End If
 
         Me.MergeDtos(data)

@@ -76,8 +76,12 @@ Public Class V_PosJournalDetailLocatorCollection
         Me.ClearItems()
 
         Dim ws = m_DataManager.DataService
-        Dim ja() = ws.GetV_PosJournalDetailLocators(Me.Query.DataQuery, m_DataManager.UserAuth)
-        ws.Close()
+        Dim ja() As PosCommon.dtoV_PosJournalDetailLocator = Nothing
+        Try
+            ja = ws.GetV_PosJournalDetailLocators(Me.Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            ws.Close()
+        End Try
 
         For Each dto In ja
             Dim dbo = Me.NewV_PosJournalDetailLocator(False)
@@ -95,8 +99,12 @@ Public Class V_PosJournalDetailLocatorCollection
         lst.AddRange((From dBo As V_PosJournalDetailLocator In DeletedItems Select dBo.GetDto))
 
         Dim ws = m_DataManager.DataService
-        Dim ja() = ws.UpdateV_PosJournalDetailLocators(lst.ToArray, m_DataManager.UserAuth)
-        ws.Close()
+        Dim ja() As PosCommon.dtoV_PosJournalDetailLocator = Nothing
+        Try
+            ja = ws.UpdateV_PosJournalDetailLocators(lst.ToArray, m_DataManager.UserAuth)
+        Finally
+            ws.Close()
+        End Try
 
         Me.MergeDtos(ja)
     End Sub

@@ -82,8 +82,11 @@ Public Class V_PosJournalLocatorCollection
             ja = q.GetV_PosJournalLocators(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim ws = m_DataManager.DataService
-            ja = ws.GetV_PosJournalLocators(Me.Query.DataQuery, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                ja = ws.GetV_PosJournalLocators(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
 
         For Each dto In ja
@@ -107,8 +110,11 @@ Public Class V_PosJournalLocatorCollection
             ja = q.UpdateV_PosJournalLocators(lst.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ws = m_DataManager.DataService
-            ja = ws.UpdateV_PosJournalLocators(lst.ToArray, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                ja = ws.UpdateV_PosJournalLocators(lst.ToArray, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
 
         Me.MergeDtos(ja)

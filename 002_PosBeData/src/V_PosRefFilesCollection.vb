@@ -89,8 +89,12 @@ Inherits BindingListView(Of V_PosRefFiles)
         
         
         Dim server As PosBeServiceClient = m_DataManager.DataService
-        Dim newData() As PosCommon.dtoV_PosRefFiles = server.GetV_PosRefFiles(Me.Query.DataQuery, m_DataManager.UserAuth)
-        server.Close()
+        Dim newData() As PosCommon.dtoV_PosRefFiles = Nothing
+        Try
+            newData = server.GetV_PosRefFiles(Me.Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            server.Close()
+        End Try
         
         For Each dto As PosCommon.dtoV_PosRefFiles In newData
             Me.NewV_PosRefFiles(False).LoadDataFromDto(dto)
@@ -106,8 +110,12 @@ Inherits BindingListView(Of V_PosRefFiles)
         Dim server As PosBeServiceClient = m_DataManager.DataService
         ' CInt rounds to even and throws OverflowException outside the Int32 range, so 2.5 becomes
         ' 2.
-        Dim newData() As PosCommon.dtoV_PosRefFiles = server.GetV_PosRefFilesWithDetails(CInt(Id), m_DataManager.UserAuth)
-        server.Close()
+        Dim newData() As PosCommon.dtoV_PosRefFiles = Nothing
+        Try
+            newData = server.GetV_PosRefFilesWithDetails(CInt(Id), m_DataManager.UserAuth)
+        Finally
+            server.Close()
+        End Try
         
         For Each dto As PosCommon.dtoV_PosRefFiles In newData
             Me.NewV_PosRefFiles(False).LoadDataFromDto(dto)
@@ -123,8 +131,12 @@ Inherits BindingListView(Of V_PosRefFiles)
         updatedData.AddRange(From dBo As V_PosRefFiles In Me.DeletedItems Select dBo.GetDto)
         
         Dim server As PosBeServiceClient = m_DataManager.DataService
-        Dim dtoList() As PosCommon.dtoV_PosRefFiles = server.UpdateV_PosRefFiless(updatedData.ToArray, m_DataManager.UserAuth)
-        server.Close()
+        Dim dtoList() As PosCommon.dtoV_PosRefFiles = Nothing
+        Try
+            dtoList = server.UpdateV_PosRefFiless(updatedData.ToArray, m_DataManager.UserAuth)
+        Finally
+            server.Close()
+        End Try
         MergeDtos(dtoList)
     End Sub
     

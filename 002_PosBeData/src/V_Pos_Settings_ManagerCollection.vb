@@ -96,8 +96,11 @@ Inherits BindingListView(Of V_Pos_Settings_Manager)
             newData = eServer.GetV_Pos_Settings_Managers(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim server As PosBeServiceClient = m_DataManager.DataService
-            newData = server.GetV_Pos_Settings_Managers(Me.Query.DataQuery, m_DataManager.UserAuth)
-            server.Close()
+            Try
+                newData = server.GetV_Pos_Settings_Managers(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                server.Close()
+            End Try
         End If
         
         For Each dto As PosCommon.dtoV_Pos_Settings_Manager In newData
@@ -120,8 +123,11 @@ Inherits BindingListView(Of V_Pos_Settings_Manager)
             newData = eServer.GetV_Pos_Settings_ManagerWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim server As PosBeServiceClient = m_DataManager.DataService
-            newData = server.GetV_Pos_Settings_ManagerWithDetails(CInt(Id), m_DataManager.UserAuth)
-            server.Close()
+            Try
+                newData = server.GetV_Pos_Settings_ManagerWithDetails(CInt(Id), m_DataManager.UserAuth)
+            Finally
+                server.Close()
+            End Try
         End If
         
         For Each dto As PosCommon.dtoV_Pos_Settings_Manager In newData
@@ -143,8 +149,11 @@ Inherits BindingListView(Of V_Pos_Settings_Manager)
             dtoList = eServer.UpdateV_Pos_Settings_Managers(updatedData.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim server As PosBeServiceClient = m_DataManager.DataService
-            dtoList = server.UpdateV_Pos_Settings_Managers(updatedData.ToArray, m_DataManager.UserAuth)
-            server.Close()
+            Try
+                dtoList = server.UpdateV_Pos_Settings_Managers(updatedData.ToArray, m_DataManager.UserAuth)
+            Finally
+                server.Close()
+            End Try
         End If
         MergeDtos(dtoList)
     End Sub

@@ -78,8 +78,11 @@ Public Class V_Price_ChangeCollection
             dtoCol = ed.GetV_Price_Changes(Me.Query.DataQuery, Me.m_DataManager.UserAuth).ToArray
         Else
             Dim DS As PosBeServiceClient = Me.m_DataManager.DataService
-            dtoCol = DS.GetV_PriceChanges(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
-            DS.Close()
+            Try
+                dtoCol = DS.GetV_PriceChanges(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+            Finally
+                DS.Close()
+            End Try
         End If
 
         For Each dto As PosCommon.dtoV_Price_Change In dtoCol
@@ -97,8 +100,11 @@ Public Class V_Price_ChangeCollection
             dtoCol = ed.GetV_Price_ChangeWithDetails(Id, Me.m_DataManager.UserAuth).ToArray
         Else
             Dim DS As PosBeServiceClient = Me.m_DataManager.DataService
-            dtoCol = DS.GetV_PriceChangeWithDetails(Id, Me.m_DataManager.UserAuth)
-            DS.Close()
+            Try
+                dtoCol = DS.GetV_PriceChangeWithDetails(Id, Me.m_DataManager.UserAuth)
+            Finally
+                DS.Close()
+            End Try
         End If
 
         For Each dto As PosCommon.dtoV_Price_Change In dtoCol
@@ -129,8 +135,11 @@ Public Class V_Price_ChangeCollection
 
             Dim DS As PosBeServiceClient = Me.m_DataManager.DataService
 
-            dtoCol = DS.UpdateV_PriceChanges(ChangedList.ToArray, Me.m_DataManager.UserAuth)
-            DS.Close()
+            Try
+                dtoCol = DS.UpdateV_PriceChanges(ChangedList.ToArray, Me.m_DataManager.UserAuth)
+            Finally
+                DS.Close()
+            End Try
         End If
         'Merge the dtoList to the controls
         MergeDtos(dtoCol)

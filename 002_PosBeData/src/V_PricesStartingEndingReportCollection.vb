@@ -97,8 +97,11 @@ Inherits BindingListView(Of V_PricesStartingEndingReport)
             newData = eServer.GetV_PricesStartingEndingReports(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim server As PosBeServiceClient = m_DataManager.DataService
-            newData = server.GetV_PricesStartingEndingReports(Me.Query.DataQuery, m_DataManager.UserAuth)
-            server.Close()
+            Try
+                newData = server.GetV_PricesStartingEndingReports(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                server.Close()
+            End Try
         End If
         
         For Each dto As PosCommon.dtoV_PricesStartingEndingReport In newData
@@ -120,8 +123,11 @@ Inherits BindingListView(Of V_PricesStartingEndingReport)
             dtoList = eServer.UpdateV_PricesStartingEndingReports(updatedData.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim server As PosBeServiceClient = m_DataManager.DataService
-            dtoList = server.UpdateV_PricesStartingEndingReports(updatedData.ToArray, m_DataManager.UserAuth)
-            server.Close()
+            Try
+                dtoList = server.UpdateV_PricesStartingEndingReports(updatedData.ToArray, m_DataManager.UserAuth)
+            Finally
+                server.Close()
+            End Try
         End If
         MergeDtos(dtoList)
     End Sub

@@ -77,8 +77,11 @@ Public Class V_ProductionCollection
             dtoCol = ed.GetV_Productions(Me.Query.DataQuery, Me.m_DataManager.UserAuth).ToArray
         Else
             Dim DS As PosBeServiceClient = Me.m_DataManager.DataService
-            dtoCol = DS.GetV_Productions(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
-            DS.Close()
+            Try
+                dtoCol = DS.GetV_Productions(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+            Finally
+                DS.Close()
+            End Try
         End If
 
         For Each dto As PosCommon.dtoV_Production In dtoCol
@@ -99,8 +102,11 @@ Public Class V_ProductionCollection
             dtoCol = ed.GetV_ProductionWithDetails(Id, Me.m_DataManager.UserAuth).ToArray
         Else
             Dim DS As PosBeServiceClient = Me.m_DataManager.DataService
-            dtoCol = DS.GetV_ProductionWithDetails(Id, Me.m_DataManager.UserAuth)
-            DS.Close()
+            Try
+                dtoCol = DS.GetV_ProductionWithDetails(Id, Me.m_DataManager.UserAuth)
+            Finally
+                DS.Close()
+            End Try
         End If
 
         For Each dto As PosCommon.dtoV_Production In dtoCol
@@ -131,8 +137,11 @@ Public Class V_ProductionCollection
 
             Dim DS As PosBeServiceClient = Me.m_DataManager.DataService
 
-            dtoCol = DS.UpdateV_Productions(ChangedList.ToArray, Me.m_DataManager.UserAuth)
-            DS.Close()
+            Try
+                dtoCol = DS.UpdateV_Productions(ChangedList.ToArray, Me.m_DataManager.UserAuth)
+            Finally
+                DS.Close()
+            End Try
         End If
         'Merge the dtoList to the controls
         MergeDtos(dtoCol)

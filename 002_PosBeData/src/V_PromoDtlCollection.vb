@@ -85,8 +85,12 @@ Public Class V_PromoDtlCollection
         ' call.
         Dim DS As PosBeServiceClient = Me.m_DataManager.DataService
 
-        Dim dtoCol() As dtoV_PromoDtl = DS.GetV_PromoDtls(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
-        DS.Close()
+        Dim dtoCol() As dtoV_PromoDtl = Nothing
+        Try
+            dtoCol = DS.GetV_PromoDtls(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+        Finally
+            DS.Close()
+        End Try
 
         For Each dto As PosCommon.dtoV_PromoDtl In dtoCol
             NewV_PromoDtl(False).LoadDataFromDto(dto)
@@ -101,8 +105,12 @@ Public Class V_PromoDtlCollection
 
         Dim DS As PosBeServiceClient = Me.m_DataManager.DataService
 
-        Dim dtoCol() As dtoV_PromoDtl = DS.GetV_PromoDtlWithDetails(Id, Me.m_DataManager.UserAuth)
-        DS.Close()
+        Dim dtoCol() As dtoV_PromoDtl = Nothing
+        Try
+            dtoCol = DS.GetV_PromoDtlWithDetails(Id, Me.m_DataManager.UserAuth)
+        Finally
+            DS.Close()
+        End Try
 
         For Each dto As PosCommon.dtoV_PromoDtl In dtoCol
             NewV_PromoDtl(False).LoadDataFromDto(dto)
@@ -124,8 +132,12 @@ Public Class V_PromoDtlCollection
 
         Dim DS As PosBeServiceClient = Me.m_DataManager.DataService
 
-        Dim dtoCol() As dtoV_PromoDtl = DS.UpdateV_PromoDtls(ChangedList.ToArray, Me.m_DataManager.UserAuth)
-        DS.Close()
+        Dim dtoCol() As dtoV_PromoDtl = Nothing
+        Try
+            dtoCol = DS.UpdateV_PromoDtls(ChangedList.ToArray, Me.m_DataManager.UserAuth)
+        Finally
+            DS.Close()
+        End Try
 
         'Merge the dtoList to the controls
         MergeDtos(dtoCol)

@@ -153,8 +153,11 @@ Public Class V_PymtDtlCollection
             results = edsService.UpdateV_PymtDtls(dtoList.ToArray, m_DataManager.UserAuth).ToArray()
         Else
             Dim dataService As PosBeServiceClient = m_DataManager.DataService
-            results = dataService.UpdateV_PymtDtls(dtoList.ToArray, m_DataManager.UserAuth)
-            dataService.Close()
+            Try
+                results = dataService.UpdateV_PymtDtls(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                dataService.Close()
+            End Try
         End If
 
         'Merge the updated records

@@ -84,10 +84,13 @@ Public Class V_QBEmployeeCollection
       Next
     Else
       Dim svc As PosBeServiceClient = m_DataManager.DataService
-      For Each s In svc.GetV_QBEmployees(Query.DataQuery, m_DataManager.UserAuth)
-        NewV_QBEmployee(False).LoadDataFromDto(s)
-      Next
-      svc.Close()
+      Try
+          For Each s In svc.GetV_QBEmployees(Query.DataQuery, m_DataManager.UserAuth)
+            NewV_QBEmployee(False).LoadDataFromDto(s)
+          Next
+      Finally
+          svc.Close()
+      End Try
     End If
 
   End Sub
@@ -105,10 +108,13 @@ Public Class V_QBEmployeeCollection
       Next
     Else
       Dim svc As PosBeServiceClient = m_DataManager.DataService
-      For Each s In svc.GetV_QBEmployeeWithDetails(Id, m_DataManager.UserAuth)
-        NewV_QBEmployee(False).LoadDataFromDto(s)
-      Next
-      svc.Close()
+      Try
+          For Each s In svc.GetV_QBEmployeeWithDetails(Id, m_DataManager.UserAuth)
+            NewV_QBEmployee(False).LoadDataFromDto(s)
+          Next
+      Finally
+          svc.Close()
+      End Try
     End If
   End Sub
 
@@ -127,8 +133,11 @@ Public Class V_QBEmployeeCollection
       dtoArray = m_DataService.UpdateV_QBEmployees(dtos.ToArray(), m_DataManager.UserAuth).ToArray()
     Else
       Dim svc As PosBeServiceClient = m_DataManager.DataService
-      dtoArray = svc.UpdateV_QBEmployees(dtos.ToArray(), m_DataManager.UserAuth)
-      svc.Close()
+      Try
+          dtoArray = svc.UpdateV_QBEmployees(dtos.ToArray(), m_DataManager.UserAuth)
+      Finally
+          svc.Close()
+      End Try
     End If
     MergeDtos(dtoArray)
   End Sub

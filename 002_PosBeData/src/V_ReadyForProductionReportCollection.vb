@@ -76,10 +76,13 @@ Public Class V_ReadyForProductionReportCollection
   Public Sub LoadDataUsingQuery()
     Me.ClearItems()
     Dim svc As PosBeServiceClient = m_DataManager.DataService
-    For Each s In svc.GetV_ReadyForProductionReports(Query.DataQuery, m_DataManager.UserAuth)
-      NewV_ReadyForProductionReport(False).LoadDataFromDto(s)
-    Next
-    svc.Close()
+    Try
+        For Each s In svc.GetV_ReadyForProductionReports(Query.DataQuery, m_DataManager.UserAuth)
+          NewV_ReadyForProductionReport(False).LoadDataFromDto(s)
+        Next
+    Finally
+        svc.Close()
+    End Try
   End Sub
 
   ''' <summary>
@@ -91,8 +94,12 @@ Public Class V_ReadyForProductionReportCollection
     dtos.AddRange((From s In Me Where s.HasChanges Or s.IsInserted Select s.GetDto()))
     dtos.AddRange((From dBo In Me.DeletedItems Select dBo.GetDto()))
     Dim svc As PosBeServiceClient = m_DataManager.DataService
-    Dim dtoArray As dtoV_ReadyForProductionReport() = svc.UpdateV_ReadyForProductionReports(dtos.ToArray(), m_DataManager.UserAuth)
-    svc.Close()
+    Dim dtoArray As dtoV_ReadyForProductionReport() = Nothing
+    Try
+        dtoArray = svc.UpdateV_ReadyForProductionReports(dtos.ToArray(), m_DataManager.UserAuth)
+    Finally
+        svc.Close()
+    End Try
     MergeDtos(dtoArray)
   End Sub
 

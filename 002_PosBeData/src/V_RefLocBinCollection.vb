@@ -84,10 +84,13 @@ Public Class V_RefLocBinCollection
       Next
     Else
       Dim svc As PosBeServiceClient = m_DataManager.DataService
-      For Each s In svc.GetV_RefLocBins(Query.DataQuery, m_DataManager.UserAuth)
-        NewV_RefLocBin(False).LoadDataFromDto(s)
-      Next
-      svc.Close()
+      Try
+          For Each s In svc.GetV_RefLocBins(Query.DataQuery, m_DataManager.UserAuth)
+            NewV_RefLocBin(False).LoadDataFromDto(s)
+          Next
+      Finally
+          svc.Close()
+      End Try
     End If
 
   End Sub
@@ -104,10 +107,13 @@ Public Class V_RefLocBinCollection
       Next
     Else
       Dim svc As PosBeServiceClient = m_DataManager.DataService
-      For Each s In svc.GetV_RefLocBinWithDetails(Id, m_DataManager.UserAuth)
-        NewV_RefLocBin(False).LoadDataFromDto(s)
-      Next
-      svc.Close()
+      Try
+          For Each s In svc.GetV_RefLocBinWithDetails(Id, m_DataManager.UserAuth)
+            NewV_RefLocBin(False).LoadDataFromDto(s)
+          Next
+      Finally
+          svc.Close()
+      End Try
     End If
   End Sub
 
@@ -126,8 +132,11 @@ Public Class V_RefLocBinCollection
       dtoArray = m_DataService.UpdateV_RefLocBins(dtos.ToArray(), m_DataManager.UserAuth).ToArray()
     Else
       Dim svc As PosBeServiceClient = m_DataManager.DataService
-      dtoArray = svc.UpdateV_RefLocBins(dtos.ToArray(), m_DataManager.UserAuth)
-      svc.Close()
+      Try
+          dtoArray = svc.UpdateV_RefLocBins(dtos.ToArray(), m_DataManager.UserAuth)
+      Finally
+          svc.Close()
+      End Try
     End If
     MergeDtos(dtoArray)
   End Sub

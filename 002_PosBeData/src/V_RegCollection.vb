@@ -82,8 +82,11 @@ Public Class V_RegCollection
             aV_RegList = m_DataManager.EmitterDataService.GetV_Regs(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim s As PosBeServiceClient = m_DataManager.DataService
-            aV_RegList = s.GetV_Regs(Query.DataQuery, m_DataManager.UserAuth)
-            s.Close()
+            Try
+                aV_RegList = s.GetV_Regs(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                s.Close()
+            End Try
         End If
 
         For Each t As PosCommon.dtoV_Reg In aV_RegList
@@ -104,8 +107,11 @@ Public Class V_RegCollection
             aV_RegList = m_DataManager.EmitterDataService.GetV_RegWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim s As PosBeServiceClient = m_DataManager.DataService
-            aV_RegList = s.GetV_RegWithDetails(Id, m_DataManager.UserAuth)
-            s.Close()
+            Try
+                aV_RegList = s.GetV_RegWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                s.Close()
+            End Try
         End If
 
         For Each t As PosCommon.dtoV_Reg In aV_RegList
@@ -130,8 +136,11 @@ Public Class V_RegCollection
             aV_RegList = m_DataManager.EmitterDataService.UpdateV_Regs(dtoList.ToArray(), m_DataManager.UserAuth).ToArray
         Else
             Dim s As PosBeServiceClient = m_DataManager.DataService
-            aV_RegList = s.UpdateV_Regs(dtoList.ToArray(), m_DataManager.UserAuth)
-            s.Close()
+            Try
+                aV_RegList = s.UpdateV_Regs(dtoList.ToArray(), m_DataManager.UserAuth)
+            Finally
+                s.Close()
+            End Try
         End If
 
         MergeDtos(aV_RegList)

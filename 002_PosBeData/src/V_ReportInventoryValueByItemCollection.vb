@@ -73,8 +73,12 @@ Public Class V_ReportInventoryValueByItemCollection
         ClearItems()
         ' This list always goes through DataService and never consults EmitterDataService.
         Dim s As PosBeServiceClient = m_DataManager.DataService
-        Dim aV_ReportInventoryValueByItemList() As PosCommon.dtoV_ReportInventoryValueByItem = s.GetV_ReportInventoryValueByItems(Query.DataQuery, m_DataManager.UserAuth)
-        s.Close()
+        Dim aV_ReportInventoryValueByItemList() As PosCommon.dtoV_ReportInventoryValueByItem = Nothing
+        Try
+            aV_ReportInventoryValueByItemList = s.GetV_ReportInventoryValueByItems(Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            s.Close()
+        End Try
 
         For Each t As PosCommon.dtoV_ReportInventoryValueByItem In aV_ReportInventoryValueByItemList
             NewV_ReportInventoryValueByItem(False).LoadDataFromDto(t)
@@ -95,8 +99,12 @@ Public Class V_ReportInventoryValueByItemCollection
 
         'un solo cliente transazionale (quello corrente)
         Dim s As PosBeServiceClient = m_DataManager.DataService
-        Dim aV_ReportInventoryValueByItemList() As PosCommon.dtoV_ReportInventoryValueByItem = s.UpdateV_ReportInventoryValueByItems(dtoList.ToArray(), m_DataManager.UserAuth)
-        s.Close()
+        Dim aV_ReportInventoryValueByItemList() As PosCommon.dtoV_ReportInventoryValueByItem = Nothing
+        Try
+            aV_ReportInventoryValueByItemList = s.UpdateV_ReportInventoryValueByItems(dtoList.ToArray(), m_DataManager.UserAuth)
+        Finally
+            s.Close()
+        End Try
 
         MergeDtos(aV_ReportInventoryValueByItemList)
     End Sub

@@ -81,8 +81,11 @@ Public Class V_SaleCollection
             aV_SaleList = m_DataManager.EmitterDataService.GetV_Sales(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim s As PosBeServiceClient = m_DataManager.DataService
-            aV_SaleList = s.GetV_Sales(Query.DataQuery, m_DataManager.UserAuth)
-            s.Close()
+            Try
+                aV_SaleList = s.GetV_Sales(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                s.Close()
+            End Try
         End If
 
         For Each t As PosCommon.dtoV_Sale In aV_SaleList
@@ -99,8 +102,12 @@ Public Class V_SaleCollection
         ClearItems()
 
         Dim s As PosBeServiceClient = m_DataManager.DataService
-        Dim aV_SaleList() As PosCommon.dtoV_Sale = s.GetV_SaleWithDetails(Id, DBName, m_DataManager.UserAuth)
-        s.Close()
+        Dim aV_SaleList() As PosCommon.dtoV_Sale = Nothing
+        Try
+            aV_SaleList = s.GetV_SaleWithDetails(Id, DBName, m_DataManager.UserAuth)
+        Finally
+            s.Close()
+        End Try
 
         For Each t As PosCommon.dtoV_Sale In aV_SaleList
             NewV_Sale(False).LoadDataFromDto(t)
@@ -125,8 +132,11 @@ Public Class V_SaleCollection
             aV_SaleList = m_DataManager.EmitterDataService.UpdateV_Sales(dtoList.ToArray(), m_DataManager.UserAuth).ToArray
         Else
             Dim s As PosBeServiceClient = m_DataManager.DataService
-            aV_SaleList = s.UpdateV_Sales(dtoList.ToArray(), m_DataManager.UserAuth)
-            s.Close()
+            Try
+                aV_SaleList = s.UpdateV_Sales(dtoList.ToArray(), m_DataManager.UserAuth)
+            Finally
+                s.Close()
+            End Try
         End If
 
         MergeDtos(aV_SaleList)

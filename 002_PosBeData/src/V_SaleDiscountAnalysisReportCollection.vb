@@ -78,8 +78,12 @@ Public Class V_SaleDiscountAnalysisReportCollection
         Me.ClearItems()
 
         Dim BeClient = Me.m_DataManager.DataService
-        Dim dtoList As PosCommon.dtoV_SaleDiscountAnalysisReport() = BeClient.GetV_SaleDiscountAnalysisReports(Me.Query.DataQuery, m_DataManager.UserAuth)
-        BeClient.Close()
+        Dim dtoList As PosCommon.dtoV_SaleDiscountAnalysisReport() = Nothing
+        Try
+            dtoList = BeClient.GetV_SaleDiscountAnalysisReports(Me.Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            BeClient.Close()
+        End Try
 
         For Each dto As PosCommon.dtoV_SaleDiscountAnalysisReport In dtoList
             Me.NewV_SaleDiscountAnalysisReport(False).LoadDataFromDto(dto)
@@ -95,8 +99,12 @@ Public Class V_SaleDiscountAnalysisReportCollection
         dtoList.AddRange(From dBo In Me.DeletedItems Select dBo.GetDto())
 
         Dim BeClient = Me.m_DataManager.DataService
-        Dim dtos() = BeClient.UpdateV_SaleDiscountAnalysisReports(dtoList.ToArray, m_DataManager.UserAuth)
-        BeClient.Close()
+        Dim dtos() As PosCommon.dtoV_SaleDiscountAnalysisReport = Nothing
+        Try
+            dtos = BeClient.UpdateV_SaleDiscountAnalysisReports(dtoList.ToArray, m_DataManager.UserAuth)
+        Finally
+            BeClient.Close()
+        End Try
 
 
         MergeDtos(dtos)

@@ -83,8 +83,11 @@ Public Class V_SaleDtlAccountStatementReportCollection
             dtoList = EmiClient.GetV_SaleDtlAccountStatementReports(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim BeClient = Me.m_DataManager.DataService
-            dtoList = BeClient.GetV_SaleDtlAccountStatementReports(Me.Query.DataQuery, m_DataManager.UserAuth)
-            BeClient.Close()
+            Try
+                dtoList = BeClient.GetV_SaleDtlAccountStatementReports(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                BeClient.Close()
+            End Try
         End If
 
 
@@ -109,8 +112,11 @@ Public Class V_SaleDtlAccountStatementReportCollection
             dtoList = EmiClient.GetV_SaleDtlAccountStatementReportWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim BeClient = Me.m_DataManager.DataService
-            dtoList = BeClient.GetV_SaleDtlAccountStatementReportWithDetails(Id, m_DataManager.UserAuth)
-            BeClient.Close()
+            Try
+                dtoList = BeClient.GetV_SaleDtlAccountStatementReportWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                BeClient.Close()
+            End Try
         End If
 
         For Each dto As PosCommon.dtoV_SaleDtlAccountStatementReport In dtoList
@@ -135,8 +141,11 @@ Public Class V_SaleDtlAccountStatementReportCollection
             dtos = EmiClient.UpdateV_SaleDtlAccountStatementReports(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim BeClient = Me.m_DataManager.DataService
-            dtos = BeClient.UpdateV_SaleDtlAccountStatementReports(dtoList.ToArray, m_DataManager.UserAuth)
-            BeClient.Close()
+            Try
+                dtos = BeClient.UpdateV_SaleDtlAccountStatementReports(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                BeClient.Close()
+            End Try
         End If
 
 

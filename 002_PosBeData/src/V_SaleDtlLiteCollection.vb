@@ -127,8 +127,11 @@ Public Class V_SaleDtlLiteCollection
 			results = service.UpdateV_SaleDtlLites(modifiedList.ToArray, m_DataManager.UserAuth).ToArray
 		Else
             Dim DataService As PosBeServiceClient = Me.m_DataManager.DataService
-            results = DataService.UpdateV_SaleDtlLites(modifiedList.ToArray, m_DataManager.UserAuth)
-            DataService.Close()
+            Try
+                results = DataService.UpdateV_SaleDtlLites(modifiedList.ToArray, m_DataManager.UserAuth)
+            Finally
+                DataService.Close()
+            End Try
         End If
 		MergeDtos(results)
 

@@ -115,8 +115,11 @@ Public Class V_SaleDtlSuspendCollection
 
 		Dim results() As PosCommon.dtoV_SaleDtlSuspend
 		Dim DataService As PosBeServiceClient = Me.m_DataManager.DataService
-		results = DataService.UpdateV_SaleDtlSuspends(modifiedList.ToArray, m_DataManager.UserAuth)
-		DataService.Close()
+		Try
+		    results = DataService.UpdateV_SaleDtlSuspends(modifiedList.ToArray, m_DataManager.UserAuth)
+		Finally
+		    DataService.Close()
+		End Try
 		MergeDtos(results)
 
 	End Sub

@@ -109,8 +109,11 @@ Public Class V_Sale_SuspendCollection
             dtoList = ds.GetV_Sale_Suspends(Me.Query.DataQuery, Me.m_DataManager.UserAuth).ToArray
         Else
             Dim c = Me.m_DataManager.DataService
-            dtoList = c.GetV_Sale_Suspends(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
-            c.Close()
+            Try
+                dtoList = c.GetV_Sale_Suspends(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+            Finally
+                c.Close()
+            End Try
         End If
 
         For Each dto In dtoList
@@ -131,8 +134,11 @@ Public Class V_Sale_SuspendCollection
             Dim c = Me.m_DataManager.DataService
             ' This service takes an Integer, so Id is rounded half to even (2.5 gives 2, 3.5 gives
             ' 4) and must fit Int32 or CInt throws OverflowException.
-            dtoList = c.GetV_Sale_SuspendWithDetails(CInt(Id), Me.m_DataManager.UserAuth)
-            c.Close()
+            Try
+                dtoList = c.GetV_Sale_SuspendWithDetails(CInt(Id), Me.m_DataManager.UserAuth)
+            Finally
+                c.Close()
+            End Try
         End If
 
         For Each dto In dtoList
@@ -156,8 +162,11 @@ Public Class V_Sale_SuspendCollection
             returnedDtoCollection = ds.UpdateV_Sale_Suspends(dtoList.ToArray, Me.m_DataManager.UserAuth).ToArray()
         Else
             Dim c = Me.m_DataManager.DataService
-            returnedDtoCollection = c.UpdateV_Sale_Suspends(dtoList.ToArray, Me.m_DataManager.UserAuth)
-            c.Close()
+            Try
+                returnedDtoCollection = c.UpdateV_Sale_Suspends(dtoList.ToArray, Me.m_DataManager.UserAuth)
+            Finally
+                c.Close()
+            End Try
         End If
 
         Me.MergeDtos(returnedDtoCollection)

@@ -91,8 +91,11 @@ Public Class V_SalesByCustomerInfoReportCollection
 
 		Dim results() As PosCommon.dtoV_SalesByCustomerInfoReport
 		Dim DataService As PosBeServiceClient = Me.m_DataManager.DataService
-		results = DataService.UpdateV_SalesByCustomerInfoReports(modifiedList.ToArray, m_DataManager.UserAuth)
-		DataService.Close()
+		Try
+		    results = DataService.UpdateV_SalesByCustomerInfoReports(modifiedList.ToArray, m_DataManager.UserAuth)
+		Finally
+		    DataService.Close()
+		End Try
 		MergeDtos(results)
 
 	End Sub

@@ -101,8 +101,12 @@ Public Class V_SalesByTransTypeReportCollection
         Me.ClearItems()
 
         Dim svc As PosBeServiceClient = m_DataManager.DataService
-        Dim DtoList As PosCommon.dtoV_SalesByTransTypeReport() = svc.GetV_SalesByTransTypeReports(Query.DataQuery, m_DataManager.UserAuth)
-        svc.Close()
+        Dim DtoList As PosCommon.dtoV_SalesByTransTypeReport() = Nothing
+        Try
+            DtoList = svc.GetV_SalesByTransTypeReports(Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            svc.Close()
+        End Try
 
         For Each s As dtoV_SalesByTransTypeReport In DtoList
             ' Rows from the service keep their own GUIDs, so no new GUID or defaults are
@@ -132,8 +136,12 @@ Public Class V_SalesByTransTypeReportCollection
         ' Save them in a transaction
         Dim svc As PosBeServiceClient = m_DataManager.DataService
         ' The call is made even when the list is empty.
-        Dim ResultDtoList As PosCommon.dtoV_SalesByTransTypeReport() = svc.UpdateV_SalesByTransTypeReports(ToUpdate.ToArray, m_DataManager.UserAuth)
-        svc.Close()
+        Dim ResultDtoList As PosCommon.dtoV_SalesByTransTypeReport() = Nothing
+        Try
+            ResultDtoList = svc.UpdateV_SalesByTransTypeReports(ToUpdate.ToArray, m_DataManager.UserAuth)
+        Finally
+            svc.Close()
+        End Try
 
         ' Merge Results back into main collection
         Me.MergeDtos(ResultDtoList)

@@ -101,8 +101,12 @@ Public Class V_SalesSummaryWithTaxAndCustGroupCollection
         Me.ClearItems()
 
         Dim svc As PosBeServiceClient = m_DataManager.DataService
-        Dim DtoList As PosCommon.dtoV_SalesSummaryWithTaxAndCustGroup() = svc.GetV_SalesSummaryWithTaxAndCustGroups(Query.DataQuery, m_DataManager.UserAuth)
-        svc.Close()
+        Dim DtoList As PosCommon.dtoV_SalesSummaryWithTaxAndCustGroup() = Nothing
+        Try
+            DtoList = svc.GetV_SalesSummaryWithTaxAndCustGroups(Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            svc.Close()
+        End Try
 
         For Each s As dtoV_SalesSummaryWithTaxAndCustGroup In DtoList
             ' Rows from the service already carry their GUIDs, so neither defaults nor a new
@@ -133,8 +137,12 @@ Public Class V_SalesSummaryWithTaxAndCustGroupCollection
         ' Save them in a transaction
         Dim svc As PosBeServiceClient = m_DataManager.DataService
         ' An empty list still results in a service call.
-        Dim ResultDtoList As PosCommon.dtoV_SalesSummaryWithTaxAndCustGroup() = svc.UpdateV_SalesSummaryWithTaxAndCustGroups(ToUpdate.ToArray, m_DataManager.UserAuth)
-        svc.Close()
+        Dim ResultDtoList As PosCommon.dtoV_SalesSummaryWithTaxAndCustGroup() = Nothing
+        Try
+            ResultDtoList = svc.UpdateV_SalesSummaryWithTaxAndCustGroups(ToUpdate.ToArray, m_DataManager.UserAuth)
+        Finally
+            svc.Close()
+        End Try
 
         ' Merge Results back into main collection
         Me.MergeDtos(ResultDtoList)

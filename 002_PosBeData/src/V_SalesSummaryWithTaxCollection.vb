@@ -109,8 +109,11 @@ Public Class V_SalesSummaryWithTaxCollection
             DtoList = Edsvc.GetV_SalesSummaryWithTaxs(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = m_DataManager.DataService
-            DtoList = svc.GetV_SalesSummaryWithTaxs(Query.DataQuery, m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                DtoList = svc.GetV_SalesSummaryWithTaxs(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
         For Each s As dtoV_SalesSummaryWithTax In DtoList
@@ -147,8 +150,11 @@ Public Class V_SalesSummaryWithTaxCollection
             ResultDtoList = Edsvc.UpdateV_SalesSummaryWithTaxs(ToUpdate.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = m_DataManager.DataService
-            ResultDtoList = svc.UpdateV_SalesSummaryWithTaxs(ToUpdate.ToArray, m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                ResultDtoList = svc.UpdateV_SalesSummaryWithTaxs(ToUpdate.ToArray, m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
         ' Merge Results back into main collection

@@ -68,9 +68,12 @@ Public Class V_SalesTaxBreakdownReportCollection
 		Me.ClearItems()
 		Dim ws As PosBeServiceClient = m_DataManager.DataService
 		Dim dtoList1() As PosCommon.dtoV_SalesTaxBreakdownReport
-		dtoList1 = ws.GetV_SalesTaxBreakdownReports(Query.DataQuery, m_DataManager.UserAuth)
-		' The client is closed after each call, and a fresh one is taken for the next.
-		ws.Close()
+		Try
+			dtoList1 = ws.GetV_SalesTaxBreakdownReports(Query.DataQuery, m_DataManager.UserAuth)
+		Finally
+			' The client is closed after each call, and a fresh one is taken for the next.
+			ws.Close()
+		End Try
 
         Dim dtoList As PosCommon.dtoV_SalesTaxBreakdownReport()  = dtoList1
 		For Each dto In dtoList
@@ -88,8 +91,11 @@ Public Class V_SalesTaxBreakdownReportCollection
 
         Dim ws As PosBeServiceClient = m_DataManager.DataService
         Dim dtoList1() As PosCommon.dtoV_SalesTaxBreakdownReport
-        dtoList1 = ws.UpdateV_SalesTaxBreakdownReports(list.ToArray(), m_DataManager.UserAuth)
-        ws.Close()
+        Try
+            dtoList1 = ws.UpdateV_SalesTaxBreakdownReports(list.ToArray(), m_DataManager.UserAuth)
+        Finally
+            ws.Close()
+        End Try
 
         Dim dtoList As PosCommon.dtoV_SalesTaxBreakdownReport()  = dtoList1
 		MergeDtos(dtoList)

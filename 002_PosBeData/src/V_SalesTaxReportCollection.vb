@@ -74,8 +74,11 @@ Public Class V_SalesTaxReportCollection
 			dtoList1 = emitterWS.GetV_SalesTaxReports(Query.DataQuery, m_DataManager.UserAuth).ToArray
 		Else
 			Dim ws As PosBeServiceClient = m_DataManager.DataService
-			dtoList1 = ws.GetV_SalesTaxReports(Query.DataQuery, m_DataManager.UserAuth)
-			ws.Close()
+			Try
+			    dtoList1 = ws.GetV_SalesTaxReports(Query.DataQuery, m_DataManager.UserAuth)
+			Finally
+			    ws.Close()
+			End Try
 		End If
 
         Dim dtoList As PosCommon.dtoV_SalesTaxReport()  = dtoList1
@@ -98,8 +101,11 @@ Public Class V_SalesTaxReportCollection
             dtoList1 = emitterWS.UpdateV_SalesTaxReports(list.ToArray(), m_DataManager.UserAuth).ToArray
         Else
             Dim ws As PosBeServiceClient = m_DataManager.DataService
-            dtoList1 = ws.UpdateV_SalesTaxReports(list.ToArray(), m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                dtoList1 = ws.UpdateV_SalesTaxReports(list.ToArray(), m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
 
         Dim dtoList As PosCommon.dtoV_SalesTaxReport()  = dtoList1

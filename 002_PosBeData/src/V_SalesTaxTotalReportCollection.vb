@@ -74,8 +74,11 @@ Public Class V_SalesTaxTotalReportCollection
 			dtoList1 = emitterWS.GetV_SalesTaxTotalReports(Query.DataQuery, m_DataManager.UserAuth).ToArray
 		Else
 			Dim ws As PosBeServiceClient = m_DataManager.DataService
-			dtoList1 = ws.GetV_SalesTaxTotalReports(Query.DataQuery, m_DataManager.UserAuth)
-			ws.Close()
+			Try
+			    dtoList1 = ws.GetV_SalesTaxTotalReports(Query.DataQuery, m_DataManager.UserAuth)
+			Finally
+			    ws.Close()
+			End Try
 		End If
 
         Dim dtoList As PosCommon.dtoV_SalesTaxTotalReport()  = dtoList1
@@ -100,8 +103,11 @@ Public Class V_SalesTaxTotalReportCollection
             dtoList1 = emitterWS.UpdateV_SalesTaxTotalReports(list.ToArray(), m_DataManager.UserAuth).ToArray
         Else
             Dim ws As PosBeServiceClient = m_DataManager.DataService
-            dtoList1 = ws.UpdateV_SalesTaxTotalReports(list.ToArray(), m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                dtoList1 = ws.UpdateV_SalesTaxTotalReports(list.ToArray(), m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
 
         Dim dtoList As PosCommon.dtoV_SalesTaxTotalReport()  = dtoList1

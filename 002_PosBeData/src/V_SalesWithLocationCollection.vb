@@ -74,8 +74,12 @@ Public Class V_SalesWithLocationCollection
     Me.ClearItems()
     ' This collection always uses DataService, and the proxy is closed after its single call.
     Dim poBeService = Me.DataManager.DataService()
-    Dim dtoAry = poBeService.GetV_SalesWithLocations(Query.DataQuery, Me.DataManager.UserAuth)
-    poBeService.Close()
+    Dim dtoAry As PosCommon.dtoV_SalesWithLocation() = Nothing
+    Try
+        dtoAry = poBeService.GetV_SalesWithLocations(Query.DataQuery, Me.DataManager.UserAuth)
+    Finally
+        poBeService.Close()
+    End Try
     For Each dto As dtoV_SalesWithLocation In dtoAry
       With Me.NewV_SalesWithLocation(False)
         .LoadDataFromDto(dto)

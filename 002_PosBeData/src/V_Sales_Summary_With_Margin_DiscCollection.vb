@@ -75,8 +75,12 @@ Public Class V_Sales_Summary_With_Margin_DiscCollection
     Me.ClearItems()
     ' Only DataService is used here, and the proxy is closed right after its one call.
     Dim poBeService = Me.DataManager.DataService()
-    Dim dtoAry = poBeService.GetV_Sales_Summary_With_Margin_Discs(Query.DataQuery, Me.DataManager.UserAuth)
-    poBeService.Close()
+    Dim dtoAry As PosCommon.dtoV_Sales_Summary_With_Margin_Disc() = Nothing
+    Try
+        dtoAry = poBeService.GetV_Sales_Summary_With_Margin_Discs(Query.DataQuery, Me.DataManager.UserAuth)
+    Finally
+        poBeService.Close()
+    End Try
     For Each dto As dtoV_Sales_Summary_With_Margin_Disc In dtoAry
       With Me.NewV_Sales_Summary_With_Margin_Disc(False)
         .LoadDataFromDto(dto)

@@ -104,8 +104,11 @@ Public Class V_ScaleBatchCollection
             dtoList = ds.GetV_ScaleBatchs(Me.Query.DataQuery, Me.m_DataManager.UserAuth).ToArray
         Else
             Dim c = Me.m_DataManager.DataService
-            dtoList = c.GetV_ScaleBatchs(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
-            c.Close()
+            Try
+                dtoList = c.GetV_ScaleBatchs(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+            Finally
+                c.Close()
+            End Try
         End If
 
         For Each dto In dtoList
@@ -126,8 +129,11 @@ Public Class V_ScaleBatchCollection
             Dim c = Me.m_DataManager.DataService
             ' The Decimal Id is converted with CInt: halves round to even (4.5 gives 4) and values
             ' outside Int32 raise OverflowException.
-            dtoList = c.GetV_ScaleBatchWithDetails(CInt(Id), Me.m_DataManager.UserAuth)
-            c.Close()
+            Try
+                dtoList = c.GetV_ScaleBatchWithDetails(CInt(Id), Me.m_DataManager.UserAuth)
+            Finally
+                c.Close()
+            End Try
         End If
 
         For Each dto In dtoList
@@ -152,8 +158,11 @@ Public Class V_ScaleBatchCollection
             returnedDtoCollection = ds.UpdateV_ScaleBatchs(dtoList.ToArray, Me.m_DataManager.UserAuth).ToArray()
         Else
             Dim c = Me.m_DataManager.DataService
-            returnedDtoCollection = c.UpdateV_ScaleBatchs(dtoList.ToArray, Me.m_DataManager.UserAuth)
-            c.Close()
+            Try
+                returnedDtoCollection = c.UpdateV_ScaleBatchs(dtoList.ToArray, Me.m_DataManager.UserAuth)
+            Finally
+                c.Close()
+            End Try
         End If
 
         Me.MergeDtos(returnedDtoCollection)

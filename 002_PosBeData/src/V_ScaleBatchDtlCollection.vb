@@ -121,8 +121,11 @@ Public Class V_ScaleBatchDtlCollection
             dtoList = ds.GetV_ScaleBatchDtls(Me.Query.DataQuery, Me.m_DataManager.UserAuth).ToArray
         Else
             Dim c = Me.m_DataManager.DataService
-            dtoList = c.GetV_ScaleBatchDtls(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
-            c.Close()
+            Try
+                dtoList = c.GetV_ScaleBatchDtls(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+            Finally
+                c.Close()
+            End Try
         End If
 
         For Each dto In dtoList
@@ -143,8 +146,11 @@ Public Class V_ScaleBatchDtlCollection
             Dim c = Me.m_DataManager.DataService
             ' CInt rounds a fractional Id half to even (1.5 gives 2) and throws OverflowException
             ' beyond Int32.
-            dtoList = c.GetV_ScaleBatchDtlWithDetails(CInt(Id), Me.m_DataManager.UserAuth)
-            c.Close()
+            Try
+                dtoList = c.GetV_ScaleBatchDtlWithDetails(CInt(Id), Me.m_DataManager.UserAuth)
+            Finally
+                c.Close()
+            End Try
         End If
 
         For Each dto In dtoList
@@ -169,8 +175,11 @@ Public Class V_ScaleBatchDtlCollection
             returnedDtoCollection = ds.UpdateV_ScaleBatchDtls(dtoList.ToArray, Me.m_DataManager.UserAuth).ToArray()
         Else
             Dim c = Me.m_DataManager.DataService
-            returnedDtoCollection = c.UpdateV_ScaleBatchDtls(dtoList.ToArray, Me.m_DataManager.UserAuth)
-            c.Close()
+            Try
+                returnedDtoCollection = c.UpdateV_ScaleBatchDtls(dtoList.ToArray, Me.m_DataManager.UserAuth)
+            Finally
+                c.Close()
+            End Try
         End If
 
         Me.MergeDtos(returnedDtoCollection)

@@ -87,8 +87,11 @@ Public Class V_ScaleItemsCollection
             dtoList = ds.GetV_ScaleItemss(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim wcfService As PosBeServiceClient = m_DataManager.DataService
-            dtoList = wcfService.GetV_ScaleItemss(Query.DataQuery, m_DataManager.UserAuth)
-            wcfService.Close()
+            Try
+                dtoList = wcfService.GetV_ScaleItemss(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                wcfService.Close()
+            End Try
         End If
 
         For Each dto As dtoV_ScaleItems In dtoList
@@ -107,8 +110,11 @@ Public Class V_ScaleItemsCollection
             dtoList = ds.GetV_ScaleItemsWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim wcfService As PosBeServiceClient = m_DataManager.DataService
-            dtoList = wcfService.GetV_ScaleItemsWithDetails(Id, m_DataManager.UserAuth)
-            wcfService.Close()
+            Try
+                dtoList = wcfService.GetV_ScaleItemsWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                wcfService.Close()
+            End Try
         End If
 
         For Each dto As dtoV_ScaleItems In dtoList
@@ -130,8 +136,11 @@ Public Class V_ScaleItemsCollection
             dtoMembers = ds.UpdateV_ScaleItemss(dtoList.ToArray(), m_DataManager.UserAuth).ToArray
         Else
             Dim Svc As PosBeServiceClient = m_DataManager.DataService
-            dtoMembers = Svc.UpdateV_ScaleItemss(dtoList.ToArray(), m_DataManager.UserAuth)
-            Svc.Close()
+            Try
+                dtoMembers = Svc.UpdateV_ScaleItemss(dtoList.ToArray(), m_DataManager.UserAuth)
+            Finally
+                Svc.Close()
+            End Try
         End If
         ' Returned dtos are matched to rows by DtoGUID, so the GUIDs sent must come back
         ' unchanged.

@@ -81,8 +81,11 @@ Public Class V_ScaleItemsWithAllPricesCollection
             dtoList = ds.GetV_ScaleItemsWithAllPricess(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim wcfService As PosBeServiceClient = m_DataManager.DataService
-            dtoList = wcfService.GetV_ScaleItemsWithAllPricess(Query.DataQuery, m_DataManager.UserAuth)
-            wcfService.Close()
+            Try
+                dtoList = wcfService.GetV_ScaleItemsWithAllPricess(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                wcfService.Close()
+            End Try
         End If
 
         For Each dto As dtoV_ScaleItemsWithAllPrices In dtoList
@@ -101,8 +104,11 @@ Public Class V_ScaleItemsWithAllPricesCollection
             dtoList = ds.GetV_ScaleItemsWithAllPricesWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim wcfService As PosBeServiceClient = m_DataManager.DataService
-            dtoList = wcfService.GetV_ScaleItemsWithAllPricesWithDetails(Id, m_DataManager.UserAuth)
-            wcfService.Close()
+            Try
+                dtoList = wcfService.GetV_ScaleItemsWithAllPricesWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                wcfService.Close()
+            End Try
         End If
 
         For Each dto As dtoV_ScaleItemsWithAllPrices In dtoList
@@ -124,8 +130,11 @@ Public Class V_ScaleItemsWithAllPricesCollection
             dtoMembers = ds.UpdateV_ScaleItemsWithAllPricess(dtoList.ToArray(), m_DataManager.UserAuth).ToArray
         Else
             Dim Svc As PosBeServiceClient = m_DataManager.DataService
-            dtoMembers = Svc.UpdateV_ScaleItemsWithAllPricess(dtoList.ToArray(), m_DataManager.UserAuth)
-            Svc.Close()
+            Try
+                dtoMembers = Svc.UpdateV_ScaleItemsWithAllPricess(dtoList.ToArray(), m_DataManager.UserAuth)
+            Finally
+                Svc.Close()
+            End Try
         End If
         Me.MergeDtos(dtoMembers)
     End Sub
@@ -176,8 +185,11 @@ Public Class V_ScaleItemsWithAllPricesCollection
         dtoList.AddRange((From s As V_ScaleItemsWithAllPrices In Me Select s.GetDto))
 
         Dim wcfService As PosBeServiceClient = m_DataManager.DataService
-        wcfService.UpdateScaleItem(dtoList.ToArray, m_DataManager.UserAuth)
-        wcfService.Close()
+        Try
+            wcfService.UpdateScaleItem(dtoList.ToArray, m_DataManager.UserAuth)
+        Finally
+            wcfService.Close()
+        End Try
 
     End Sub
 

@@ -91,8 +91,11 @@ Public Class V_ScannedLotReportCollection
             v_ScannedLotReportDtos = m_DataManager.EmitterDataService.GetV_ScannedLotReports(Query.DataQuery, m_DataManager.UserAuth).ToArray()
         Else
             Dim proxy As PosBeServiceClient = m_DataManager.DataService
-            v_ScannedLotReportDtos = proxy.GetV_ScannedLotReports(Query.DataQuery, m_DataManager.UserAuth)
-            proxy.Close()
+            Try
+                v_ScannedLotReportDtos = proxy.GetV_ScannedLotReports(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                proxy.Close()
+            End Try
 
         End If
 
@@ -112,10 +115,13 @@ Public Class V_ScannedLotReportCollection
                                                        m_DataManager.UserAuth).ToArray()
         Else
             Dim proxy As PosBeServiceClient = m_DataManager.DataService
-            v_ScannedLotReportDtos = proxy.GetV_ScannedLotReportWithDetails(
-                                                       Id,
-                                                       m_DataManager.UserAuth)
-            proxy.Close()
+            Try
+                v_ScannedLotReportDtos = proxy.GetV_ScannedLotReportWithDetails(
+                                                           Id,
+                                                           m_DataManager.UserAuth)
+            Finally
+                proxy.Close()
+            End Try
         End If
         For Each V_ScannedLotReportDto In v_ScannedLotReportDtos
             NewV_ScannedLotReport(False).LoadDataFromDto(V_ScannedLotReportDto)
@@ -140,8 +146,11 @@ Public Class V_ScannedLotReportCollection
             updatedDtos = m_DataManager.EmitterDataService.UpdateV_ScannedLotReports(dtoList.ToArray(), m_DataManager.UserAuth).ToArray()
         Else
             Dim proxy As PosBeServiceClient = m_DataManager.DataService
-            updatedDtos = proxy.UpdateV_ScannedLotReports(dtoList.ToArray(), m_DataManager.UserAuth)
-            proxy.Close()
+            Try
+                updatedDtos = proxy.UpdateV_ScannedLotReports(dtoList.ToArray(), m_DataManager.UserAuth)
+            Finally
+                proxy.Close()
+            End Try
         End If
         ' Saved rows are refreshed in place from the server's results, and confirmed deletions
         ' leave DeletedItems.

@@ -91,8 +91,11 @@ Public Class V_SecurityLogCollection
             v_SecurityLogDtos = m_DataManager.EmitterDataService.GetV_SecurityLogs(Query.DataQuery, m_DataManager.UserAuth).ToArray()
         Else
             Dim proxy As PosBeServiceClient = m_DataManager.DataService
-            v_SecurityLogDtos = proxy.GetV_SecurityLogs(Query.DataQuery, m_DataManager.UserAuth)
-            proxy.Close()
+            Try
+                v_SecurityLogDtos = proxy.GetV_SecurityLogs(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                proxy.Close()
+            End Try
 
         End If
 
@@ -112,10 +115,13 @@ Public Class V_SecurityLogCollection
                                                        m_DataManager.UserAuth).ToArray()
         Else
             Dim proxy As PosBeServiceClient = m_DataManager.DataService
-            v_SecurityLogDtos = proxy.GetV_SecurityLogWithDetails(
-                                                       Id,
-                                                       m_DataManager.UserAuth)
-            proxy.Close()
+            Try
+                v_SecurityLogDtos = proxy.GetV_SecurityLogWithDetails(
+                                                           Id,
+                                                           m_DataManager.UserAuth)
+            Finally
+                proxy.Close()
+            End Try
         End If
         For Each v_SecurityLogDto In v_SecurityLogDtos
             NewV_SecurityLog(False).LoadDataFromDto(v_SecurityLogDto)
@@ -140,8 +146,11 @@ Public Class V_SecurityLogCollection
             updatedDtos = m_DataManager.EmitterDataService.UpdateV_SecurityLogs(dtoList.ToArray(), m_DataManager.UserAuth).ToArray()
         Else
             Dim proxy As PosBeServiceClient = m_DataManager.DataService
-            updatedDtos = proxy.UpdateV_SecurityLogs(dtoList.ToArray(), m_DataManager.UserAuth)
-            proxy.Close()
+            Try
+                updatedDtos = proxy.UpdateV_SecurityLogs(dtoList.ToArray(), m_DataManager.UserAuth)
+            Finally
+                proxy.Close()
+            End Try
         End If
         ' The returned rows update local state: saved rows are refreshed and confirmed deletions
         ' are dropped from DeletedItems.

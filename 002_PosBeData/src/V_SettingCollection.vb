@@ -90,8 +90,11 @@ Public Class V_SettingCollection
             v_SettingDtos = m_DataManager.EmitterDataService.GetV_Settings(Query.DataQuery, m_DataManager.UserAuth).ToArray()
         Else
             Dim proxy As PosBeServiceClient = m_DataManager.DataService
-            v_SettingDtos = proxy.GetV_Settings(Query.DataQuery, m_DataManager.UserAuth)
-            proxy.Close()
+            Try
+                v_SettingDtos = proxy.GetV_Settings(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                proxy.Close()
+            End Try
 
         End If
 
@@ -111,10 +114,13 @@ Public Class V_SettingCollection
                                                        m_DataManager.UserAuth).ToArray()
         Else
             Dim proxy As PosBeServiceClient = m_DataManager.DataService
-            v_SettingDtos = proxy.GetV_SettingWithDetails(
-                                                       Id,
-                                                       m_DataManager.UserAuth)
-            proxy.Close()
+            Try
+                v_SettingDtos = proxy.GetV_SettingWithDetails(
+                                                           Id,
+                                                           m_DataManager.UserAuth)
+            Finally
+                proxy.Close()
+            End Try
         End If
         For Each v_SettingDto In v_SettingDtos
             NewV_Setting(False).LoadDataFromDto(v_SettingDto)
@@ -138,8 +144,11 @@ Public Class V_SettingCollection
             updatedDtos = m_DataManager.EmitterDataService.UpdateV_Settings(dtoList.ToArray(), m_DataManager.UserAuth).ToArray()
         Else
             Dim proxy As PosBeServiceClient = m_DataManager.DataService
-            updatedDtos = proxy.UpdateV_Settings(dtoList.ToArray(), m_DataManager.UserAuth)
-            proxy.Close()
+            Try
+                updatedDtos = proxy.UpdateV_Settings(dtoList.ToArray(), m_DataManager.UserAuth)
+            Finally
+                proxy.Close()
+            End Try
         End If
         ' Saved rows are refreshed from the reply, and confirmed deletions leave DeletedItems.
         MergeDtos(updatedDtos)

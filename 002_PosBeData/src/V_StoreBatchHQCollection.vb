@@ -65,8 +65,12 @@ Public Class V_StoreBatchHQCollection
         Me.ClearItems()
 
         Dim client As PosBeServiceClient = m_DataManager.DataService
-        Dim dtoList As PosCommon.dtoV_StoreBatchHQ() = client.GetV_StoreBatchHQs(Me.Query.DataQuery, m_DataManager.UserAuth)
-        client.Close()
+        Dim dtoList As PosCommon.dtoV_StoreBatchHQ() = Nothing
+        Try
+            dtoList = client.GetV_StoreBatchHQs(Me.Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            client.Close()
+        End Try
 
         For Each dto As PosCommon.dtoV_StoreBatchHQ In dtoList
             Me.NewV_StoreBatchHQ(False).LoadDataFromDto(dto)
@@ -79,8 +83,12 @@ Public Class V_StoreBatchHQCollection
         Dim client As PosBeServiceClient = m_DataManager.DataService
         ' Convert.ToInt32 rounds a fractional id to the nearest even integer (2.5 becomes 2, 3.5
         ' becomes 4) and throws OverflowException outside the Int32 range.
-        Dim dtoList As PosCommon.dtoV_StoreBatchHQ() = client.GetV_StoreBatchHQWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
-        client.Close()
+        Dim dtoList As PosCommon.dtoV_StoreBatchHQ() = Nothing
+        Try
+            dtoList = client.GetV_StoreBatchHQWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
+        Finally
+            client.Close()
+        End Try
 
         For Each dto As PosCommon.dtoV_StoreBatchHQ In dtoList
             Me.NewV_StoreBatchHQ(False).LoadDataFromDto(dto)
@@ -95,8 +103,12 @@ Public Class V_StoreBatchHQCollection
 
         'get return dtolist as data
         Dim client As PosBeServiceClient = m_DataManager.DataService
-        Dim returnDtos As PosCommon.dtoV_StoreBatchHQ() = client.UpdateV_StoreBatchHQs(dtolist.ToArray(), m_DataManager.UserAuth) 'save changes
-        client.Close()
+        Dim returnDtos As PosCommon.dtoV_StoreBatchHQ() = Nothing
+        Try
+            returnDtos = client.UpdateV_StoreBatchHQs(dtolist.ToArray(), m_DataManager.UserAuth) 'save changes
+        Finally
+            client.Close()
+        End Try
 
         'merge results
         MergeDtos(returnDtos)

@@ -77,8 +77,12 @@ Public Class V_StoreBatchHQDtlCollection
         ' The manager is resolved once, so the parent chain is walked only once per load.
         Dim dm As DataManager = Me.DataManager
         Dim client As PosBeServiceClient = dm.DataService
-        Dim dtoList As PosCommon.dtoV_StoreBatchHQDtl() = client.GetV_StoreBatchHQDtls(Me.Query.DataQuery, dm.UserAuth)
-        client.Close()
+        Dim dtoList As PosCommon.dtoV_StoreBatchHQDtl() = Nothing
+        Try
+            dtoList = client.GetV_StoreBatchHQDtls(Me.Query.DataQuery, dm.UserAuth)
+        Finally
+            client.Close()
+        End Try
 
         For Each dto As PosCommon.dtoV_StoreBatchHQDtl In dtoList
             Me.NewV_StoreBatchHQDtl(False).LoadDataFromDto(dto)
@@ -92,8 +96,12 @@ Public Class V_StoreBatchHQDtlCollection
         Dim client As PosBeServiceClient = dm.DataService
         ' Convert.ToInt32 rounds a fractional id to the nearest even integer (2.5 becomes 2, 3.5
         ' becomes 4) and throws OverflowException outside the Int32 range.
-        Dim dtoList As PosCommon.dtoV_StoreBatchHQDtl() = client.GetV_StoreBatchHQDtlWithDetails(Convert.ToInt32(Id), dm.UserAuth)
-        client.Close()
+        Dim dtoList As PosCommon.dtoV_StoreBatchHQDtl() = Nothing
+        Try
+            dtoList = client.GetV_StoreBatchHQDtlWithDetails(Convert.ToInt32(Id), dm.UserAuth)
+        Finally
+            client.Close()
+        End Try
 
         For Each dto As PosCommon.dtoV_StoreBatchHQDtl In dtoList
             Me.NewV_StoreBatchHQDtl(False).LoadDataFromDto(dto)
@@ -109,8 +117,12 @@ Public Class V_StoreBatchHQDtlCollection
         'get return dtolist as data
         Dim dm As DataManager = Me.DataManager
         Dim client As PosBeServiceClient = dm.DataService
-        Dim returnDtos As PosCommon.dtoV_StoreBatchHQDtl() = client.UpdateV_StoreBatchHQDtls(dtolist.ToArray(), dm.UserAuth) 'save changes
-        client.Close()
+        Dim returnDtos As PosCommon.dtoV_StoreBatchHQDtl() = Nothing
+        Try
+            returnDtos = client.UpdateV_StoreBatchHQDtls(dtolist.ToArray(), dm.UserAuth) 'save changes
+        Finally
+            client.Close()
+        End Try
 
         'merge results
         MergeDtos(returnDtos)

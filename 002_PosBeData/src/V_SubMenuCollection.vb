@@ -129,8 +129,11 @@ Public Class V_SubMenuCollection
       updatedDtos = emitterService.UpdateV_SubMenus(revisedList.ToArray(), m_DataManager.UserAuth).ToArray()
     Else
       Dim dbl As PosBeServiceClient = m_DataManager.DataService
-      updatedDtos = dbl.UpdateV_SubMenus(revisedList.ToArray(), m_DataManager.UserAuth)
-      dbl.Close()
+      Try
+          updatedDtos = dbl.UpdateV_SubMenus(revisedList.ToArray(), m_DataManager.UserAuth)
+      Finally
+          dbl.Close()
+      End Try
     End If
     MergeDtos(updatedDtos)
   End Sub

@@ -130,8 +130,11 @@ Public Class V_SubMenuDtlCollection
       updatedDtos = emitterService.UpdateV_SubMenuDtls(revisedList.ToArray(), m_DataManager.UserAuth).ToArray()
     Else
       Dim dbl As PosBeServiceClient = m_DataManager.DataService
-      updatedDtos = dbl.UpdateV_SubMenuDtls(revisedList.ToArray(), m_DataManager.UserAuth)
-      dbl.Close()
+      Try
+          updatedDtos = dbl.UpdateV_SubMenuDtls(revisedList.ToArray(), m_DataManager.UserAuth)
+      Finally
+          dbl.Close()
+      End Try
     End If
     MergeDtos(updatedDtos)
   End Sub

@@ -94,8 +94,11 @@ Public Class V_TaxCollection
     Else 'use webservice
       Dim ccl As PosBeServiceClient = m_DataManager.DataService
       Dim dtoList As PosCommon.dtoV_Tax()
-      dtoList = ccl.GetV_Taxs(Query.DataQuery, m_DataManager.UserAuth)
-      ccl.Close()
+      Try
+          dtoList = ccl.GetV_Taxs(Query.DataQuery, m_DataManager.UserAuth)
+      Finally
+          ccl.Close()
+      End Try
 
       For Each dtoO As PosCommon.dtoV_Tax In dtoList
         Me.NewV_Tax(False).LoadDataFromDto(dtoO)
@@ -114,8 +117,11 @@ Public Class V_TaxCollection
     Else 'use webservice
       Dim ccl As PosBeServiceClient = m_DataManager.DataService
       Dim dtoList As PosCommon.dtoV_Tax()
-      dtoList = ccl.GetV_TaxWithDetails(Id, m_DataManager.UserAuth)
-      ccl.Close()
+      Try
+          dtoList = ccl.GetV_TaxWithDetails(Id, m_DataManager.UserAuth)
+      Finally
+          ccl.Close()
+      End Try
 
       For Each dtoO As PosCommon.dtoV_Tax In dtoList
         Me.NewV_Tax(False).LoadDataFromDto(dtoO)
@@ -136,8 +142,11 @@ Public Class V_TaxCollection
       mergeDtolist = list.UpdateV_Taxs(dtoList.ToArray, m_DataManager.UserAuth).ToArray
     Else 'use webservice
       Dim ccl As PosBeServiceClient = m_DataManager.DataService
-      mergeDtolist = ccl.UpdateV_Taxs(dtoList.ToArray, m_DataManager.UserAuth)
-      ccl.Close()
+      Try
+          mergeDtolist = ccl.UpdateV_Taxs(dtoList.ToArray, m_DataManager.UserAuth)
+      Finally
+          ccl.Close()
+      End Try
     End If
     ' The returned DTOs are matched back by DtoGUID, so every row must keep its GUID through the
     ' round trip.

@@ -83,8 +83,11 @@ Public Class V_TopHundredReportCollection
     Else 'use webservice
       Dim ccl As PosBeServiceClient = m_DataManager.DataService
       Dim dtoList As PosCommon.dtoV_TopHundredReport()
-      dtoList = ccl.GetV_TopHundredReports(Query.DataQuery, m_DataManager.UserAuth)
-      ccl.Close()
+      Try
+          dtoList = ccl.GetV_TopHundredReports(Query.DataQuery, m_DataManager.UserAuth)
+      Finally
+          ccl.Close()
+      End Try
 
       For Each dtoO As PosCommon.dtoV_TopHundredReport In dtoList
         Me.NewV_TopHundredReport(False).LoadDataFromDto(dtoO)
@@ -105,8 +108,11 @@ Public Class V_TopHundredReportCollection
       mergeDtolist = list.UpdateV_TopHundredReports(dtoList.ToArray, m_DataManager.UserAuth).ToArray
     Else 'use webservice
       Dim ccl As PosBeServiceClient = m_DataManager.DataService
-      mergeDtolist = ccl.UpdateV_TopHundredReports(dtoList.ToArray, m_DataManager.UserAuth)
-      ccl.Close()
+      Try
+          mergeDtolist = ccl.UpdateV_TopHundredReports(dtoList.ToArray, m_DataManager.UserAuth)
+      Finally
+          ccl.Close()
+      End Try
     End If
     MergeDtos(mergeDtolist)
   End Sub

@@ -83,8 +83,11 @@ Public Class V_TopSixVendorItemReportCollection
     Else 'use webservice
       Dim ccl As PosBeServiceClient = m_DataManager.DataService
       Dim dtoList As PosCommon.dtoV_TopSixVendorItemReport()
-      dtoList = ccl.GetV_TopSixVendorItemReports(Query.DataQuery, m_DataManager.UserAuth)
-      ccl.Close()
+      Try
+          dtoList = ccl.GetV_TopSixVendorItemReports(Query.DataQuery, m_DataManager.UserAuth)
+      Finally
+          ccl.Close()
+      End Try
 
       For Each dtoO As PosCommon.dtoV_TopSixVendorItemReport In dtoList
         Me.NewV_TopSixVendorItemReport(False).LoadDataFromDto(dtoO)
@@ -104,8 +107,11 @@ Public Class V_TopSixVendorItemReportCollection
       mergeDtolist = list.UpdateV_TopSixVendorItemReports(dtoList.ToArray, m_DataManager.UserAuth).ToArray
     Else 'use webservice
       Dim ccl As PosBeServiceClient = m_DataManager.DataService
-      mergeDtolist = ccl.UpdateV_TopSixVendorItemReports(dtoList.ToArray, m_DataManager.UserAuth)
-      ccl.Close()
+      Try
+          mergeDtolist = ccl.UpdateV_TopSixVendorItemReports(dtoList.ToArray, m_DataManager.UserAuth)
+      Finally
+          ccl.Close()
+      End Try
     End If
     MergeDtos(mergeDtolist)
   End Sub

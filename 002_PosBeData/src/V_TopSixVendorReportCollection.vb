@@ -139,9 +139,12 @@ Public Class V_TopSixVendorReportCollection
             list = EmitterSvc.GetV_TopSixVendorReports(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = m_DataManager.DataService
-            list = svc.GetV_TopSixVendorReports(Query.DataQuery, m_DataManager.UserAuth)
-            ' Only the service client is closed. The emitter is left open.
-            svc.Close()
+            Try
+                list = svc.GetV_TopSixVendorReports(Query.DataQuery, m_DataManager.UserAuth)
+                ' Only the service client is closed. The emitter is left open.
+            Finally
+                svc.Close()
+            End Try
         End If
 
         'Now, we have got the data in the dto. So, let's iterate through the dto and fill the Dal collection
@@ -196,8 +199,11 @@ Public Class V_TopSixVendorReportCollection
             ReturnList = EmitterSvc.UpdateV_TopSixVendorReports(list.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = m_DataManager.DataService
-            ReturnList = svc.UpdateV_TopSixVendorReports(list.ToArray, m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                ReturnList = svc.UpdateV_TopSixVendorReports(list.ToArray, m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
         'Now, we get the updated data from the database. So, let's merge the updated data with the data grid.

@@ -180,11 +180,14 @@ Public Class V_TransactionDiscountReportCollection
         'Now, we have got what we want. Let's call the service method to update the database with the new values.
 
         Dim svc As PosBeServiceClient = m_DataManager.DataService
-        ' The whole list is sent even when empty, so a save with no edits or deletions still calls
-        ' the service.
-        Dim ReturnList() As dtoV_TransactionDiscountReport = svc.UpdateV_TransactionDiscountReports(list.ToArray(), m_DataManager.UserAuth)
-        ' Close runs only if the update call returns normally.
-        svc.Close()
+        Dim ReturnList() As dtoV_TransactionDiscountReport = Nothing
+        Try
+            ' The whole list is sent even when empty, so a save with no edits or deletions still calls
+            ' the service.
+            ReturnList = svc.UpdateV_TransactionDiscountReports(list.ToArray(), m_DataManager.UserAuth)
+        Finally
+            svc.Close()
+        End Try
 
         'Now, we get the updated data from the database. So, let's merge the updated data with the data grid.
         MergeDtos(ReturnList)

@@ -140,9 +140,12 @@ Public Class V_TransferAdminDtlCollection
             list = EmitterSvc.GetV_TransferAdminDtls(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = m_DataManager.DataService
-            list = svc.GetV_TransferAdminDtls(Query.DataQuery, m_DataManager.UserAuth)
-            ' Only the service client is closed. The emitter stays open.
-            svc.Close()
+            Try
+                list = svc.GetV_TransferAdminDtls(Query.DataQuery, m_DataManager.UserAuth)
+                ' Only the service client is closed. The emitter stays open.
+            Finally
+                svc.Close()
+            End Try
         End If
 
         'Now, we have got the data in the dto. So, let's iterate through the dto and fill the Dal collection
@@ -185,8 +188,11 @@ Public Class V_TransferAdminDtlCollection
             list = EmitterSvc.GetV_TransferAdminDtlWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = m_DataManager.DataService
-            list = svc.GetV_TransferAdminDtlWithDetails(Id, m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                list = svc.GetV_TransferAdminDtlWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
 
@@ -243,9 +249,11 @@ Public Class V_TransferAdminDtlCollection
             ReturnList = EmitterSvc.UpdateV_TransferAdminDtls(list.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = m_DataManager.DataService
-            ReturnList = svc.UpdateV_TransferAdminDtls(list.ToArray, m_DataManager.UserAuth)
-            ' Close runs only when the update call returns normally.
-            svc.Close()
+            Try
+                ReturnList = svc.UpdateV_TransferAdminDtls(list.ToArray, m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
         'Now, we get the updated data from the database. So, let's merge the updated data with the data grid.

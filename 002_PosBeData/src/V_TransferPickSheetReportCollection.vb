@@ -83,8 +83,11 @@ Public Class V_TransferPickSheetReportCollection
             dtoV_TransferPickSheetReportList = emitterDataService.GetV_TransferPickSheetReports(Query.DataQuery, m_DataManager.UserAuth).ToArray()
         Else
             Dim ws As PosBeServiceClient = m_DataManager.DataService
-            dtoV_TransferPickSheetReportList = ws.GetV_TransferPickSheetReports(Query.DataQuery, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                dtoV_TransferPickSheetReportList = ws.GetV_TransferPickSheetReports(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
         For Each v_TransferPickSheetReportDTO As dtoV_TransferPickSheetReport In dtoV_TransferPickSheetReportList
             NewV_TransferPickSheetReport(False).LoadDataFromDto(v_TransferPickSheetReportDTO)
@@ -99,8 +102,11 @@ Public Class V_TransferPickSheetReportCollection
             dtoV_TransferPickSheetReportList = emitterDataService.GetV_TransferPickSheetReportWithDetails(Id, m_DataManager.UserAuth).ToArray()
         Else
             Dim ws As PosBeServiceClient = m_DataManager.DataService
-            dtoV_TransferPickSheetReportList = ws.GetV_TransferPickSheetReportWithDetails(Id, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                dtoV_TransferPickSheetReportList = ws.GetV_TransferPickSheetReportWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
         For Each v_TransferPickSheetReportDTO As dtoV_TransferPickSheetReport In dtoV_TransferPickSheetReportList
             NewV_TransferPickSheetReport(False).LoadDataFromDto(v_TransferPickSheetReportDTO)
@@ -123,8 +129,11 @@ Public Class V_TransferPickSheetReportCollection
             retList = emitterDataService.UpdateV_TransferPickSheetReports(dtoList.ToArray(), m_DataManager.UserAuth).ToArray()
         Else
             Dim ws As PosBeServiceClient = m_DataManager.DataService
-            retList = ws.UpdateV_TransferPickSheetReports(dtoList.ToArray(), m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                retList = ws.UpdateV_TransferPickSheetReports(dtoList.ToArray(), m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
         ' Returned rows are matched back by DtoGUID, so a row must keep the GUID it was sent
         ' with.

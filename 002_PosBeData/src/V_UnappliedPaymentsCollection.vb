@@ -78,8 +78,12 @@ Public Class V_UnappliedPaymentsCollection
 	Public Sub LoadDataUsingQuery()
         Me.ClearItems()
 		Dim db As PosBeServiceClient = DataManager.DataService
-		Dim dtoList() As dtoV_UnappliedPayments = db.GetV_UnappliedPaymentss(Me.Query.DataQuery, DataManager.UserAuth)
-        db.Close()
+		Dim dtoList() As dtoV_UnappliedPayments = Nothing
+		Try
+		    dtoList = db.GetV_UnappliedPaymentss(Me.Query.DataQuery, DataManager.UserAuth)
+		Finally
+		    db.Close()
+		End Try
 
         For Each dto As dtoV_UnappliedPayments In dtoList
             NewV_UnappliedPayments(False).LoadDataFromDto(dto)
@@ -93,8 +97,12 @@ Public Class V_UnappliedPaymentsCollection
         dtoList.AddRange((From dBo In Me.DeletedItems Select dBo.GetDto()))
 
         Dim db As PosBeServiceClient = DataManager.DataService
-        Dim dtoResults() As dtoV_UnappliedPayments = db.UpdateV_UnappliedPaymentss(dtoList.ToArray, DataManager.UserAuth)
-        db.Close()
+        Dim dtoResults() As dtoV_UnappliedPayments = Nothing
+        Try
+            dtoResults = db.UpdateV_UnappliedPaymentss(dtoList.ToArray, DataManager.UserAuth)
+        Finally
+            db.Close()
+        End Try
 
         MergeDtos(dtoResults)
     End Sub
@@ -153,8 +161,12 @@ Public Class V_UnappliedPaymentsCollection
         Me.ClearItems()
 
 		Dim db As PosBeServiceClient = DataManager.DataService
-		Dim dtoList() As dtoV_UnappliedPayments = db.GetV_UnappliedPaymentss(Me.Query.DataQuery, DataManager.UserAuth)
-        db.Close()
+		Dim dtoList() As dtoV_UnappliedPayments = Nothing
+		Try
+		    dtoList = db.GetV_UnappliedPaymentss(Me.Query.DataQuery, DataManager.UserAuth)
+		Finally
+		    db.Close()
+		End Try
 
 		For Each dto As dtoV_UnappliedPayments In dtoList
 			' Keeps rows with an open balance, filtered after the full query returns: 50 - 20 = 30

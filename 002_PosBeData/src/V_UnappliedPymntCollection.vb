@@ -79,8 +79,12 @@ Public Class V_UnappliedPymntCollection
         Me.ClearItems()
 
         Dim ws As PosBeServiceClient = m_DataManager.DataService
-        Dim dtoV_UnappliedPymntList As dtoV_UnappliedPymnt() = ws.GetV_UnappliedPymnts(Query.DataQuery, m_DataManager.UserAuth)
-        ws.Close()
+        Dim dtoV_UnappliedPymntList As dtoV_UnappliedPymnt() = Nothing
+        Try
+            dtoV_UnappliedPymntList = ws.GetV_UnappliedPymnts(Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            ws.Close()
+        End Try
 
         For Each v_UnappliedPymntDTO As dtoV_UnappliedPymnt In dtoV_UnappliedPymntList
             NewV_UnappliedPymnt(False).LoadDataFromDto(v_UnappliedPymntDTO)
@@ -99,8 +103,12 @@ Public Class V_UnappliedPymntCollection
         dtoList.AddRange(From dBo As V_UnappliedPymnt In Me.DeletedItems Select dBo.GetDto())
 
         Dim ws As PosBeServiceClient = m_DataManager.DataService
-        Dim retList As dtoV_UnappliedPymnt() = ws.UpdateV_UnappliedPymnts(dtoList.ToArray(), m_DataManager.UserAuth)
-        ws.Close()
+        Dim retList As dtoV_UnappliedPymnt() = Nothing
+        Try
+            retList = ws.UpdateV_UnappliedPymnts(dtoList.ToArray(), m_DataManager.UserAuth)
+        Finally
+            ws.Close()
+        End Try
 
         MergeDtos(retList)
     End Sub

@@ -82,8 +82,12 @@ Public Class V_UnappliedPymtAmountsCollection
         Me.ClearItems()
 
         Dim ws As PosBeServiceClient = m_DataManager.DataService
-        Dim dtoV_UnappliedPymtAmountsList As dtoV_UnappliedPymtAmounts() = ws.GetV_UnappliedPymtAmountss(Query.DataQuery, m_DataManager.UserAuth)
-        ws.Close()
+        Dim dtoV_UnappliedPymtAmountsList As dtoV_UnappliedPymtAmounts() = Nothing
+        Try
+            dtoV_UnappliedPymtAmountsList = ws.GetV_UnappliedPymtAmountss(Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            ws.Close()
+        End Try
 
         For Each v_UnappliedPymtAmountsDTO As dtoV_UnappliedPymtAmounts In dtoV_UnappliedPymtAmountsList
             NewV_UnappliedPymtAmounts(False).LoadDataFromDto(v_UnappliedPymtAmountsDTO)
@@ -102,8 +106,12 @@ Public Class V_UnappliedPymtAmountsCollection
         dtoList.AddRange(From dBo As V_UnappliedPymtAmounts In Me.DeletedItems Select dBo.GetDto())
 
         Dim ws As PosBeServiceClient = m_DataManager.DataService
-        Dim retList As dtoV_UnappliedPymtAmounts() = ws.UpdateV_UnappliedPymtAmountss(dtoList.ToArray(), m_DataManager.UserAuth)
-        ws.Close()
+        Dim retList As dtoV_UnappliedPymtAmounts() = Nothing
+        Try
+            retList = ws.UpdateV_UnappliedPymtAmountss(dtoList.ToArray(), m_DataManager.UserAuth)
+        Finally
+            ws.Close()
+        End Try
 
         MergeDtos(retList)
     End Sub

@@ -77,8 +77,11 @@ Public Class V_UnpaidInvoiceCollection
             args = m_DataManager.EmitterDataService.GetV_UnpaidInvoices(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim DataService As PosBeServiceClient = m_DataManager.DataService
-            args = DataService.GetV_UnpaidInvoices(Me.Query.DataQuery, m_DataManager.UserAuth)
-            DataService.Close()
+            Try
+                args = DataService.GetV_UnpaidInvoices(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                DataService.Close()
+            End Try
         End If
 
         For Each arg As dtoV_UnpaidInvoice In args
@@ -97,8 +100,11 @@ Public Class V_UnpaidInvoiceCollection
             Dim DataService As PosBeServiceClient = m_DataManager.DataService
             ' The WCF call takes an Int32. Convert.ToInt32 rounds half to even, so 2.5 becomes 2,
             ' and throws OverflowException outside the Int32 range.
-            args = DataService.GetV_UnpaidInvoiceWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
-            DataService.Close()
+            Try
+                args = DataService.GetV_UnpaidInvoiceWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
+            Finally
+                DataService.Close()
+            End Try
         End If
 
         For Each arg As dtoV_UnpaidInvoice In args
@@ -118,8 +124,11 @@ Public Class V_UnpaidInvoiceCollection
             retRows = EmitterService.UpdateV_UnpaidInvoices(dtos.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim DataService As PosBeServiceClient = m_DataManager.DataService
-            retRows = DataService.UpdateV_UnpaidInvoices(dtos.ToArray, m_DataManager.UserAuth)
-            DataService.Close()
+            Try
+                retRows = DataService.UpdateV_UnpaidInvoices(dtos.ToArray, m_DataManager.UserAuth)
+            Finally
+                DataService.Close()
+            End Try
         End If
 
         MergeDtos(retRows)

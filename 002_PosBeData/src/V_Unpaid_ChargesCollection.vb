@@ -69,8 +69,12 @@ Public Class V_Unpaid_ChargesCollection
 
         ' This list always uses a WCF client from the DataManager and closes it after each call.
         Dim DataService As PosBeServiceClient = m_DataManager.DataService
-        Dim args() As dtoV_Unpaid_Charges = DataService.GetV_Unpaid_Chargess(Me.Query.DataQuery, m_DataManager.UserAuth)
-        DataService.Close()
+        Dim args() As dtoV_Unpaid_Charges = Nothing
+        Try
+            args = DataService.GetV_Unpaid_Chargess(Me.Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            DataService.Close()
+        End Try
 
         For Each arg As dtoV_Unpaid_Charges In args
             Me.NewV_Unpaid_Charges(False).LoadDataFromDto(arg)
@@ -84,8 +88,12 @@ Public Class V_Unpaid_ChargesCollection
         dtos.AddRange(From dBo As V_Unpaid_Charges In DeletedItems Select dBo.GetDto)
 
         Dim DataService As PosBeServiceClient = m_DataManager.DataService
-        Dim retRows As dtoV_Unpaid_Charges() = DataService.UpdateV_Unpaid_Chargess(dtos.ToArray, m_DataManager.UserAuth)
-        DataService.Close()
+        Dim retRows As dtoV_Unpaid_Charges() = Nothing
+        Try
+            retRows = DataService.UpdateV_Unpaid_Chargess(dtos.ToArray, m_DataManager.UserAuth)
+        Finally
+            DataService.Close()
+        End Try
 
         MergeDtos(retRows)
     End Sub

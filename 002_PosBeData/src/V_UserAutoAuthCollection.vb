@@ -68,8 +68,12 @@ Public Class V_UserAutoAuthCollection
 
         ' This list always uses a WCF client from the DataManager and closes it after each call.
         Dim DataService As PosBeServiceClient = m_DataManager.DataService
-        Dim args() As dtoV_UserAutoAuth = DataService.GetV_UserAutoAuths(Me.Query.DataQuery, m_DataManager.UserAuth)
-        DataService.Close()
+        Dim args() As dtoV_UserAutoAuth = Nothing
+        Try
+            args = DataService.GetV_UserAutoAuths(Me.Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            DataService.Close()
+        End Try
 
         For Each arg As dtoV_UserAutoAuth In args
             Me.NewV_UserAutoAuth(False).LoadDataFromDto(arg)
@@ -83,8 +87,12 @@ Public Class V_UserAutoAuthCollection
         Dim DataService As PosBeServiceClient = m_DataManager.DataService
         ' Convert.ToInt32 rounds half to even, so 3.5 becomes 4, and throws OverflowException
         ' outside the Int32 range.
-        Dim args() As dtoV_UserAutoAuth = DataService.GetV_UserAutoAuthWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
-        DataService.Close()
+        Dim args() As dtoV_UserAutoAuth = Nothing
+        Try
+            args = DataService.GetV_UserAutoAuthWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
+        Finally
+            DataService.Close()
+        End Try
 
         For Each arg As dtoV_UserAutoAuth In args
             Me.NewV_UserAutoAuth(False).LoadDataFromDto(arg)
@@ -98,8 +106,12 @@ Public Class V_UserAutoAuthCollection
         dtos.AddRange(From dBo As V_UserAutoAuth In DeletedItems Select dBo.GetDto)
 
         Dim DataService As PosBeServiceClient = m_DataManager.DataService
-        Dim retRows As dtoV_UserAutoAuth() = DataService.UpdateV_UserAutoAuths(dtos.ToArray, m_DataManager.UserAuth)
-        DataService.Close()
+        Dim retRows As dtoV_UserAutoAuth() = Nothing
+        Try
+            retRows = DataService.UpdateV_UserAutoAuths(dtos.ToArray, m_DataManager.UserAuth)
+        Finally
+            DataService.Close()
+        End Try
 
         MergeDtos(retRows)
     End Sub

@@ -78,8 +78,11 @@ Public Class V_UserCollection
             dtoList = EmitterSvc.GetV_Users(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim Svc As PosBeServiceClient = m_DataManager.DataService
-            dtoList = Svc.GetV_Users(Query.DataQuery, m_DataManager.UserAuth)
-            Svc.Close()
+            Try
+                dtoList = Svc.GetV_Users(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                Svc.Close()
+            End Try
         End If
 
         For Each dtoItem As dtoV_User In dtoList
@@ -99,8 +102,11 @@ Public Class V_UserCollection
             ' The WCF call takes an Integer. CInt rounds halves to even (2.5 becomes 2) and throws
             ' OverflowException outside the Int32 range. The emitter path gets the Decimal
             ' unchanged.
-            dtoList = Svc.GetV_UserWithDetails(CInt(Id), m_DataManager.UserAuth)
-            Svc.Close()
+            Try
+                dtoList = Svc.GetV_UserWithDetails(CInt(Id), m_DataManager.UserAuth)
+            Finally
+                Svc.Close()
+            End Try
         End If
 
         For Each dtoItem As dtoV_User In dtoList
@@ -121,8 +127,11 @@ Public Class V_UserCollection
             dtoResults = EmitterSvc.UpdateV_Users(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim Svc As PosBeServiceClient = m_DataManager.DataService
-            dtoResults = Svc.UpdateV_Users(dtoList.ToArray, m_DataManager.UserAuth)
-            Svc.Close()
+            Try
+                dtoResults = Svc.UpdateV_Users(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                Svc.Close()
+            End Try
         End If
         MergeDtos(dtoResults)
     End Sub

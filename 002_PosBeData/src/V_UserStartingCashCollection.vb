@@ -76,8 +76,11 @@ Public Class V_UserStartingCashCollection
             dtoList = EmitterSvc.GetV_UserStartingCashs(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim Svc As PosBeServiceClient = m_DataManager.DataService
-            dtoList = Svc.GetV_UserStartingCashs(Query.DataQuery, m_DataManager.UserAuth)
-            Svc.Close()
+            Try
+                dtoList = Svc.GetV_UserStartingCashs(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                Svc.Close()
+            End Try
         End If
 
         For Each dtoItem As dtoV_UserStartingCash In dtoList
@@ -97,8 +100,11 @@ Public Class V_UserStartingCashCollection
             ' The WCF call needs an Integer. CInt rounds halves to even (3.5 becomes 4, 2.5
             ' becomes 2) and throws OverflowException beyond Int32. The emitter gets the Decimal
             ' as is.
-            dtoList = Svc.GetV_UserStartingCashWithDetails(CInt(Id), m_DataManager.UserAuth)
-            Svc.Close()
+            Try
+                dtoList = Svc.GetV_UserStartingCashWithDetails(CInt(Id), m_DataManager.UserAuth)
+            Finally
+                Svc.Close()
+            End Try
         End If
 
         For Each dtoItem As dtoV_UserStartingCash In dtoList
@@ -119,8 +125,11 @@ Public Class V_UserStartingCashCollection
             dtoResults = EmitterSvc.UpdateV_UserStartingCashs(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim Svc As PosBeServiceClient = m_DataManager.DataService
-            dtoResults = Svc.UpdateV_UserStartingCashs(dtoList.ToArray, m_DataManager.UserAuth)
-            Svc.Close()
+            Try
+                dtoResults = Svc.UpdateV_UserStartingCashs(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                Svc.Close()
+            End Try
         End If
         MergeDtos(dtoResults)
     End Sub

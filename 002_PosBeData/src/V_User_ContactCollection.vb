@@ -93,9 +93,12 @@ Public Class V_User_ContactCollection
         Else
 
             Dim lDataService = m_DataManager.DataService
-            dtoArray = lDataService.GetV_User_Contacts(Me.Query.DataQuery, m_DataManager.UserAuth)
-            ' The plain data service is closed after each call, but the emitter service is not.
-            lDataService.Close()
+            Try
+                dtoArray = lDataService.GetV_User_Contacts(Me.Query.DataQuery, m_DataManager.UserAuth)
+                ' The plain data service is closed after each call, but the emitter service is not.
+            Finally
+                lDataService.Close()
+            End Try
         End If
 
         For Each dto As PosCommon.dtoV_User_Contact In dtoArray
@@ -114,8 +117,11 @@ Public Class V_User_ContactCollection
             dtoArray = lEmitterDataService.GetV_User_ContactWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim lDataService = m_DataManager.DataService
-            dtoArray = lDataService.GetV_User_ContactWithDetails(Id, m_DataManager.UserAuth)
-            lDataService.Close()
+            Try
+                dtoArray = lDataService.GetV_User_ContactWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                lDataService.Close()
+            End Try
         End If
 
         For Each dto As PosCommon.dtoV_User_Contact In dtoArray
@@ -142,8 +148,11 @@ Public Class V_User_ContactCollection
             dtoArray = lEmitterDataService.UpdateV_User_Contacts(dtos.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim lDataService = m_DataManager.DataService
-            dtoArray = lDataService.UpdateV_User_Contacts(dtos.ToArray, m_DataManager.UserAuth)
-            lDataService.Close()
+            Try
+                dtoArray = lDataService.UpdateV_User_Contacts(dtos.ToArray, m_DataManager.UserAuth)
+            Finally
+                lDataService.Close()
+            End Try
         End If
 
         ' Returned records are matched back by DtoGUID. Deleted ones leave DeletedItems, the rest

@@ -72,8 +72,12 @@ Public Class V_UsersActiveReportCollection
         Me.ClearItems()
 
         Dim Svc As PosBeServiceClient = m_DataManager.DataService
-        Dim dtoList() As dtoV_UsersActiveReport = Svc.GetV_UsersActiveReports(Query.DataQuery, m_DataManager.UserAuth)
-        Svc.Close()
+        Dim dtoList() As dtoV_UsersActiveReport = Nothing
+        Try
+            dtoList = Svc.GetV_UsersActiveReports(Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            Svc.Close()
+        End Try
 
         For Each dtoItem As dtoV_UsersActiveReport In dtoList
             NewV_UsersActiveReport(False).LoadDataFromDto(dtoItem)
@@ -88,8 +92,12 @@ Public Class V_UsersActiveReportCollection
         dtoList.AddRange(Me.DeletedItems.Select(Function(dBo) dBo.GetDto))
 
         Dim Svc As PosBeServiceClient = m_DataManager.DataService
-        Dim dtoResults() As dtoV_UsersActiveReport = Svc.UpdateV_UsersActiveReports(dtoList.ToArray, m_DataManager.UserAuth)
-        Svc.Close()
+        Dim dtoResults() As dtoV_UsersActiveReport = Nothing
+        Try
+            dtoResults = Svc.UpdateV_UsersActiveReports(dtoList.ToArray, m_DataManager.UserAuth)
+        Finally
+            Svc.Close()
+        End Try
         MergeDtos(dtoResults)
     End Sub
 

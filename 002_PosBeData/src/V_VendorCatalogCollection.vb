@@ -70,8 +70,11 @@ Public Class V_VendorCatalogCollection
             dtoList = es.GetV_VendorCatalogs(Query.DataQuery(), m_DataManager.UserAuth).ToArray
         Else
             Dim ws As PosBeServiceClient = m_DataManager.DataService
-            dtoList = ws.GetV_VendorCatalogs(Query.DataQuery(), m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                dtoList = ws.GetV_VendorCatalogs(Query.DataQuery(), m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
         For Each dto As PosCommon.dtoV_VendorCatalog In dtoList
             ' Defaults and a new GUID are skipped because the dto supplies both.
@@ -87,8 +90,11 @@ Public Class V_VendorCatalogCollection
             dtoList = es.GetV_VendorCatalogWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim ws As PosBeServiceClient = m_DataManager.DataService
-            dtoList = ws.GetV_VendorCatalogWithDetails(Id, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                dtoList = ws.GetV_VendorCatalogWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
         For Each dto As PosCommon.dtoV_VendorCatalog In dtoList
             NewV_VendorCatalog(False).LoadDataFromDto(dto)
@@ -108,8 +114,11 @@ Public Class V_VendorCatalogCollection
             RVds = es.UpdateV_VendorCatalogs(ds.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ws As PosBeServiceClient = m_DataManager.DataService
-            RVds = ws.UpdateV_VendorCatalogs(ds.ToArray, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                RVds = ws.UpdateV_VendorCatalogs(ds.ToArray, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
         Me.MergeDtos(RVds)
     End Sub
@@ -124,19 +133,25 @@ Public Class V_VendorCatalogCollection
         cD.AddRange(Me.DeletedItems.Select(Function(dBo) dBo.GetDto))
         ' Always goes through the remote client, even when an EmitterDataService is available.
         Dim ws As PosBeServiceClient = m_DataManager.DataService
-        ws.GetAddCatalogItems(cD.ToArray, Import_CD, Dept_ID,
-                              Category_ID, Sub_Category_ID,
-                              CreateInventory, CreateCase, Default_Mfg,
-                              Default_Vendor_YN, m_DataManager.UserAuth, StoreCatalogID)
-        ws.Close()
+        Try
+            ws.GetAddCatalogItems(cD.ToArray, Import_CD, Dept_ID,
+                                  Category_ID, Sub_Category_ID,
+                                  CreateInventory, CreateCase, Default_Mfg,
+                                  Default_Vendor_YN, m_DataManager.UserAuth, StoreCatalogID)
+        Finally
+            ws.Close()
+        End Try
     End Sub
     Public Sub AddSelectedNutrifacts(Vendor_ID As Integer)
         Dim cD As New List(Of PosCommon.dtoV_VendorCatalog)
         cD.AddRange(Me.Where(Function(s) s.Selected).[Select](Function(s) s.GetDto))
         cD.AddRange(Me.DeletedItems.Select(Function(dBo) dBo.GetDto))
         Dim ws As PosBeServiceClient = m_DataManager.DataService
-        ws.GetAddCatalogNutrifacts(cD.ToArray, Vendor_ID, m_DataManager.UserAuth)
-        ws.Close()
+        Try
+            ws.GetAddCatalogNutrifacts(cD.ToArray, Vendor_ID, m_DataManager.UserAuth)
+        Finally
+            ws.Close()
+        End Try
     End Sub
 
     ''' <summary>

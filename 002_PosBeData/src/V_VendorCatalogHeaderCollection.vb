@@ -86,10 +86,11 @@ Public Class V_VendorCatalogHeaderCollection : Inherits BindingListView(Of V_Ven
         Dim dtoList() As PosCommon.dtoV_VendorCatalogHeader
 
 
-        dtoList = ws.GetV_VendorCatalogHeaders(Me.Query.DataQuery, m_DataManager.UserAuth)
-
-
-        ws.Close()
+        Try
+            dtoList = ws.GetV_VendorCatalogHeaders(Me.Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            ws.Close()
+        End Try
 
         For Each Dto As PosCommon.dtoV_VendorCatalogHeader In dtoList
             Me.NewV_VendorCatalogHeader(False).LoadDataFromDto(Dto)
@@ -100,10 +101,11 @@ Public Class V_VendorCatalogHeaderCollection : Inherits BindingListView(Of V_Ven
         Dim ws As PosBeServiceClient = m_DataManager.DataService
         Dim dtoList() As PosCommon.dtoV_VendorCatalogHeader
 
-        dtoList = ws.GetV_VendorCatalogHeaderWithDetails(Id, m_DataManager.UserAuth)
-
-
-        ws.Close()
+        Try
+            dtoList = ws.GetV_VendorCatalogHeaderWithDetails(Id, m_DataManager.UserAuth)
+        Finally
+            ws.Close()
+        End Try
 
         For Each Dto As PosCommon.dtoV_VendorCatalogHeader In dtoList
             Me.NewV_VendorCatalogHeader(False).LoadDataFromDto(Dto)
@@ -118,8 +120,12 @@ Public Class V_VendorCatalogHeaderCollection : Inherits BindingListView(Of V_Ven
 
         Dim ws As PosBeServiceClient = m_DataManager.DataService
 
-        Dim updatedDtos As PosCommon.dtoV_VendorCatalogHeader() = ws.UpdateV_VendorCatalogHeaders(dtoList.ToArray, m_DataManager.UserAuth)
-        ws.Close()
+        Dim updatedDtos As PosCommon.dtoV_VendorCatalogHeader() = Nothing
+        Try
+            updatedDtos = ws.UpdateV_VendorCatalogHeaders(dtoList.ToArray, m_DataManager.UserAuth)
+        Finally
+            ws.Close()
+        End Try
 
         'Merge updated Dtos back into Collection
         MergeDtos(updatedDtos)

@@ -90,8 +90,11 @@ Public Class V_VendorInvoiceReportCollection : Inherits BindingListView(Of V_Ven
             dtoList = ews.GetV_VendorInvoiceReports(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim ws As PosBeServiceClient = m_DataManager.DataService
-            dtoList = ws.GetV_VendorInvoiceReports(Me.Query.DataQuery, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                dtoList = ws.GetV_VendorInvoiceReports(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
 
         For Each Dto As PosCommon.dtoV_VendorInvoiceReport In dtoList
@@ -110,8 +113,11 @@ Public Class V_VendorInvoiceReportCollection : Inherits BindingListView(Of V_Ven
             updatedDtos = ews.UpdateV_VendorInvoiceReports(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ws As PosBeServiceClient = m_DataManager.DataService
-            updatedDtos = ws.UpdateV_VendorInvoiceReports(dtoList.ToArray, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                updatedDtos = ws.UpdateV_VendorInvoiceReports(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
         'Merge updated Dtos back into Collection
         MergeDtos(updatedDtos)

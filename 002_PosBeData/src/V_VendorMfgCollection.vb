@@ -85,8 +85,11 @@ Public Class V_VendorMfgCollection
          dtoList = EmitterService.GetV_VendorMfgs(Query.DataQuery, m_DataManager.UserAuth).ToArray
       Else
          Dim DService As PosBeServiceClient = m_DataManager.DataService
-         dtoList = DService.GetV_VendorMfgs(Query.DataQuery, m_DataManager.UserAuth)
-         DService.Close()
+         Try
+             dtoList = DService.GetV_VendorMfgs(Query.DataQuery, m_DataManager.UserAuth)
+         Finally
+             DService.Close()
+         End Try
       End If
 
       For Each dto As PosCommon.dtoV_VendorMfg In dtoList
@@ -104,8 +107,11 @@ Public Class V_VendorMfgCollection
          Dim DService As PosBeServiceClient = m_DataManager.DataService
          ' The remote call takes an Integer. CInt rounds halves to even (2.5 becomes 2, 3.5
          ' becomes 4) and throws OverflowException outside the Int32 range.
-         dtoList = DService.GetV_VendorMfgWithDetails(CInt(Id), m_DataManager.UserAuth)
-         DService.Close()
+         Try
+             dtoList = DService.GetV_VendorMfgWithDetails(CInt(Id), m_DataManager.UserAuth)
+         Finally
+             DService.Close()
+         End Try
       End If
 
       For Each dto As PosCommon.dtoV_VendorMfg In dtoList
@@ -126,8 +132,11 @@ Public Class V_VendorMfgCollection
          rList = EmitterService.UpdateV_VendorMfgs(SendList.ToArray(), m_DataManager.UserAuth).ToArray
       Else
          Dim WService As PosBeServiceClient = m_DataManager.DataService
-         rList = WService.UpdateV_VendorMfgs(SendList.ToArray(), m_DataManager.UserAuth)
-         WService.Close()
+         Try
+             rList = WService.UpdateV_VendorMfgs(SendList.ToArray(), m_DataManager.UserAuth)
+         Finally
+             WService.Close()
+         End Try
       End If
 
       ' The returned DTOs are matched to items by DtoGUID, so the GUID has to come back

@@ -80,8 +80,11 @@ Public Class V_VendorOrderFormReportCollection
          dtoList = EmitterService.GetV_VendorOrderFormReports(Query.DataQuery, m_DataManager.UserAuth).ToArray
       Else
          Dim DService As PosBeServiceClient = m_DataManager.DataService
-         dtoList = DService.GetV_VendorOrderFormReports(Query.DataQuery, m_DataManager.UserAuth)
-         DService.Close()
+         Try
+             dtoList = DService.GetV_VendorOrderFormReports(Query.DataQuery, m_DataManager.UserAuth)
+         Finally
+             DService.Close()
+         End Try
       End If
 
       For Each dto As PosCommon.dtoV_VendorOrderFormReport In dtoList
@@ -102,8 +105,11 @@ Public Class V_VendorOrderFormReportCollection
          rList = EmitterService.UpdateV_VendorOrderFormReports(SendList.ToArray(), m_DataManager.UserAuth).ToArray
       Else
          Dim WService As PosBeServiceClient = m_DataManager.DataService
-         rList = WService.UpdateV_VendorOrderFormReports(SendList.ToArray(), m_DataManager.UserAuth)
-         WService.Close()
+         Try
+             rList = WService.UpdateV_VendorOrderFormReports(SendList.ToArray(), m_DataManager.UserAuth)
+         Finally
+             WService.Close()
+         End Try
       End If
 
       ' Returned DTOs are matched to rows by DtoGUID. Deleted ones clear the pending deletion,

@@ -72,8 +72,11 @@ Public Class V_VendorPLUPartNoCollection
 			vendorpluparnos = ds.GetV_VendorPLUPartNos(Query.DataQuery, m_DataManager.UserAuth).ToArray
 		Else
 			Dim ws = m_DataManager.DataService
-			vendorpluparnos = ws.GetV_VendorPLUPartNos(Query.DataQuery, m_DataManager.UserAuth)
-			ws.Close()
+			Try
+			    vendorpluparnos = ws.GetV_VendorPLUPartNos(Query.DataQuery, m_DataManager.UserAuth)
+			Finally
+			    ws.Close()
+			End Try
 		End If
 
 		For Each dto In vendorpluparnos
@@ -91,8 +94,11 @@ Public Class V_VendorPLUPartNoCollection
 			vendorpluPartnos = ds.GetV_VendorPLUPartNoWithDetails(Id, m_DataManager.UserAuth).ToArray
 		Else
 			Dim ws = m_DataManager.DataService
-			vendorpluPartnos = ws.GetV_VendorPLUPartNoWithDetails(Id, m_DataManager.UserAuth)
-			ws.Close()
+			Try
+			    vendorpluPartnos = ws.GetV_VendorPLUPartNoWithDetails(Id, m_DataManager.UserAuth)
+			Finally
+			    ws.Close()
+			End Try
 		End If
 
 		For Each dto In vendorpluPartnos
@@ -116,8 +122,11 @@ Public Class V_VendorPLUPartNoCollection
 			updatedList = ds.UpdateV_VendorPLUPartNos(updates.ToArray, m_DataManager.UserAuth).ToArray
 		Else
 			Dim ws = m_DataManager.DataService
-			updatedList = ws.UpdateV_VendorPLUPartNos(updates.ToArray, m_DataManager.UserAuth)
-			ws.Close()
+			Try
+			    updatedList = ws.UpdateV_VendorPLUPartNos(updates.ToArray, m_DataManager.UserAuth)
+			Finally
+			    ws.Close()
+			End Try
 		End If
 
 		' Deleted entries stay in DeletedItems until the service returns them flagged IsDeleted.

@@ -84,8 +84,11 @@ Public Class V_VendorPartNoCollection
 			vendorpartnos = ds.GetV_VendorPartNos(Query.DataQuery, m_DataManager.UserAuth).ToArray
 		Else
 			Dim ws = m_DataManager.DataService
-			vendorpartnos = ws.GetV_VendorPartNos(Query.DataQuery, m_DataManager.UserAuth)
-			ws.Close()
+			Try
+			    vendorpartnos = ws.GetV_VendorPartNos(Query.DataQuery, m_DataManager.UserAuth)
+			Finally
+			    ws.Close()
+			End Try
 		End If
 
 		For Each dto In vendorpartnos
@@ -103,8 +106,11 @@ Public Class V_VendorPartNoCollection
 			vendorpartnos = ds.GetV_VendorPartNoWithDetails(Id, m_DataManager.UserAuth).ToArray
 		Else
 			Dim ws = m_DataManager.DataService
-			vendorpartnos = ws.GetV_VendorPartNoWithDetails(Id, m_DataManager.UserAuth)
-			ws.Close()
+			Try
+			    vendorpartnos = ws.GetV_VendorPartNoWithDetails(Id, m_DataManager.UserAuth)
+			Finally
+			    ws.Close()
+			End Try
 		End If
 
 		For Each dto In vendorpartnos
@@ -129,8 +135,11 @@ Public Class V_VendorPartNoCollection
 			updatedList = ds.UpdateV_VendorPartNos(updates.ToArray, m_DataManager.UserAuth).ToArray
 		Else
 			Dim ws = m_DataManager.DataService
-			updatedList = ws.UpdateV_VendorPartNos(updates.ToArray, m_DataManager.UserAuth)
-			ws.Close()
+			Try
+			    updatedList = ws.UpdateV_VendorPartNos(updates.ToArray, m_DataManager.UserAuth)
+			Finally
+			    ws.Close()
+			End Try
 		End If
 
 		Me.MergeDtos(updatedList)

@@ -92,8 +92,11 @@ Public Class V_Vendor_ContactCollection
             dboArray = m_DataManager.EmitterDataService.GetV_Vendor_Contacts(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim dService As PosBeServiceClient = m_DataManager.DataService
-            dboArray = dService.GetV_Vendor_Contacts(Query.DataQuery, m_DataManager.UserAuth)
-            dService.Close()
+            Try
+                dboArray = dService.GetV_Vendor_Contacts(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                dService.Close()
+            End Try
         End If
 
         For Each dbo As dtoV_Vendor_Contact In dboArray
@@ -108,8 +111,11 @@ Public Class V_Vendor_ContactCollection
             dboArray = m_DataManager.EmitterDataService.GetV_Vendor_ContactWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim dService As PosBeServiceClient = m_DataManager.DataService
-            dboArray = dService.GetV_Vendor_ContactWithDetails(Id, m_DataManager.UserAuth)
-            dService.Close()
+            Try
+                dboArray = dService.GetV_Vendor_ContactWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                dService.Close()
+            End Try
         End If
 
         For Each dbo As dtoV_Vendor_Contact In dboArray
@@ -133,8 +139,11 @@ Public Class V_Vendor_ContactCollection
             resultArray = m_DataManager.EmitterDataService.UpdateV_Vendor_Contacts(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim dService As PosBeServiceClient = m_DataManager.DataService
-            resultArray = dService.UpdateV_Vendor_Contacts(dtoList.ToArray, m_DataManager.UserAuth)
-            dService.Close()
+            Try
+                resultArray = dService.UpdateV_Vendor_Contacts(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                dService.Close()
+            End Try
         End If
 
         MergeDtos(resultArray)

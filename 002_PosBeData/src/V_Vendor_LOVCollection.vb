@@ -83,8 +83,11 @@ Public Class V_Vendor_LOVCollection
             dboArray = m_DataManager.EmitterDataService.GetV_Vendor_LOVs(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim dService As PosBeServiceClient = m_DataManager.DataService
-            dboArray = dService.GetV_Vendor_LOVs(Query.DataQuery, m_DataManager.UserAuth)
-            dService.Close()
+            Try
+                dboArray = dService.GetV_Vendor_LOVs(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                dService.Close()
+            End Try
         End If
 
         For Each dbo As dtoV_Vendor_LOV In dboArray
@@ -99,8 +102,11 @@ Public Class V_Vendor_LOVCollection
             dboArray = m_DataManager.EmitterDataService.GetV_Vendor_LOVWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim dService As PosBeServiceClient = m_DataManager.DataService
-            dboArray = dService.GetV_Vendor_LOVWithDetails(Id, m_DataManager.UserAuth)
-            dService.Close()
+            Try
+                dboArray = dService.GetV_Vendor_LOVWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                dService.Close()
+            End Try
         End If
 
         For Each dbo As dtoV_Vendor_LOV In dboArray
@@ -124,8 +130,11 @@ Public Class V_Vendor_LOVCollection
             resultArray = m_DataManager.EmitterDataService.UpdateV_Vendor_LOVs(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim dService As PosBeServiceClient = m_DataManager.DataService
-            resultArray = dService.UpdateV_Vendor_LOVs(dtoList.ToArray, m_DataManager.UserAuth)
-            dService.Close()
+            Try
+                resultArray = dService.UpdateV_Vendor_LOVs(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                dService.Close()
+            End Try
         End If
 
         MergeDtos(resultArray)

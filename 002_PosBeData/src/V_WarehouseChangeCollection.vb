@@ -79,8 +79,11 @@ Public Class V_WarehouseChangeCollection
             dboArray = m_DataManager.EmitterDataService.GetV_WarehouseChanges(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim dService As PosBeServiceClient = m_DataManager.DataService
-            dboArray = dService.GetV_WarehouseChanges(Query.DataQuery, m_DataManager.UserAuth)
-            dService.Close()
+            Try
+                dboArray = dService.GetV_WarehouseChanges(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                dService.Close()
+            End Try
         End If
 
         For Each dbo As dtoV_WarehouseChange In dboArray
@@ -95,8 +98,11 @@ Public Class V_WarehouseChangeCollection
             dboArray = m_DataManager.EmitterDataService.GetV_WarehouseChangeWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim dService As PosBeServiceClient = m_DataManager.DataService
-            dboArray = dService.GetV_WarehouseChangeWithDetails(Id, m_DataManager.UserAuth)
-            dService.Close()
+            Try
+                dboArray = dService.GetV_WarehouseChangeWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                dService.Close()
+            End Try
         End If
 
         For Each dbo As dtoV_WarehouseChange In dboArray
@@ -120,8 +126,11 @@ Public Class V_WarehouseChangeCollection
             resultArray = m_DataManager.EmitterDataService.UpdateV_WarehouseChanges(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim dService As PosBeServiceClient = m_DataManager.DataService
-            resultArray = dService.UpdateV_WarehouseChanges(dtoList.ToArray, m_DataManager.UserAuth)
-            dService.Close()
+            Try
+                resultArray = dService.UpdateV_WarehouseChanges(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                dService.Close()
+            End Try
         End If
 
         MergeDtos(resultArray)

@@ -88,8 +88,11 @@ Public Class V_WarehouseItemsWithExpirationReportCollection
         Else
             Dim ds As PosBeServiceClient
             ds = m_DataManager.DataService
-            dtos = ds.GetV_WarehouseItemsWithExpirationReports(Query.DataQuery, m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtos = ds.GetV_WarehouseItemsWithExpirationReports(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         For Each dto As PosCommon.dtoV_WarehouseItemsWithExpirationReport In dtos
@@ -115,8 +118,11 @@ Public Class V_WarehouseItemsWithExpirationReportCollection
             dtos = es.UpdateV_WarehouseItemsWithExpirationReports(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ds As PosBeServiceClient = m_DataManager.DataService
-            dtos = ds.UpdateV_WarehouseItemsWithExpirationReports(dtoList.ToArray, m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtos = ds.UpdateV_WarehouseItemsWithExpirationReports(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         ' The reply is merged by GUID, so values the service returns land on the existing rows.

@@ -84,8 +84,11 @@ Public Class V_WebItemImageCollection
             dtoList = emitDataService.GetV_WebItemImages(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim dService As PosBeServiceClient = m_DataManager.DataService
-            dtoList = dService.GetV_WebItemImages(Query.DataQuery, m_DataManager.UserAuth)
-            dService.Close()
+            Try
+                dtoList = dService.GetV_WebItemImages(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                dService.Close()
+            End Try
         End If
         For Each dto In dtoList
             NewV_WebItemImage(False).LoadDataFromDto(dto)
@@ -100,8 +103,11 @@ Public Class V_WebItemImageCollection
             dtoList = emitDataService.GetV_WebItemImageWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim dService As PosBeServiceClient = m_DataManager.DataService
-            dtoList = dService.GetV_WebItemImageWithDetails(Id, m_DataManager.UserAuth)
-            dService.Close()
+            Try
+                dtoList = dService.GetV_WebItemImageWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                dService.Close()
+            End Try
         End If
         For Each dto In dtoList
             NewV_WebItemImage(False).LoadDataFromDto(dto)
@@ -120,8 +126,11 @@ Public Class V_WebItemImageCollection
             dtos = emitDataService.UpdateV_WebItemImages(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim dService As PosBeServiceClient = m_DataManager.DataService
-            dtos = dService.UpdateV_WebItemImages(dtoList.ToArray, m_DataManager.UserAuth)
-            dService.Close()
+            Try
+                dtos = dService.UpdateV_WebItemImages(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                dService.Close()
+            End Try
         End If
         ' Returned dtos are matched back by DtoGUID. A GUID that matches no member is added as
         ' a new row.

@@ -75,8 +75,12 @@ Public Class V_WebItemImageLiteCollection
         ' Clears first so the results replace the current rows.
         ClearItems()
         Dim dService As PosBeServiceClient = m_DataManager.DataService
-        Dim dtoList() As dtoV_WebItemImageLite = dService.GetV_WebItemImageLites(Query.DataQuery, m_DataManager.UserAuth)
-        dService.Close()
+        Dim dtoList() As dtoV_WebItemImageLite = Nothing
+        Try
+            dtoList = dService.GetV_WebItemImageLites(Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            dService.Close()
+        End Try
         For Each dto In dtoList
             NewV_WebItemImageLite(False).LoadDataFromDto(dto)
         Next
@@ -85,8 +89,12 @@ Public Class V_WebItemImageLiteCollection
     Public Overrides Sub LoadDataWithDetails(ByVal Id As System.Decimal)
         ClearItems()
         Dim dService As PosBeServiceClient = m_DataManager.DataService
-        Dim dtoList() As dtoV_WebItemImageLite = dService.GetV_WebItemImageLiteWithDetails(Id, m_DataManager.UserAuth)
-        dService.Close()
+        Dim dtoList() As dtoV_WebItemImageLite = Nothing
+        Try
+            dtoList = dService.GetV_WebItemImageLiteWithDetails(Id, m_DataManager.UserAuth)
+        Finally
+            dService.Close()
+        End Try
         For Each dto In dtoList
             NewV_WebItemImageLite(False).LoadDataFromDto(dto)
         Next
@@ -98,8 +106,12 @@ Public Class V_WebItemImageLiteCollection
         dtoList.AddRange((From s As V_WebItemImageLite In Me Where s.HasChanges Or s.IsInserted Select s.GetDto))
         dtoList.AddRange((From dBo As V_WebItemImageLite In DeletedItems Select dBo.GetDto))
         Dim dService As PosBeServiceClient = m_DataManager.DataService
-        Dim dtos() As dtoV_WebItemImageLite = dService.UpdateV_WebItemImageLites(dtoList.ToArray, m_DataManager.UserAuth)
-        dService.Close()
+        Dim dtos() As dtoV_WebItemImageLite = Nothing
+        Try
+            dtos = dService.UpdateV_WebItemImageLites(dtoList.ToArray, m_DataManager.UserAuth)
+        Finally
+            dService.Close()
+        End Try
         ' Returned dtos are matched back by DtoGUID. An unknown GUID becomes a new row.
         MergeDtos(dtos)
     End Sub

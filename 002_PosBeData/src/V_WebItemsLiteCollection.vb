@@ -84,8 +84,11 @@ Public Class V_WebItemsLiteCollection
             dtoList = emitDataService.GetV_WebItemsLites(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim dService As PosBeServiceClient = m_DataManager.DataService
-            dtoList = dService.GetV_WebItemsLites(Query.DataQuery, m_DataManager.UserAuth)
-            dService.Close()
+            Try
+                dtoList = dService.GetV_WebItemsLites(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                dService.Close()
+            End Try
         End If
         For Each dto In dtoList
             NewV_WebItemsLite(False).LoadDataFromDto(dto)
@@ -100,8 +103,11 @@ Public Class V_WebItemsLiteCollection
             dtoList = emitDataService.GetV_WebItemsLiteWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim dService As PosBeServiceClient = m_DataManager.DataService
-            dtoList = dService.GetV_WebItemsLiteWithDetails(Id, m_DataManager.UserAuth)
-            dService.Close()
+            Try
+                dtoList = dService.GetV_WebItemsLiteWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                dService.Close()
+            End Try
         End If
         For Each dto In dtoList
             NewV_WebItemsLite(False).LoadDataFromDto(dto)
@@ -120,8 +126,11 @@ Public Class V_WebItemsLiteCollection
             dtos = emitDataService.UpdateV_WebItemsLites(dtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim dService As PosBeServiceClient = m_DataManager.DataService
-            dtos = dService.UpdateV_WebItemsLites(dtoList.ToArray, m_DataManager.UserAuth)
-            dService.Close()
+            Try
+                dtos = dService.UpdateV_WebItemsLites(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                dService.Close()
+            End Try
         End If
         ' Returned dtos are matched back by DtoGUID. A GUID that matches no member is added as
         ' a new row.

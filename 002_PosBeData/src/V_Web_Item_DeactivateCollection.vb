@@ -72,8 +72,12 @@ Public Class V_Web_Item_DeactivateCollection
     Public Sub LoadDataUsingQuery()
         Me.ClearItems()
         Dim iDs = m_DataManager.DataService
-        Dim iDtos = iDs.GetV_Web_Item_Deactivates(Query.DataQuery, m_DataManager.UserAuth)
-        iDs.Close()
+        Dim iDtos As PosCommon.dtoV_Web_Item_Deactivate() = Nothing
+        Try
+            iDtos = iDs.GetV_Web_Item_Deactivates(Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            iDs.Close()
+        End Try
         For Each iDto In iDtos
             Me.NewV_Web_Item_Deactivate(False).LoadDataFromDto(iDto)
         Next
@@ -89,9 +93,13 @@ Public Class V_Web_Item_DeactivateCollection
                s.IsInserted Select s.GetDto))
         dtoList.AddRange((From dBo In Me.DeletedItems Select dBo.GetDto))
         Dim iDs = m_DataManager.DataService
-        Dim iDtos = iDs.UpdateV_Web_Item_Deactivates(dtoList.ToArray,
-           m_DataManager.UserAuth)
-        iDs.Close()
+        Dim iDtos As PosCommon.dtoV_Web_Item_Deactivate() = Nothing
+        Try
+            iDtos = iDs.UpdateV_Web_Item_Deactivates(dtoList.ToArray,
+               m_DataManager.UserAuth)
+        Finally
+            iDs.Close()
+        End Try
         MergeDtos(iDtos)
     End Sub
 

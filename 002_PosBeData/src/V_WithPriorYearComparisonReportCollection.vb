@@ -71,10 +71,14 @@ Public Class V_WithPriorYearComparisonReportCollection
     Public Sub LoadDataUsingQuery()
         Me.ClearItems()
         Dim iDs = m_DataManager.DataService
-        Dim iDtos =
-           iDs.GetV_WithPriorYearComparisonReports(Query.DataQuery,
-           m_DataManager.UserAuth)
-        iDs.Close()
+        Dim iDtos As PosCommon.dtoV_WithPriorYearComparisonReport() = Nothing
+        Try
+            iDtos =
+               iDs.GetV_WithPriorYearComparisonReports(Query.DataQuery,
+               m_DataManager.UserAuth)
+        Finally
+            iDs.Close()
+        End Try
         For Each iDto In iDtos
             Me.NewV_WithPriorYearComparisonReport(False).LoadDataFromDto(iDto)
         Next
@@ -90,10 +94,14 @@ Public Class V_WithPriorYearComparisonReportCollection
                s.IsInserted Select s.GetDto))
         dtoList.AddRange((From dBo In Me.DeletedItems Select dBo.GetDto))
         Dim iDs = m_DataManager.DataService
-        Dim iDtos =
-           iDs.UpdateV_WithPriorYearComparisonReports(dtoList.ToArray,
-           m_DataManager.UserAuth)
-        iDs.Close()
+        Dim iDtos As PosCommon.dtoV_WithPriorYearComparisonReport() = Nothing
+        Try
+            iDtos =
+               iDs.UpdateV_WithPriorYearComparisonReports(dtoList.ToArray,
+               m_DataManager.UserAuth)
+        Finally
+            iDs.Close()
+        End Try
         MergeDtos(iDtos)
     End Sub
 

@@ -77,8 +77,12 @@ Public Class VendorCatalogHeaderCollection
     Public Sub LoadDataUsingQuery()
         Me.ClearItems()
         Dim bSvc As PosBeServiceClient = m_DataManager.DataService
-        Dim objs() As PosCommon.dtoVendorCatalogHeader = bSvc.GetVendorCatalogHeaders(Query.DataQuery(), m_DataManager.UserAuth)
-        bSvc.Close()
+        Dim objs() As PosCommon.dtoVendorCatalogHeader = Nothing
+        Try
+            objs = bSvc.GetVendorCatalogHeaders(Query.DataQuery(), m_DataManager.UserAuth)
+        Finally
+            bSvc.Close()
+        End Try
 
         For Each dtodBo In objs
             Me.NewVendorCatalogHeader(False).LoadDataFromDto(dtodBo)
@@ -91,8 +95,12 @@ Public Class VendorCatalogHeaderCollection
         Dim bSvc As PosBeServiceClient = m_DataManager.DataService
         ' CInt rounds halves to even, so an Id of 12.5 is sent as 12 and 13.5 as 14; values beyond
         ' Int32 throw.
-        Dim objs() As PosCommon.dtoVendorCatalogHeader = bSvc.GetVendorCatalogHeaderWithDetails(CInt(Id), m_DataManager.UserAuth)
-        bSvc.Close()
+        Dim objs() As PosCommon.dtoVendorCatalogHeader = Nothing
+        Try
+            objs = bSvc.GetVendorCatalogHeaderWithDetails(CInt(Id), m_DataManager.UserAuth)
+        Finally
+            bSvc.Close()
+        End Try
 
         For Each dtodBo In objs
             Me.NewVendorCatalogHeader(False).LoadDataFromDto(dtodBo)
@@ -106,8 +114,12 @@ Public Class VendorCatalogHeaderCollection
         prods.AddRange(From dBo In Me.DeletedItems Select dBo.GetDto)
 
         Dim bSvc As PosBeServiceClient = m_DataManager.DataService
-        Dim ml As dtoVendorCatalogHeader() = bSvc.UpdateVendorCatalogHeaders(prods.ToArray, m_DataManager.UserAuth)
-        bSvc.Close()
+        Dim ml As dtoVendorCatalogHeader() = Nothing
+        Try
+            ml = bSvc.UpdateVendorCatalogHeaders(prods.ToArray, m_DataManager.UserAuth)
+        Finally
+            bSvc.Close()
+        End Try
 
         MergeDtos(ml)
 

@@ -78,8 +78,11 @@ Public Class VendorCatalogNutritionFactCollection
             objs = eSvc.GetVendorCatalogNutritionFacts(Query.DataQuery(), m_DataManager.UserAuth).ToArray
         Else
             Dim bSvc As PosBeServiceClient = m_DataManager.DataService
-            objs = bSvc.GetVendorCatalogNutritionFacts(Query.DataQuery(), m_DataManager.UserAuth)
-            bSvc.Close()
+            Try
+                objs = bSvc.GetVendorCatalogNutritionFacts(Query.DataQuery(), m_DataManager.UserAuth)
+            Finally
+                bSvc.Close()
+            End Try
         End If
 
         For Each dtodBo In objs
@@ -98,8 +101,11 @@ Public Class VendorCatalogNutritionFactCollection
             objs = eSvc.GetVendorCatalogNutritionFactWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim bSvc As PosBeServiceClient = m_DataManager.DataService
-            objs = bSvc.GetVendorCatalogNutritionFactWithDetails(CInt(Id), m_DataManager.UserAuth)
-            bSvc.Close()
+            Try
+                objs = bSvc.GetVendorCatalogNutritionFactWithDetails(CInt(Id), m_DataManager.UserAuth)
+            Finally
+                bSvc.Close()
+            End Try
         End If
 
         For Each dtodBo In objs
@@ -120,8 +126,11 @@ Public Class VendorCatalogNutritionFactCollection
             ml = eSvc.UpdateVendorCatalogNutritionFacts(prods.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim bSvc As PosBeServiceClient = m_DataManager.DataService
-            ml = bSvc.UpdateVendorCatalogNutritionFacts(prods.ToArray, m_DataManager.UserAuth)
-            bSvc.Close()
+            Try
+                ml = bSvc.UpdateVendorCatalogNutritionFacts(prods.ToArray, m_DataManager.UserAuth)
+            Finally
+                bSvc.Close()
+            End Try
         End If
         MergeDtos(ml)
 

@@ -75,8 +75,11 @@ Public Class VendorCategoryCollection
             objs = eSvc.GetVendorCategorys(Query.DataQuery(), m_DataManager.UserAuth).ToArray
         Else
             Dim bSvc As PosBeServiceClient = m_DataManager.DataService
-            objs = bSvc.GetVendorCategorys(Query.DataQuery(), m_DataManager.UserAuth)
-            bSvc.Close()
+            Try
+                objs = bSvc.GetVendorCategorys(Query.DataQuery(), m_DataManager.UserAuth)
+            Finally
+                bSvc.Close()
+            End Try
         End If
 
         For Each dtodBo In objs
@@ -92,8 +95,12 @@ Public Class VendorCategoryCollection
     Public Overrides Sub LoadDataWithDetails(Id As String)
         Me.ClearItems()
         Dim bSvc As PosBeServiceClient = m_DataManager.DataService
-        Dim objs() As PosCommon.dtoVendorCategory = bSvc.GetVendorCategoryWithDetails(CInt(Id), m_DataManager.UserAuth)
-        bSvc.Close()
+        Dim objs() As PosCommon.dtoVendorCategory = Nothing
+        Try
+            objs = bSvc.GetVendorCategoryWithDetails(CInt(Id), m_DataManager.UserAuth)
+        Finally
+            bSvc.Close()
+        End Try
 
         For Each dtodBo In objs
             Me.NewVendorCategory(False).LoadDataFromDto(dtodBo)
@@ -112,8 +119,11 @@ Public Class VendorCategoryCollection
             ml = eSvc.UpdateVendorCategorys(prods.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim bSvc As PosBeServiceClient = m_DataManager.DataService
-            ml = bSvc.UpdateVendorCategorys(prods.ToArray, m_DataManager.UserAuth)
-            bSvc.Close()
+            Try
+                ml = bSvc.UpdateVendorCategorys(prods.ToArray, m_DataManager.UserAuth)
+            Finally
+                bSvc.Close()
+            End Try
         End If
 
         MergeDtos(ml)

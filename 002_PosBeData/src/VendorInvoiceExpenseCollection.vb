@@ -139,8 +139,11 @@ Public Class VendorInvoiceExpenseCollection
             dtoList = eds.GetVendorInvoiceExpenses(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim ws = m_DataManager.DataService
-            dtoList = ws.GetVendorInvoiceExpenses(Me.Query.DataQuery, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                dtoList = ws.GetVendorInvoiceExpenses(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
         For Each dto In dtoList
             Me.NewVendorInvoiceExpense(False).LoadDataFromDto(dto)
@@ -157,8 +160,11 @@ Public Class VendorInvoiceExpenseCollection
             dtoList = eds.GetVendorInvoiceExpenseWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim ws = m_DataManager.DataService
-            dtoList = ws.GetVendorInvoiceExpenseWithDetails(Id, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                dtoList = ws.GetVendorInvoiceExpenseWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
         For Each dto In dtoList
             Me.NewVendorInvoiceExpense(False).LoadDataFromDto(dto)
@@ -179,8 +185,11 @@ Public Class VendorInvoiceExpenseCollection
             rDtos = eds.UpdateVendorInvoiceExpenses(dtos.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ws = m_DataManager.DataService
-            rDtos = ws.UpdateVendorInvoiceExpenses(dtos.ToArray, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                rDtos = ws.UpdateVendorInvoiceExpenses(dtos.ToArray, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
 
         MergeDtos(rDtos)

@@ -113,8 +113,11 @@ Public Class VendorPartNoCollection
             dtoList = eds.GetVendorPartNos(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim ws = m_DataManager.DataService
-            dtoList = ws.GetVendorPartNos(Me.Query.DataQuery, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                dtoList = ws.GetVendorPartNos(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
         For Each dto In dtoList
             Me.NewVendorPartNo(False).LoadDataFromDto(dto)
@@ -131,8 +134,11 @@ Public Class VendorPartNoCollection
             dtoList = eds.GetVendorPartNoWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             Dim ws = m_DataManager.DataService
-            dtoList = ws.GetVendorPartNoWithDetails(Id, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                dtoList = ws.GetVendorPartNoWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
         For Each dto In dtoList
             Me.NewVendorPartNo(False).LoadDataFromDto(dto)
@@ -153,8 +159,11 @@ Public Class VendorPartNoCollection
             rDtos = eds.UpdateVendorPartNos(dtos.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim ws = m_DataManager.DataService
-            rDtos = ws.UpdateVendorPartNos(dtos.ToArray, m_DataManager.UserAuth)
-            ws.Close()
+            Try
+                rDtos = ws.UpdateVendorPartNos(dtos.ToArray, m_DataManager.UserAuth)
+            Finally
+                ws.Close()
+            End Try
         End If
 
         MergeDtos(rDtos)

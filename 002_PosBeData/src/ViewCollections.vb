@@ -89,8 +89,11 @@ Public Class V_PromptForDescSaleDtlReportCollection
             dtoArray = es.GetV_PromptForDescSaleDtlReports(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim svc = m_DataManager.DataService
-            dtoArray = svc.GetV_PromptForDescSaleDtlReports(Me.Query.DataQuery, m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                dtoArray = svc.GetV_PromptForDescSaleDtlReports(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
 
@@ -120,8 +123,11 @@ Public Class V_PromptForDescSaleDtlReportCollection
             dtoList = es.UpdateV_PromptForDescSaleDtlReports(HasherList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim svc = m_DataManager.DataService()
-            dtoList = svc.UpdateV_PromptForDescSaleDtlReports(HasherList.ToArray, m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                dtoList = svc.UpdateV_PromptForDescSaleDtlReports(HasherList.ToArray, m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
         'account for ticket [#M00014630]
@@ -265,8 +271,11 @@ Public Class V_PunchAuditReportCollection
             dtoArray = es.GetV_PunchAuditReports(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim svc = m_DataManager.DataService
-            dtoArray = svc.GetV_PunchAuditReports(Me.Query.DataQuery, m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                dtoArray = svc.GetV_PunchAuditReports(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
 
@@ -295,8 +304,11 @@ Public Class V_PunchAuditReportCollection
             dtoList = es.UpdateV_PunchAuditReports(HasherList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim svc = m_DataManager.DataService()
-            dtoList = svc.UpdateV_PunchAuditReports(HasherList.ToArray, m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                dtoList = svc.UpdateV_PunchAuditReports(HasherList.ToArray, m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
         'account for ticket [#M00014630]
@@ -434,8 +446,11 @@ Public Class V_PunchDatesCollection
             dtoArray = es.GetV_PunchDatess(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim svc = m_DataManager.DataService
-            dtoArray = svc.GetV_PunchDatess(Me.Query.DataQuery, m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                dtoArray = svc.GetV_PunchDatess(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
 
@@ -464,8 +479,11 @@ Public Class V_PunchDatesCollection
             dtoList = es.UpdateV_PunchDatess(HasherList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim svc = m_DataManager.DataService()
-            dtoList = svc.UpdateV_PunchDatess(HasherList.ToArray, m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                dtoList = svc.UpdateV_PunchDatess(HasherList.ToArray, m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
         'account for ticket [#M00014630]

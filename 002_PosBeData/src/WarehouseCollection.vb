@@ -81,8 +81,11 @@ Public Class WarehouseCollection
             iDtos = eds.GetWarehouses(Query.DataQuery, m_DataManager.UserAuth).ToArray()
         Else
             Dim iDs = m_DataManager.DataService
-            iDtos = iDs.GetWarehouses(Query.DataQuery, m_DataManager.UserAuth)
-            iDs.Close()
+            Try
+                iDtos = iDs.GetWarehouses(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                iDs.Close()
+            End Try
         End If
         For Each iDto In iDtos
             Me.NewWarehouse(False).LoadDataFromDto(iDto)
@@ -100,8 +103,11 @@ Public Class WarehouseCollection
             iDtos = eds.GetWarehouseWithDetails(Id, m_DataManager.UserAuth).ToArray()
         Else
             Dim iDs = m_DataManager.DataService
-            iDtos = iDs.GetWarehouseWithDetails(Id, m_DataManager.UserAuth)
-            iDs.Close()
+            Try
+                iDtos = iDs.GetWarehouseWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                iDs.Close()
+            End Try
         End If
         For Each iDto In iDtos
             Me.NewWarehouse(False).LoadDataFromDto(iDto)
@@ -122,8 +128,11 @@ Public Class WarehouseCollection
             iDtos = eds.UpdateWarehouses(dtoList.ToArray, m_DataManager.UserAuth).ToArray()
         Else
             Dim iDs = m_DataManager.DataService
-            iDtos = iDs.UpdateWarehouses(dtoList.ToArray, m_DataManager.UserAuth)
-            iDs.Close()
+            Try
+                iDtos = iDs.UpdateWarehouses(dtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                iDs.Close()
+            End Try
         End If
         MergeDtos(iDtos)
     End Sub

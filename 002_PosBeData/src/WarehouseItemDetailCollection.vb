@@ -89,8 +89,11 @@ Public Class WarehouseItemDetailCollection
 
         Else
             Dim client = m_DataManager.DataService()
-            dtoList = client.GetWarehouseItemDetails(Query.DataQuery, m_DataManager.UserAuth)
-            client.Close()
+            Try
+                dtoList = client.GetWarehouseItemDetails(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                client.Close()
+            End Try
         End If
         For Each dto As dtoWarehouseItemDetail In dtoList
             NewWarehouseItemDetail(False).LoadDataFromDto(dto)
@@ -106,8 +109,11 @@ Public Class WarehouseItemDetailCollection
 
         Else
             Dim client = m_DataManager.DataService()
-            dtoList = client.GetWarehouseItemDetailWithDetails(Id, m_DataManager.UserAuth)
-            client.Close()
+            Try
+                dtoList = client.GetWarehouseItemDetailWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                client.Close()
+            End Try
         End If
         For Each dto As dtoWarehouseItemDetail In dtoList
             NewWarehouseItemDetail(False).LoadDataFromDto(dto)
@@ -128,8 +134,11 @@ Public Class WarehouseItemDetailCollection
 
         Else
             Dim client = m_DataManager.DataService()
-            resultList = client.UpdateWarehouseItemDetails(dtoList.ToArray(), m_DataManager.UserAuth)
-            client.Close()
+            Try
+                resultList = client.UpdateWarehouseItemDetails(dtoList.ToArray(), m_DataManager.UserAuth)
+            Finally
+                client.Close()
+            End Try
         End If
         MergeDtos(resultList)
     End Sub

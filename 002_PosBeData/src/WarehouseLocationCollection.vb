@@ -92,8 +92,11 @@ Public Class WarehouseLocationCollection
 
         Else
             Dim client = m_DataManager.DataService()
-            dtoList = client.GetWarehouseLocations(Query.DataQuery, m_DataManager.UserAuth)
-            client.Close()
+            Try
+                dtoList = client.GetWarehouseLocations(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                client.Close()
+            End Try
         End If
         For Each dto As dtoWarehouseLocation In dtoList
             NewWarehouseLocation(False).LoadDataFromDto(dto)
@@ -109,8 +112,11 @@ Public Class WarehouseLocationCollection
 
         Else
             Dim client = m_DataManager.DataService()
-            dtoList = client.GetWarehouseLocationWithDetails(Id, m_DataManager.UserAuth)
-            client.Close()
+            Try
+                dtoList = client.GetWarehouseLocationWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                client.Close()
+            End Try
         End If
         For Each dto As dtoWarehouseLocation In dtoList
             NewWarehouseLocation(False).LoadDataFromDto(dto)
@@ -131,8 +137,11 @@ Public Class WarehouseLocationCollection
 
         Else
             Dim client = m_DataManager.DataService()
-            resultList = client.UpdateWarehouseLocations(dtoList.ToArray(), m_DataManager.UserAuth)
-            client.Close()
+            Try
+                resultList = client.UpdateWarehouseLocations(dtoList.ToArray(), m_DataManager.UserAuth)
+            Finally
+                client.Close()
+            End Try
         End If
         MergeDtos(resultList)
     End Sub

@@ -83,8 +83,12 @@ Public Class WebIntegrationCollection
         ClearItems()
 
         Dim client = m_DataManager.DataService()
-        Dim dtoList = client.GetWebIntegrations(Query.DataQuery, m_DataManager.UserAuth)
-        client.Close()
+        Dim dtoList As PosCommon.dtoWebIntegration() = Nothing
+        Try
+            dtoList = client.GetWebIntegrations(Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            client.Close()
+        End Try
         For Each dto As dtoWebIntegration In dtoList
             NewWebIntegration(False).LoadDataFromDto(dto)
         Next
@@ -94,8 +98,12 @@ Public Class WebIntegrationCollection
         ClearItems()
 
         Dim client = m_DataManager.DataService()
-        Dim dtoList = client.GetWebIntegrationWithDetails(Id, m_DataManager.UserAuth)
-        client.Close()
+        Dim dtoList As PosCommon.dtoWebIntegration() = Nothing
+        Try
+            dtoList = client.GetWebIntegrationWithDetails(Id, m_DataManager.UserAuth)
+        Finally
+            client.Close()
+        End Try
         For Each dto As dtoWebIntegration In dtoList
             NewWebIntegration(False).LoadDataFromDto(dto)
         Next
@@ -108,8 +116,12 @@ Public Class WebIntegrationCollection
         dtoList.AddRange(From dBo In DeletedItems Select dBo.GetDto())
 
         Dim client = m_DataManager.DataService()
-        Dim resultList = client.UpdateWebIntegrations(dtoList.ToArray(), m_DataManager.UserAuth)
-        client.Close()
+        Dim resultList As PosCommon.dtoWebIntegration() = Nothing
+        Try
+            resultList = client.UpdateWebIntegrations(dtoList.ToArray(), m_DataManager.UserAuth)
+        Finally
+            client.Close()
+        End Try
 
         MergeDtos(resultList)
     End Sub

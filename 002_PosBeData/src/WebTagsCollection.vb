@@ -86,8 +86,11 @@ Public Class WebTagsCollection
             DtoList = Els.GetWebTagss(Query.DataQuery, m_DataManager.UserAuth).ToArray()
         Else
             Dim Svc As PosBeServiceClient = m_DataManager.DataService
-            DtoList = Svc.GetWebTagss(Query.DataQuery, m_DataManager.UserAuth)
-            Svc.Close()
+            Try
+                DtoList = Svc.GetWebTagss(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                Svc.Close()
+            End Try
         End If
 
         For Each ThisDto As PosCommon.dtoWebTags In DtoList
@@ -110,8 +113,11 @@ Public Class WebTagsCollection
             Dim Svc As PosBeServiceClient = m_DataManager.DataService
             ' The client call takes an Integer. CInt rounds half to even (2.5 becomes 2, 3.5
             ' becomes 4) and throws OverflowException outside the Int32 range.
-            DtoList = Svc.GetWebTagsWithDetails(CInt(Id), m_DataManager.UserAuth)
-            Svc.Close()
+            Try
+                DtoList = Svc.GetWebTagsWithDetails(CInt(Id), m_DataManager.UserAuth)
+            Finally
+                Svc.Close()
+            End Try
         End If
 
         For Each ThisDto As PosCommon.dtoWebTags In DtoList
@@ -136,8 +142,11 @@ Public Class WebTagsCollection
             NewDtoList = Esc.UpdateWebTagss(DtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim Svc As PosBeServiceClient = m_DataManager.DataService
-            NewDtoList = Svc.UpdateWebTagss(DtoList.ToArray, m_DataManager.UserAuth)
-            Svc.Close()
+            Try
+                NewDtoList = Svc.UpdateWebTagss(DtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                Svc.Close()
+            End Try
         End If
 
         'Merge the changes back into the list

@@ -83,8 +83,11 @@ Public Class WebVariantsCollection
             DtoList = Els.GetWebVariantss(Query.DataQuery, m_DataManager.UserAuth).ToArray()
         Else
             Dim Svc As PosBeServiceClient = m_DataManager.DataService
-            DtoList = Svc.GetWebVariantss(Query.DataQuery, m_DataManager.UserAuth)
-            Svc.Close()
+            Try
+                DtoList = Svc.GetWebVariantss(Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                Svc.Close()
+            End Try
         End If
 
         For Each ThisDto As PosCommon.dtoWebVariants In DtoList
@@ -107,8 +110,11 @@ Public Class WebVariantsCollection
             Dim Svc As PosBeServiceClient = m_DataManager.DataService
             ' CInt rounds half to even (7.5 becomes 8, 6.5 becomes 6) and throws OverflowException
             ' when Id is outside the Int32 range. The emitter path takes the Decimal as is.
-            DtoList = Svc.GetWebVariantsWithDetails(CInt(Id), m_DataManager.UserAuth)
-            Svc.Close()
+            Try
+                DtoList = Svc.GetWebVariantsWithDetails(CInt(Id), m_DataManager.UserAuth)
+            Finally
+                Svc.Close()
+            End Try
         End If
 
         For Each ThisDto As PosCommon.dtoWebVariants In DtoList
@@ -133,8 +139,11 @@ Public Class WebVariantsCollection
             NewDtoList = Esc.UpdateWebVariantss(DtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             Dim Svc As PosBeServiceClient = m_DataManager.DataService
-            NewDtoList = Svc.UpdateWebVariantss(DtoList.ToArray, m_DataManager.UserAuth)
-            Svc.Close()
+            Try
+                NewDtoList = Svc.UpdateWebVariantss(DtoList.ToArray, m_DataManager.UserAuth)
+            Finally
+                Svc.Close()
+            End Try
         End If
 
         'Merge the changes back into the list

@@ -79,8 +79,11 @@ Public Class V_ItemLastCountLiteCollection
       Else
         Dim svc As PosBeServiceClient
         svc = m_DataManager.DataService
-        dtoColl = svc.GetV_ItemLastCountLites(Me.Query.DataQuery, m_DataManager.UserAuth)
-        svc.Close()
+        Try
+            dtoColl = svc.GetV_ItemLastCountLites(Me.Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            svc.Close()
+        End Try
       End If
       For Each dto As PosCommon.dtoV_ItemLastCountLite In dtoColl
         Dim cls As V_ItemLastCountLite
@@ -103,8 +106,11 @@ Public Class V_ItemLastCountLiteCollection
         ' The remote contract takes an Integer. CInt rounds a fractional id half to even (2.5
         ' becomes 2, 3.5 becomes 4) and throws OverflowException outside the Int32 range. The
         ' local service gets the Decimal unchanged.
-        dtoColl = svc.GetV_ItemLastCountLiteWithDetails(CInt(Id), m_DataManager.UserAuth)
-        svc.Close()
+        Try
+            dtoColl = svc.GetV_ItemLastCountLiteWithDetails(CInt(Id), m_DataManager.UserAuth)
+        Finally
+            svc.Close()
+        End Try
       End If
       For Each dto As PosCommon.dtoV_ItemLastCountLite In dtoColl
         Dim cls As V_ItemLastCountLite
@@ -127,8 +133,11 @@ Public Class V_ItemLastCountLiteCollection
       Else
         Dim svc As PosBeServiceClient
         svc = m_DataManager.DataService
-        dtoColl = svc.UpdateV_ItemLastCountLites(dtoList.ToArray(), m_DataManager.UserAuth)
-        svc.Close()
+        Try
+            dtoColl = svc.UpdateV_ItemLastCountLites(dtoList.ToArray(), m_DataManager.UserAuth)
+        Finally
+            svc.Close()
+        End Try
       End If
       MergeDtos(dtoColl)
     End Sub
@@ -256,8 +265,11 @@ Public Class V_ItemLastSoldLiteCollection
       Else
         Dim svc As PosBeServiceClient
         svc = m_DataManager.DataService
-        dtoColl = svc.GetV_ItemLastSoldLites(Me.Query.DataQuery, m_DataManager.UserAuth)
-        svc.Close()
+        Try
+            dtoColl = svc.GetV_ItemLastSoldLites(Me.Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            svc.Close()
+        End Try
       End If
       For Each dto As PosCommon.dtoV_ItemLastSoldLite In dtoColl
         Dim cls As V_ItemLastSoldLite
@@ -277,8 +289,11 @@ Public Class V_ItemLastSoldLiteCollection
         svc = m_DataManager.DataService
         ' As in the last-count list, CInt rounds a fractional id to even and overflows beyond
         ' Int32 before the remote call.
-        dtoColl = svc.GetV_ItemLastSoldLiteWithDetails(CInt(Id), m_DataManager.UserAuth)
-        svc.Close()
+        Try
+            dtoColl = svc.GetV_ItemLastSoldLiteWithDetails(CInt(Id), m_DataManager.UserAuth)
+        Finally
+            svc.Close()
+        End Try
       End If
       For Each dto As PosCommon.dtoV_ItemLastSoldLite In dtoColl
         Dim cls As V_ItemLastSoldLite
@@ -300,8 +315,11 @@ Public Class V_ItemLastSoldLiteCollection
       Else
         Dim svc As PosBeServiceClient
         svc = m_DataManager.DataService
-        dtoColl = svc.UpdateV_ItemLastSoldLites(dtoList.ToArray(), m_DataManager.UserAuth)
-        svc.Close()
+        Try
+            dtoColl = svc.UpdateV_ItemLastSoldLites(dtoList.ToArray(), m_DataManager.UserAuth)
+        Finally
+            svc.Close()
+        End Try
       End If
       MergeDtos(dtoColl)
     End Sub

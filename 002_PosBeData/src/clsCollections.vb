@@ -98,9 +98,12 @@ Public Class ScaleBatchDetailCollection
             dtos = Me.m_DataManager.EmitterDataService.GetScaleBatchDetails(Me.Query.DataQuery, Me.m_DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = Me.m_DataManager.DataService
-            dtos = svc.GetScaleBatchDetails(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+            Try
+                dtos = svc.GetScaleBatchDetails(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
 
-            svc.Close()
+            Finally
+                svc.Close()
+            End Try
         End If
         For Each dto As dtoScaleBatchDetail In dtos
             Me.NewScaleBatchDetail(False).LoadDataFromDto(dto)
@@ -119,9 +122,12 @@ Public Class ScaleBatchDetailCollection
             dtos = Me.m_DataManager.EmitterDataService.GetScaleBatchDetailWithDetails(Id, Me.m_DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = Me.m_DataManager.DataService
-            dtos = svc.GetScaleBatchDetailWithDetails(Convert.ToInt32(Id), Me.m_DataManager.UserAuth)
+            Try
+                dtos = svc.GetScaleBatchDetailWithDetails(Convert.ToInt32(Id), Me.m_DataManager.UserAuth)
 
-            svc.Close()
+            Finally
+                svc.Close()
+            End Try
         End If
         For Each dto As dtoScaleBatchDetail In dtos
             Me.NewScaleBatchDetail(False).LoadDataFromDto(dto)
@@ -143,8 +149,11 @@ Public Class ScaleBatchDetailCollection
             dtos = eds.UpdateScaleBatchDetails(dtoList.ToArray, Me.m_DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = Me.m_DataManager.DataService
-            dtos = svc.UpdateScaleBatchDetails(dtoList.ToArray, Me.m_DataManager.UserAuth)
-            svc.Close()
+            Try
+                dtos = svc.UpdateScaleBatchDetails(dtoList.ToArray, Me.m_DataManager.UserAuth)
+            Finally
+                svc.Close()
+            End Try
         End If
 
         Me.MergeDtos(dtos)
@@ -287,8 +296,12 @@ Public Class ScaleCollection
     Public Sub LoadDataUsingQuery()
         Me.ClearItems()
         Dim svc As PosBeServiceClient = Me.m_DataManager.DataService
-        Dim dtos() As dtoScale = svc.GetScales(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
-        svc.Close()
+        Dim dtos() As dtoScale = Nothing
+        Try
+            dtos = svc.GetScales(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+        Finally
+            svc.Close()
+        End Try
 
         For Each dto As dtoScale In dtos
             Me.NewScale(False).LoadDataFromDto(dto)
@@ -302,9 +315,13 @@ Public Class ScaleCollection
     Public Overrides Sub LoadDataWithDetails(ByVal Id As Decimal)
         Me.ClearItems()
         Dim svc As PosBeServiceClient = Me.m_DataManager.DataService
-        Dim dtos() As dtoScale = svc.GetScaleWithDetails(Convert.ToInt32(Id), Me.m_DataManager.UserAuth)
+        Dim dtos() As dtoScale = Nothing
+        Try
+            dtos = svc.GetScaleWithDetails(Convert.ToInt32(Id), Me.m_DataManager.UserAuth)
 
-        svc.Close()
+        Finally
+            svc.Close()
+        End Try
 
 
         For Each dto As dtoScale In dtos
@@ -320,8 +337,12 @@ Public Class ScaleCollection
         dtoList.AddRange(From s In Me Where s.HasChanges = True Or s.IsInserted = True Select s.GetDto)
         dtoList.AddRange(From dBo In Me.DeletedItems Select dBo.GetDto)
         Dim svc As PosBeServiceClient = Me.m_DataManager.DataService
-        Dim dtos() As PosCommon.dtoScale = svc.UpdateScales(dtoList.ToArray, Me.m_DataManager.UserAuth)
-        svc.Close()
+        Dim dtos() As PosCommon.dtoScale = Nothing
+        Try
+            dtos = svc.UpdateScales(dtoList.ToArray, Me.m_DataManager.UserAuth)
+        Finally
+            svc.Close()
+        End Try
 
         Me.MergeDtos(dtos)
     End Sub
@@ -454,8 +475,12 @@ Public Class ScaleLabelMappingCollection
     Public Sub LoadDataUsingQuery()
         Me.ClearItems()
         Dim svc As PosBeServiceClient = Me.m_DataManager.DataService
-        Dim dtos() As dtoScaleLabelMapping = svc.GetScaleLabelMappings(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
-        svc.Close()
+        Dim dtos() As dtoScaleLabelMapping = Nothing
+        Try
+            dtos = svc.GetScaleLabelMappings(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+        Finally
+            svc.Close()
+        End Try
 
         For Each dto As dtoScaleLabelMapping In dtos
             Me.NewScaleLabelMapping(False).LoadDataFromDto(dto)
@@ -469,9 +494,13 @@ Public Class ScaleLabelMappingCollection
     Public Overrides Sub LoadDataWithDetails(ByVal Id As Decimal)
         Me.ClearItems()
         Dim svc As PosBeServiceClient = Me.m_DataManager.DataService
-        Dim dtos() As dtoScaleLabelMapping = svc.GetScaleLabelMappingWithDetails(Convert.ToInt32(Id), Me.m_DataManager.UserAuth)
+        Dim dtos() As dtoScaleLabelMapping = Nothing
+        Try
+            dtos = svc.GetScaleLabelMappingWithDetails(Convert.ToInt32(Id), Me.m_DataManager.UserAuth)
 
-        svc.Close()
+        Finally
+            svc.Close()
+        End Try
 
 
         For Each dto As dtoScaleLabelMapping In dtos
@@ -487,8 +516,12 @@ Public Class ScaleLabelMappingCollection
         dtoList.AddRange(From s In Me Where s.HasChanges = True Or s.IsInserted = True Select s.GetDto)
         dtoList.AddRange(From dBo In Me.DeletedItems Select dBo.GetDto)
         Dim svc As PosBeServiceClient = Me.m_DataManager.DataService
-        Dim dtos() As PosCommon.dtoScaleLabelMapping = svc.UpdateScaleLabelMappings(dtoList.ToArray, Me.m_DataManager.UserAuth)
-        svc.Close()
+        Dim dtos() As PosCommon.dtoScaleLabelMapping = Nothing
+        Try
+            dtos = svc.UpdateScaleLabelMappings(dtoList.ToArray, Me.m_DataManager.UserAuth)
+        Finally
+            svc.Close()
+        End Try
 
         Me.MergeDtos(dtos)
     End Sub

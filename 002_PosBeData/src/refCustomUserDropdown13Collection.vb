@@ -106,8 +106,11 @@ Public Class refCustomUserDropdown13Collection
             dtoArray = dataService.GetrefCustomUserDropdown13s(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             Dim ds As PosBeServiceClient = m_DataManager.DataService
-            dtoArray = ds.GetrefCustomUserDropdown13s(Me.Query.DataQuery, m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                dtoArray = ds.GetrefCustomUserDropdown13s(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
 
         For Each dto As PosCommon.dtorefCustomUserDropdown13 In dtoArray
@@ -123,8 +126,12 @@ Public Class refCustomUserDropdown13Collection
         Dim ds As PosBeServiceClient = m_DataManager.DataService
         ' Id must be an Integer string. CInt("abc") throws, CInt("2.5") gives 2, and values beyond
         ' the Integer range overflow. This path always uses the service client.
-        Dim dtoArray As PosCommon.dtorefCustomUserDropdown13() = ds.GetrefCustomUserDropdown13WithDetails(CInt(Id), m_DataManager.UserAuth)
-        ds.Close()
+        Dim dtoArray As PosCommon.dtorefCustomUserDropdown13() = Nothing
+        Try
+            dtoArray = ds.GetrefCustomUserDropdown13WithDetails(CInt(Id), m_DataManager.UserAuth)
+        Finally
+            ds.Close()
+        End Try
         For Each dto As PosCommon.dtorefCustomUserDropdown13 In dtoArray
             Call Me.NewrefCustomUserDropdown13(False).LoadDataFromDto(dto)
         Next
@@ -150,8 +157,11 @@ Public Class refCustomUserDropdown13Collection
             newDtos = dataService.UpdaterefCustomUserDropdown13s(dtoList.ToArray(), m_DataManager.UserAuth).ToArray()
         Else
             Dim ds As PosBeServiceClient = m_DataManager.DataService
-            newDtos = ds.UpdaterefCustomUserDropdown13s(dtoList.ToArray(), m_DataManager.UserAuth)
-            ds.Close()
+            Try
+                newDtos = ds.UpdaterefCustomUserDropdown13s(dtoList.ToArray(), m_DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
         ' The returned DTOs are matched back by GUID, so existing items are updated in place and
         ' unknown GUIDs become new items.

@@ -83,8 +83,11 @@ Public Class refCustomUserDropdown27Collection
 
         If lrefCustomUserDropdown27 Is Nothing Then
             Dim myDataService As PosBeServiceClient = Me.m_DataManager.DataService
-            lrefCustomUserDropdown27 = myDataService.GetRefCustomUserDropdown27s(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
-            myDataService.Close()
+            Try
+                lrefCustomUserDropdown27 = myDataService.GetRefCustomUserDropdown27s(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+            Finally
+                myDataService.Close()
+            End Try
         End If
 
         For Each lrefCustomUserDropdown27Dto In lrefCustomUserDropdown27
@@ -97,8 +100,12 @@ Public Class refCustomUserDropdown27Collection
         Dim myDataService As PosBeServiceClient = Me.m_DataManager.DataService
         ' CInt rounds to even: an Id of "12.5" becomes 12 and "13.5" becomes 14, and non-numeric
         ' text throws. Details always come from the WCF client, never from the emitter.
-        Dim lrefCustomUserDropdown27 As PosCommon.dtoRefCustomUserDropdown27() = myDataService.GetRefCustomUserDropdown27WithDetails(CInt(Id), Me.m_DataManager.UserAuth)
-        myDataService.Close()
+        Dim lrefCustomUserDropdown27 As PosCommon.dtoRefCustomUserDropdown27() = Nothing
+        Try
+            lrefCustomUserDropdown27 = myDataService.GetRefCustomUserDropdown27WithDetails(CInt(Id), Me.m_DataManager.UserAuth)
+        Finally
+            myDataService.Close()
+        End Try
         For Each lrefCustomUserDropdown27Dto In lrefCustomUserDropdown27
             Me.NewrefCustomUserDropdown27(False).LoadDataFromDto(lrefCustomUserDropdown27Dto)
         Next
@@ -122,8 +129,11 @@ Public Class refCustomUserDropdown27Collection
         Else
             'perform a ria service update
             Dim myDataService As PosBeServiceClient = Me.m_DataManager.DataService
-            lDtoArray = myDataService.UpdateRefCustomUserDropdown27s(lDtoList.ToArray, Me.m_DataManager.UserAuth)
-            myDataService.Close()
+            Try
+                lDtoArray = myDataService.UpdateRefCustomUserDropdown27s(lDtoList.ToArray, Me.m_DataManager.UserAuth)
+            Finally
+                myDataService.Close()
+            End Try
         End If
         ' The returned records are merged into the existing entries instead of reloading, so bound
         ' objects stay the same instances.

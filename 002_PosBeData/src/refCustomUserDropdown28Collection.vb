@@ -83,8 +83,11 @@ Public Class refCustomUserDropdown28Collection
 
         If lrefCustomUserDropdown28 Is Nothing Then
             Dim myDataService As PosBeServiceClient = Me.m_DataManager.DataService
-            lrefCustomUserDropdown28 = myDataService.GetrefCustomUserDropdown28s(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
-            myDataService.Close()
+            Try
+                lrefCustomUserDropdown28 = myDataService.GetrefCustomUserDropdown28s(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+            Finally
+                myDataService.Close()
+            End Try
         End If
 
         For Each lrefCustomUserDropdown28Dto In lrefCustomUserDropdown28
@@ -97,8 +100,12 @@ Public Class refCustomUserDropdown28Collection
         Dim myDataService As PosBeServiceClient = Me.m_DataManager.DataService
         ' CInt rounds half to even: "12.5" gives 12 and "13.5" gives 14. A non-numeric Id throws.
         ' This path never uses the emitter.
-        Dim lrefCustomUserDropdown28 As PosCommon.dtorefCustomUserDropdown28() = myDataService.GetrefCustomUserDropdown28WithDetails(CInt(Id), Me.m_DataManager.UserAuth)
-        myDataService.Close()
+        Dim lrefCustomUserDropdown28 As PosCommon.dtorefCustomUserDropdown28() = Nothing
+        Try
+            lrefCustomUserDropdown28 = myDataService.GetrefCustomUserDropdown28WithDetails(CInt(Id), Me.m_DataManager.UserAuth)
+        Finally
+            myDataService.Close()
+        End Try
         For Each lrefCustomUserDropdown28Dto In lrefCustomUserDropdown28
             Me.NewrefCustomUserDropdown28(False).LoadDataFromDto(lrefCustomUserDropdown28Dto)
         Next
@@ -122,8 +129,11 @@ Public Class refCustomUserDropdown28Collection
         Else
             'perform a ria service update
             Dim myDataService As PosBeServiceClient = Me.m_DataManager.DataService
-            lDtoArray = myDataService.UpdaterefCustomUserDropdown28s(lDtoList.ToArray, Me.m_DataManager.UserAuth)
-            myDataService.Close()
+            Try
+                lDtoArray = myDataService.UpdaterefCustomUserDropdown28s(lDtoList.ToArray, Me.m_DataManager.UserAuth)
+            Finally
+                myDataService.Close()
+            End Try
         End If
         ' Merging the reply into existing entries keeps bound objects as the same instances
         ' instead of replacing them.
