@@ -22,8 +22,7 @@ Public Class KitCollection
     End Sub
 
     ''' <summary>
-    ''' Leaves m_DataManager Nothing. Only the DataManager property reaches the parent's
-    ''' manager; the load and update methods read the field directly.
+    ''' Leaves m_DataManager Nothing. The DataManager property reaches the parent's manager.
     ''' </summary>
     Sub New(parentO As V_Item)
         m_ParentV_Item = parentO
@@ -87,15 +86,15 @@ Public Class KitCollection
     Public Sub LoadDataUsingQuery()
         ' Clearing first makes the query result replace the current kits.
         Me.ClearItems()
-        Dim ds = m_DataManager.EmitterDataService
+        Dim ds = DataManager.EmitterDataService
         Dim dtoList() As PosCommon.dtoKit
         ' Prefers the emitter service. The remote DataService is opened for this call only and
         ' closed after it.
         If ds IsNot Nothing Then
-            dtoList = ds.GetKits(Query.DataQuery, m_DataManager.UserAuth).ToArray
+            dtoList = ds.GetKits(Query.DataQuery, DataManager.UserAuth).ToArray
         Else
-            With m_DataManager.DataService
-                dtoList = .GetKits(Query.DataQuery, m_DataManager.UserAuth)
+            With DataManager.DataService
+                dtoList = .GetKits(Query.DataQuery, DataManager.UserAuth)
                 .Close()
             End With
         End If
@@ -107,15 +106,15 @@ Public Class KitCollection
 
     Public Overrides Sub LoadDataWithDetails(Id As Decimal)
         Me.ClearItems()
-        Dim ds = m_DataManager.EmitterDataService
+        Dim ds = DataManager.EmitterDataService
         Dim dtoList() As PosCommon.dtoKit
         If ds IsNot Nothing Then
-            dtoList = ds.GetKitWithDetails(Id, m_DataManager.UserAuth).ToArray
+            dtoList = ds.GetKitWithDetails(Id, DataManager.UserAuth).ToArray
         Else
-            With m_DataManager.DataService
+            With DataManager.DataService
                 ' CInt rounds half to even (3.5 becomes 4) and throws OverflowException past
                 ' the Int32 range.
-                dtoList = .GetKitWithDetails(CInt(Id), m_DataManager.UserAuth)
+                dtoList = .GetKitWithDetails(CInt(Id), DataManager.UserAuth)
                 .Close()
             End With
         End If
@@ -133,13 +132,13 @@ Public Class KitCollection
         clrDto.AddRange(From s As Kit In Me _
                         Where s.HasChanges = True Or s.IsInserted = True Select s.GetDto)
         clrDto.AddRange(From dBo As Kit In Me.DeletedItems Select dBo.GetDto)
-        Dim ds = m_DataManager.EmitterDataService
+        Dim ds = DataManager.EmitterDataService
         Dim clrUpdatedOrNew() As PosCommon.dtoKit
         If ds IsNot Nothing Then
-            clrUpdatedOrNew = ds.UpdateKits(clrDto.ToArray, m_DataManager.UserAuth).ToArray
+            clrUpdatedOrNew = ds.UpdateKits(clrDto.ToArray, DataManager.UserAuth).ToArray
         Else
-            With m_DataManager.DataService
-                clrUpdatedOrNew = .UpdateKits(clrDto.ToArray, m_DataManager.UserAuth)
+            With DataManager.DataService
+                clrUpdatedOrNew = .UpdateKits(clrDto.ToArray, DataManager.UserAuth)
                 .Close()
             End With
         End If

@@ -78,20 +78,16 @@ Public Class LotDtlCollection
         End Set
     End Property
 
-    ''' <summary>
-    ''' This reads m_DataManager directly, not the DataManager property, so it needs a list built
-    ''' with a DataManager.
-    ''' </summary>
     Public Sub LoadDataUsingQuery()
         Me.ClearItems()
         Dim dtoList As dtoLotDtl()
-        Dim eSvc = m_DataManager.EmitterDataService
+        Dim eSvc = DataManager.EmitterDataService
         If eSvc IsNot Nothing Then
-            dtoList = eSvc.GetLotDtls(Query.DataQuery, m_DataManager.UserAuth).ToArray
+            dtoList = eSvc.GetLotDtls(Query.DataQuery, DataManager.UserAuth).ToArray
         Else
-            Dim dSvc = m_DataManager.DataService
+            Dim dSvc = DataManager.DataService
             Try
-                dtoList = dSvc.GetLotDtls(Query.DataQuery, m_DataManager.UserAuth)
+                dtoList = dSvc.GetLotDtls(Query.DataQuery, DataManager.UserAuth)
             Finally
                 dSvc.Close()
             End Try
@@ -104,16 +100,16 @@ Public Class LotDtlCollection
     Public Overrides Sub LoadDataWithDetails(ByVal Id As Decimal)
         Me.ClearItems()
         Dim dtoList As dtoLotDtl()
-        Dim eSvc = m_DataManager.EmitterDataService
+        Dim eSvc = DataManager.EmitterDataService
         If eSvc IsNot Nothing Then
-            dtoList = eSvc.GetLotDtlWithDetails(Id, m_DataManager.UserAuth).ToArray
+            dtoList = eSvc.GetLotDtlWithDetails(Id, DataManager.UserAuth).ToArray
         Else
-            Dim dSvc = m_DataManager.DataService
+            Dim dSvc = DataManager.DataService
             ' Convert.ToInt32 rounds half to even (2.5 gives 2, 3.5 gives 4) and throws
             ' OverflowException outside the Int32 range. The emitter path gets the Decimal
             ' unchanged.
             Try
-                dtoList = dSvc.GetLotDtlWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
+                dtoList = dSvc.GetLotDtlWithDetails(Convert.ToInt32(Id), DataManager.UserAuth)
             Finally
                 dSvc.Close()
             End Try
@@ -127,13 +123,13 @@ Public Class LotDtlCollection
         dtoList.AddRange((From s In Me Where s.HasChanges = True Or s.IsInserted Select s.GetDto))
         dtoList.AddRange((From dBo In Me.DeletedItems Select dBo.GetDto))
         Dim dtoArr As dtoLotDtl()
-        Dim eSvc As EmitterDataService = m_DataManager.EmitterDataService
+        Dim eSvc As EmitterDataService = DataManager.EmitterDataService
         If eSvc IsNot Nothing Then
-            dtoArr = eSvc.UpdateLotDtls(dtoList.ToArray, m_DataManager.UserAuth).ToArray
+            dtoArr = eSvc.UpdateLotDtls(dtoList.ToArray, DataManager.UserAuth).ToArray
         Else
-            Dim dSvc = m_DataManager.DataService
+            Dim dSvc = DataManager.DataService
             Try
-                dtoArr = dSvc.UpdateLotDtls(dtoList.ToArray, m_DataManager.UserAuth)
+                dtoArr = dSvc.UpdateLotDtls(dtoList.ToArray, DataManager.UserAuth)
             Finally
                 dSvc.Close()
             End Try

@@ -85,15 +85,15 @@ Public Class MfgOrderDtlCollection
         ' Loading replaces the current rows rather than appending to them.
         Me.ClearItems()
         Dim searchResults() As dtoMfgOrderDtl
-        Dim es As EmitterDataService = m_DataManager.EmitterDataService
+        Dim es As EmitterDataService = DataManager.EmitterDataService
         ' The local emitter service is used when present. Otherwise the remote client serves this
         ' one call and is then closed.
         If es IsNot Nothing Then
-            searchResults = es.GetMfgOrderDtls(Query.DataQuery, m_DataManager.UserAuth).ToArray
+            searchResults = es.GetMfgOrderDtls(Query.DataQuery, DataManager.UserAuth).ToArray
         Else
-            Dim ds As PosBeServiceClient = m_DataManager.DataService
+            Dim ds As PosBeServiceClient = DataManager.DataService
             Try
-                searchResults = ds.GetMfgOrderDtls(Query.DataQuery, m_DataManager.UserAuth)
+                searchResults = ds.GetMfgOrderDtls(Query.DataQuery, DataManager.UserAuth)
             Finally
                 ds.Close()
             End Try
@@ -106,13 +106,13 @@ Public Class MfgOrderDtlCollection
     Public Overrides Sub LoadDataWithDetails(ByVal Id As Decimal)
         Me.ClearItems()
         Dim searchResults() As dtoMfgOrderDtl
-        Dim es As EmitterDataService = m_DataManager.EmitterDataService
+        Dim es As EmitterDataService = DataManager.EmitterDataService
         If es IsNot Nothing Then
-            searchResults = es.GetMfgOrderDtlWithDetails(Id, m_DataManager.UserAuth).ToArray
+            searchResults = es.GetMfgOrderDtlWithDetails(Id, DataManager.UserAuth).ToArray
         Else
-            Dim ds As PosBeServiceClient = m_DataManager.DataService
+            Dim ds As PosBeServiceClient = DataManager.DataService
             Try
-                searchResults = ds.GetMfgOrderDtlWithDetails(Id, m_DataManager.UserAuth)
+                searchResults = ds.GetMfgOrderDtlWithDetails(Id, DataManager.UserAuth)
             Finally
                 ds.Close()
             End Try
@@ -127,14 +127,14 @@ Public Class MfgOrderDtlCollection
         SaveList.AddRange((From s In Me Where s.HasChanges Or s.IsInserted Select s.GetDto))
         SaveList.AddRange((From dBo In Me.DeletedItems Select dBo.GetDto))
 
-        Dim es As EmitterDataService = m_DataManager.EmitterDataService
+        Dim es As EmitterDataService = DataManager.EmitterDataService
         Dim searchResults() As dtoMfgOrderDtl
         If es IsNot Nothing Then
-            searchResults = es.UpdateMfgOrderDtls(SaveList.ToArray, m_DataManager.UserAuth).ToArray
+            searchResults = es.UpdateMfgOrderDtls(SaveList.ToArray, DataManager.UserAuth).ToArray
         Else
-            Dim ds As PosBeServiceClient = m_DataManager.DataService
+            Dim ds As PosBeServiceClient = DataManager.DataService
             Try
-                searchResults = ds.UpdateMfgOrderDtls(SaveList.ToArray, m_DataManager.UserAuth)
+                searchResults = ds.UpdateMfgOrderDtls(SaveList.ToArray, DataManager.UserAuth)
             Finally
                 ds.Close()
             End Try

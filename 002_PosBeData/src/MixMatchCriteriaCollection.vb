@@ -31,8 +31,7 @@ Public Class MixMatchCriteriaCollection
 
     Public ReadOnly Property DataManager() As DataManager
         Get
-            ' Falls back to the parent's DataManager. Load and Update read m_DataManager directly,
-            ' not this property.
+            ' Falls back to the parent's DataManager.
             If m_DataManager Is Nothing Then
                 Return m_ParentMixMatch.ParentList.DataManager
 
@@ -92,11 +91,11 @@ Public Class MixMatchCriteriaCollection
     Public Sub LoadDataUsingQuery()
         Me.ClearItems()
         Dim jMMCs As PosCommon.dtoMixMatchCriteria()
-        If m_DataManager.EmitterDataService IsNot Nothing Then
-            jMMCs = m_DataManager.EmitterDataService.GetMixMatchCriterias(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
+        If DataManager.EmitterDataService IsNot Nothing Then
+            jMMCs = DataManager.EmitterDataService.GetMixMatchCriterias(Me.Query.DataQuery, DataManager.UserAuth).ToArray
         Else
-            With m_DataManager.DataService
-                jMMCs = .GetMixMatchCriterias(Me.Query.DataQuery, m_DataManager.UserAuth)
+            With DataManager.DataService
+                jMMCs = .GetMixMatchCriterias(Me.Query.DataQuery, DataManager.UserAuth)
                 .Close()
             End With
         End If
@@ -110,11 +109,11 @@ Public Class MixMatchCriteriaCollection
     Public Overrides Sub LoadDataWithDetails(ByVal Id As Decimal)
         Me.ClearItems()
         Dim jMMCs As PosCommon.dtoMixMatchCriteria()
-        If m_DataManager.EmitterDataService IsNot Nothing Then
-            jMMCs = m_DataManager.EmitterDataService.GetMixMatchCriteriaWithDetails(Id, m_DataManager.UserAuth).ToArray
+        If DataManager.EmitterDataService IsNot Nothing Then
+            jMMCs = DataManager.EmitterDataService.GetMixMatchCriteriaWithDetails(Id, DataManager.UserAuth).ToArray
         Else
-            With m_DataManager.DataService
-                jMMCs = .GetMixMatchCriteriaWithDetails(Id, m_DataManager.UserAuth)
+            With DataManager.DataService
+                jMMCs = .GetMixMatchCriteriaWithDetails(Id, DataManager.UserAuth)
                 .Close()
             End With
         End If
@@ -131,11 +130,11 @@ Public Class MixMatchCriteriaCollection
         d.AddRange(From s As MixMatchCriteria In Me Where s.HasChanges Or s.IsInserted Select s.GetDto())
         d.AddRange(From dBo As MixMatchCriteria In DeletedItems Select dBo.GetDto)
         Dim js() As PosCommon.dtoMixMatchCriteria
-        If m_DataManager.EmitterDataService IsNot Nothing Then
-            js = m_DataManager.EmitterDataService.UpdateMixMatchCriterias(d.ToArray, m_DataManager.UserAuth).ToArray
+        If DataManager.EmitterDataService IsNot Nothing Then
+            js = DataManager.EmitterDataService.UpdateMixMatchCriterias(d.ToArray, DataManager.UserAuth).ToArray
         Else
-            With m_DataManager.DataService
-                js = .UpdateMixMatchCriterias(d.ToArray, m_DataManager.UserAuth)
+            With DataManager.DataService
+                js = .UpdateMixMatchCriterias(d.ToArray, DataManager.UserAuth)
                 .Close()
             End With
         End If

@@ -325,14 +325,14 @@ Public Class InventoryAdjustDtlCollection
         ' as we are doing a full query of the database.
         Me.ClearItems()
 
-        Dim eds = m_DataManager.EmitterDataService
+        Dim eds = DataManager.EmitterDataService
         Dim dtoList() As PosCommon.dtoInventoryAdjustDtl
         If eds IsNot Nothing Then
-            dtoList = eds.GetInventoryAdjustDtls(Query.DataQuery, m_DataManager.UserAuth).ToArray
+            dtoList = eds.GetInventoryAdjustDtls(Query.DataQuery, DataManager.UserAuth).ToArray
         Else
-            Dim ts As PosBeServiceClient = m_DataManager.DataService
+            Dim ts As PosBeServiceClient = DataManager.DataService
             Try
-                dtoList = ts.GetInventoryAdjustDtls(Query.DataQuery, m_DataManager.UserAuth)
+                dtoList = ts.GetInventoryAdjustDtls(Query.DataQuery, DataManager.UserAuth)
             Finally
                 ts.Close()
             End Try
@@ -352,17 +352,17 @@ Public Class InventoryAdjustDtlCollection
         ' as we are doing a full query of the database.
         Me.ClearItems()
 
-        Dim eds = m_DataManager.EmitterDataService
+        Dim eds = DataManager.EmitterDataService
         Dim dtoList() As PosCommon.dtoInventoryAdjustDtl
         If eds IsNot Nothing Then
-            dtoList = eds.GetInventoryAdjustDtlWithDetails(Id, m_DataManager.UserAuth).ToArray
+            dtoList = eds.GetInventoryAdjustDtlWithDetails(Id, DataManager.UserAuth).ToArray
         Else
-            Dim ts As PosBeServiceClient = m_DataManager.DataService
+            Dim ts As PosBeServiceClient = DataManager.DataService
             ' CInt rounds a fractional Id to the nearest even integer, so 2.5 becomes 2 and 3.5
             ' becomes 4, and values outside the Int32 range throw OverflowException; the emitter
             ' path passes the Decimal unchanged.
             Try
-                dtoList = ts.GetInventoryAdjustDtlWithDetails(CInt(Id), m_DataManager.UserAuth)
+                dtoList = ts.GetInventoryAdjustDtlWithDetails(CInt(Id), DataManager.UserAuth)
             Finally
                 ts.Close()
             End Try
@@ -382,14 +382,14 @@ Public Class InventoryAdjustDtlCollection
         uplist.AddRange((From s In Me Where s.HasChanges Or s.IsInserted Select s.GetDto()))
         uplist.AddRange(Me.DeletedItems.Select(Function(dBo) dBo.GetDto()))
 
-        Dim eds = m_DataManager.EmitterDataService
+        Dim eds = DataManager.EmitterDataService
         Dim dtoList() As PosCommon.dtoInventoryAdjustDtl
         If eds IsNot Nothing Then
-            dtoList = eds.UpdateInventoryAdjustDtls(uplist.ToArray, m_DataManager.UserAuth).ToArray
+            dtoList = eds.UpdateInventoryAdjustDtls(uplist.ToArray, DataManager.UserAuth).ToArray
         Else
-            Dim ts As PosBeServiceClient = m_DataManager.DataService
+            Dim ts As PosBeServiceClient = DataManager.DataService
             Try
-                dtoList = ts.UpdateInventoryAdjustDtls(uplist.ToArray, m_DataManager.UserAuth)
+                dtoList = ts.UpdateInventoryAdjustDtls(uplist.ToArray, DataManager.UserAuth)
             Finally
                 ts.Close()
             End Try

@@ -95,16 +95,14 @@ Public Class PriceCollection
 
 		ClearItems()
 
-		' This reads the field, not the DataManager property, so the collection needs the
-		' DataManager constructor.
-		Dim dsv As EmitterDataService = m_DataManager.EmitterDataService
+		Dim dsv As EmitterDataService = DataManager.EmitterDataService
 		Dim dtos() As dtoPrice
 		If Not dsv Is Nothing Then
-			dtos = dsv.GetPrices(Query.DataQuery(), m_DataManager.UserAuth).ToArray
+			dtos = dsv.GetPrices(Query.DataQuery(), DataManager.UserAuth).ToArray
 		Else
-			Dim ds As PosBeServiceClient = m_DataManager.DataService
+			Dim ds As PosBeServiceClient = DataManager.DataService
 			Try
-			    dtos = ds.GetPrices(Query.DataQuery(), m_DataManager.UserAuth)
+			    dtos = ds.GetPrices(Query.DataQuery(), DataManager.UserAuth)
 			Finally
 			    ds.Close()
 			End Try
@@ -120,14 +118,14 @@ Public Class PriceCollection
 
 		ClearItems()
 
-		Dim dsv As EmitterDataService = m_DataManager.EmitterDataService
+		Dim dsv As EmitterDataService = DataManager.EmitterDataService
 		Dim dtos() As dtoPrice
 		If Not dsv Is Nothing Then
-			dtos = dsv.GetPriceWithDetails(Id, m_DataManager.UserAuth).ToArray
+			dtos = dsv.GetPriceWithDetails(Id, DataManager.UserAuth).ToArray
 		Else
-			Dim ds As PosBeServiceClient = m_DataManager.DataService
+			Dim ds As PosBeServiceClient = DataManager.DataService
 			Try
-			    dtos = ds.GetPriceWithDetails(Id, m_DataManager.UserAuth)
+			    dtos = ds.GetPriceWithDetails(Id, DataManager.UserAuth)
 			Finally
 			    ds.Close()
 			End Try
@@ -158,13 +156,13 @@ Public Class PriceCollection
 
 
 		Dim updatedDtos() As dtoPrice
-		Dim dsv As EmitterDataService = m_DataManager.EmitterDataService
+		Dim dsv As EmitterDataService = DataManager.EmitterDataService
 		If Not dsv Is Nothing Then
-			updatedDtos = dsv.UpdatePrices(dtos.ToArray, m_DataManager.UserAuth).ToArray
+			updatedDtos = dsv.UpdatePrices(dtos.ToArray, DataManager.UserAuth).ToArray
 		Else
-			Dim ds As PosBeServiceClient = m_DataManager.DataService
+			Dim ds As PosBeServiceClient = DataManager.DataService
 			Try
-			    updatedDtos = ds.UpdatePrices(dtos.ToArray, m_DataManager.UserAuth)
+			    updatedDtos = ds.UpdatePrices(dtos.ToArray, DataManager.UserAuth)
 			Finally
 			    ds.Close()
 			End Try

@@ -143,14 +143,14 @@ Public Class PromoItemCollection
 
         Dim ds As PosBeServiceClient = Nothing
         Dim retList() As dtoPromoItem
-        Dim eds As EmitterDataService = m_DataManager.EmitterDataService
+        Dim eds As EmitterDataService = DataManager.EmitterDataService
 
         If (eds IsNot Nothing) Then
-            retList = eds.UpdatePromoItems(dtoList.ToArray, m_DataManager.UserAuth).ToArray
+            retList = eds.UpdatePromoItems(dtoList.ToArray, DataManager.UserAuth).ToArray
         Else
-            ds = m_DataManager.DataService
+            ds = DataManager.DataService
             Try
-                retList = ds.UpdatePromoItems(dtoList.ToArray, m_DataManager.UserAuth)
+                retList = ds.UpdatePromoItems(dtoList.ToArray, DataManager.UserAuth)
             Finally
                 ds.Close()
             End Try

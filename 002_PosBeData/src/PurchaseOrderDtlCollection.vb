@@ -81,13 +81,13 @@ Public Class PurchaseOrderDtlCollection
         ' The list is cleared first, so loading replaces the current lines.
         ClearItems()
         Dim dtoList As dtoPurchaseOrderDtl()
-        Dim svc = m_DataManager.EmitterDataService
+        Dim svc = DataManager.EmitterDataService
         If svc IsNot Nothing Then
-            dtoList = svc.GetPurchaseOrderDtls(Query.DataQuery, m_DataManager.UserAuth).ToArray
+            dtoList = svc.GetPurchaseOrderDtls(Query.DataQuery, DataManager.UserAuth).ToArray
         Else
-            Dim s = m_DataManager.DataService
+            Dim s = DataManager.DataService
             Try
-                dtoList = s.GetPurchaseOrderDtls(Query.DataQuery, m_DataManager.UserAuth)
+                dtoList = s.GetPurchaseOrderDtls(Query.DataQuery, DataManager.UserAuth)
             Finally
                 s.Close()
             End Try
@@ -104,13 +104,13 @@ Public Class PurchaseOrderDtlCollection
         Dim ml As PurchaseOrderDtl
         ClearItems()
         Dim dtoList As dtoPurchaseOrderDtl()
-        Dim svc = m_DataManager.EmitterDataService
+        Dim svc = DataManager.EmitterDataService
         If svc IsNot Nothing Then
-            dtoList = svc.GetPurchaseOrderDtlWithDetails(Id, m_DataManager.UserAuth).ToArray
+            dtoList = svc.GetPurchaseOrderDtlWithDetails(Id, DataManager.UserAuth).ToArray
         Else
-            Dim s = m_DataManager.DataService
+            Dim s = DataManager.DataService
             Try
-                dtoList = s.GetPurchaseOrderDtlWithDetails(Id, m_DataManager.UserAuth)
+                dtoList = s.GetPurchaseOrderDtlWithDetails(Id, DataManager.UserAuth)
             Finally
                 s.Close()
             End Try
@@ -131,13 +131,13 @@ Public Class PurchaseOrderDtlCollection
         l.AddRange(From s In Me Where (s.HasChanges Or s.IsInserted) Select s.GetDto)
         l.AddRange(From dBo In DeletedItems Select dBo.GetDto)
         Dim dtoList As dtoPurchaseOrderDtl()
-        Dim svc = m_DataManager.EmitterDataService
+        Dim svc = DataManager.EmitterDataService
         If svc IsNot Nothing Then
-            dtoList = svc.UpdatePurchaseOrderDtls(l.ToArray, m_DataManager.UserAuth).ToArray
+            dtoList = svc.UpdatePurchaseOrderDtls(l.ToArray, DataManager.UserAuth).ToArray
         Else
-            Dim s = m_DataManager.DataService
+            Dim s = DataManager.DataService
             Try
-                dtoList = s.UpdatePurchaseOrderDtls(l.ToArray, m_DataManager.UserAuth)
+                dtoList = s.UpdatePurchaseOrderDtls(l.ToArray, DataManager.UserAuth)
             Finally
                 s.Close()
             End Try

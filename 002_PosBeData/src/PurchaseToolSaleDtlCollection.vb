@@ -134,12 +134,12 @@ Public Class PurchaseToolSaleDtlCollection
 
         Dim resultList() As dtoPurchaseToolSaleDtl
 
-        Dim EmitterDataService = Me.m_DataManager.EmitterDataService
+        Dim EmitterDataService = Me.DataManager.EmitterDataService
         If EmitterDataService IsNot Nothing Then
-            resultList = EmitterDataService.UpdatePurchaseToolSaleDtls(changeList.ToArray, Me.m_DataManager.UserAuth).ToArray
+            resultList = EmitterDataService.UpdatePurchaseToolSaleDtls(changeList.ToArray, Me.DataManager.UserAuth).ToArray
         Else
-            With Me.m_DataManager.DataService
-                resultList = .UpdatePurchaseToolSaleDtls(changeList.ToArray, Me.m_DataManager.UserAuth)
+            With Me.DataManager.DataService
+                resultList = .UpdatePurchaseToolSaleDtls(changeList.ToArray, Me.DataManager.UserAuth)
                 .Close()
             End With
         End If

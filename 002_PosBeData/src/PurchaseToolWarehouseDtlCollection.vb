@@ -78,15 +78,15 @@ Public Class PurchaseToolWarehouseDtlCollection
         Me.ClearItems()
         Dim oDtoList() As dtoPurchaseToolWarehouseDtl
 
-        Dim oEDS As EmitterDataService = m_DataManager.EmitterDataService
+        Dim oEDS As EmitterDataService = DataManager.EmitterDataService
         ' The local service is used when present. Otherwise a WCF client is opened for this one
         ' call and then closed.
         If oEDS IsNot Nothing Then
-            oDtoList = oEDS.GetPurchaseToolWarehouseDtls(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
+            oDtoList = oEDS.GetPurchaseToolWarehouseDtls(Me.Query.DataQuery, DataManager.UserAuth).ToArray
         Else
-            Dim svc As PosBeServiceClient = m_DataManager.DataService()
+            Dim svc As PosBeServiceClient = DataManager.DataService()
             Try
-                oDtoList = svc.GetPurchaseToolWarehouseDtls(Me.Query.DataQuery, m_DataManager.UserAuth)
+                oDtoList = svc.GetPurchaseToolWarehouseDtls(Me.Query.DataQuery, DataManager.UserAuth)
             Finally
                 svc.Close()
             End Try
@@ -107,15 +107,15 @@ Public Class PurchaseToolWarehouseDtlCollection
         Me.ClearItems()
         Dim oDtoList() As dtoPurchaseToolWarehouseDtl
 
-        Dim oEDS As EmitterDataService = m_DataManager.EmitterDataService
+        Dim oEDS As EmitterDataService = DataManager.EmitterDataService
         If oEDS IsNot Nothing Then
-            oDtoList = oEDS.GetPurchaseToolWarehouseDtlWithDetails(Id, m_DataManager.UserAuth).ToArray
+            oDtoList = oEDS.GetPurchaseToolWarehouseDtlWithDetails(Id, DataManager.UserAuth).ToArray
         Else
-            Dim svc As PosBeServiceClient = m_DataManager.DataService()
+            Dim svc As PosBeServiceClient = DataManager.DataService()
             ' CInt rounds a fractional Id to the nearest even number (2.5 gives 2) and throws
             ' OverflowException outside the Int32 range. The local call gets the Decimal as is.
             Try
-                oDtoList = svc.GetPurchaseToolWarehouseDtlWithDetails(CInt(Id), m_DataManager.UserAuth)
+                oDtoList = svc.GetPurchaseToolWarehouseDtlWithDetails(CInt(Id), DataManager.UserAuth)
             Finally
                 svc.Close()
             End Try
@@ -135,13 +135,13 @@ Public Class PurchaseToolWarehouseDtlCollection
         oDtoList.AddRange(From dBo As PurchaseToolWarehouseDtl In Me.DeletedItems Select dBo.GetDto)
         Dim ret() As dtoPurchaseToolWarehouseDtl
 
-        Dim oEDS As EmitterDataService = m_DataManager.EmitterDataService
+        Dim oEDS As EmitterDataService = DataManager.EmitterDataService
         If oEDS IsNot Nothing Then
-            ret = oEDS.UpdatePurchaseToolWarehouseDtls(oDtoList.ToArray, m_DataManager.UserAuth).ToArray
+            ret = oEDS.UpdatePurchaseToolWarehouseDtls(oDtoList.ToArray, DataManager.UserAuth).ToArray
         Else
-            Dim svc As PosBeServiceClient = m_DataManager.DataService()
+            Dim svc As PosBeServiceClient = DataManager.DataService()
             Try
-                ret = svc.UpdatePurchaseToolWarehouseDtls(oDtoList.ToArray, m_DataManager.UserAuth)
+                ret = svc.UpdatePurchaseToolWarehouseDtls(oDtoList.ToArray, DataManager.UserAuth)
             Finally
                 svc.Close()
             End Try

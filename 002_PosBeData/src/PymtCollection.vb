@@ -78,15 +78,15 @@ Public Class PymtCollection
         Me.ClearItems()
         Dim oDtoList() As dtoPymt
 
-        Dim oEDS As EmitterDataService = m_DataManager.EmitterDataService
+        Dim oEDS As EmitterDataService = DataManager.EmitterDataService
         ' The local service is used when present. Otherwise a WCF client is opened for the call
         ' and closed after it.
         If oEDS IsNot Nothing Then
-            oDtoList = oEDS.GetPymts(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
+            oDtoList = oEDS.GetPymts(Me.Query.DataQuery, DataManager.UserAuth).ToArray
         Else
-            Dim svc As PosBeServiceClient = m_DataManager.DataService()
+            Dim svc As PosBeServiceClient = DataManager.DataService()
             Try
-                oDtoList = svc.GetPymts(Me.Query.DataQuery, m_DataManager.UserAuth)
+                oDtoList = svc.GetPymts(Me.Query.DataQuery, DataManager.UserAuth)
             Finally
                 svc.Close()
             End Try
@@ -107,15 +107,15 @@ Public Class PymtCollection
         Me.ClearItems()
         Dim oDtoList() As dtoPymt
 
-        Dim oEDS As EmitterDataService = m_DataManager.EmitterDataService
+        Dim oEDS As EmitterDataService = DataManager.EmitterDataService
         If oEDS IsNot Nothing Then
-            oDtoList = oEDS.GetPymtWithDetails(Id, m_DataManager.UserAuth).ToArray
+            oDtoList = oEDS.GetPymtWithDetails(Id, DataManager.UserAuth).ToArray
         Else
-            Dim svc As PosBeServiceClient = m_DataManager.DataService()
+            Dim svc As PosBeServiceClient = DataManager.DataService()
             ' CInt rounds a fractional Id to the nearest even number (3.5 gives 4) and throws
             ' OverflowException beyond Int32. The local call keeps the Decimal.
             Try
-                oDtoList = svc.GetPymtWithDetails(CInt(Id), m_DataManager.UserAuth)
+                oDtoList = svc.GetPymtWithDetails(CInt(Id), DataManager.UserAuth)
             Finally
                 svc.Close()
             End Try
@@ -134,13 +134,13 @@ Public Class PymtCollection
         oDtoList.AddRange(From dBo As Pymt In Me.DeletedItems Select dBo.GetDto)
         Dim ret() As dtoPymt
 
-        Dim oEDS As EmitterDataService = m_DataManager.EmitterDataService
+        Dim oEDS As EmitterDataService = DataManager.EmitterDataService
         If oEDS IsNot Nothing Then
-            ret = oEDS.UpdatePymts(oDtoList.ToArray, m_DataManager.UserAuth).ToArray
+            ret = oEDS.UpdatePymts(oDtoList.ToArray, DataManager.UserAuth).ToArray
         Else
-            Dim svc As PosBeServiceClient = m_DataManager.DataService()
+            Dim svc As PosBeServiceClient = DataManager.DataService()
             Try
-                ret = svc.UpdatePymts(oDtoList.ToArray, m_DataManager.UserAuth)
+                ret = svc.UpdatePymts(oDtoList.ToArray, DataManager.UserAuth)
             Finally
                 svc.Close()
             End Try

@@ -95,8 +95,7 @@ Public Class RegBalCheckCollection
     ClearItems()
 
     Dim dtos() As dtoRegBalCheck
-    ' Reads m_DataManager itself, so loading needs the constructor that takes a DataManager.
-    Dim ServiceLayer As EmitterDataService = m_DataManager.EmitterDataService
+    Dim ServiceLayer As EmitterDataService = DataManager.EmitterDataService
     If ServiceLayer IsNot Nothing Then
       dtos = ServiceLayer.GetRegBalChecks(Query.DataQuery, DataManager.UserAuth).ToArray
     Else

@@ -95,8 +95,7 @@ Public Class RegBalCollection
     ClearItems()
 
     Dim dtos() As dtoRegBal
-    ' Needs the constructor that takes a DataManager, since m_DataManager is read directly.
-    Dim ServiceLayer As EmitterDataService = m_DataManager.EmitterDataService
+    Dim ServiceLayer As EmitterDataService = DataManager.EmitterDataService
     If ServiceLayer IsNot Nothing Then
       dtos = ServiceLayer.GetRegBals(Query.DataQuery, DataManager.UserAuth).ToArray
     Else

@@ -93,7 +93,7 @@ Public Class RegBalNonCardPymtCollection
     ClearItems()
 
     Dim dtos() As dtoRegBalNonCardPymt
-    Dim ServiceLayer As EmitterDataService = m_DataManager.EmitterDataService
+    Dim ServiceLayer As EmitterDataService = DataManager.EmitterDataService
     If ServiceLayer IsNot Nothing Then
       dtos = ServiceLayer.GetRegBalNonCardPymts(Query.DataQuery, DataManager.UserAuth).ToArray
     Else

@@ -79,11 +79,11 @@ Public Class ReportNameCollection
         Me.ClearItems()
 
         Dim dtoList As PosCommon.dtoReportName()
-        If m_DataManager.EmitterDataService IsNot Nothing Then
-            dtoList = m_DataManager.EmitterDataService.GetReportNames(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
+        If DataManager.EmitterDataService IsNot Nothing Then
+            dtoList = DataManager.EmitterDataService.GetReportNames(Me.Query.DataQuery, DataManager.UserAuth).ToArray
         Else
-            Using ws As PosBeServiceClient = m_DataManager.DataService
-                dtoList = ws.GetReportNames(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Using ws As PosBeServiceClient = DataManager.DataService
+                dtoList = ws.GetReportNames(Me.Query.DataQuery, DataManager.UserAuth)
             End Using
         End If
 
@@ -95,10 +95,10 @@ Public Class ReportNameCollection
         Me.ClearItems()
 
         Dim dtoList As PosCommon.dtoReportName()
-        Using ws As PosBeServiceClient = m_DataManager.DataService
+        Using ws As PosBeServiceClient = DataManager.DataService
             ' Id must convert to Int32. CInt throws InvalidCastException for non-numeric text and
             ' OverflowException beyond the range.
-            dtoList = ws.GetReportNameWithDetails(CInt(Id), m_DataManager.UserAuth)
+            dtoList = ws.GetReportNameWithDetails(CInt(Id), DataManager.UserAuth)
         End Using
 
         For Each dto In dtoList
@@ -113,12 +113,12 @@ Public Class ReportNameCollection
         dtoList.AddRange(Me.DeletedItems.Select(Function(dBo) dBo.GetDto))
 
         Dim retDtoList As PosCommon.dtoReportName()
-        If m_DataManager.EmitterDataService IsNot Nothing Then
-            retDtoList = m_DataManager.EmitterDataService.UpdateReportNames(dtoList.ToArray, m_DataManager.UserAuth).ToArray
+        If DataManager.EmitterDataService IsNot Nothing Then
+            retDtoList = DataManager.EmitterDataService.UpdateReportNames(dtoList.ToArray, DataManager.UserAuth).ToArray
         Else
-            Dim ws As PosBeServiceClient = m_DataManager.DataService
+            Dim ws As PosBeServiceClient = DataManager.DataService
             Try
-                retDtoList = ws.UpdateReportNames(dtoList.ToArray, m_DataManager.UserAuth)
+                retDtoList = ws.UpdateReportNames(dtoList.ToArray, DataManager.UserAuth)
             Finally
                 ws.Close()
             End Try

@@ -154,13 +154,13 @@ Public Class SaleDtlCollection
         UpdateDtoList.AddRange(From s As SaleDtl In Me Where s.HasChanges Or s.IsInserted Select s.GetDto)
         UpdateDtoList.AddRange(From dBo In Me.DeletedItems Select dBo.GetDto)
 
-        Dim eds As EmitterDataService = m_DataManager.EmitterDataService
+        Dim eds As EmitterDataService = DataManager.EmitterDataService
         If eds IsNot Nothing Then
-            res = eds.UpdateSaleDtls(UpdateDtoList.ToArray, m_DataManager.UserAuth).ToArray
+            res = eds.UpdateSaleDtls(UpdateDtoList.ToArray, DataManager.UserAuth).ToArray
         Else
-            Dim svc As PosBeServiceClient = m_DataManager.DataService
+            Dim svc As PosBeServiceClient = DataManager.DataService
             Try
-                res = svc.UpdateSaleDtls(UpdateDtoList.ToArray, m_DataManager.UserAuth)
+                res = svc.UpdateSaleDtls(UpdateDtoList.ToArray, DataManager.UserAuth)
             Finally
                 svc.Close()
             End Try
@@ -215,7 +215,7 @@ Public Class SaleDtlCollection
 
 #Region "GetClone"
     Public Function GetClone() As SaleDtlCollection
-        ' The clone shares m_DataManager. Items are added with Add rather than the factory, so
+        ' The clone shares DataManager. Items are added with Add rather than the factory, so
         ' this code sets no ParentList on them.
         Dim NewCollection As New SaleDtlCollection(m_DataManager)
         For Each item As SaleDtl In Me

@@ -79,14 +79,14 @@ Public Class SubCategoryCollection
         Me.ClearItems()
         Dim dtosFromDb As PosCommon.dtoSubCategory()
 
-        With m_DataManager.EmitterDataService
+        With DataManager.EmitterDataService
 
-            If m_DataManager.EmitterDataService IsNot Nothing Then
-                dtosFromDb = .GetSubCategorys(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
+            If DataManager.EmitterDataService IsNot Nothing Then
+                dtosFromDb = .GetSubCategorys(Me.Query.DataQuery, DataManager.UserAuth).ToArray
             Else
 
-                With m_DataManager.DataService
-                    dtosFromDb = .GetSubCategorys(Me.Query.DataQuery, m_DataManager.UserAuth)
+                With DataManager.DataService
+                    dtosFromDb = .GetSubCategorys(Me.Query.DataQuery, DataManager.UserAuth)
 
                     .Close()
                 End With
@@ -105,14 +105,14 @@ Public Class SubCategoryCollection
         Me.ClearItems()
         Dim dtosFromDb As PosCommon.dtoSubCategory()
 
-        With m_DataManager.EmitterDataService
+        With DataManager.EmitterDataService
 
-            If m_DataManager.EmitterDataService IsNot Nothing Then
-                dtosFromDb = .GetSubCategoryWithDetails(Id, m_DataManager.UserAuth).ToArray
+            If DataManager.EmitterDataService IsNot Nothing Then
+                dtosFromDb = .GetSubCategoryWithDetails(Id, DataManager.UserAuth).ToArray
             Else
 
-                With m_DataManager.DataService
-                    dtosFromDb = .GetSubCategoryWithDetails(Id, m_DataManager.UserAuth)
+                With DataManager.DataService
+                    dtosFromDb = .GetSubCategoryWithDetails(Id, DataManager.UserAuth)
 
                     .Close()
                 End With
@@ -141,15 +141,15 @@ Public Class SubCategoryCollection
             Select dBo.GetDto)
         Dim dtosFromService As PosCommon.dtoSubCategory()
 
-        With m_DataManager.EmitterDataService
+        With DataManager.EmitterDataService
 
-            If m_DataManager.EmitterDataService IsNot Nothing Then
+            If DataManager.EmitterDataService IsNot Nothing Then
 
-                dtosFromService = .UpdateSubCategorys(dtoList.ToArray, m_DataManager.UserAuth).ToArray
+                dtosFromService = .UpdateSubCategorys(dtoList.ToArray, DataManager.UserAuth).ToArray
             Else
 
-                With m_DataManager.DataService
-                    dtosFromService = .UpdateSubCategorys(dtoList.ToArray, m_DataManager.UserAuth)
+                With DataManager.DataService
+                    dtosFromService = .UpdateSubCategorys(dtoList.ToArray, DataManager.UserAuth)
 
                     .Close()
                 End With
@@ -261,7 +261,7 @@ Public Class SubCategoryCollection
                 ' the returned object reflects the saved record.
                 Update()
                 ' ReloadDepts runs only when a subcategory was added, never when a match is found.
-                m_DataManager.BoLov.ReloadDepts(True)
+                DataManager.BoLov.ReloadDepts(True)
                 Return Newcat
             End If
         Else

@@ -92,15 +92,13 @@ Public Class TransferDtlCollection
         '  Reset the collection to empty
         Me.ClearItems()
 
-        ' This reads the field, not the DataManager property, so loading needs the DataManager
-        ' constructor.
-        Dim emsClient As EmitterDataService = m_DataManager.EmitterDataService
+        Dim emsClient As EmitterDataService = DataManager.EmitterDataService
         Dim dtos As dtoTransferDtl()
         If emsClient IsNot Nothing Then
-            dtos = emsClient.GetTransferDtls(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
+            dtos = emsClient.GetTransferDtls(Me.Query.DataQuery, DataManager.UserAuth).ToArray
         Else
-            With m_DataManager.DataService
-                dtos = .GetTransferDtls(Me.Query.DataQuery, m_DataManager.UserAuth)
+            With DataManager.DataService
+                dtos = .GetTransferDtls(Me.Query.DataQuery, DataManager.UserAuth)
                 .Close()
             End With
         End If
@@ -116,16 +114,16 @@ Public Class TransferDtlCollection
         '  Reset the collection to empty
         Me.ClearItems()
 
-        Dim emsClient As EmitterDataService = m_DataManager.EmitterDataService
+        Dim emsClient As EmitterDataService = DataManager.EmitterDataService
         Dim dtos As dtoTransferDtl()
         If emsClient IsNot Nothing Then
-            dtos = emsClient.GetTransferDtlWithDetails(Id, m_DataManager.UserAuth).ToArray
+            dtos = emsClient.GetTransferDtlWithDetails(Id, DataManager.UserAuth).ToArray
         Else
-            With m_DataManager.DataService
+            With DataManager.DataService
                 ' CInt rounds the Decimal half to even (2.5 becomes 2) and throws
                 ' OverflowException beyond the Int32 range. The emitter path gets the Decimal
                 ' unchanged.
-                dtos = .GetTransferDtlWithDetails(CInt(Id), m_DataManager.UserAuth)
+                dtos = .GetTransferDtlWithDetails(CInt(Id), DataManager.UserAuth)
                 .Close()
             End With
         End If
@@ -145,12 +143,12 @@ Public Class TransferDtlCollection
 
         ' Update
         Dim returnDtos As dtoTransferDtl()
-        Dim emsClient As EmitterDataService = m_DataManager.EmitterDataService
+        Dim emsClient As EmitterDataService = DataManager.EmitterDataService
         If emsClient IsNot Nothing Then
-            returnDtos = emsClient.UpdateTransferDtls(list.ToArray, m_DataManager.UserAuth).ToArray
+            returnDtos = emsClient.UpdateTransferDtls(list.ToArray, DataManager.UserAuth).ToArray
         Else
-            With m_DataManager.DataService
-                returnDtos = .UpdateTransferDtls(list.ToArray, m_DataManager.UserAuth)
+            With DataManager.DataService
+                returnDtos = .UpdateTransferDtls(list.ToArray, DataManager.UserAuth)
                 .Close()
             End With
         End If

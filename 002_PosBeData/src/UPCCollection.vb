@@ -94,13 +94,13 @@ Public Class UPCCollection
 
         ' Uses the field directly, so this needs the DataManager constructor. The DataService
         ' path closes the service after the single call.
-        Dim emsClient As EmitterDataService = m_DataManager.EmitterDataService
+        Dim emsClient As EmitterDataService = DataManager.EmitterDataService
         Dim dtos As dtoUPC()
         If emsClient IsNot Nothing Then
-            dtos = emsClient.GetUPCs(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
+            dtos = emsClient.GetUPCs(Me.Query.DataQuery, DataManager.UserAuth).ToArray
         Else
-            With m_DataManager.DataService
-                dtos = .GetUPCs(Me.Query.DataQuery, m_DataManager.UserAuth)
+            With DataManager.DataService
+                dtos = .GetUPCs(Me.Query.DataQuery, DataManager.UserAuth)
                 .Close()
             End With
         End If
@@ -116,15 +116,15 @@ Public Class UPCCollection
         '  Reset the collection to empty
         Me.ClearItems()
 
-        Dim emsClient As EmitterDataService = m_DataManager.EmitterDataService
+        Dim emsClient As EmitterDataService = DataManager.EmitterDataService
         Dim dtos As dtoUPC()
         If emsClient IsNot Nothing Then
-            dtos = emsClient.GetUPCWithDetails(Id, m_DataManager.UserAuth).ToArray
+            dtos = emsClient.GetUPCWithDetails(Id, DataManager.UserAuth).ToArray
         Else
-            With m_DataManager.DataService
+            With DataManager.DataService
                 ' CInt rounds half to even (3.5 becomes 4) and throws OverflowException
                 ' outside the Int32 range. The emitter path keeps the Decimal.
-                dtos = .GetUPCWithDetails(CInt(Id), m_DataManager.UserAuth)
+                dtos = .GetUPCWithDetails(CInt(Id), DataManager.UserAuth)
                 .Close()
             End With
         End If
@@ -145,12 +145,12 @@ Public Class UPCCollection
 
         ' Update
         Dim returnDtos As dtoUPC()
-        Dim emsClient As EmitterDataService = m_DataManager.EmitterDataService
+        Dim emsClient As EmitterDataService = DataManager.EmitterDataService
         If emsClient IsNot Nothing Then
-            returnDtos = emsClient.UpdateUPCs(list.ToArray, m_DataManager.UserAuth).ToArray
+            returnDtos = emsClient.UpdateUPCs(list.ToArray, DataManager.UserAuth).ToArray
         Else
-            With m_DataManager.DataService
-                returnDtos = .UpdateUPCs(list.ToArray, m_DataManager.UserAuth)
+            With DataManager.DataService
+                returnDtos = .UpdateUPCs(list.ToArray, DataManager.UserAuth)
                 .Close()
             End With
         End If

@@ -285,12 +285,12 @@ Public Class UserPasswordCollection
         Me.ClearItems()
 
         Dim dtoColl As PosCommon.dtoUserPassword()
-        Dim GoodsDataSvc = m_DataManager.EmitterDataService
+        Dim GoodsDataSvc = DataManager.EmitterDataService
         If GoodsDataSvc IsNot Nothing Then
-            dtoColl = GoodsDataSvc.GetUserPasswords(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray()
+            dtoColl = GoodsDataSvc.GetUserPasswords(Me.Query.DataQuery, DataManager.UserAuth).ToArray()
         Else
-            Using dataSvc = m_DataManager.DataService
-                dtoColl = dataSvc.GetUserPasswords(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Using dataSvc = DataManager.DataService
+                dtoColl = dataSvc.GetUserPasswords(Me.Query.DataQuery, DataManager.UserAuth)
             End Using
         End If
         For Each item As PosCommon.dtoUserPassword In dtoColl
@@ -308,11 +308,11 @@ Public Class UserPasswordCollection
         Me.ClearItems()
 
         Dim dtoColl As PosCommon.dtoUserPassword()
-        Dim GoodsDataSvc = m_DataManager.EmitterDataService
+        Dim GoodsDataSvc = DataManager.EmitterDataService
         If GoodsDataSvc IsNot Nothing Then
             dtoColl = GoodsDataSvc.GetUserPasswordsSalt(Me.Query.DataQuery, "YOUR_QUERY_SALT_KEY").ToArray()
         Else
-            Using dataSvc = m_DataManager.DataService
+            Using dataSvc = DataManager.DataService
                 dtoColl = dataSvc.GetUserPasswordsSalt(Me.Query.DataQuery, "YOUR_QUERY_SALT_KEY")
             End Using
         End If
@@ -326,13 +326,13 @@ Public Class UserPasswordCollection
         'disadvantage is the number of serialization/deserializations done, as well as the parent list of the base objects wouldn't be set unless we go through all the newly created dbos and set them  prior to returning them
         Me.ClearItems()
         Dim dtoColl As PosCommon.dtoUserPassword()
-        Dim GoodsDataSvc = m_DataManager.EmitterDataService
+        Dim GoodsDataSvc = DataManager.EmitterDataService
         If GoodsDataSvc IsNot Nothing Then
-            dtoColl = GoodsDataSvc.GetUserPasswordWithDetails(Id, m_DataManager.UserAuth).ToArray()
+            dtoColl = GoodsDataSvc.GetUserPasswordWithDetails(Id, DataManager.UserAuth).ToArray()
         Else
-            Using dataSvc = m_DataManager.DataService
+            Using dataSvc = DataManager.DataService
 
-                dtoColl = dataSvc.GetUserPasswordWithDetails(Id, m_DataManager.UserAuth)
+                dtoColl = dataSvc.GetUserPasswordWithDetails(Id, DataManager.UserAuth)
             End Using
         End If
         For Each item As PosCommon.dtoUserPassword In dtoColl
@@ -346,14 +346,14 @@ Public Class UserPasswordCollection
         dtoList.AddRange(From dBo As UserPassword In Me.DeletedItems Select dBo.GetDto()) 'add any deleted items to the save collection
         Dim DtosToMerge As PosCommon.dtoUserPassword()
 
-        Dim GoodsDataSvc = m_DataManager.EmitterDataService
+        Dim GoodsDataSvc = DataManager.EmitterDataService
         If GoodsDataSvc IsNot Nothing Then
-            DtosToMerge = GoodsDataSvc.UpdateUserPasswords(dtoList.ToArray, m_DataManager.UserAuth).ToArray()
+            DtosToMerge = GoodsDataSvc.UpdateUserPasswords(dtoList.ToArray, DataManager.UserAuth).ToArray()
         Else
-            Dim dataSvc = m_DataManager.DataService
+            Dim dataSvc = DataManager.DataService
 
             Try
-                DtosToMerge = dataSvc.UpdateUserPasswords(dtoList.ToArray, m_DataManager.UserAuth)
+                DtosToMerge = dataSvc.UpdateUserPasswords(dtoList.ToArray, DataManager.UserAuth)
             Finally
                 dataSvc.Close()
             End Try
@@ -373,11 +373,11 @@ Public Class UserPasswordCollection
         dtoList.AddRange(From dBo As UserPassword In Me.DeletedItems Select dBo.GetDto()) 'add any deleted items to the save collection
         Dim DtosToMerge As PosCommon.dtoUserPassword()
 
-        Dim GoodsDataSvc = m_DataManager.EmitterDataService
+        Dim GoodsDataSvc = DataManager.EmitterDataService
         If GoodsDataSvc IsNot Nothing Then
             DtosToMerge = GoodsDataSvc.UpdateUserPasswordsSalt(dtoList.ToArray, "YOUR_UPDATE_SALT_KEY").ToArray()
         Else
-            Dim dataSvc = m_DataManager.DataService
+            Dim dataSvc = DataManager.DataService
 
             Try
                 DtosToMerge = dataSvc.UpdateUserPasswordsSalt(dtoList.ToArray, "YOUR_UPDATE_SALT_KEY")
@@ -533,12 +533,12 @@ Public Class VendorAddressCollection
         Me.ClearItems()
 
         Dim dtoColl As PosCommon.dtoVendorAddress()
-        Dim GoodsDataSvc = m_DataManager.EmitterDataService
+        Dim GoodsDataSvc = DataManager.EmitterDataService
         If GoodsDataSvc IsNot Nothing Then
-            dtoColl = GoodsDataSvc.GetVendorAddresss(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray()
+            dtoColl = GoodsDataSvc.GetVendorAddresss(Me.Query.DataQuery, DataManager.UserAuth).ToArray()
         Else
-            Using dataSvc = m_DataManager.DataService
-                dtoColl = dataSvc.GetVendorAddresss(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Using dataSvc = DataManager.DataService
+                dtoColl = dataSvc.GetVendorAddresss(Me.Query.DataQuery, DataManager.UserAuth)
             End Using
         End If
         For Each item As PosCommon.dtoVendorAddress In dtoColl
@@ -551,13 +551,13 @@ Public Class VendorAddressCollection
         'disadvantage is the number of serialization/deserializations done, as well as the parent list of the base objects wouldn't be set unless we go through all the newly created dbos and set them  prior to returning them
         Me.ClearItems()
         Dim dtoColl As PosCommon.dtoVendorAddress()
-        Dim GoodsDataSvc = m_DataManager.EmitterDataService
+        Dim GoodsDataSvc = DataManager.EmitterDataService
         If GoodsDataSvc IsNot Nothing Then
-            dtoColl = GoodsDataSvc.GetVendorAddressWithDetails(Id, m_DataManager.UserAuth).ToArray()
+            dtoColl = GoodsDataSvc.GetVendorAddressWithDetails(Id, DataManager.UserAuth).ToArray()
         Else
-            Using dataSvc = m_DataManager.DataService
+            Using dataSvc = DataManager.DataService
 
-                dtoColl = dataSvc.GetVendorAddressWithDetails(Id, m_DataManager.UserAuth)
+                dtoColl = dataSvc.GetVendorAddressWithDetails(Id, DataManager.UserAuth)
             End Using
         End If
         For Each item As PosCommon.dtoVendorAddress In dtoColl
@@ -571,14 +571,14 @@ Public Class VendorAddressCollection
         dtoList.AddRange(From dBo As VendorAddress In Me.DeletedItems Select dBo.GetDto()) 'add any deleted items to the save collection
         Dim DtosToMerge As PosCommon.dtoVendorAddress()
 
-        Dim GoodsDataSvc = m_DataManager.EmitterDataService
+        Dim GoodsDataSvc = DataManager.EmitterDataService
         If GoodsDataSvc IsNot Nothing Then
-            DtosToMerge = GoodsDataSvc.UpdateVendorAddresss(dtoList.ToArray, m_DataManager.UserAuth).ToArray()
+            DtosToMerge = GoodsDataSvc.UpdateVendorAddresss(dtoList.ToArray, DataManager.UserAuth).ToArray()
         Else
-            Dim dataSvc = m_DataManager.DataService
+            Dim dataSvc = DataManager.DataService
 
             Try
-                DtosToMerge = dataSvc.UpdateVendorAddresss(dtoList.ToArray, m_DataManager.UserAuth)
+                DtosToMerge = dataSvc.UpdateVendorAddresss(dtoList.ToArray, DataManager.UserAuth)
             Finally
                 dataSvc.Close()
             End Try

@@ -85,15 +85,15 @@ Public Class V_Customer_ContactCollection
     Dim dtoList As PosCommon.dtoV_Customer_Contact()
     Dim client As PosBeServiceClient
 
-    Dim service As EmitterDataService = m_DataManager.EmitterDataService()
+    Dim service As EmitterDataService = DataManager.EmitterDataService()
     ' The local service is used when the DataManager offers one. Otherwise a remote client is
     ' opened for this one call and then closed.
     If service IsNot Nothing Then
-      dtoList = service.GetV_Customer_Contacts(Query.DataQuery, m_DataManager.UserAuth).ToArray
+      dtoList = service.GetV_Customer_Contacts(Query.DataQuery, DataManager.UserAuth).ToArray
     Else
-      client = m_DataManager.DataService()
+      client = DataManager.DataService()
       Try
-          dtoList = client.GetV_Customer_Contacts(Query.DataQuery, m_DataManager.UserAuth)
+          dtoList = client.GetV_Customer_Contacts(Query.DataQuery, DataManager.UserAuth)
       Finally
           client.Close()
       End Try
@@ -108,15 +108,15 @@ Public Class V_Customer_ContactCollection
     Dim dtoList As PosCommon.dtoV_Customer_Contact()
     Dim client As PosBeServiceClient
 
-    Dim service As EmitterDataService = m_DataManager.EmitterDataService()
+    Dim service As EmitterDataService = DataManager.EmitterDataService()
     If service IsNot Nothing Then
-      dtoList = service.GetV_Customer_ContactWithDetails(Id, m_DataManager.UserAuth).ToArray
+      dtoList = service.GetV_Customer_ContactWithDetails(Id, DataManager.UserAuth).ToArray
     Else
-      client = m_DataManager.DataService()
+      client = DataManager.DataService()
       ' The remote call takes an Integer. CInt rounds a fractional Id to the nearest integer (ties
       ' to even) and throws OverflowException outside the Integer range.
       Try
-          dtoList = client.GetV_Customer_ContactWithDetails(CInt(Id), m_DataManager.UserAuth)
+          dtoList = client.GetV_Customer_ContactWithDetails(CInt(Id), DataManager.UserAuth)
       Finally
           client.Close()
       End Try
@@ -137,13 +137,13 @@ Public Class V_Customer_ContactCollection
     'send the updates to the server. 
     Dim dl() As PosCommon.dtoV_Customer_Contact
     Dim client As PosBeServiceClient
-    Dim service As EmitterDataService = m_DataManager.EmitterDataService()
+    Dim service As EmitterDataService = DataManager.EmitterDataService()
     If service IsNot Nothing Then
-      dl = service.UpdateV_Customer_Contacts(UpdateList.ToArray, m_DataManager.UserAuth).ToArray
+      dl = service.UpdateV_Customer_Contacts(UpdateList.ToArray, DataManager.UserAuth).ToArray
     Else
-      client = m_DataManager.DataService()
+      client = DataManager.DataService()
       Try
-          dl = client.UpdateV_Customer_Contacts(UpdateList.ToArray, m_DataManager.UserAuth)
+          dl = client.UpdateV_Customer_Contacts(UpdateList.ToArray, DataManager.UserAuth)
       Finally
           client.Close()
       End Try

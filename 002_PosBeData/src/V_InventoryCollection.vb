@@ -78,15 +78,15 @@ Public Class V_InventoryCollection
         ' Rows are cleared before the query, so a failed call leaves the list empty.
         Me.ClearItems()
 
-        Dim emdsvc = m_DataManager.EmitterDataService
+        Dim emdsvc = DataManager.EmitterDataService
         ' The emitter service is preferred; otherwise a client from the data manager is used
         ' and closed after the call.
         If (emdsvc IsNot Nothing) Then
-            dList = emdsvc.GetV_Inventorys(CType(Query, PosCommon.V_InventoryQueryHelper).DataQuery, m_DataManager.UserAuth).ToArray
+            dList = emdsvc.GetV_Inventorys(CType(Query, PosCommon.V_InventoryQueryHelper).DataQuery, DataManager.UserAuth).ToArray
         Else
-            Dim svc As PosBeServiceClient = m_DataManager.DataService
+            Dim svc As PosBeServiceClient = DataManager.DataService
             Try
-                dList = svc.GetV_Inventorys(CType(Query, PosCommon.V_InventoryQueryHelper).DataQuery, m_DataManager.UserAuth)
+                dList = svc.GetV_Inventorys(CType(Query, PosCommon.V_InventoryQueryHelper).DataQuery, DataManager.UserAuth)
             Finally
                 svc.Close()
             End Try
@@ -108,13 +108,13 @@ Public Class V_InventoryCollection
 
         Dim dtoList As PosCommon.dtoV_Inventory()
 
-        Dim emdsvc = m_DataManager.EmitterDataService
+        Dim emdsvc = DataManager.EmitterDataService
         If (emdsvc IsNot Nothing) Then
-            dtoList = emdsvc.UpdateV_Inventorys(dList.ToArray, m_DataManager.UserAuth).ToArray
+            dtoList = emdsvc.UpdateV_Inventorys(dList.ToArray, DataManager.UserAuth).ToArray
         Else
-            Dim svc As PosBeServiceClient = m_DataManager.DataService
+            Dim svc As PosBeServiceClient = DataManager.DataService
             Try
-                dtoList = svc.UpdateV_Inventorys(dList.ToArray, m_DataManager.UserAuth)
+                dtoList = svc.UpdateV_Inventorys(dList.ToArray, DataManager.UserAuth)
             Finally
                 svc.Close()
             End Try

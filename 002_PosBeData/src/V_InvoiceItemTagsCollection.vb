@@ -69,14 +69,14 @@ Public Class V_InvoiceItemTagsCollection
         ' Clearing first means a failed load leaves the list empty.
         Me.ClearItems()
 
-        Dim ds = m_DataManager.EmitterDataService
+        Dim ds = DataManager.EmitterDataService
         Dim dtos() As PosCommon.dtoV_InvoiceItemTags
         If ds IsNot Nothing Then
-            dtos = ds.GetV_InvoiceItemTagss(Query.DataQuery, m_DataManager.UserAuth).ToArray
+            dtos = ds.GetV_InvoiceItemTagss(Query.DataQuery, DataManager.UserAuth).ToArray
         Else
-            Dim client = m_DataManager.DataService
+            Dim client = DataManager.DataService
             Try
-                dtos = client.GetV_InvoiceItemTagss(Query.DataQuery, m_DataManager.UserAuth)
+                dtos = client.GetV_InvoiceItemTagss(Query.DataQuery, DataManager.UserAuth)
             Finally
                 client.Close()
             End Try
@@ -92,16 +92,16 @@ Public Class V_InvoiceItemTagsCollection
     Public Overrides Sub LoadDataWithDetails(Id As Decimal)
         Me.ClearItems()
 
-        Dim ds = m_DataManager.EmitterDataService
+        Dim ds = DataManager.EmitterDataService
         Dim dtos() As PosCommon.dtoV_InvoiceItemTags
         If ds IsNot Nothing Then
-            dtos = ds.GetV_InvoiceItemTagsWithDetails(Id, m_DataManager.UserAuth).ToArray
+            dtos = ds.GetV_InvoiceItemTagsWithDetails(Id, DataManager.UserAuth).ToArray
         Else
-            Dim client = m_DataManager.DataService
+            Dim client = DataManager.DataService
             ' The remote call takes an Integer. CInt rounds halves to even, so 2.5 becomes 2 and
             ' 3.5 becomes 4, and a value outside Integer range throws OverflowException.
             Try
-                dtos = client.GetV_InvoiceItemTagsWithDetails(CInt(Id), m_DataManager.UserAuth)
+                dtos = client.GetV_InvoiceItemTagsWithDetails(CInt(Id), DataManager.UserAuth)
             Finally
                 client.Close()
             End Try
@@ -120,14 +120,14 @@ Public Class V_InvoiceItemTagsCollection
         dtoList.AddRange((From s In Me Where s.HasChanges = True Or s.IsInserted = True Select s.GetDto()))
         dtoList.AddRange((From dBo In Me.DeletedItems Select dBo.GetDto()))
 
-        Dim ds = m_DataManager.EmitterDataService
+        Dim ds = DataManager.EmitterDataService
         Dim dtos() As PosCommon.dtoV_InvoiceItemTags
         If ds IsNot Nothing Then
-            dtos = ds.UpdateV_InvoiceItemTagss(dtoList.ToArray, m_DataManager.UserAuth).ToArray
+            dtos = ds.UpdateV_InvoiceItemTagss(dtoList.ToArray, DataManager.UserAuth).ToArray
         Else
-            Dim client = m_DataManager.DataService
+            Dim client = DataManager.DataService
             Try
-                dtos = client.UpdateV_InvoiceItemTagss(dtoList.ToArray, m_DataManager.UserAuth)
+                dtos = client.UpdateV_InvoiceItemTagss(dtoList.ToArray, DataManager.UserAuth)
             Finally
                 client.Close()
             End Try

@@ -91,15 +91,13 @@ Public Class V_LotDtlCollection
         ' Clearing comes first, so on failure the list is empty.
         Me.ClearItems()
 
-        ' Load and update read the field, not the DataManager property. They need the constructor
-        ' that takes a DataManager.
-        Dim eds As EmitterDataService = Me.m_DataManager.EmitterDataService
+        Dim eds As EmitterDataService = Me.DataManager.EmitterDataService
         Dim dtos() As PosCommon.dtoV_LotDtl
         If eds IsNot Nothing Then
-            dtos = eds.GetV_LotDtls(Me.Query.DataQuery, Me.m_DataManager.UserAuth).ToArray
+            dtos = eds.GetV_LotDtls(Me.Query.DataQuery, Me.DataManager.UserAuth).ToArray
         Else
-            With Me.m_DataManager.DataService
-                dtos = .GetV_LotDtls(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+            With Me.DataManager.DataService
+                dtos = .GetV_LotDtls(Me.Query.DataQuery, Me.DataManager.UserAuth)
                 .Close()
             End With
         End If
@@ -111,13 +109,13 @@ Public Class V_LotDtlCollection
     Public Overrides Sub LoadDataWithDetails(ByVal Id As Decimal)
         Me.ClearItems()
 
-        Dim eds As EmitterDataService = Me.m_DataManager.EmitterDataService
+        Dim eds As EmitterDataService = Me.DataManager.EmitterDataService
         Dim dtos() As PosCommon.dtoV_LotDtl
         If eds IsNot Nothing Then
-            dtos = eds.GetV_LotDtlWithDetails(Id, Me.m_DataManager.UserAuth).ToArray
+            dtos = eds.GetV_LotDtlWithDetails(Id, Me.DataManager.UserAuth).ToArray
         Else
-            With Me.m_DataManager.DataService
-                dtos = .GetV_LotDtlWithDetails(Id, Me.m_DataManager.UserAuth)
+            With Me.DataManager.DataService
+                dtos = .GetV_LotDtlWithDetails(Id, Me.DataManager.UserAuth)
                 .Close()
             End With
         End If
@@ -133,13 +131,13 @@ Public Class V_LotDtlCollection
         dtoList.AddRange(From s In Me Where s.HasChanges Or s.IsInserted Select s.GetDto)
         dtoList.AddRange(From dBo In Me.DeletedItems Select dBo.GetDto)
 
-        Dim eds As EmitterDataService = Me.m_DataManager.EmitterDataService
+        Dim eds As EmitterDataService = Me.DataManager.EmitterDataService
         Dim results() As PosCommon.dtoV_LotDtl
         If eds IsNot Nothing Then
-            results = eds.UpdateV_LotDtls(dtoList.ToArray, Me.m_DataManager.UserAuth).ToArray
+            results = eds.UpdateV_LotDtls(dtoList.ToArray, Me.DataManager.UserAuth).ToArray
         Else
-            With Me.m_DataManager.DataService
-                results = .UpdateV_LotDtls(dtoList.ToArray, Me.m_DataManager.UserAuth)
+            With Me.DataManager.DataService
+                results = .UpdateV_LotDtls(dtoList.ToArray, Me.DataManager.UserAuth)
                 .Close()
             End With
         End If

@@ -72,16 +72,16 @@ Public Class V_MixMatchCriteriaDtlCollection
         ' The list is cleared first, so a reload replaces its contents instead of appending to
         ' them.
         Me.ClearItems()
-        Dim oS = m_DataManager.EmitterDataService
+        Dim oS = DataManager.EmitterDataService
         Dim oDto() As PosCommon.dtoV_MixMatchCriteriaDtl
         ' The emitter service is used when it is available. Otherwise a data service client is
         ' made for this one call and closed afterward.
         If oS IsNot Nothing Then
-            oDto = oS.GetV_MixMatchCriteriaDtls(Query.DataQuery, m_DataManager.UserAuth).ToArray
+            oDto = oS.GetV_MixMatchCriteriaDtls(Query.DataQuery, DataManager.UserAuth).ToArray
         Else
-            Dim oD = m_DataManager.DataService
+            Dim oD = DataManager.DataService
             Try
-                oDto = oD.GetV_MixMatchCriteriaDtls(Query.DataQuery, m_DataManager.UserAuth)
+                oDto = oD.GetV_MixMatchCriteriaDtls(Query.DataQuery, DataManager.UserAuth)
             Finally
                 oD.Close()
             End Try
@@ -93,14 +93,14 @@ Public Class V_MixMatchCriteriaDtlCollection
     End Sub
     Overrides Sub LoadDataWithDetails(ByVal Id As Decimal)
         Me.ClearItems()
-        Dim oS = m_DataManager.EmitterDataService
+        Dim oS = DataManager.EmitterDataService
         Dim oDto() As PosCommon.dtoV_MixMatchCriteriaDtl
         If oS IsNot Nothing Then
-            oDto = oS.GetV_MixMatchCriteriaDtlWithDetails(Id, m_DataManager.UserAuth).ToArray
+            oDto = oS.GetV_MixMatchCriteriaDtlWithDetails(Id, DataManager.UserAuth).ToArray
         Else
-            Dim oD = m_DataManager.DataService
+            Dim oD = DataManager.DataService
             Try
-                oDto = oD.GetV_MixMatchCriteriaDtlWithDetails(Id, m_DataManager.UserAuth)
+                oDto = oD.GetV_MixMatchCriteriaDtlWithDetails(Id, DataManager.UserAuth)
             Finally
                 oD.Close()
             End Try
@@ -118,14 +118,14 @@ Public Class V_MixMatchCriteriaDtlCollection
         Dim olstV_MixMatchCriteriaDtlDto As New System.Collections.Generic.List(Of PosCommon.dtoV_MixMatchCriteriaDtl)
         olstV_MixMatchCriteriaDtlDto.AddRange((From s In Me Where s.HasChanges = True Or s.IsInserted = True Select s.GetDto))
         olstV_MixMatchCriteriaDtlDto.AddRange((From dBo As V_MixMatchCriteriaDtl In Me.DeletedItems Select dBo.GetDto))
-        Dim oS = m_DataManager.EmitterDataService
+        Dim oS = DataManager.EmitterDataService
         Dim o() As PosCommon.dtoV_MixMatchCriteriaDtl
         If oS IsNot Nothing Then
-            o = oS.UpdateV_MixMatchCriteriaDtls(olstV_MixMatchCriteriaDtlDto.ToArray, m_DataManager.UserAuth).ToArray
+            o = oS.UpdateV_MixMatchCriteriaDtls(olstV_MixMatchCriteriaDtlDto.ToArray, DataManager.UserAuth).ToArray
         Else
-            Dim oD = m_DataManager.DataService
+            Dim oD = DataManager.DataService
             Try
-                o = oD.UpdateV_MixMatchCriteriaDtls(olstV_MixMatchCriteriaDtlDto.ToArray, m_DataManager.UserAuth)
+                o = oD.UpdateV_MixMatchCriteriaDtls(olstV_MixMatchCriteriaDtlDto.ToArray, DataManager.UserAuth)
             Finally
                 oD.Close()
             End Try

@@ -96,16 +96,16 @@ Public Class V_NutritionFactCollection
         ' them.
         Me.ClearItems()
 
-        Dim oS = m_DataManager.EmitterDataService
+        Dim oS = DataManager.EmitterDataService
         Dim oDto() As PosCommon.dtoV_NutritionFact
         ' The emitter service is used when it is available. Otherwise a data service client is
         ' made for this one call and closed afterward.
         If oS IsNot Nothing Then
-            oDto = oS.GetV_NutritionFacts(Query.DataQuery, m_DataManager.UserAuth).ToArray
+            oDto = oS.GetV_NutritionFacts(Query.DataQuery, DataManager.UserAuth).ToArray
         Else
-            Dim oD = m_DataManager.DataService
+            Dim oD = DataManager.DataService
             Try
-                oDto = oD.GetV_NutritionFacts(Query.DataQuery, m_DataManager.UserAuth)
+                oDto = oD.GetV_NutritionFacts(Query.DataQuery, DataManager.UserAuth)
             Finally
                 oD.Close()
             End Try
@@ -120,14 +120,14 @@ Public Class V_NutritionFactCollection
     Overrides Sub LoadDataWithDetails(ByVal Id As Decimal)
 
         Me.ClearItems()
-        Dim oS = m_DataManager.EmitterDataService
+        Dim oS = DataManager.EmitterDataService
         Dim oDto() As PosCommon.dtoV_NutritionFact
         If oS IsNot Nothing Then
-            oDto = oS.GetV_NutritionFactWithDetails(Id, m_DataManager.UserAuth).ToArray
+            oDto = oS.GetV_NutritionFactWithDetails(Id, DataManager.UserAuth).ToArray
         Else
-            Dim oD = m_DataManager.DataService
+            Dim oD = DataManager.DataService
             Try
-                oDto = oD.GetV_NutritionFactWithDetails(Id, m_DataManager.UserAuth)
+                oDto = oD.GetV_NutritionFactWithDetails(Id, DataManager.UserAuth)
             Finally
                 oD.Close()
             End Try
@@ -148,15 +148,15 @@ Public Class V_NutritionFactCollection
         Dim olstV_NutritionFactDto As New System.Collections.Generic.List(Of PosCommon.dtoV_NutritionFact)
         olstV_NutritionFactDto.AddRange((From s In Me Where s.HasChanges = True Or s.IsInserted = True Select s.GetDto))
         olstV_NutritionFactDto.AddRange((From dBo As V_NutritionFact In Me.DeletedItems Select dBo.GetDto))
-        Dim oS = m_DataManager.EmitterDataService
+        Dim oS = DataManager.EmitterDataService
 
         Dim o() As PosCommon.dtoV_NutritionFact
         If oS IsNot Nothing Then
-            o = oS.UpdateV_NutritionFacts(olstV_NutritionFactDto.ToArray, m_DataManager.UserAuth).ToArray
+            o = oS.UpdateV_NutritionFacts(olstV_NutritionFactDto.ToArray, DataManager.UserAuth).ToArray
         Else
-            Dim oD = m_DataManager.DataService
+            Dim oD = DataManager.DataService
             Try
-                o = oD.UpdateV_NutritionFacts(olstV_NutritionFactDto.ToArray, m_DataManager.UserAuth)
+                o = oD.UpdateV_NutritionFacts(olstV_NutritionFactDto.ToArray, DataManager.UserAuth)
             Finally
                 oD.Close()
             End Try

@@ -83,11 +83,11 @@ Public Class V_PromoDtlCollection
 
         ' Only the service client is used here, with no emitter path, and it is closed after the
         ' call.
-        Dim DS As PosBeServiceClient = Me.m_DataManager.DataService
+        Dim DS As PosBeServiceClient = Me.DataManager.DataService
 
         Dim dtoCol() As dtoV_PromoDtl = Nothing
         Try
-            dtoCol = DS.GetV_PromoDtls(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+            dtoCol = DS.GetV_PromoDtls(Me.Query.DataQuery, Me.DataManager.UserAuth)
         Finally
             DS.Close()
         End Try
@@ -103,11 +103,11 @@ Public Class V_PromoDtlCollection
     Public Overrides Sub LoadDataWithDetails(ByVal Id As Decimal)
         Me.ClearItems()
 
-        Dim DS As PosBeServiceClient = Me.m_DataManager.DataService
+        Dim DS As PosBeServiceClient = Me.DataManager.DataService
 
         Dim dtoCol() As dtoV_PromoDtl = Nothing
         Try
-            dtoCol = DS.GetV_PromoDtlWithDetails(Id, Me.m_DataManager.UserAuth)
+            dtoCol = DS.GetV_PromoDtlWithDetails(Id, Me.DataManager.UserAuth)
         Finally
             DS.Close()
         End Try
@@ -130,11 +130,11 @@ Public Class V_PromoDtlCollection
         'Add all deleted items to the DTO List
         ChangedList.AddRange(From dBo As V_PromoDtl In DeletedItems Select dBo.GetDto())
 
-        Dim DS As PosBeServiceClient = Me.m_DataManager.DataService
+        Dim DS As PosBeServiceClient = Me.DataManager.DataService
 
         Dim dtoCol() As dtoV_PromoDtl = Nothing
         Try
-            dtoCol = DS.UpdateV_PromoDtls(ChangedList.ToArray, Me.m_DataManager.UserAuth)
+            dtoCol = DS.UpdateV_PromoDtls(ChangedList.ToArray, Me.DataManager.UserAuth)
         Finally
             DS.Close()
         End Try

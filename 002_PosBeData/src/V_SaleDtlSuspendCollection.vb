@@ -79,9 +79,9 @@ Public Class V_SaleDtlSuspendCollection
 		Me.ClearItems()
 
 
-		Using DataService As PosBeServiceClient = Me.m_DataManager.DataService
+		Using DataService As PosBeServiceClient = Me.DataManager.DataService
 			' Rows are built while the client is open, and it is disposed when Using ends.
-			Dim results() As PosCommon.dtoV_SaleDtlSuspend = DataService.GetV_SaleDtlSuspends(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+			Dim results() As PosCommon.dtoV_SaleDtlSuspend = DataService.GetV_SaleDtlSuspends(Me.Query.DataQuery, Me.DataManager.UserAuth)
 
 			For Each dto As PosCommon.dtoV_SaleDtlSuspend In results
 				Me.NewV_SaleDtlSuspend(False).LoadDataFromDto(dto)
@@ -94,10 +94,10 @@ Public Class V_SaleDtlSuspendCollection
 		Me.ClearItems()
 
 
-		Using DataService As PosBeServiceClient = Me.m_DataManager.DataService
+		Using DataService As PosBeServiceClient = Me.DataManager.DataService
 			' Convert.ToInt32 rounds halves to even (2.5 becomes 2) and throws OverflowException
 			' beyond the Int32 range.
-			Dim results() As PosCommon.dtoV_SaleDtlSuspend = DataService.GetV_SaleDtlSuspendWithDetails(Convert.ToInt32(Id), Me.m_DataManager.UserAuth)
+			Dim results() As PosCommon.dtoV_SaleDtlSuspend = DataService.GetV_SaleDtlSuspendWithDetails(Convert.ToInt32(Id), Me.DataManager.UserAuth)
 
 			For Each dto As PosCommon.dtoV_SaleDtlSuspend In results
 				Me.NewV_SaleDtlSuspend(False).LoadDataFromDto(dto)
@@ -114,9 +114,9 @@ Public Class V_SaleDtlSuspendCollection
 		modifiedList.AddRange((From dBo In Me.DeletedItems Select dBo.GetDto))
 
 		Dim results() As PosCommon.dtoV_SaleDtlSuspend
-		Dim DataService As PosBeServiceClient = Me.m_DataManager.DataService
+		Dim DataService As PosBeServiceClient = Me.DataManager.DataService
 		Try
-		    results = DataService.UpdateV_SaleDtlSuspends(modifiedList.ToArray, m_DataManager.UserAuth)
+		    results = DataService.UpdateV_SaleDtlSuspends(modifiedList.ToArray, DataManager.UserAuth)
 		Finally
 		    DataService.Close()
 		End Try

@@ -84,18 +84,18 @@ Public Class V_TaxCollection
   Public Sub LoadDataUsingQuery()
     Me.ClearItems() 'This method will release all existing items
 
-    Dim list = m_DataManager.EmitterDataService
+    Dim list = DataManager.EmitterDataService
     ' The local data service is used when present. Otherwise the web service client is used for
     ' this one call and closed before the rows are built.
     If list IsNot Nothing Then
-      For Each dtoO As PosCommon.dtoV_Tax In list.GetV_Taxs(Query.DataQuery, m_DataManager.UserAuth).ToArray
+      For Each dtoO As PosCommon.dtoV_Tax In list.GetV_Taxs(Query.DataQuery, DataManager.UserAuth).ToArray
         Me.NewV_Tax(False).LoadDataFromDto(dtoO)
       Next
     Else 'use webservice
-      Dim ccl As PosBeServiceClient = m_DataManager.DataService
+      Dim ccl As PosBeServiceClient = DataManager.DataService
       Dim dtoList As PosCommon.dtoV_Tax()
       Try
-          dtoList = ccl.GetV_Taxs(Query.DataQuery, m_DataManager.UserAuth)
+          dtoList = ccl.GetV_Taxs(Query.DataQuery, DataManager.UserAuth)
       Finally
           ccl.Close()
       End Try
@@ -109,16 +109,16 @@ Public Class V_TaxCollection
   Public Overrides Sub LoadDataWithDetails(ByVal Id As Decimal)
     Me.ClearItems() 'This method will release all existing items
 
-    Dim list = m_DataManager.EmitterDataService
+    Dim list = DataManager.EmitterDataService
     If list IsNot Nothing Then
-      For Each dtoO As PosCommon.dtoV_Tax In list.GetV_TaxWithDetails(Id, m_DataManager.UserAuth).ToArray
+      For Each dtoO As PosCommon.dtoV_Tax In list.GetV_TaxWithDetails(Id, DataManager.UserAuth).ToArray
         Me.NewV_Tax(False).LoadDataFromDto(dtoO)
       Next
     Else 'use webservice
-      Dim ccl As PosBeServiceClient = m_DataManager.DataService
+      Dim ccl As PosBeServiceClient = DataManager.DataService
       Dim dtoList As PosCommon.dtoV_Tax()
       Try
-          dtoList = ccl.GetV_TaxWithDetails(Id, m_DataManager.UserAuth)
+          dtoList = ccl.GetV_TaxWithDetails(Id, DataManager.UserAuth)
       Finally
           ccl.Close()
       End Try
@@ -136,14 +136,14 @@ Public Class V_TaxCollection
     dtoList.AddRange(From s In Me Where s.HasChanges = True Or s.IsInserted Select s.GetDto)
     dtoList.AddRange(From dBo In Me.DeletedItems Select dBo.GetDto)
 
-    Dim list = m_DataManager.EmitterDataService
+    Dim list = DataManager.EmitterDataService
     Dim mergeDtolist As PosCommon.dtoV_Tax()
     If list IsNot Nothing Then
-      mergeDtolist = list.UpdateV_Taxs(dtoList.ToArray, m_DataManager.UserAuth).ToArray
+      mergeDtolist = list.UpdateV_Taxs(dtoList.ToArray, DataManager.UserAuth).ToArray
     Else 'use webservice
-      Dim ccl As PosBeServiceClient = m_DataManager.DataService
+      Dim ccl As PosBeServiceClient = DataManager.DataService
       Try
-          mergeDtolist = ccl.UpdateV_Taxs(dtoList.ToArray, m_DataManager.UserAuth)
+          mergeDtolist = ccl.UpdateV_Taxs(dtoList.ToArray, DataManager.UserAuth)
       Finally
           ccl.Close()
       End Try

@@ -85,16 +85,16 @@ Public Class V_User_ContactCollection
     Public Sub LoadDataUsingQuery()
         ' Loading replaces the current contents instead of adding to them.
         Me.ClearItems()
-        Dim lEmitterDataService = m_DataManager.EmitterDataService
+        Dim lEmitterDataService = DataManager.EmitterDataService
         Dim dtoArray As PosCommon.dtoV_User_Contact()
 
         If lEmitterDataService IsNot Nothing Then
-            dtoArray = lEmitterDataService.GetV_User_Contacts(Query.DataQuery, m_DataManager.UserAuth).ToArray
+            dtoArray = lEmitterDataService.GetV_User_Contacts(Query.DataQuery, DataManager.UserAuth).ToArray
         Else
 
-            Dim lDataService = m_DataManager.DataService
+            Dim lDataService = DataManager.DataService
             Try
-                dtoArray = lDataService.GetV_User_Contacts(Me.Query.DataQuery, m_DataManager.UserAuth)
+                dtoArray = lDataService.GetV_User_Contacts(Me.Query.DataQuery, DataManager.UserAuth)
                 ' The plain data service is closed after each call, but the emitter service is not.
             Finally
                 lDataService.Close()
@@ -110,15 +110,15 @@ Public Class V_User_ContactCollection
 
     Public Overrides Sub LoadDataWithDetails(ByVal Id As Decimal)
         Me.ClearItems()
-        Dim lEmitterDataService = m_DataManager.EmitterDataService
+        Dim lEmitterDataService = DataManager.EmitterDataService
         Dim dtoArray As PosCommon.dtoV_User_Contact()
 
         If lEmitterDataService IsNot Nothing Then
-            dtoArray = lEmitterDataService.GetV_User_ContactWithDetails(Id, m_DataManager.UserAuth).ToArray
+            dtoArray = lEmitterDataService.GetV_User_ContactWithDetails(Id, DataManager.UserAuth).ToArray
         Else
-            Dim lDataService = m_DataManager.DataService
+            Dim lDataService = DataManager.DataService
             Try
-                dtoArray = lDataService.GetV_User_ContactWithDetails(Id, m_DataManager.UserAuth)
+                dtoArray = lDataService.GetV_User_ContactWithDetails(Id, DataManager.UserAuth)
             Finally
                 lDataService.Close()
             End Try
@@ -142,14 +142,14 @@ Public Class V_User_ContactCollection
         ' skipped, and an empty list is still sent.
         dtos.AddRange((From s As V_User_Contact In Me Where s.HasChanges = True Or s.IsInserted = True Select s.GetDto))
         dtos.AddRange((From dBo As V_User_Contact In Me.DeletedItems Select dBo.GetDto))
-        Dim lEmitterDataService = m_DataManager.EmitterDataService
+        Dim lEmitterDataService = DataManager.EmitterDataService
         Dim dtoArray As PosCommon.dtoV_User_Contact()
         If lEmitterDataService IsNot Nothing Then
-            dtoArray = lEmitterDataService.UpdateV_User_Contacts(dtos.ToArray, m_DataManager.UserAuth).ToArray
+            dtoArray = lEmitterDataService.UpdateV_User_Contacts(dtos.ToArray, DataManager.UserAuth).ToArray
         Else
-            Dim lDataService = m_DataManager.DataService
+            Dim lDataService = DataManager.DataService
             Try
-                dtoArray = lDataService.UpdateV_User_Contacts(dtos.ToArray, m_DataManager.UserAuth)
+                dtoArray = lDataService.UpdateV_User_Contacts(dtos.ToArray, DataManager.UserAuth)
             Finally
                 lDataService.Close()
             End Try

@@ -77,15 +77,15 @@ Public Class V_VendorPartNoCollection
 		ClearItems()
 		Dim vendorpartnos() As dtoV_VendorPartNo
 
-		Dim ds = m_DataManager.EmitterDataService
+		Dim ds = DataManager.EmitterDataService
 		' The emitter service is preferred; otherwise a client is opened for this call and closed
 		' after it.
 		If ds IsNot Nothing Then
-			vendorpartnos = ds.GetV_VendorPartNos(Query.DataQuery, m_DataManager.UserAuth).ToArray
+			vendorpartnos = ds.GetV_VendorPartNos(Query.DataQuery, DataManager.UserAuth).ToArray
 		Else
-			Dim ws = m_DataManager.DataService
+			Dim ws = DataManager.DataService
 			Try
-			    vendorpartnos = ws.GetV_VendorPartNos(Query.DataQuery, m_DataManager.UserAuth)
+			    vendorpartnos = ws.GetV_VendorPartNos(Query.DataQuery, DataManager.UserAuth)
 			Finally
 			    ws.Close()
 			End Try
@@ -101,13 +101,13 @@ Public Class V_VendorPartNoCollection
 		ClearItems()
 		Dim vendorpartnos() As dtoV_VendorPartNo
 
-		Dim ds = m_DataManager.EmitterDataService
+		Dim ds = DataManager.EmitterDataService
 		If ds IsNot Nothing Then
-			vendorpartnos = ds.GetV_VendorPartNoWithDetails(Id, m_DataManager.UserAuth).ToArray
+			vendorpartnos = ds.GetV_VendorPartNoWithDetails(Id, DataManager.UserAuth).ToArray
 		Else
-			Dim ws = m_DataManager.DataService
+			Dim ws = DataManager.DataService
 			Try
-			    vendorpartnos = ws.GetV_VendorPartNoWithDetails(Id, m_DataManager.UserAuth)
+			    vendorpartnos = ws.GetV_VendorPartNoWithDetails(Id, DataManager.UserAuth)
 			Finally
 			    ws.Close()
 			End Try
@@ -130,13 +130,13 @@ Public Class V_VendorPartNoCollection
 
 		Dim updatedList() As dtoV_VendorPartNo
 
-		Dim ds = m_DataManager.EmitterDataService
+		Dim ds = DataManager.EmitterDataService
 		If ds IsNot Nothing Then
-			updatedList = ds.UpdateV_VendorPartNos(updates.ToArray, m_DataManager.UserAuth).ToArray
+			updatedList = ds.UpdateV_VendorPartNos(updates.ToArray, DataManager.UserAuth).ToArray
 		Else
-			Dim ws = m_DataManager.DataService
+			Dim ws = DataManager.DataService
 			Try
-			    updatedList = ws.UpdateV_VendorPartNos(updates.ToArray, m_DataManager.UserAuth)
+			    updatedList = ws.UpdateV_VendorPartNos(updates.ToArray, DataManager.UserAuth)
 			Finally
 			    ws.Close()
 			End Try

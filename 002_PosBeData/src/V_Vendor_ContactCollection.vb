@@ -88,12 +88,12 @@ Public Class V_Vendor_ContactCollection
         Dim dboArray() As dtoV_Vendor_Contact
         ' The emitter service is used when present. Otherwise a new client is opened for this
         ' one call and closed after it.
-        If m_DataManager.EmitterDataService IsNot Nothing Then
-            dboArray = m_DataManager.EmitterDataService.GetV_Vendor_Contacts(Query.DataQuery, m_DataManager.UserAuth).ToArray
+        If DataManager.EmitterDataService IsNot Nothing Then
+            dboArray = DataManager.EmitterDataService.GetV_Vendor_Contacts(Query.DataQuery, DataManager.UserAuth).ToArray
         Else
-            Dim dService As PosBeServiceClient = m_DataManager.DataService
+            Dim dService As PosBeServiceClient = DataManager.DataService
             Try
-                dboArray = dService.GetV_Vendor_Contacts(Query.DataQuery, m_DataManager.UserAuth)
+                dboArray = dService.GetV_Vendor_Contacts(Query.DataQuery, DataManager.UserAuth)
             Finally
                 dService.Close()
             End Try
@@ -107,12 +107,12 @@ Public Class V_Vendor_ContactCollection
     Public Overrides Sub LoadDataWithDetails(Id As Decimal)
         ClearItems()
         Dim dboArray() As dtoV_Vendor_Contact
-        If m_DataManager.EmitterDataService IsNot Nothing Then
-            dboArray = m_DataManager.EmitterDataService.GetV_Vendor_ContactWithDetails(Id, m_DataManager.UserAuth).ToArray
+        If DataManager.EmitterDataService IsNot Nothing Then
+            dboArray = DataManager.EmitterDataService.GetV_Vendor_ContactWithDetails(Id, DataManager.UserAuth).ToArray
         Else
-            Dim dService As PosBeServiceClient = m_DataManager.DataService
+            Dim dService As PosBeServiceClient = DataManager.DataService
             Try
-                dboArray = dService.GetV_Vendor_ContactWithDetails(Id, m_DataManager.UserAuth)
+                dboArray = dService.GetV_Vendor_ContactWithDetails(Id, DataManager.UserAuth)
             Finally
                 dService.Close()
             End Try
@@ -135,12 +135,12 @@ Public Class V_Vendor_ContactCollection
         dtoList.AddRange((From dBo In DeletedItems Select dBo.GetDto()))
 
         Dim resultArray() As dtoV_Vendor_Contact
-        If m_DataManager.EmitterDataService IsNot Nothing Then
-            resultArray = m_DataManager.EmitterDataService.UpdateV_Vendor_Contacts(dtoList.ToArray, m_DataManager.UserAuth).ToArray
+        If DataManager.EmitterDataService IsNot Nothing Then
+            resultArray = DataManager.EmitterDataService.UpdateV_Vendor_Contacts(dtoList.ToArray, DataManager.UserAuth).ToArray
         Else
-            Dim dService As PosBeServiceClient = m_DataManager.DataService
+            Dim dService As PosBeServiceClient = DataManager.DataService
             Try
-                resultArray = dService.UpdateV_Vendor_Contacts(dtoList.ToArray, m_DataManager.UserAuth)
+                resultArray = dService.UpdateV_Vendor_Contacts(dtoList.ToArray, DataManager.UserAuth)
             Finally
                 dService.Close()
             End Try

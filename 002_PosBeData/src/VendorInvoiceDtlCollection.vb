@@ -136,14 +136,13 @@ Public Class VendorInvoiceDtlCollection
 
         Dim dtoList As dtoVendorInvoiceDtl()
 
-        ' Loading and saving read m_DataManager itself, not the DataManager property, so they need
-        ' the DataManager constructor. The remote service is closed after this one call.
-        Dim ps As EmitterDataService = m_DataManager.EmitterDataService
+        ' The remote service is closed after this one call.
+        Dim ps As EmitterDataService = DataManager.EmitterDataService
         If ps IsNot Nothing Then
-            dtoList = ps.GetVendorInvoiceDtls(Query.DataQuery, m_DataManager.UserAuth).ToArray
+            dtoList = ps.GetVendorInvoiceDtls(Query.DataQuery, DataManager.UserAuth).ToArray
         Else
-            With m_DataManager.DataService
-                dtoList = .GetVendorInvoiceDtls(Query.DataQuery, m_DataManager.UserAuth)
+            With DataManager.DataService
+                dtoList = .GetVendorInvoiceDtls(Query.DataQuery, DataManager.UserAuth)
                 .Close()
             End With
         End If
@@ -160,14 +159,14 @@ Public Class VendorInvoiceDtlCollection
 
         Dim dtoList As dtoVendorInvoiceDtl()
 
-        Dim ps As EmitterDataService = m_DataManager.EmitterDataService
+        Dim ps As EmitterDataService = DataManager.EmitterDataService
         If ps IsNot Nothing Then
-            dtoList = ps.GetVendorInvoiceDtlWithDetails(Id, m_DataManager.UserAuth).ToArray
+            dtoList = ps.GetVendorInvoiceDtlWithDetails(Id, DataManager.UserAuth).ToArray
         Else
-            With m_DataManager.DataService
+            With DataManager.DataService
                 ' Convert.ToInt32 rounds a fractional Decimal to the nearest even whole number
                 ' (12.5 gives 12) and throws OverflowException outside the Int32 range.
-                dtoList = .GetVendorInvoiceDtlWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
+                dtoList = .GetVendorInvoiceDtlWithDetails(Convert.ToInt32(Id), DataManager.UserAuth)
                 .Close()
             End With
         End If
@@ -187,12 +186,12 @@ Public Class VendorInvoiceDtlCollection
         dtos.AddRange(From dBo As VendorInvoiceDtl In Me.DeletedItems Select dBo.GetDto)
 
         Dim resultDtos As dtoVendorInvoiceDtl()
-        Dim ps As EmitterDataService = m_DataManager.EmitterDataService
+        Dim ps As EmitterDataService = DataManager.EmitterDataService
         If ps IsNot Nothing Then
-            resultDtos = ps.UpdateVendorInvoiceDtls(dtos.ToArray, m_DataManager.UserAuth).ToArray
+            resultDtos = ps.UpdateVendorInvoiceDtls(dtos.ToArray, DataManager.UserAuth).ToArray
         Else
-            With m_DataManager.DataService
-                resultDtos = .UpdateVendorInvoiceDtls(dtos.ToArray, m_DataManager.UserAuth)
+            With DataManager.DataService
+                resultDtos = .UpdateVendorInvoiceDtls(dtos.ToArray, DataManager.UserAuth)
                 .Close()
             End With
         End If

@@ -130,17 +130,15 @@ Public Class VendorInvoiceExpenseCollection
         ' Existing items are dropped first, so an empty result leaves the collection empty.
         Me.ClearItems()
         Dim dtoList As dtoVendorInvoiceExpense()
-        ' The field is read here, not the DataManager property, so this needs the collection built
-        ' with a DataManager; the parent fallback does not apply.
-        Dim eds As EmitterDataService = m_DataManager.EmitterDataService
+        Dim eds As EmitterDataService = DataManager.EmitterDataService
         ' A local emitter service is used when present; otherwise the remote data service is
         ' opened for this one call and then closed.
         If eds IsNot Nothing Then
-            dtoList = eds.GetVendorInvoiceExpenses(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
+            dtoList = eds.GetVendorInvoiceExpenses(Me.Query.DataQuery, DataManager.UserAuth).ToArray
         Else
-            Dim ws = m_DataManager.DataService
+            Dim ws = DataManager.DataService
             Try
-                dtoList = ws.GetVendorInvoiceExpenses(Me.Query.DataQuery, m_DataManager.UserAuth)
+                dtoList = ws.GetVendorInvoiceExpenses(Me.Query.DataQuery, DataManager.UserAuth)
             Finally
                 ws.Close()
             End Try
@@ -155,13 +153,13 @@ Public Class VendorInvoiceExpenseCollection
     Public Overrides Sub LoadDataWithDetails(Id As Decimal)
         Me.ClearItems()
         Dim dtoList As dtoVendorInvoiceExpense()
-        Dim eds As EmitterDataService = m_DataManager.EmitterDataService
+        Dim eds As EmitterDataService = DataManager.EmitterDataService
         If eds IsNot Nothing Then
-            dtoList = eds.GetVendorInvoiceExpenseWithDetails(Id, m_DataManager.UserAuth).ToArray
+            dtoList = eds.GetVendorInvoiceExpenseWithDetails(Id, DataManager.UserAuth).ToArray
         Else
-            Dim ws = m_DataManager.DataService
+            Dim ws = DataManager.DataService
             Try
-                dtoList = ws.GetVendorInvoiceExpenseWithDetails(Id, m_DataManager.UserAuth)
+                dtoList = ws.GetVendorInvoiceExpenseWithDetails(Id, DataManager.UserAuth)
             Finally
                 ws.Close()
             End Try
@@ -180,13 +178,13 @@ Public Class VendorInvoiceExpenseCollection
         dtos.AddRange((From s In Me Where s.HasChanges Or s.IsInserted Select s.GetDto))
         dtos.AddRange((From dBo In Me.DeletedItems Select dBo.GetDto))
         Dim rDtos As dtoVendorInvoiceExpense()
-        Dim eds As EmitterDataService = m_DataManager.EmitterDataService
+        Dim eds As EmitterDataService = DataManager.EmitterDataService
         If eds IsNot Nothing Then
-            rDtos = eds.UpdateVendorInvoiceExpenses(dtos.ToArray, m_DataManager.UserAuth).ToArray
+            rDtos = eds.UpdateVendorInvoiceExpenses(dtos.ToArray, DataManager.UserAuth).ToArray
         Else
-            Dim ws = m_DataManager.DataService
+            Dim ws = DataManager.DataService
             Try
-                rDtos = ws.UpdateVendorInvoiceExpenses(dtos.ToArray, m_DataManager.UserAuth)
+                rDtos = ws.UpdateVendorInvoiceExpenses(dtos.ToArray, DataManager.UserAuth)
             Finally
                 ws.Close()
             End Try

@@ -94,12 +94,12 @@ Public Class ScaleBatchDetailCollection
         Me.ClearItems()
         Dim dtos() As dtoScaleBatchDetail
 
-        If Not Me.m_DataManager.EmitterDataService Is Nothing Then
-            dtos = Me.m_DataManager.EmitterDataService.GetScaleBatchDetails(Me.Query.DataQuery, Me.m_DataManager.UserAuth).ToArray
+        If Not Me.DataManager.EmitterDataService Is Nothing Then
+            dtos = Me.DataManager.EmitterDataService.GetScaleBatchDetails(Me.Query.DataQuery, Me.DataManager.UserAuth).ToArray
         Else
-            Dim svc As PosBeServiceClient = Me.m_DataManager.DataService
+            Dim svc As PosBeServiceClient = Me.DataManager.DataService
             Try
-                dtos = svc.GetScaleBatchDetails(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+                dtos = svc.GetScaleBatchDetails(Me.Query.DataQuery, Me.DataManager.UserAuth)
 
             Finally
                 svc.Close()
@@ -118,12 +118,12 @@ Public Class ScaleBatchDetailCollection
         Me.ClearItems()
         Dim dtos() As dtoScaleBatchDetail
 
-        If Not Me.m_DataManager.EmitterDataService Is Nothing Then
-            dtos = Me.m_DataManager.EmitterDataService.GetScaleBatchDetailWithDetails(Id, Me.m_DataManager.UserAuth).ToArray
+        If Not Me.DataManager.EmitterDataService Is Nothing Then
+            dtos = Me.DataManager.EmitterDataService.GetScaleBatchDetailWithDetails(Id, Me.DataManager.UserAuth).ToArray
         Else
-            Dim svc As PosBeServiceClient = Me.m_DataManager.DataService
+            Dim svc As PosBeServiceClient = Me.DataManager.DataService
             Try
-                dtos = svc.GetScaleBatchDetailWithDetails(Convert.ToInt32(Id), Me.m_DataManager.UserAuth)
+                dtos = svc.GetScaleBatchDetailWithDetails(Convert.ToInt32(Id), Me.DataManager.UserAuth)
 
             Finally
                 svc.Close()
@@ -144,13 +144,13 @@ Public Class ScaleBatchDetailCollection
         dtoList.AddRange(From s In Me Where s.HasChanges = True Or s.IsInserted = True Select s.GetDto)
         dtoList.AddRange(From dBo In Me.DeletedItems Select dBo.GetDto)
         Dim dtos() As PosCommon.dtoScaleBatchDetail
-        Dim eds As EmitterDataService = Me.m_DataManager.EmitterDataService
+        Dim eds As EmitterDataService = Me.DataManager.EmitterDataService
         If Not eds Is Nothing Then
-            dtos = eds.UpdateScaleBatchDetails(dtoList.ToArray, Me.m_DataManager.UserAuth).ToArray
+            dtos = eds.UpdateScaleBatchDetails(dtoList.ToArray, Me.DataManager.UserAuth).ToArray
         Else
-            Dim svc As PosBeServiceClient = Me.m_DataManager.DataService
+            Dim svc As PosBeServiceClient = Me.DataManager.DataService
             Try
-                dtos = svc.UpdateScaleBatchDetails(dtoList.ToArray, Me.m_DataManager.UserAuth)
+                dtos = svc.UpdateScaleBatchDetails(dtoList.ToArray, Me.DataManager.UserAuth)
             Finally
                 svc.Close()
             End Try
@@ -295,10 +295,10 @@ Public Class ScaleCollection
     ''' </summary>
     Public Sub LoadDataUsingQuery()
         Me.ClearItems()
-        Dim svc As PosBeServiceClient = Me.m_DataManager.DataService
+        Dim svc As PosBeServiceClient = Me.DataManager.DataService
         Dim dtos() As dtoScale = Nothing
         Try
-            dtos = svc.GetScales(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+            dtos = svc.GetScales(Me.Query.DataQuery, Me.DataManager.UserAuth)
         Finally
             svc.Close()
         End Try
@@ -314,10 +314,10 @@ Public Class ScaleCollection
     ''' </summary>
     Public Overrides Sub LoadDataWithDetails(ByVal Id As Decimal)
         Me.ClearItems()
-        Dim svc As PosBeServiceClient = Me.m_DataManager.DataService
+        Dim svc As PosBeServiceClient = Me.DataManager.DataService
         Dim dtos() As dtoScale = Nothing
         Try
-            dtos = svc.GetScaleWithDetails(Convert.ToInt32(Id), Me.m_DataManager.UserAuth)
+            dtos = svc.GetScaleWithDetails(Convert.ToInt32(Id), Me.DataManager.UserAuth)
 
         Finally
             svc.Close()
@@ -336,10 +336,10 @@ Public Class ScaleCollection
         Dim dtoList As New List(Of PosCommon.dtoScale)
         dtoList.AddRange(From s In Me Where s.HasChanges = True Or s.IsInserted = True Select s.GetDto)
         dtoList.AddRange(From dBo In Me.DeletedItems Select dBo.GetDto)
-        Dim svc As PosBeServiceClient = Me.m_DataManager.DataService
+        Dim svc As PosBeServiceClient = Me.DataManager.DataService
         Dim dtos() As PosCommon.dtoScale = Nothing
         Try
-            dtos = svc.UpdateScales(dtoList.ToArray, Me.m_DataManager.UserAuth)
+            dtos = svc.UpdateScales(dtoList.ToArray, Me.DataManager.UserAuth)
         Finally
             svc.Close()
         End Try
