@@ -427,8 +427,11 @@ Public Class CSCartHelper
 								Dim LocID As Integer = 0
 								If warehouseUser.Count > 0 Then
 									With m_Datamanager.DataService
-										LocID = .GetLocationFromWarehouse(warehouseUser(0).Warehouse_ID, Itemcol(0).Item_ID.Value, String.Empty, "Y", m_Datamanager.UserAuth)
-										.Close()
+										Try
+										    LocID = .GetLocationFromWarehouse(warehouseUser(0).Warehouse_ID, Itemcol(0).Item_ID.Value, String.Empty, "Y", m_Datamanager.UserAuth)
+										Finally
+										    .Close()
+										End Try
 									End With
 								End If
 								If Itemcol.Count > 0 AndAlso LocID <> 0 Then
@@ -474,8 +477,11 @@ Public Class CSCartHelper
 							Dim LocID As Integer = 0
 							If warehouseUser.Count > 0 Then
 								With m_Datamanager.DataService
-									LocID = .GetLocationFromWarehouse(warehouseUser(0).Warehouse_ID, Itemcol(0).Item_ID.Value, String.Empty, "Y", m_Datamanager.UserAuth)
-									.Close()
+									Try
+									    LocID = .GetLocationFromWarehouse(warehouseUser(0).Warehouse_ID, Itemcol(0).Item_ID.Value, String.Empty, "Y", m_Datamanager.UserAuth)
+									Finally
+									    .Close()
+									End Try
 								End With
 							End If
 							If Itemcol.Count > 0 AndAlso LocID <> 0 Then

@@ -121,8 +121,11 @@ Partial Public Class InventoryCountDtl
                     With ParentList.DataManager.DataService
                         ' Assigning through Cost_NR rather than the field sends the fetched cost
                         ' through the same change notification as a cost typed by hand.
-                        Cost_NR = .GetLastCostOrCatCost(Item_ID, ParentList.DataManager.UserAuth)
-                        .Close()
+                        Try
+                            Cost_NR = .GetLastCostOrCatCost(Item_ID, ParentList.DataManager.UserAuth)
+                        Finally
+                            .Close()
+                        End Try
                     End With
                 End If
         End Select

@@ -94,8 +94,11 @@ Public Class KitCollection
             dtoList = ds.GetKits(Query.DataQuery, DataManager.UserAuth).ToArray
         Else
             With DataManager.DataService
-                dtoList = .GetKits(Query.DataQuery, DataManager.UserAuth)
-                .Close()
+                Try
+                    dtoList = .GetKits(Query.DataQuery, DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 
@@ -114,8 +117,11 @@ Public Class KitCollection
             With DataManager.DataService
                 ' CInt rounds half to even (3.5 becomes 4) and throws OverflowException past
                 ' the Int32 range.
-                dtoList = .GetKitWithDetails(CInt(Id), DataManager.UserAuth)
-                .Close()
+                Try
+                    dtoList = .GetKitWithDetails(CInt(Id), DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 
@@ -138,8 +144,11 @@ Public Class KitCollection
             clrUpdatedOrNew = ds.UpdateKits(clrDto.ToArray, DataManager.UserAuth).ToArray
         Else
             With DataManager.DataService
-                clrUpdatedOrNew = .UpdateKits(clrDto.ToArray, DataManager.UserAuth)
-                .Close()
+                Try
+                    clrUpdatedOrNew = .UpdateKits(clrDto.ToArray, DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 

@@ -81,8 +81,11 @@ Public Class LotCollection
             dtoList = ds.GetLots(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             With m_DataManager.DataService
-                dtoList = .GetLots(Query.DataQuery, m_DataManager.UserAuth)
-                .Close()
+                Try
+                    dtoList = .GetLots(Query.DataQuery, m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 
@@ -101,8 +104,11 @@ Public Class LotCollection
             With m_DataManager.DataService
                 ' Id is narrowed with CInt: half values round to even, and values beyond Int32
                 ' throw OverflowException.
-                dtoList = .GetLotWithDetails(CInt(Id), m_DataManager.UserAuth)
-                .Close()
+                Try
+                    dtoList = .GetLotWithDetails(CInt(Id), m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 
@@ -126,8 +132,11 @@ Public Class LotCollection
             clrUpdatedOrNew = ds.UpdateLots(clrDto.ToArray, m_DataManager.UserAuth).ToArray
         Else
             With m_DataManager.DataService
-                clrUpdatedOrNew = .UpdateLots(clrDto.ToArray, m_DataManager.UserAuth)
-                .Close()
+                Try
+                    clrUpdatedOrNew = .UpdateLots(clrDto.ToArray, m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 

@@ -95,8 +95,11 @@ Public Class MixMatchCriteriaCollection
             jMMCs = DataManager.EmitterDataService.GetMixMatchCriterias(Me.Query.DataQuery, DataManager.UserAuth).ToArray
         Else
             With DataManager.DataService
-                jMMCs = .GetMixMatchCriterias(Me.Query.DataQuery, DataManager.UserAuth)
-                .Close()
+                Try
+                    jMMCs = .GetMixMatchCriterias(Me.Query.DataQuery, DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 
@@ -113,8 +116,11 @@ Public Class MixMatchCriteriaCollection
             jMMCs = DataManager.EmitterDataService.GetMixMatchCriteriaWithDetails(Id, DataManager.UserAuth).ToArray
         Else
             With DataManager.DataService
-                jMMCs = .GetMixMatchCriteriaWithDetails(Id, DataManager.UserAuth)
-                .Close()
+                Try
+                    jMMCs = .GetMixMatchCriteriaWithDetails(Id, DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         For Each j As PosCommon.dtoMixMatchCriteria In jMMCs
@@ -134,8 +140,11 @@ Public Class MixMatchCriteriaCollection
             js = DataManager.EmitterDataService.UpdateMixMatchCriterias(d.ToArray, DataManager.UserAuth).ToArray
         Else
             With DataManager.DataService
-                js = .UpdateMixMatchCriterias(d.ToArray, DataManager.UserAuth)
-                .Close()
+                Try
+                    js = .UpdateMixMatchCriterias(d.ToArray, DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         MergeDtos(js)

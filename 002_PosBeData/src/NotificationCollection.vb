@@ -81,8 +81,11 @@ Public Class NotificationCollection
         Me.ClearItems()
         Dim jTs As PosCommon.dtoNotification()
         With m_DataManager.DataService
-            jTs = .GetNotifications(Me.Query.DataQuery, m_DataManager.UserAuth)
-            .Close()
+            Try
+                jTs = .GetNotifications(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                .Close()
+            End Try
         End With
         For Each j As PosCommon.dtoNotification In jTs
             Me.NewNotification(False).LoadDataFromDto(j)
@@ -94,8 +97,11 @@ Public Class NotificationCollection
         Me.ClearItems()
         Dim jTs As PosCommon.dtoNotification()
         With m_DataManager.DataService
-            jTs = .GetNotificationWithDetails(Id, m_DataManager.UserAuth)
-            .Close()
+            Try
+                jTs = .GetNotificationWithDetails(Id, m_DataManager.UserAuth)
+            Finally
+                .Close()
+            End Try
         End With
         For Each j As PosCommon.dtoNotification In jTs
             NewNotification(False).LoadDataFromDto(j)
@@ -111,8 +117,11 @@ Public Class NotificationCollection
         d.AddRange(From dBo As Notification In DeletedItems Select dBo.GetDto)
         Dim js() As PosCommon.dtoNotification
         With m_DataManager.DataService
-            js = .UpdateNotifications(d.ToArray, m_DataManager.UserAuth)
-            .Close()
+            Try
+                js = .UpdateNotifications(d.ToArray, m_DataManager.UserAuth)
+            Finally
+                .Close()
+            End Try
         End With
         MergeDtos(js)
     End Sub

@@ -87,8 +87,11 @@ Public Class OpenVendorInvoiceItemCollection
             jOVIIs = m_DataManager.EmitterDataService.GetOpenVendorInvoiceItems(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             With m_DataManager.DataService
-                jOVIIs = .GetOpenVendorInvoiceItems(Me.Query.DataQuery, m_DataManager.UserAuth)
-                .Close()
+                Try
+                    jOVIIs = .GetOpenVendorInvoiceItems(Me.Query.DataQuery, m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 
@@ -105,8 +108,11 @@ Public Class OpenVendorInvoiceItemCollection
             jOVIIs = m_DataManager.EmitterDataService.GetOpenVendorInvoiceItemWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             With m_DataManager.DataService
-                jOVIIs = .GetOpenVendorInvoiceItemWithDetails(Id, m_DataManager.UserAuth)
-                .Close()
+                Try
+                    jOVIIs = .GetOpenVendorInvoiceItemWithDetails(Id, m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         For Each j As PosCommon.dtoOpenVendorInvoiceItem In jOVIIs
@@ -127,8 +133,11 @@ Public Class OpenVendorInvoiceItemCollection
             js = m_DataManager.EmitterDataService.UpdateOpenVendorInvoiceItems(d.ToArray, m_DataManager.UserAuth).ToArray
         Else
             With m_DataManager.DataService
-                js = .UpdateOpenVendorInvoiceItems(d.ToArray, m_DataManager.UserAuth)
-                .Close()
+                Try
+                    js = .UpdateOpenVendorInvoiceItems(d.ToArray, m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         MergeDtos(js)

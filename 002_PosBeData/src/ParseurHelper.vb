@@ -464,8 +464,11 @@ Public Class ParseurHelper
                                             If uc.Count > 0 Then
                                                 'Get the location ID.
                                                 With m_DataManager.DataService
-                                                    locationID = .GetLocationFromWarehouse(Convert.ToInt32(uc(0).Warehouse_ID.Value), Convert.ToInt32(vic(0).Item_ID.Value), String.Empty, "Y", m_DataManager.UserAuth)
-                                                    .Close()
+                                                    Try
+                                                        locationID = .GetLocationFromWarehouse(Convert.ToInt32(uc(0).Warehouse_ID.Value), Convert.ToInt32(vic(0).Item_ID.Value), String.Empty, "Y", m_DataManager.UserAuth)
+                                                    Finally
+                                                        .Close()
+                                                    End Try
                                                 End With
                                             End If
 
@@ -537,8 +540,11 @@ Public Class ParseurHelper
                                         If uc.Count > 0 Then
                                             'Get the location ID.
                                             With m_DataManager.DataService
-                                                locationID = .GetLocationFromWarehouse(Convert.ToInt32(uc(0).Warehouse_ID.Value), Convert.ToInt32(tipUpc(0).Item_ID.Value), String.Empty, "Y", m_DataManager.UserAuth)
-                                                .Close()
+                                                Try
+                                                    locationID = .GetLocationFromWarehouse(Convert.ToInt32(uc(0).Warehouse_ID.Value), Convert.ToInt32(tipUpc(0).Item_ID.Value), String.Empty, "Y", m_DataManager.UserAuth)
+                                                Finally
+                                                    .Close()
+                                                End Try
                                             End With
                                         End If
                                         If locationID <> 0 Then
@@ -586,8 +592,11 @@ Public Class ParseurHelper
                                         If uc.Count > 0 Then
                                             'Get the location ID.
                                             With m_DataManager.DataService
-                                                location = .GetLocationFromWarehouse(Convert.ToInt32(uc(0).Warehouse_ID.Value), Convert.ToInt32(ucd(0).Item_ID.Value), String.Empty, "Y", m_DataManager.UserAuth)
-                                                .Close()
+                                                Try
+                                                    location = .GetLocationFromWarehouse(Convert.ToInt32(uc(0).Warehouse_ID.Value), Convert.ToInt32(ucd(0).Item_ID.Value), String.Empty, "Y", m_DataManager.UserAuth)
+                                                Finally
+                                                    .Close()
+                                                End Try
                                             End With
                                         End If
 
@@ -669,8 +678,11 @@ Public Class ParseurHelper
                                             If ccc.Count > 0 Then CardNumber = ccc(0).Card_TX
                                         End If
                                         With m_DataManager.DataService
-                                            .CompleteInvoice(ic(0).Invoice_ID, CardNumber, ic(0).FullName, "N", 0, ic(0).GrandInvoiceTotal, ic(0).Tax_NR, ic(0).Invoice_DT, pymt, m_DataManager.UserAuth)
-                                            .Close()
+                                            Try
+                                                .CompleteInvoice(ic(0).Invoice_ID, CardNumber, ic(0).FullName, "N", 0, ic(0).GrandInvoiceTotal, ic(0).Tax_NR, ic(0).Invoice_DT, pymt, m_DataManager.UserAuth)
+                                            Finally
+                                                .Close()
+                                            End Try
                                         End With
                                     End If
                                 End If

@@ -82,8 +82,11 @@ Public Class PurchaseToolItemDtlCollection
 			dtoList = EmitterDataService.GetPurchaseToolItemDtls(Query.DataQuery, Me.DataManager.UserAuth).ToArray
 		Else
 			With Me.DataManager.DataService
-				dtoList = .GetPurchaseToolItemDtls(Query.DataQuery, Me.DataManager.UserAuth)
-				.Close()
+				Try
+				    dtoList = .GetPurchaseToolItemDtls(Query.DataQuery, Me.DataManager.UserAuth)
+				Finally
+				    .Close()
+				End Try
 			End With
 		End If
 
@@ -101,8 +104,11 @@ Public Class PurchaseToolItemDtlCollection
 			dtoList = EmitterDataService.GetPurchaseToolItemDtlWithDetails(Id, Me.DataManager.UserAuth).ToArray
 		Else
 			With Me.DataManager.DataService
-				dtoList = .GetPurchaseToolItemDtlWithDetails(Id, Me.DataManager.UserAuth)
-				.Close()
+				Try
+				    dtoList = .GetPurchaseToolItemDtlWithDetails(Id, Me.DataManager.UserAuth)
+				Finally
+				    .Close()
+				End Try
 			End With
 		End If
 
@@ -125,8 +131,11 @@ Public Class PurchaseToolItemDtlCollection
 			resultList = EmitterDataService.UpdatePurchaseToolItemDtls(changeList.ToArray, Me.DataManager.UserAuth).ToArray
 		Else
 			With Me.DataManager.DataService
-				resultList = .UpdatePurchaseToolItemDtls(changeList.ToArray, Me.DataManager.UserAuth)
-                .Close()
+				Try
+				    resultList = .UpdatePurchaseToolItemDtls(changeList.ToArray, Me.DataManager.UserAuth)
+				Finally
+				    .Close()
+				End Try
 			End With
 		End If
 		MergeDtos(resultList)

@@ -96,8 +96,11 @@ Public Class PurchaseToolSaleDtlCollection
             dtoList = EmitterDataService.GetPurchaseToolSaleDtls(Query.DataQuery, Me.DataManager.UserAuth).ToArray
         Else
             With Me.DataManager.DataService
-                dtoList = .GetPurchaseToolSaleDtls(Query.DataQuery, Me.DataManager.UserAuth)
-                .Close()
+                Try
+                    dtoList = .GetPurchaseToolSaleDtls(Query.DataQuery, Me.DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 
@@ -115,8 +118,11 @@ Public Class PurchaseToolSaleDtlCollection
             dtoList = EmitterDataService.GetPurchaseToolSaleDtlWithDetails(Id, Me.DataManager.UserAuth).ToArray
         Else
             With Me.DataManager.DataService
-                dtoList = .GetPurchaseToolSaleDtlWithDetails(Id, Me.DataManager.UserAuth)
-                .Close()
+                Try
+                    dtoList = .GetPurchaseToolSaleDtlWithDetails(Id, Me.DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 
@@ -139,8 +145,11 @@ Public Class PurchaseToolSaleDtlCollection
             resultList = EmitterDataService.UpdatePurchaseToolSaleDtls(changeList.ToArray, Me.DataManager.UserAuth).ToArray
         Else
             With Me.DataManager.DataService
-                resultList = .UpdatePurchaseToolSaleDtls(changeList.ToArray, Me.DataManager.UserAuth)
-                .Close()
+                Try
+                    resultList = .UpdatePurchaseToolSaleDtls(changeList.ToArray, Me.DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         MergeDtos(resultList)

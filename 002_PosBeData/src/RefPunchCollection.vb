@@ -88,8 +88,11 @@ Public Class RefPunchCollection
     Else
       'otherwise we fall back to the old connection to the data center
       With m_DataManager.DataService()
-        RefPunchDtos = .GetRefPunchs(Me.Query.DataQuery, m_DataManager.UserAuth)
-        .Close()
+        Try
+            RefPunchDtos = .GetRefPunchs(Me.Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            .Close()
+        End Try
       End With
     End If
 
@@ -107,8 +110,11 @@ Public Class RefPunchCollection
 
     ' This loader always uses DataService, even when an emitter service is set.
     With m_DataManager.DataService()
-      RefPunchDtos = .GetRefPunchWithDetails(ID, m_DataManager.UserAuth)
-      .Close()
+      Try
+          RefPunchDtos = .GetRefPunchWithDetails(ID, m_DataManager.UserAuth)
+      Finally
+          .Close()
+      End Try
     End With
 
     For Each dto In RefPunchDtos
@@ -135,8 +141,11 @@ Public Class RefPunchCollection
     Else
       'otherwise we fall back to the old connection to the data center
       With m_DataManager.DataService
-        ReturnedDtos = .UpdateRefPunchs(UpdatedDtos.ToArray, m_DataManager.UserAuth)
-        .Close()
+        Try
+            ReturnedDtos = .UpdateRefPunchs(UpdatedDtos.ToArray, m_DataManager.UserAuth)
+        Finally
+            .Close()
+        End Try
       End With
     End If
 

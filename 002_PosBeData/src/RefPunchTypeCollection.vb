@@ -94,8 +94,11 @@ Public Class RefPunchTypeCollection
     Else
       'otherwise we fall back to the old connection to the data center
       With m_DataManager.DataService()
-        RefPunchTypeDtos = .GetRefPunchTypes(Me.Query.DataQuery, m_DataManager.UserAuth)
-        .Close()
+        Try
+            RefPunchTypeDtos = .GetRefPunchTypes(Me.Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            .Close()
+        End Try
       End With
     End If
 
@@ -113,8 +116,11 @@ Public Class RefPunchTypeCollection
 
     ' This loader always uses DataService, even when an emitter service is set.
     With m_DataManager.DataService()
-      RefPunchTypeDtos = .GetRefPunchTypeWithDetails(ID, m_DataManager.UserAuth)
-      .Close()
+      Try
+          RefPunchTypeDtos = .GetRefPunchTypeWithDetails(ID, m_DataManager.UserAuth)
+      Finally
+          .Close()
+      End Try
     End With
 
     For Each dto In RefPunchTypeDtos
@@ -141,8 +147,11 @@ Public Class RefPunchTypeCollection
     Else
       'otherwise we fall back to the old connection to the data center
       With m_DataManager.DataService
-        ReturnedDtos = .UpdateRefPunchTypes(UpdatedDtos.ToArray, m_DataManager.UserAuth)
-        .Close()
+        Try
+            ReturnedDtos = .UpdateRefPunchTypes(UpdatedDtos.ToArray, m_DataManager.UserAuth)
+        Finally
+            .Close()
+        End Try
       End With
     End If
 

@@ -91,8 +91,11 @@ Public Class RefPymtCollection
     Else
       'otherwise we fall back to the old connection to the data center
       With m_DataManager.DataService()
-        RefPymtDtos = .GetRefPymts(Me.Query.DataQuery, m_DataManager.UserAuth)
-        .Close()
+        Try
+            RefPymtDtos = .GetRefPymts(Me.Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            .Close()
+        End Try
       End With
     End If
 
@@ -110,8 +113,11 @@ Public Class RefPymtCollection
 
     ' This loader always uses DataService, even when an emitter service is set.
     With m_DataManager.DataService()
-      RefPymtDtos = .GetRefPymtWithDetails(ID, m_DataManager.UserAuth)
-      .Close()
+      Try
+          RefPymtDtos = .GetRefPymtWithDetails(ID, m_DataManager.UserAuth)
+      Finally
+          .Close()
+      End Try
     End With
 
     For Each dto In RefPymtDtos
@@ -138,8 +144,11 @@ Public Class RefPymtCollection
     Else
       'otherwise we fall back to the old connection to the data center
       With m_DataManager.DataService
-        ReturnedDtos = .UpdateRefPymts(UpdatedDtos.ToArray, m_DataManager.UserAuth)
-        .Close()
+        Try
+            ReturnedDtos = .UpdateRefPymts(UpdatedDtos.ToArray, m_DataManager.UserAuth)
+        Finally
+            .Close()
+        End Try
       End With
     End If
 

@@ -72,8 +72,11 @@ Public Class RefReceiveStsCollection
       dtos = eds.GetRefReceiveStss(Me.Query.DataQuery, Me.m_DataManager.UserAuth).ToArray()
     Else
       With m_DataManager.DataService
-        dtos = .GetRefReceiveStss(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
-        .Close()
+        Try
+            dtos = .GetRefReceiveStss(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+        Finally
+            .Close()
+        End Try
       End With
     End If
 
@@ -91,8 +94,11 @@ Public Class RefReceiveStsCollection
       dtos = eds.GetRefReceiveStsWithDetails(Id, Me.m_DataManager.UserAuth).ToArray()
     Else
       With m_DataManager.DataService
-        dtos = .GetRefReceiveStsWithDetails(CInt(Id), Me.m_DataManager.UserAuth)
-        .Close()
+        Try
+            dtos = .GetRefReceiveStsWithDetails(CInt(Id), Me.m_DataManager.UserAuth)
+        Finally
+            .Close()
+        End Try
       End With
     End If
 
@@ -115,8 +121,11 @@ Public Class RefReceiveStsCollection
       updatedTickets = eds.UpdateRefReceiveStss(lnChangeList.ToArray, Me.m_DataManager.UserAuth).ToArray()
     Else
       With m_DataManager.DataService
-        updatedTickets = .UpdateRefReceiveStss(lnChangeList.ToArray, Me.m_DataManager.UserAuth)
-        .Close()
+        Try
+            updatedTickets = .UpdateRefReceiveStss(lnChangeList.ToArray, Me.m_DataManager.UserAuth)
+        Finally
+            .Close()
+        End Try
       End With
     End If
 

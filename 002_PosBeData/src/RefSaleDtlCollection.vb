@@ -72,8 +72,11 @@ Public Class RefSaleDtlCollection
       dtos = eds.GetRefSaleDtls(Me.Query.DataQuery, Me.m_DataManager.UserAuth).ToArray()
     Else
       With m_DataManager.DataService
-        dtos = .GetRefSaleDtls(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
-        .Close()
+        Try
+            dtos = .GetRefSaleDtls(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+        Finally
+            .Close()
+        End Try
       End With
     End If
 
@@ -87,8 +90,11 @@ Public Class RefSaleDtlCollection
     Me.ClearItems()
     Dim dtos() As dtoRefSaleDtl
     With m_DataManager.DataService
-      dtos = .GetRefSaleDtlWithDetails(CInt(Id), Me.m_DataManager.UserAuth)
-      .Close()
+      Try
+          dtos = .GetRefSaleDtlWithDetails(CInt(Id), Me.m_DataManager.UserAuth)
+      Finally
+          .Close()
+      End Try
     End With
 
     ' Load the Data Objects from the Data Transfer Objects.
@@ -110,8 +116,11 @@ Public Class RefSaleDtlCollection
       updatedTickets = eds.UpdateRefSaleDtls(lnChangeList.ToArray, Me.m_DataManager.UserAuth).ToArray()
     Else
       With m_DataManager.DataService
-        updatedTickets = .UpdateRefSaleDtls(lnChangeList.ToArray, Me.m_DataManager.UserAuth)
-        .Close()
+        Try
+            updatedTickets = .UpdateRefSaleDtls(lnChangeList.ToArray, Me.m_DataManager.UserAuth)
+        Finally
+            .Close()
+        End Try
       End With
     End If
 

@@ -72,8 +72,11 @@ Public Class RefScaleBatchStatusCollection
       dtos = eds.GetRefScaleBatchStatuss(Me.Query.DataQuery, Me.m_DataManager.UserAuth).ToArray()
     Else
       With m_DataManager.DataService
-        dtos = .GetRefScaleBatchStatuss(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
-        .Close()
+        Try
+            dtos = .GetRefScaleBatchStatuss(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+        Finally
+            .Close()
+        End Try
       End With
     End If
 
@@ -87,8 +90,11 @@ Public Class RefScaleBatchStatusCollection
     Me.ClearItems()
     Dim dtos() As dtoRefScaleBatchStatus
     With m_DataManager.DataService
-      dtos = .GetRefScaleBatchStatusWithDetails(CInt(Id), Me.m_DataManager.UserAuth)
-      .Close()
+      Try
+          dtos = .GetRefScaleBatchStatusWithDetails(CInt(Id), Me.m_DataManager.UserAuth)
+      Finally
+          .Close()
+      End Try
     End With
 
     ' Load the Data Objects from the Data Transfer Objects.
@@ -110,8 +116,11 @@ Public Class RefScaleBatchStatusCollection
       updatedTickets = eds.UpdateRefScaleBatchStatuss(lnChangeList.ToArray, Me.m_DataManager.UserAuth).ToArray()
     Else
       With m_DataManager.DataService
-        updatedTickets = .UpdateRefScaleBatchStatuss(lnChangeList.ToArray, Me.m_DataManager.UserAuth)
-        .Close()
+        Try
+            updatedTickets = .UpdateRefScaleBatchStatuss(lnChangeList.ToArray, Me.m_DataManager.UserAuth)
+        Finally
+            .Close()
+        End Try
       End With
     End If
 

@@ -75,10 +75,13 @@ Public Class RefWebCategoryCollection
       Next
     Else
       With m_DataManager.DataService
-        For Each dtoItem As PosCommon.dtoRefWebCategory In .GetRefWebCategorys(Me.Query.DataQuery, m_DataManager.UserAuth)
-          Me.NewRefWebCategory(False).LoadDataFromDto(dtoItem)
-        Next
-        .Close()
+        Try
+            For Each dtoItem As PosCommon.dtoRefWebCategory In .GetRefWebCategorys(Me.Query.DataQuery, m_DataManager.UserAuth)
+              Me.NewRefWebCategory(False).LoadDataFromDto(dtoItem)
+            Next
+        Finally
+            .Close()
+        End Try
       End With
     End If
 
@@ -94,10 +97,13 @@ Public Class RefWebCategoryCollection
       Next
     Else
       With m_DataManager.DataService
-        For Each dtoItem As PosCommon.dtoRefWebCategory In .GetRefWebCategoryWithDetails(Id, m_DataManager.UserAuth)
-          Me.NewRefWebCategory(False).LoadDataFromDto(dtoItem)
-        Next
-        .Close()
+        Try
+            For Each dtoItem As PosCommon.dtoRefWebCategory In .GetRefWebCategoryWithDetails(Id, m_DataManager.UserAuth)
+              Me.NewRefWebCategory(False).LoadDataFromDto(dtoItem)
+            Next
+        Finally
+            .Close()
+        End Try
       End With
     End If
 
@@ -117,8 +123,11 @@ Public Class RefWebCategoryCollection
       dtoResultList = bdss.UpdateRefWebCategorys(dtoUpdateList.ToArray(), m_DataManager.UserAuth).ToArray
     Else
       With m_DataManager.DataService
-        dtoResultList = .UpdateRefWebCategorys(dtoUpdateList.ToArray(), m_DataManager.UserAuth)
-        .Close()
+        Try
+            dtoResultList = .UpdateRefWebCategorys(dtoUpdateList.ToArray(), m_DataManager.UserAuth)
+        Finally
+            .Close()
+        End Try
       End With
     End If
 

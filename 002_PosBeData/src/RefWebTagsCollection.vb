@@ -75,10 +75,13 @@ Public Class RefWebTagsCollection
       Next
     Else
       With m_DataManager.DataService
-        For Each dtoItem As PosCommon.dtoRefWebTags In .GetRefWebTagss(Me.Query.DataQuery, m_DataManager.UserAuth)
-          Me.NewRefWebTags(False).LoadDataFromDto(dtoItem)
-        Next
-        .Close()
+        Try
+            For Each dtoItem As PosCommon.dtoRefWebTags In .GetRefWebTagss(Me.Query.DataQuery, m_DataManager.UserAuth)
+              Me.NewRefWebTags(False).LoadDataFromDto(dtoItem)
+            Next
+        Finally
+            .Close()
+        End Try
       End With
     End If
 
@@ -94,10 +97,13 @@ Public Class RefWebTagsCollection
       Next
     Else
       With m_DataManager.DataService
-        For Each dtoItem As PosCommon.dtoRefWebTags In .GetRefWebTagsWithDetails(Id, m_DataManager.UserAuth)
-          Me.NewRefWebTags(False).LoadDataFromDto(dtoItem)
-        Next
-        .Close()
+        Try
+            For Each dtoItem As PosCommon.dtoRefWebTags In .GetRefWebTagsWithDetails(Id, m_DataManager.UserAuth)
+              Me.NewRefWebTags(False).LoadDataFromDto(dtoItem)
+            Next
+        Finally
+            .Close()
+        End Try
       End With
     End If
 
@@ -116,8 +122,11 @@ Public Class RefWebTagsCollection
       dtoResultList = bdss.UpdateRefWebTagss(dtoUpdateList.ToArray(), m_DataManager.UserAuth).ToArray
     Else
       With m_DataManager.DataService
-        dtoResultList = .UpdateRefWebTagss(dtoUpdateList.ToArray(), m_DataManager.UserAuth)
-        .Close()
+        Try
+            dtoResultList = .UpdateRefWebTagss(dtoUpdateList.ToArray(), m_DataManager.UserAuth)
+        Finally
+            .Close()
+        End Try
       End With
     End If
 

@@ -75,10 +75,13 @@ Public Class RefWebTemplateCollection
       Next
     Else
       With m_DataManager.DataService
-        For Each dtoItem As PosCommon.dtoRefWebTemplate In .GetRefWebTemplates(Me.Query.DataQuery, m_DataManager.UserAuth)
-          Me.NewRefWebTemplate(False).LoadDataFromDto(dtoItem)
-        Next
-        .Close()
+        Try
+            For Each dtoItem As PosCommon.dtoRefWebTemplate In .GetRefWebTemplates(Me.Query.DataQuery, m_DataManager.UserAuth)
+              Me.NewRefWebTemplate(False).LoadDataFromDto(dtoItem)
+            Next
+        Finally
+            .Close()
+        End Try
       End With
     End If
 
@@ -94,10 +97,13 @@ Public Class RefWebTemplateCollection
       Next
     Else
       With m_DataManager.DataService
-        For Each dtoItem As PosCommon.dtoRefWebTemplate In .GetRefWebTemplateWithDetails(Id, m_DataManager.UserAuth)
-          Me.NewRefWebTemplate(False).LoadDataFromDto(dtoItem)
-        Next
-        .Close()
+        Try
+            For Each dtoItem As PosCommon.dtoRefWebTemplate In .GetRefWebTemplateWithDetails(Id, m_DataManager.UserAuth)
+              Me.NewRefWebTemplate(False).LoadDataFromDto(dtoItem)
+            Next
+        Finally
+            .Close()
+        End Try
       End With
     End If
 
@@ -117,8 +123,11 @@ Public Class RefWebTemplateCollection
       dtoResultList = bdss.UpdateRefWebTemplates(dtoUpdateList.ToArray(), m_DataManager.UserAuth).ToArray
     Else
       With m_DataManager.DataService
-        dtoResultList = .UpdateRefWebTemplates(dtoUpdateList.ToArray(), m_DataManager.UserAuth)
-        .Close()
+        Try
+            dtoResultList = .UpdateRefWebTemplates(dtoUpdateList.ToArray(), m_DataManager.UserAuth)
+        Finally
+            .Close()
+        End Try
       End With
     End If
 

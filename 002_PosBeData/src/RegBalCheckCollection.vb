@@ -100,9 +100,12 @@ Public Class RegBalCheckCollection
       dtos = ServiceLayer.GetRegBalChecks(Query.DataQuery, DataManager.UserAuth).ToArray
     Else
       With DataManager.DataService
-        dtos = .GetRegBalChecks(Query.DataQuery, DataManager.UserAuth)
-        ' The plain data service is closed after this single call.
-        .Close()
+        Try
+            dtos = .GetRegBalChecks(Query.DataQuery, DataManager.UserAuth)
+            ' The plain data service is closed after this single call.
+        Finally
+            .Close()
+        End Try
       End With
     End If
 

@@ -100,8 +100,11 @@ Public Class RegBalCollection
       dtos = ServiceLayer.GetRegBals(Query.DataQuery, DataManager.UserAuth).ToArray
     Else
       With DataManager.DataService
-        dtos = .GetRegBals(Query.DataQuery, DataManager.UserAuth)
-        .Close()
+        Try
+            dtos = .GetRegBals(Query.DataQuery, DataManager.UserAuth)
+        Finally
+            .Close()
+        End Try
       End With
     End If
 

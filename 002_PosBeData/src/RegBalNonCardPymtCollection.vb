@@ -98,8 +98,11 @@ Public Class RegBalNonCardPymtCollection
       dtos = ServiceLayer.GetRegBalNonCardPymts(Query.DataQuery, DataManager.UserAuth).ToArray
     Else
       With DataManager.DataService
-        dtos = .GetRegBalNonCardPymts(Query.DataQuery, DataManager.UserAuth)
-        .Close()
+        Try
+            dtos = .GetRegBalNonCardPymts(Query.DataQuery, DataManager.UserAuth)
+        Finally
+            .Close()
+        End Try
       End With
     End If
 

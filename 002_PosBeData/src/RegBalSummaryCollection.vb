@@ -87,8 +87,11 @@ Public Class RegBalSummaryCollection
       dtos = ServiceLayer.GetRegBalSummarys(Query.DataQuery, DataManager.UserAuth).ToArray
     Else
       With DataManager.DataService
-        dtos = .GetRegBalSummarys(Query.DataQuery, DataManager.UserAuth)
-        .Close()
+        Try
+            dtos = .GetRegBalSummarys(Query.DataQuery, DataManager.UserAuth)
+        Finally
+            .Close()
+        End Try
       End With
     End If
 
@@ -111,8 +114,11 @@ Public Class RegBalSummaryCollection
       dtos = ServiceLayer.GetRegBalSummaryWithDetails(id, DataManager.UserAuth).ToArray
     Else
       With DataManager.DataService
-        dtos = .GetRegBalSummaryWithDetails(id, DataManager.UserAuth)
-        .Close()
+        Try
+            dtos = .GetRegBalSummaryWithDetails(id, DataManager.UserAuth)
+        Finally
+            .Close()
+        End Try
       End With
     End If
 
@@ -129,8 +135,11 @@ Public Class RegBalSummaryCollection
     Dim dtos() As dtoRegBalSummary
     ' Always uses the plain data service and closes it, even when EmitterDataService is set.
     With DataManager.DataService
-      dtos = .GetRegBalSummaryWithDetailsOneReg(id, RegNoNr, DataManager.UserAuth)
-      .Close()
+      Try
+          dtos = .GetRegBalSummaryWithDetailsOneReg(id, RegNoNr, DataManager.UserAuth)
+      Finally
+          .Close()
+      End Try
     End With
 
     For Each dto As dtoRegBalSummary In dtos
@@ -146,8 +155,11 @@ Public Class RegBalSummaryCollection
     Dim dtos() As dtoRegBalSummary
     ' Same as above but filtered by user; this also bypasses EmitterDataService.
     with DataManager.DataService
-      dtos = .GetRegBalSummaryWithDetailsOneUser(id, UserID, DataManager.UserAuth)
-      .Close()
+      Try
+          dtos = .GetRegBalSummaryWithDetailsOneUser(id, UserID, DataManager.UserAuth)
+      Finally
+          .Close()
+      End Try
     End With
 
     For Each dto As dtoRegBalSummary In dtos
@@ -169,8 +181,11 @@ Public Class RegBalSummaryCollection
       Else
         ' On this path the plain data service client is closed once the update returns.
         With DataManager.DataService
-          dtos = .UpdateRegBalSummarys(dtoList.ToArray, DataManager.UserAuth)
-          .Close()
+          Try
+              dtos = .UpdateRegBalSummarys(dtoList.ToArray, DataManager.UserAuth)
+          Finally
+              .Close()
+          End Try
         End With
       End If
       ' Merging the reply refreshes members by GUID and clears deletions the service echoes back

@@ -77,10 +77,12 @@ Public Class StoreLiveTimerCollection
 
         With m_DataManager.DataService
 
-            Dim dtosFromDb As PosCommon.dtoStoreLiveTimer() = _
-                .GetStoreLiveTimers(Me.Query.DataQuery, m_DataManager.UserAuth)
-
-            .Close()
+            Dim dtosFromDb As PosCommon.dtoStoreLiveTimer() = Nothing
+            Try
+                dtosFromDb = .GetStoreLiveTimers(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                .Close()
+            End Try
 
             For Each dto As PosCommon.dtoStoreLiveTimer In dtosFromDb
                 NewStoreLiveTimer(False).LoadDataFromDto(dto)
@@ -108,11 +110,13 @@ Public Class StoreLiveTimerCollection
 
         With m_DataManager.DataService
 
-            Dim dtosFromService As PosCommon.dtoStoreLiveTimer() _
-                = .UpdateStoreLiveTimers( _
+            Dim dtosFromService As PosCommon.dtoStoreLiveTimer() = Nothing
+            Try
+                dtosFromService = .UpdateStoreLiveTimers( _
                     dtoList.ToArray, m_DataManager.UserAuth)
-
-            .Close()
+            Finally
+                .Close()
+            End Try
 
             MergeDtos(dtosFromService)
         End With

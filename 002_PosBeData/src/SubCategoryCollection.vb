@@ -86,9 +86,12 @@ Public Class SubCategoryCollection
             Else
 
                 With DataManager.DataService
-                    dtosFromDb = .GetSubCategorys(Me.Query.DataQuery, DataManager.UserAuth)
+                    Try
+                        dtosFromDb = .GetSubCategorys(Me.Query.DataQuery, DataManager.UserAuth)
 
-                    .Close()
+                    Finally
+                        .Close()
+                    End Try
                 End With
             End If
 
@@ -112,9 +115,12 @@ Public Class SubCategoryCollection
             Else
 
                 With DataManager.DataService
-                    dtosFromDb = .GetSubCategoryWithDetails(Id, DataManager.UserAuth)
+                    Try
+                        dtosFromDb = .GetSubCategoryWithDetails(Id, DataManager.UserAuth)
 
-                    .Close()
+                    Finally
+                        .Close()
+                    End Try
                 End With
             End If
 
@@ -149,9 +155,12 @@ Public Class SubCategoryCollection
             Else
 
                 With DataManager.DataService
-                    dtosFromService = .UpdateSubCategorys(dtoList.ToArray, DataManager.UserAuth)
+                    Try
+                        dtosFromService = .UpdateSubCategorys(dtoList.ToArray, DataManager.UserAuth)
 
-                    .Close()
+                    Finally
+                        .Close()
+                    End Try
                 End With
             End If
 

@@ -76,9 +76,12 @@ Public Class SubMenuCollection
             Else
 
                 With m_DataManager.DataService
-                    dtosFromDb = .GetSubMenus(Me.Query.DataQuery, m_DataManager.UserAuth)
+                    Try
+                        dtosFromDb = .GetSubMenus(Me.Query.DataQuery, m_DataManager.UserAuth)
 
-                    .Close()
+                    Finally
+                        .Close()
+                    End Try
                 End With
             End If
 
@@ -103,9 +106,12 @@ Public Class SubMenuCollection
             Else
 
                 With m_DataManager.DataService
-                    dtosFromDb = .GetSubMenuWithDetails(Id, m_DataManager.UserAuth)
+                    Try
+                        dtosFromDb = .GetSubMenuWithDetails(Id, m_DataManager.UserAuth)
 
-                    .Close()
+                    Finally
+                        .Close()
+                    End Try
                 End With
             End If
 
@@ -141,9 +147,12 @@ Public Class SubMenuCollection
             Else
 
                 With m_DataManager.DataService
-                    dtosFromService = .UpdateSubMenus(dtoList.ToArray, m_DataManager.UserAuth)
+                    Try
+                        dtosFromService = .UpdateSubMenus(dtoList.ToArray, m_DataManager.UserAuth)
 
-                    .Close()
+                    Finally
+                        .Close()
+                    End Try
                 End With
             End If
 

@@ -76,8 +76,11 @@ Public Class Tbl_InventoryReceiveDtlCollection
         Dim dataSrv As EmitterDataService = m_DataManager.EmitterDataService
         If dataSrv Is Nothing Then
             With m_DataManager.DataService
-                dtoList = .GetTbl_InventoryReceiveDtls(Me.Query.DataQuery, m_DataManager.UserAuth)
-                .Close()
+                Try
+                    dtoList = .GetTbl_InventoryReceiveDtls(Me.Query.DataQuery, m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         Else
             Dim list As IEnumerable(Of dtoTbl_InventoryReceiveDtl) = dataSrv.GetTbl_InventoryReceiveDtls(Me.Query.DataQuery, m_DataManager.UserAuth)
@@ -100,8 +103,11 @@ Public Class Tbl_InventoryReceiveDtlCollection
             With m_DataManager.DataService
                 ' The local service takes an Integer, so CInt rounds any fraction (2.5 becomes
                 ' 2, 3.5 becomes 4) and throws OverflowException outside Integer range.
-                dtoList = .GetTbl_InventoryReceiveDtlWithDetails(CInt(Id), m_DataManager.UserAuth)
-                .Close()
+                Try
+                    dtoList = .GetTbl_InventoryReceiveDtlWithDetails(CInt(Id), m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         Else
             Dim list As IEnumerable(Of dtoTbl_InventoryReceiveDtl) = dataSrv.GetTbl_InventoryReceiveDtlWithDetails(Id, m_DataManager.UserAuth)
@@ -126,8 +132,11 @@ Public Class Tbl_InventoryReceiveDtlCollection
         Dim dataSrv As EmitterDataService = m_DataManager.EmitterDataService
         If dataSrv Is Nothing Then
             With m_DataManager.DataService
-                dtos = .UpdateTbl_InventoryReceiveDtls(dtoList.ToArray(), m_DataManager.UserAuth)
-                .Close()
+                Try
+                    dtos = .UpdateTbl_InventoryReceiveDtls(dtoList.ToArray(), m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
 
         Else

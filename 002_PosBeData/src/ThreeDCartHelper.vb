@@ -302,8 +302,11 @@ Public Class ThreeDCartHelper
                                         ' entry.
                                         If users.Count > 0 Then
                                             With m_Datamanager.DataService
-                                                Loc_ID = .GetLocationFromWarehouse(users(0).Warehouse_ID.Value, products(0).Item_ID.Value, String.Empty, "Y", m_Datamanager.UserAuth)
-                                                .Close()
+                                                Try
+                                                    Loc_ID = .GetLocationFromWarehouse(users(0).Warehouse_ID.Value, products(0).Item_ID.Value, String.Empty, "Y", m_Datamanager.UserAuth)
+                                                Finally
+                                                    .Close()
+                                                End Try
                                             End With
                                         End If
 
@@ -358,8 +361,11 @@ Public Class ThreeDCartHelper
                                         Dim Loc_ID As Integer = 0
                                         If users.Count > 0 Then
                                             With m_Datamanager.DataService
-                                                Loc_ID = .GetLocationFromWarehouse(users(0).Warehouse_ID.Value, products(0).Item_ID.Value, String.Empty, "Y", m_Datamanager.UserAuth)
-                                                .Close()
+                                                Try
+                                                    Loc_ID = .GetLocationFromWarehouse(users(0).Warehouse_ID.Value, products(0).Item_ID.Value, String.Empty, "Y", m_Datamanager.UserAuth)
+                                                Finally
+                                                    .Close()
+                                                End Try
                                             End With
                                         End If
 

@@ -75,8 +75,11 @@ Public Class TimePeriodCollection
         Dim dataSrv As EmitterDataService = m_DataManager.EmitterDataService
         If dataSrv Is Nothing Then
             With m_DataManager.DataService
-                dtoList = .GetTimePeriods(Me.Query.DataQuery, m_DataManager.UserAuth)
-                .Close()
+                Try
+                    dtoList = .GetTimePeriods(Me.Query.DataQuery, m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         Else
             Dim list As IEnumerable(Of dtoTimePeriod) = dataSrv.GetTimePeriods(Me.Query.DataQuery, m_DataManager.UserAuth)
@@ -100,8 +103,11 @@ Public Class TimePeriodCollection
         Dim dataSrv As EmitterDataService = m_DataManager.EmitterDataService
         If dataSrv Is Nothing Then
             With m_DataManager.DataService
-                dtos = .UpdateTimePeriods(dtoList.ToArray(), m_DataManager.UserAuth)
-                .Close()
+                Try
+                    dtos = .UpdateTimePeriods(dtoList.ToArray(), m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
 
         Else

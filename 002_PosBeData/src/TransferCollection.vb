@@ -91,8 +91,11 @@ Public Class TransferCollection
             dtos = emsClient.GetTransfers(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             With m_DataManager.DataService
-                dtos = .GetTransfers(Me.Query.DataQuery, m_DataManager.UserAuth)
-                .Close()
+                Try
+                    dtos = .GetTransfers(Me.Query.DataQuery, m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 
@@ -117,8 +120,11 @@ Public Class TransferCollection
                 ' Only this path converts the Decimal Id with CInt. It rounds half to even
                 ' (2.5 becomes 2, 3.5 becomes 4) and throws OverflowException outside the
                 ' Int32 range.
-                dtos = .GetTransferWithDetails(CInt(Id), m_DataManager.UserAuth)
-                .Close()
+                Try
+                    dtos = .GetTransferWithDetails(CInt(Id), m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 
@@ -143,8 +149,11 @@ Public Class TransferCollection
             returnDtos = emsClient.UpdateTransfers(list.ToArray, m_DataManager.UserAuth).ToArray
         Else
             With m_DataManager.DataService
-                returnDtos = .UpdateTransfers(list.ToArray, m_DataManager.UserAuth)
-                .Close()
+                Try
+                    returnDtos = .UpdateTransfers(list.ToArray, m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 
@@ -167,8 +176,11 @@ Public Class TransferCollection
         ' Update
         Dim returnDtos As dtoTransfer()
         With m_DataManager.DataService()
-            returnDtos = .UpdateTransfersForce(list.ToArray, m_DataManager.UserAuth)
-            .Close()
+            Try
+                returnDtos = .UpdateTransfersForce(list.ToArray, m_DataManager.UserAuth)
+            Finally
+                .Close()
+            End Try
         End With
 
         'Merge the returned dtos back into the collection
@@ -265,8 +277,11 @@ Public Class TransferCollection
         ' Always uses DataService and returns the saved dtos without merging them. Pass them
         ' to MergeDtos if the list should reflect the saved state.
         With m_DataManager.DataService()
-            returnDtos = .UpdateTransfers(UpdateList.ToArray, m_DataManager.UserAuth)
-            .Close()
+            Try
+                returnDtos = .UpdateTransfers(UpdateList.ToArray, m_DataManager.UserAuth)
+            Finally
+                .Close()
+            End Try
         End With
         Return returnDtos
     End Function

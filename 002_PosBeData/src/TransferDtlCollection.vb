@@ -98,8 +98,11 @@ Public Class TransferDtlCollection
             dtos = emsClient.GetTransferDtls(Me.Query.DataQuery, DataManager.UserAuth).ToArray
         Else
             With DataManager.DataService
-                dtos = .GetTransferDtls(Me.Query.DataQuery, DataManager.UserAuth)
-                .Close()
+                Try
+                    dtos = .GetTransferDtls(Me.Query.DataQuery, DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 
@@ -123,8 +126,11 @@ Public Class TransferDtlCollection
                 ' CInt rounds the Decimal half to even (2.5 becomes 2) and throws
                 ' OverflowException beyond the Int32 range. The emitter path gets the Decimal
                 ' unchanged.
-                dtos = .GetTransferDtlWithDetails(CInt(Id), DataManager.UserAuth)
-                .Close()
+                Try
+                    dtos = .GetTransferDtlWithDetails(CInt(Id), DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 
@@ -148,8 +154,11 @@ Public Class TransferDtlCollection
             returnDtos = emsClient.UpdateTransferDtls(list.ToArray, DataManager.UserAuth).ToArray
         Else
             With DataManager.DataService
-                returnDtos = .UpdateTransferDtls(list.ToArray, DataManager.UserAuth)
-                .Close()
+                Try
+                    returnDtos = .UpdateTransferDtls(list.ToArray, DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 

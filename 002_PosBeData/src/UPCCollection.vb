@@ -100,8 +100,11 @@ Public Class UPCCollection
             dtos = emsClient.GetUPCs(Me.Query.DataQuery, DataManager.UserAuth).ToArray
         Else
             With DataManager.DataService
-                dtos = .GetUPCs(Me.Query.DataQuery, DataManager.UserAuth)
-                .Close()
+                Try
+                    dtos = .GetUPCs(Me.Query.DataQuery, DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 
@@ -124,8 +127,11 @@ Public Class UPCCollection
             With DataManager.DataService
                 ' CInt rounds half to even (3.5 becomes 4) and throws OverflowException
                 ' outside the Int32 range. The emitter path keeps the Decimal.
-                dtos = .GetUPCWithDetails(CInt(Id), DataManager.UserAuth)
-                .Close()
+                Try
+                    dtos = .GetUPCWithDetails(CInt(Id), DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 
@@ -150,8 +156,11 @@ Public Class UPCCollection
             returnDtos = emsClient.UpdateUPCs(list.ToArray, DataManager.UserAuth).ToArray
         Else
             With DataManager.DataService
-                returnDtos = .UpdateUPCs(list.ToArray, DataManager.UserAuth)
-                .Close()
+                Try
+                    returnDtos = .UpdateUPCs(list.ToArray, DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 

@@ -63,8 +63,11 @@ Public Class V_AccountingMfgWorkOrderCollection
       dtoList = ds.GetV_AccountingMfgWorkOrders(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray()
     Else
       With m_DataManager.DataService
-        dtoList = .GetV_AccountingMfgWorkOrders(Me.Query.DataQuery, m_DataManager.UserAuth)
-        .Close()
+        Try
+            dtoList = .GetV_AccountingMfgWorkOrders(Me.Query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            .Close()
+        End Try
       End With
     End If
     For Each dto In dtoList
@@ -85,8 +88,11 @@ Public Class V_AccountingMfgWorkOrderCollection
       UpdatedData = ds.UpdateV_AccountingMfgWorkOrders(l.ToArray(), m_DataManager.UserAuth).ToArray()
     Else
       With m_DataManager.DataService
-        UpdatedData = .UpdateV_AccountingMfgWorkOrders(l.ToArray(), m_DataManager.UserAuth)
-        .Close()
+        Try
+            UpdatedData = .UpdateV_AccountingMfgWorkOrders(l.ToArray(), m_DataManager.UserAuth)
+        Finally
+            .Close()
+        End Try
       End With
     End If
     'Synchonize in-memory members with representations returned from db

@@ -87,8 +87,11 @@ Inherits BindingListView(Of V_AccountingRegBalSummary)
         Else
 
             With m_DataManager.DataService
-                dtoList = .GetV_AccountingRegBalSummarys(Me.Query.DataQuery, m_DataManager.UserAuth)
-                .Close()
+                Try
+                    dtoList = .GetV_AccountingRegBalSummarys(Me.Query.DataQuery, m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 		For Each dto In dtoList
@@ -112,8 +115,11 @@ Inherits BindingListView(Of V_AccountingRegBalSummary)
             dtoList = dservice.UpdateV_AccountingRegBalSummarys(updateDTOList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             With m_DataManager.DataService
-                dtoList = .UpdateV_AccountingRegBalSummarys(updateDTOList.ToArray, m_DataManager.UserAuth)
-                .Close()
+                Try
+                    dtoList = .UpdateV_AccountingRegBalSummarys(updateDTOList.ToArray, m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         MergeDtos(dtoList)

@@ -86,8 +86,11 @@ Inherits BindingListView(Of V_AccountingTransfer)
         Else
 
             With m_DataManager.DataService
-                dtoList = .GetV_AccountingTransfers(Me.Query.DataQuery, m_DataManager.UserAuth)
-                .Close()
+                Try
+                    dtoList = .GetV_AccountingTransfers(Me.Query.DataQuery, m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 		For Each dto In dtoList
@@ -111,8 +114,11 @@ Inherits BindingListView(Of V_AccountingTransfer)
             dtoList = dservice.UpdateV_AccountingTransfers(updateDTOList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             With m_DataManager.DataService
-                dtoList = .UpdateV_AccountingTransfers(updateDTOList.ToArray, m_DataManager.UserAuth)
-                .Close()
+                Try
+                    dtoList = .UpdateV_AccountingTransfers(updateDTOList.ToArray, m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         MergeDtos(dtoList)

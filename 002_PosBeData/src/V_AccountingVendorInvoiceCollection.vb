@@ -86,8 +86,11 @@ Inherits BindingListView(Of V_AccountingVendorInvoice)
         Else
 
             With m_DataManager.DataService
-                dtoList = .GetV_AccountingVendorInvoices(Me.Query.DataQuery, m_DataManager.UserAuth)
-                .Close()
+                Try
+                    dtoList = .GetV_AccountingVendorInvoices(Me.Query.DataQuery, m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 		For Each dto In dtoList
@@ -111,8 +114,11 @@ Inherits BindingListView(Of V_AccountingVendorInvoice)
             dtoList = dservice.UpdateV_AccountingVendorInvoices(updateDTOList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             With m_DataManager.DataService
-                dtoList = .UpdateV_AccountingVendorInvoices(updateDTOList.ToArray, m_DataManager.UserAuth)
-                .Close()
+                Try
+                    dtoList = .UpdateV_AccountingVendorInvoices(updateDTOList.ToArray, m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         MergeDtos(dtoList)

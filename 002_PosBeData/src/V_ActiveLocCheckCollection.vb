@@ -87,9 +87,12 @@ Public Class V_ActiveLocCheckCollection
             ' With evaluates DataService once, so Close acts on the same client that served the
             ' call.
             With m_DataManager.DataService
-                data = .GetV_ActiveLocChecks(Me.Query.DataQuery, m_DataManager.UserAuth)
+                Try
+                    data = .GetV_ActiveLocChecks(Me.Query.DataQuery, m_DataManager.UserAuth)
 
-                .Close()
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 
@@ -106,11 +109,14 @@ Public Class V_ActiveLocCheckCollection
             data = m_DataManager.EmitterDataService.GetV_ActiveLocCheckWithDetails(Id, m_DataManager.UserAuth).ToArray
         Else
             With m_DataManager.DataService
-                ' This service takes an Integer id, so CInt rounds a fractional Id to the nearest
-                ' even value (2.5 becomes 2) and throws OverflowException outside the Int32 range.
-                data = .GetV_ActiveLocCheckWithDetails(CInt(Id), m_DataManager.UserAuth)
+                Try
+                    ' This service takes an Integer id, so CInt rounds a fractional Id to the nearest
+                    ' even value (2.5 becomes 2) and throws OverflowException outside the Int32 range.
+                    data = .GetV_ActiveLocCheckWithDetails(CInt(Id), m_DataManager.UserAuth)
 
-                .Close()
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 
@@ -135,9 +141,12 @@ Public Class V_ActiveLocCheckCollection
             result = m_DataManager.EmitterDataService.UpdateV_ActiveLocChecks(list.ToArray, m_DataManager.UserAuth).ToArray
         Else
             With m_DataManager.DataService
-                result = .UpdateV_ActiveLocChecks(list.ToArray, m_DataManager.UserAuth)
+                Try
+                    result = .UpdateV_ActiveLocChecks(list.ToArray, m_DataManager.UserAuth)
 
-                .Close()
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         MergeDtos(result)

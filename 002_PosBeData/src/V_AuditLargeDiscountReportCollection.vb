@@ -85,9 +85,12 @@ Public Class V_AuditLargeDiscountReportCollection
             data = m_DataManager.EmitterDataService.GetV_AuditLargeDiscountReports(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             With m_DataManager.DataService
-                data = .GetV_AuditLargeDiscountReports(Me.Query.DataQuery, m_DataManager.UserAuth)
+                Try
+                    data = .GetV_AuditLargeDiscountReports(Me.Query.DataQuery, m_DataManager.UserAuth)
 
-                .Close()
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 
@@ -113,9 +116,12 @@ Public Class V_AuditLargeDiscountReportCollection
             result = m_DataManager.EmitterDataService.UpdateV_AuditLargeDiscountReports(list.ToArray, m_DataManager.UserAuth).ToArray
         Else
             With m_DataManager.DataService
-                result = .UpdateV_AuditLargeDiscountReports(list.ToArray, m_DataManager.UserAuth)
+                Try
+                    result = .UpdateV_AuditLargeDiscountReports(list.ToArray, m_DataManager.UserAuth)
 
-                .Close()
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         MergeDtos(result)

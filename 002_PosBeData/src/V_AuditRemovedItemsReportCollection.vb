@@ -79,9 +79,12 @@ Public Class V_AuditRemovedItemsReportCollection
             results = EmitterCompatibleResult.ToArray
         Else 'WebService 
             With m_DataManager.DataService
-                results = .GetV_AuditRemovedItemsReports(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
-                ' The web service client is closed after each call.
-                .Close()
+                Try
+                    results = .GetV_AuditRemovedItemsReports(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+                    ' The web service client is closed after each call.
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         For Each result As dtoV_AuditRemovedItemsReport In results
@@ -102,8 +105,11 @@ Public Class V_AuditRemovedItemsReportCollection
             results = EmitterCompatibleResult.ToArray
         Else 'WebService 
             With m_DataManager.DataService
-                results = .UpdateV_AuditRemovedItemsReports(changeItems.ToArray, Me.m_DataManager.UserAuth)
-                .Close()
+                Try
+                    results = .UpdateV_AuditRemovedItemsReports(changeItems.ToArray, Me.m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         ' The service's answer is merged into the list, so server-side values replace local ones.

@@ -79,9 +79,12 @@ Public Class V_AuditReturnSalesReportCollection
             results = EmitterCompatibleResult.ToArray
         Else 'WebService 
             With m_DataManager.DataService
-                results = .GetV_AuditReturnSalesReports(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
-                ' The web service client is closed once the call returns.
-                .Close()
+                Try
+                    results = .GetV_AuditReturnSalesReports(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+                    ' The web service client is closed once the call returns.
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         For Each result As dtoV_AuditReturnSalesReport In results
@@ -102,8 +105,11 @@ Public Class V_AuditReturnSalesReportCollection
             results = EmitterCompatibleResult.ToArray
         Else 'WebService 
             With m_DataManager.DataService
-                results = .UpdateV_AuditReturnSalesReports(changeItems.ToArray, Me.m_DataManager.UserAuth)
-                .Close()
+                Try
+                    results = .UpdateV_AuditReturnSalesReports(changeItems.ToArray, Me.m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         ' The returned rows overwrite local values through MergeDtos.

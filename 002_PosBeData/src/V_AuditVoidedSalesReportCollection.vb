@@ -78,9 +78,12 @@ Public Class V_AuditVoidedSalesReportCollection
             results = EmitterCompatibleResult.ToArray
         Else 'WebService 
             With m_DataManager.DataService
-                results = .GetV_AuditVoidedSalesReports(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
-                ' The web service client is closed after the call.
-                .Close()
+                Try
+                    results = .GetV_AuditVoidedSalesReports(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+                    ' The web service client is closed after the call.
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         For Each result As dtoV_AuditVoidedSalesReport In results
@@ -101,8 +104,11 @@ Public Class V_AuditVoidedSalesReportCollection
             results = EmitterCompatibleResult.ToArray
         Else 'WebService 
             With m_DataManager.DataService
-                results = .UpdateV_AuditVoidedSalesReports(changeItems.ToArray, Me.m_DataManager.UserAuth)
-                .Close()
+                Try
+                    results = .UpdateV_AuditVoidedSalesReports(changeItems.ToArray, Me.m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         ' Merging the answer applies the service's values to local rows.

@@ -81,9 +81,12 @@ Public Class V_InventoryLocatorCollection
             responseDtos = m_DataManager.EmitterDataService.UpdateV_InventoryLocators(UpdateList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             With m_DataManager.DataService
-                responseDtos = .UpdateV_InventoryLocators(UpdateList.ToArray, m_DataManager.UserAuth)
-                ' Only the DataService path is closed after the call.
-                .Close()
+                Try
+                    responseDtos = .UpdateV_InventoryLocators(UpdateList.ToArray, m_DataManager.UserAuth)
+                    ' Only the DataService path is closed after the call.
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 
@@ -162,10 +165,13 @@ Public Class V_InventoryLocatorCollection
                 m_DataManager.UserAuth).ToArray
         Else
             With m_DataManager.DataService
-                responseDtos = .GetV_InventoryLocators(
-                    Me.Query.DataQuery,
-                    m_DataManager.UserAuth)
-                .Close()
+                Try
+                    responseDtos = .GetV_InventoryLocators(
+                        Me.Query.DataQuery,
+                        m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 
@@ -194,12 +200,15 @@ Public Class V_InventoryLocatorCollection
                 m_DataManager.UserAuth).ToArray
         Else
             With m_DataManager.DataService
-                ' This service takes an Int32, so the Decimal id is converted. Fractions are
-                ' rounded, and values outside the Int32 range throw OverflowException.
-                responseDtos = .GetV_InventoryLocatorWithDetails(
-                    Convert.ToInt32(Id),
-                    m_DataManager.UserAuth)
-                .Close()
+                Try
+                    ' This service takes an Int32, so the Decimal id is converted. Fractions are
+                    ' rounded, and values outside the Int32 range throw OverflowException.
+                    responseDtos = .GetV_InventoryLocatorWithDetails(
+                        Convert.ToInt32(Id),
+                        m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 

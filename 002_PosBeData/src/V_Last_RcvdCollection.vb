@@ -95,8 +95,11 @@ Public Class V_Last_RcvdCollection
             dtos = eds.GetV_Last_Rcvds(Me.Query.DataQuery, Me.m_DataManager.UserAuth).ToArray
         Else
             With Me.m_DataManager.DataService
-                dtos = .GetV_Last_Rcvds(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
-                .Close()
+                Try
+                    dtos = .GetV_Last_Rcvds(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         For Each dto In dtos
@@ -113,8 +116,11 @@ Public Class V_Last_RcvdCollection
             dtos = eds.GetV_Last_RcvdWithDetails(Id, Me.m_DataManager.UserAuth).ToArray
         Else
             With Me.m_DataManager.DataService
-                dtos = .GetV_Last_RcvdWithDetails(Id, Me.m_DataManager.UserAuth)
-                .Close()
+                Try
+                    dtos = .GetV_Last_RcvdWithDetails(Id, Me.m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         For Each dto In dtos
@@ -136,8 +142,11 @@ Public Class V_Last_RcvdCollection
             results = eds.UpdateV_Last_Rcvds(dtoList.ToArray, Me.m_DataManager.UserAuth).ToArray
         Else
             With Me.m_DataManager.DataService
-                results = .UpdateV_Last_Rcvds(dtoList.ToArray, Me.m_DataManager.UserAuth)
-                .Close()
+                Try
+                    results = .UpdateV_Last_Rcvds(dtoList.ToArray, Me.m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         Me.MergeDtos(results)

@@ -92,8 +92,11 @@ Public Class V_LotCollection
             dtos = eds.GetV_Lots(Me.Query.DataQuery, Me.m_DataManager.UserAuth).ToArray
         Else
             With Me.m_DataManager.DataService
-                dtos = .GetV_Lots(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
-                .Close()
+                Try
+                    dtos = .GetV_Lots(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         For Each dto In dtos
@@ -110,8 +113,11 @@ Public Class V_LotCollection
             dtos = eds.GetV_LotWithDetails(Id, Me.m_DataManager.UserAuth).ToArray
         Else
             With Me.m_DataManager.DataService
-                dtos = .GetV_LotWithDetails(Id, Me.m_DataManager.UserAuth)
-                .Close()
+                Try
+                    dtos = .GetV_LotWithDetails(Id, Me.m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         For Each dto In dtos
@@ -132,8 +138,11 @@ Public Class V_LotCollection
             results = eds.UpdateV_Lots(dtoList.ToArray, Me.m_DataManager.UserAuth).ToArray
         Else
             With Me.m_DataManager.DataService
-                results = .UpdateV_Lots(dtoList.ToArray, Me.m_DataManager.UserAuth)
-                .Close()
+                Try
+                    results = .UpdateV_Lots(dtoList.ToArray, Me.m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         Me.MergeDtos(results)

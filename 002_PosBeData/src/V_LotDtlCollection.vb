@@ -97,8 +97,11 @@ Public Class V_LotDtlCollection
             dtos = eds.GetV_LotDtls(Me.Query.DataQuery, Me.DataManager.UserAuth).ToArray
         Else
             With Me.DataManager.DataService
-                dtos = .GetV_LotDtls(Me.Query.DataQuery, Me.DataManager.UserAuth)
-                .Close()
+                Try
+                    dtos = .GetV_LotDtls(Me.Query.DataQuery, Me.DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         For Each dto In dtos
@@ -115,8 +118,11 @@ Public Class V_LotDtlCollection
             dtos = eds.GetV_LotDtlWithDetails(Id, Me.DataManager.UserAuth).ToArray
         Else
             With Me.DataManager.DataService
-                dtos = .GetV_LotDtlWithDetails(Id, Me.DataManager.UserAuth)
-                .Close()
+                Try
+                    dtos = .GetV_LotDtlWithDetails(Id, Me.DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         For Each dto In dtos
@@ -137,8 +143,11 @@ Public Class V_LotDtlCollection
             results = eds.UpdateV_LotDtls(dtoList.ToArray, Me.DataManager.UserAuth).ToArray
         Else
             With Me.DataManager.DataService
-                results = .UpdateV_LotDtls(dtoList.ToArray, Me.DataManager.UserAuth)
-                .Close()
+                Try
+                    results = .UpdateV_LotDtls(dtoList.ToArray, Me.DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         Me.MergeDtos(results)

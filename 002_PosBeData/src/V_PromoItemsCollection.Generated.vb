@@ -78,8 +78,11 @@ Partial Public Class V_PromoItemsCollection
           dtolist = ds.GetV_PromoItemss(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray()
       Else
         With m_DataManager.DataService
-          dtolist = .GetV_PromoItemss(Me.Query.DataQuery, m_DataManager.UserAuth)
-          .Close()
+          Try
+              dtolist = .GetV_PromoItemss(Me.Query.DataQuery, m_DataManager.UserAuth)
+          Finally
+              .Close()
+          End Try
         End With
       End If
         For Each dto In dtolist
@@ -105,8 +108,11 @@ Partial Public Class V_PromoItemsCollection
 	          dtoarray= ds.UpdateV_PromoItemss(dtoList.ToArray, m_DataManager.UserAuth).ToArray()
 	      Else
 	        With m_DataManager.DataService
-	          dtoarray = .UpdateV_PromoItemss(dtoList.ToArray(), m_DataManager.UserAuth)
-	          .Close()
+	          Try
+	              dtoarray = .UpdateV_PromoItemss(dtoList.ToArray(), m_DataManager.UserAuth)
+	          Finally
+	              .Close()
+	          End Try
 	        End With
 	      End If
 		    Me.MergeDtos(dtoarray)

@@ -73,8 +73,11 @@ Partial Public Class V_PromoLocatorCollection
         ' This list always uses DataService, closed after each call. The parameterless constructor
         ' leaves m_DataManager Nothing, so this throws.
         With m_DataManager.DataService
-            dtolist = .GetV_PromoLocators(Me.Query.DataQuery, m_DataManager.UserAuth)
-            .Close()
+            Try
+                dtolist = .GetV_PromoLocators(Me.Query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                .Close()
+            End Try
         End With
         For Each dto In dtolist
             Me.NewV_PromoLocator(False).LoadDataFromDto(dto)
@@ -87,8 +90,11 @@ Partial Public Class V_PromoLocatorCollection
         With m_DataManager.DataService
             ' CInt rounds half to even, so an Id of 2.5 asks for 2 and 3.5 for 4; values outside
             ' the Int32 range throw OverflowException.
-            dtolist = .GetV_PromoLocatorWithDetails(CInt(Id), m_DataManager.UserAuth)
-            .Close()
+            Try
+                dtolist = .GetV_PromoLocatorWithDetails(CInt(Id), m_DataManager.UserAuth)
+            Finally
+                .Close()
+            End Try
         End With
         For Each dto In dtolist
             Me.NewV_PromoLocator(False).LoadDataFromDto(dto)
@@ -105,9 +111,13 @@ Partial Public Class V_PromoLocatorCollection
                          .Select(Function(s) s.GetDto))
 				'Add any deleted items
 				dtoList.AddRange(Me.DeletedItems.Select(Function(dBo) dBo.GetDto))
+				Dim dtoarray() As dtoV_PromoLocator = Nothing
 				With m_DataManager.DataService
-					Dim dtoarray() As dtoV_PromoLocator = .UpdateV_PromoLocators(dtoList.ToArray, m_DataManager.UserAuth)
-					.Close()
+					Try
+					    dtoarray = .UpdateV_PromoLocators(dtoList.ToArray, m_DataManager.UserAuth)
+					Finally
+					    .Close()
+					End Try
 					' The merge works on the array already returned, so it runs after Close.
 					Me.MergeDtos(dtoarray)
 				End With

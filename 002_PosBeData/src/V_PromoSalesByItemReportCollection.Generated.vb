@@ -78,8 +78,11 @@ Partial Public Class V_PromoSalesByItemReportCollection
           dtolist = ds.GetV_PromoSalesByItemReports(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray()
       Else
         With m_DataManager.DataService
-          dtolist = .GetV_PromoSalesByItemReports(Me.Query.DataQuery, m_DataManager.UserAuth)
-          .Close()
+          Try
+              dtolist = .GetV_PromoSalesByItemReports(Me.Query.DataQuery, m_DataManager.UserAuth)
+          Finally
+              .Close()
+          End Try
         End With
       End If
         For Each dto In dtolist
@@ -105,8 +108,11 @@ Partial Public Class V_PromoSalesByItemReportCollection
 	          dtoarray= ds.UpdateV_PromoSalesByItemReports(dtoList.ToArray, m_DataManager.UserAuth).ToArray()
 	      Else
 	        With m_DataManager.DataService
-	          dtoarray = .UpdateV_PromoSalesByItemReports(dtoList.ToArray(), m_DataManager.UserAuth)
-	          .Close()
+	          Try
+	              dtoarray = .UpdateV_PromoSalesByItemReports(dtoList.ToArray(), m_DataManager.UserAuth)
+	          Finally
+	              .Close()
+	          End Try
 	        End With
 	      End If
 		    Me.MergeDtos(dtoarray)

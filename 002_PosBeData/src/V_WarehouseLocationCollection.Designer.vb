@@ -74,10 +74,13 @@ Partial Public Class V_WarehouseLocationCollection
             Next
         Else
             With m_DataManager.DataService
-                For Each d As PosCommon.dtoV_WarehouseLocation In .GetV_WarehouseLocations(Query.DataQuery, m_DataManager.UserAuth)
-                    Call NewV_WarehouseLocation(False).LoadDataFromDto(d)
-                Next
-                .Close()
+                Try
+                    For Each d As PosCommon.dtoV_WarehouseLocation In .GetV_WarehouseLocations(Query.DataQuery, m_DataManager.UserAuth)
+                        Call NewV_WarehouseLocation(False).LoadDataFromDto(d)
+                    Next
+                Finally
+                    .Close()
+                End Try
             End With
         End If
     End Sub
@@ -92,10 +95,13 @@ Partial Public Class V_WarehouseLocationCollection
             Next
         Else
             With m_DataManager.DataService
-                For Each d As PosCommon.dtoV_WarehouseLocation In .GetV_WarehouseLocationWithDetails(Id, m_DataManager.UserAuth)
-                    Call NewV_WarehouseLocation(False).LoadDataFromDto(d)
-                Next
-                .Close()
+                Try
+                    For Each d As PosCommon.dtoV_WarehouseLocation In .GetV_WarehouseLocationWithDetails(Id, m_DataManager.UserAuth)
+                        Call NewV_WarehouseLocation(False).LoadDataFromDto(d)
+                    Next
+                Finally
+                    .Close()
+                End Try
             End With
         End If
 
@@ -113,8 +119,11 @@ Partial Public Class V_WarehouseLocationCollection
             vSavedDtos = vEDS.UpdateV_WarehouseLocations(vDtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             With m_DataManager.DataService
-                vSavedDtos = .UpdateV_WarehouseLocations(vDtoList.ToArray, m_DataManager.UserAuth)
-                .Close()
+                Try
+                    vSavedDtos = .UpdateV_WarehouseLocations(vDtoList.ToArray, m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         MergeDtos(vSavedDtos)

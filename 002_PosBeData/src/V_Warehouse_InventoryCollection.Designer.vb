@@ -75,10 +75,13 @@ Partial Public Class V_Warehouse_InventoryCollection
             Next
         Else
             With m_DataManager.DataService
-                For Each d As PosCommon.dtoV_Warehouse_Inventory In .GetV_Warehouse_Inventorys(Query.DataQuery, m_DataManager.UserAuth)
-                    Call NewV_Warehouse_Inventory(False).LoadDataFromDto(d)
-                Next
-                .Close()
+                Try
+                    For Each d As PosCommon.dtoV_Warehouse_Inventory In .GetV_Warehouse_Inventorys(Query.DataQuery, m_DataManager.UserAuth)
+                        Call NewV_Warehouse_Inventory(False).LoadDataFromDto(d)
+                    Next
+                Finally
+                    .Close()
+                End Try
             End With
         End If
     End Sub
@@ -95,8 +98,11 @@ Partial Public Class V_Warehouse_InventoryCollection
             vSavedDtos = vEDS.UpdateV_Warehouse_Inventorys(vDtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             With m_DataManager.DataService
-                vSavedDtos = .UpdateV_Warehouse_Inventorys(vDtoList.ToArray, m_DataManager.UserAuth)
-                .Close()
+                Try
+                    vSavedDtos = .UpdateV_Warehouse_Inventorys(vDtoList.ToArray, m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         MergeDtos(vSavedDtos)

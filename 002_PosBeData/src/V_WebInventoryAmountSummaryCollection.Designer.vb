@@ -73,10 +73,13 @@ Partial Public Class V_WebInventoryAmountSummaryCollection
             Next
         Else
             With m_DataManager.DataService
-                For Each d As PosCommon.dtoV_WebInventoryAmountSummary In .GetV_WebInventoryAmountSummarys(Query.DataQuery, m_DataManager.UserAuth)
-                    Call NewV_WebInventoryAmountSummary(False).LoadDataFromDto(d)
-                Next
-                .Close()
+                Try
+                    For Each d As PosCommon.dtoV_WebInventoryAmountSummary In .GetV_WebInventoryAmountSummarys(Query.DataQuery, m_DataManager.UserAuth)
+                        Call NewV_WebInventoryAmountSummary(False).LoadDataFromDto(d)
+                    Next
+                Finally
+                    .Close()
+                End Try
             End With
         End If
     End Sub
@@ -93,8 +96,11 @@ Partial Public Class V_WebInventoryAmountSummaryCollection
             vSavedDtos = vEDS.UpdateV_WebInventoryAmountSummarys(vDtoList.ToArray, m_DataManager.UserAuth).ToArray
         Else
             With m_DataManager.DataService
-                vSavedDtos = .UpdateV_WebInventoryAmountSummarys(vDtoList.ToArray, m_DataManager.UserAuth)
-                .Close()
+                Try
+                    vSavedDtos = .UpdateV_WebInventoryAmountSummarys(vDtoList.ToArray, m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         MergeDtos(vSavedDtos)

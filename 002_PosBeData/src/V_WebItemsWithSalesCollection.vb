@@ -76,9 +76,13 @@ End Property
 Public Sub LoadDataUsingQuery()
     MyBase.Clear 
 
+    Dim dtos() As PosCommon.dtoV_WebItemsWithSales = Nothing
     With m_DataManager.DataService
-        Dim dtos() = .GetV_WebItemsWithSaless(query.DataQuery, m_DataManager.UserAuth)
-        .Close()
+        Try
+            dtos = .GetV_WebItemsWithSaless(query.DataQuery, m_DataManager.UserAuth)
+        Finally
+            .Close()
+        End Try
         For Each dto In dtos
             NewV_WebItemsWithSales(False).LoadDataFromDto(dto)
         Next 
@@ -98,9 +102,13 @@ Public Overrides Sub Update()
     ' changes.
     dtoList.AddRange(Me.DeletedItems.Select(Function(dBo) dBo.GetDto))
 
+    Dim returnDtos As PosCommon.dtoV_WebItemsWithSales() = Nothing
     With m_DataManager.DataService
-        Dim returnDtos = .UpdateV_WebItemsWithSaless(dtoList.ToArray(), m_DataManager.UserAuth)
-        .Close()
+        Try
+            returnDtos = .UpdateV_WebItemsWithSaless(dtoList.ToArray(), m_DataManager.UserAuth)
+        Finally
+            .Close()
+        End Try
         MergeDtos(returnDtos)
     End  With 
 End Sub 

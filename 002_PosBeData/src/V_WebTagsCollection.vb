@@ -84,9 +84,13 @@ Public Sub LoadDataUsingQuery()
             NewV_WebTags(False).LoadDataFromDto(dto)
         Next 
     Else 
+        Dim dtos() As PosCommon.dtoV_WebTags = Nothing
         With m_DataManager.DataService
-            Dim dtos() = .GetV_WebTagss(query.DataQuery, m_DataManager.UserAuth)
-            .Close()
+            Try
+                dtos = .GetV_WebTagss(query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                .Close()
+            End Try
             For Each dto In dtos
                 NewV_WebTags(False).LoadDataFromDto(dto)
             Next 
@@ -112,9 +116,13 @@ Public Overrides Sub Update()
         Dim returnDtos = emitterService.UpdateV_WebTagss(dtoList.ToArray(), m_DataManager.UserAuth).ToArray
         MergeDtos(returnDtos)
     Else 
+        Dim returnDtos As PosCommon.dtoV_WebTags() = Nothing
         With m_DataManager.DataService
-            Dim returnDtos = .UpdateV_WebTagss(dtoList.ToArray(), m_DataManager.UserAuth)
-            .Close()
+            Try
+                returnDtos = .UpdateV_WebTagss(dtoList.ToArray(), m_DataManager.UserAuth)
+            Finally
+                .Close()
+            End Try
             MergeDtos(returnDtos)
         End  With 
     End If 

@@ -85,9 +85,13 @@ Public Sub LoadDataUsingQuery()
             NewV_WebVariants(False).LoadDataFromDto(dto)
         Next 
     Else 
+        Dim dtos() As PosCommon.dtoV_WebVariants = Nothing
         With m_DataManager.DataService
-            Dim dtos() = .GetV_WebVariantss(query.DataQuery, m_DataManager.UserAuth)
-            .Close()
+            Try
+                dtos = .GetV_WebVariantss(query.DataQuery, m_DataManager.UserAuth)
+            Finally
+                .Close()
+            End Try
             For Each dto In dtos
                 NewV_WebVariants(False).LoadDataFromDto(dto)
             Next 
@@ -113,9 +117,13 @@ Public Overrides Sub Update()
         Dim returnDtos = emitterService.UpdateV_WebVariantss(dtoList.ToArray(), m_DataManager.UserAuth).ToArray
         MergeDtos(returnDtos)
     Else 
+        Dim returnDtos As PosCommon.dtoV_WebVariants() = Nothing
         With m_DataManager.DataService
-            Dim returnDtos = .UpdateV_WebVariantss(dtoList.ToArray(), m_DataManager.UserAuth)
-            .Close()
+            Try
+                returnDtos = .UpdateV_WebVariantss(dtoList.ToArray(), m_DataManager.UserAuth)
+            Finally
+                .Close()
+            End Try
             MergeDtos(returnDtos)
         End  With 
     End If 

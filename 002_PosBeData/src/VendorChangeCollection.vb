@@ -120,8 +120,11 @@ Public Class VendorChangeCollection
             dtoList = ps.GetVendorChanges(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             With m_DataManager.DataService
-                dtoList = .GetVendorChanges(Query.DataQuery, m_DataManager.UserAuth)
-                .Close()
+                Try
+                    dtoList = .GetVendorChanges(Query.DataQuery, m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         For Each dto As dtoVendorChange In dtoList
@@ -145,8 +148,11 @@ Public Class VendorChangeCollection
             With m_DataManager.DataService
                 ' Convert.ToInt32 rounds a fractional Decimal to the nearest even whole number
                 ' (12.5 gives 12) and throws OverflowException outside the Int32 range.
-                dtoList = .GetVendorChangeWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
-                .Close()
+                Try
+                    dtoList = .GetVendorChangeWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         For Each dto As dtoVendorChange In dtoList
@@ -169,8 +175,11 @@ Public Class VendorChangeCollection
             resultDtos = ps.UpdateVendorChanges(dtos.ToArray, m_DataManager.UserAuth).ToArray
         Else
             With m_DataManager.DataService
-                resultDtos = .UpdateVendorChanges(dtos.ToArray, m_DataManager.UserAuth)
-                .Close()
+                Try
+                    resultDtos = .UpdateVendorChanges(dtos.ToArray, m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         MergeDtos(resultDtos)

@@ -119,8 +119,11 @@ Public Class VendorInvoiceCollection
             dtoList = ps.GetVendorInvoices(Query.DataQuery, m_DataManager.UserAuth).ToArray
         Else
             With m_DataManager.DataService
-                dtoList = .GetVendorInvoices(Query.DataQuery, m_DataManager.UserAuth)
-                .Close()
+                Try
+                    dtoList = .GetVendorInvoices(Query.DataQuery, m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         For Each dto As dtoVendorInvoice In dtoList
@@ -144,8 +147,11 @@ Public Class VendorInvoiceCollection
                 ' The remote service takes an Integer id. Convert.ToInt32 rounds a fractional
                 ' Decimal to the nearest even whole number (12.5 gives 12, 13.5 gives 14) and
                 ' throws OverflowException outside the Int32 range.
-                dtoList = .GetVendorInvoiceWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
-                .Close()
+                Try
+                    dtoList = .GetVendorInvoiceWithDetails(Convert.ToInt32(Id), m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         For Each dto As dtoVendorInvoice In dtoList
@@ -168,8 +174,11 @@ Public Class VendorInvoiceCollection
             resultDtos = ps.UpdateVendorInvoices(dtos.ToArray, m_DataManager.UserAuth).ToArray
         Else
             With m_DataManager.DataService
-                resultDtos = .UpdateVendorInvoices(dtos.ToArray, m_DataManager.UserAuth)
-                .Close()
+                Try
+                    resultDtos = .UpdateVendorInvoices(dtos.ToArray, m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         MergeDtos(resultDtos)

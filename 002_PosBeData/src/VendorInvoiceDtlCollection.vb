@@ -142,8 +142,11 @@ Public Class VendorInvoiceDtlCollection
             dtoList = ps.GetVendorInvoiceDtls(Query.DataQuery, DataManager.UserAuth).ToArray
         Else
             With DataManager.DataService
-                dtoList = .GetVendorInvoiceDtls(Query.DataQuery, DataManager.UserAuth)
-                .Close()
+                Try
+                    dtoList = .GetVendorInvoiceDtls(Query.DataQuery, DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         For Each dto As dtoVendorInvoiceDtl In dtoList
@@ -166,8 +169,11 @@ Public Class VendorInvoiceDtlCollection
             With DataManager.DataService
                 ' Convert.ToInt32 rounds a fractional Decimal to the nearest even whole number
                 ' (12.5 gives 12) and throws OverflowException outside the Int32 range.
-                dtoList = .GetVendorInvoiceDtlWithDetails(Convert.ToInt32(Id), DataManager.UserAuth)
-                .Close()
+                Try
+                    dtoList = .GetVendorInvoiceDtlWithDetails(Convert.ToInt32(Id), DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         For Each dto As dtoVendorInvoiceDtl In dtoList
@@ -191,8 +197,11 @@ Public Class VendorInvoiceDtlCollection
             resultDtos = ps.UpdateVendorInvoiceDtls(dtos.ToArray, DataManager.UserAuth).ToArray
         Else
             With DataManager.DataService
-                resultDtos = .UpdateVendorInvoiceDtls(dtos.ToArray, DataManager.UserAuth)
-                .Close()
+                Try
+                    resultDtos = .UpdateVendorInvoiceDtls(dtos.ToArray, DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
             End With
         End If
         MergeDtos(resultDtos)
