@@ -120,4 +120,28 @@ Public Class DbConnTests
     Public Sub KeyFormat()
         Assert.Matches("^\d{5}-\d{8}-\d{2}:\d{2}:\d{2}:\d{3}-\d{8}$", New BaseQuery().GetKey())
     End Sub
+
+    <Fact>
+    Public Sub SqliteFailedInsertClosesTheConnection()
+        Dim conn As IDBConn = NewSqlite()
+        Exec(conn, "insert into gk_item (id, name) values (1, 'pen')")
+        Dim cmd As DbCommand = conn.GetConn.CreateCommand()
+        cmd.CommandText = "insert into gk_item (id, name) values (1, 'cup')"
+        Assert.ThrowsAny(Of DbException)(Sub() Call New BaseQuery().executeCRUD(cmd, conn))
+        Assert.Equal(ConnectionState.Closed, conn.GetConn.State)
+    End Sub
+
+    <Fact>
+    Public Sub TwoInstancesMadeTogetherGiveDifferentKeys()
+        ' The first call compiles GetKey, so the two keys below are made in the same millisecond.
+        Call New BaseQuery().GetKey()
+        Dim first As New BaseQuery, second As New BaseQuery
+        Assert.NotEqual(first.GetKey(), second.GetKey())
+    End Sub
+
+    <Fact>
+    Public Sub PostgresLoginWithSemicolonInPassword()
+        Exec(New PostgresConn("postgres", "postgres", "127.0.0.1", "backend_test"), "drop role if exists gk_semi; create role gk_semi login password 'pa;ss'")
+        Assert.True(New PostgresConn("gk_semi", "pa;ss", "127.0.0.1", "backend_test").isLoginValid())
+    End Sub
 End Class

@@ -116,4 +116,34 @@ Public Class OracleSqlCeTests
         Assert.Equal({"1", "1;2", "office,1;stat,4"}, got)
         Assert.Equal({run(New SqliteQueryGenerator, lite, dq, 1), run(New SqliteQueryGenerator, lite, dq, 0), run(New SqliteQueryGenerator, lite, groups, 10)}, got)
     End Sub
+
+    <Fact>
+    Public Sub SqlCeWholeDayTakesItsLastSecond()
+        Dim conn As New SqlCeConn("", "", NewDb("create table gk_ce (id integer, sold datetime); insert into gk_ce values (1, '2024-03-04 23:59:59.500'), (2, '2024-03-05 00:00:00'), (3, '2024-03-05 23:59:59.500'), (4, '2024-03-06 00:00:00');"), "")
+        Dim dq As New DataQuery With {.SelectStr = "Select id from gk_ce", .OrderBy = "id"}
+        dq.AddCriteria("sold", New Date(2024, 3, 5, 12, 0, 0), "DateTime", DataqueryOps._Equals)
+        dq.Criteria(0).TruncDate = True
+        Dim cmd = New SqlCeQueryGenerator().GetCommand(dq)
+        cmd.Connection = conn.GetConn
+        Dim dt As New DataTable
+        dt.Load(New BaseQuery().getDataReader(cmd, conn))
+        Assert.Equal({2L, 3L}, dt.Rows.Cast(Of DataRow).Select(Function(r) CLng(r("id"))))
+    End Sub
+
+    <Fact>
+    Public Sub SqlCeDayOperatorsTakeTheDaysLastSecond()
+        Dim conn As New SqlCeConn("", "", NewDb("create table gk_ce (id integer, sold datetime); insert into gk_ce values (1, '2024-03-04 23:59:59.500'), (2, '2024-03-05 00:00:00'), (3, '2024-03-05 23:59:59.500'), (4, '2024-03-06 00:00:00');"), "")
+        Dim ids = Function(op As DataqueryOps, day As Integer) As String
+                      Dim dq As New DataQuery With {.SelectStr = "Select id from gk_ce", .OrderBy = "id"}
+                      dq.AddCriteria("sold", New Date(2024, 3, day, 12, 0, 0), "DateTime", op)
+                      dq.Criteria(0).TruncDate = True
+                      dq.Criteria(0).Endvalue = New Date(2024, 3, 5, 12, 0, 0)
+                      Dim cmd = New SqlCeQueryGenerator().GetCommand(dq)
+                      cmd.Connection = conn.GetConn
+                      Dim dt As New DataTable
+                      dt.Load(New BaseQuery().getDataReader(cmd, conn))
+                      Return String.Join(",", dt.Rows.Cast(Of DataRow).Select(Function(r) r("id")))
+                  End Function
+        Assert.Equal({"2,3,4", "1,2,3", "1,4", "1,2,3"}, {ids(DataqueryOps.GreaterThan, 4), ids(DataqueryOps.LessThanOrEqualTo, 5), ids(DataqueryOps.NotEqual, 5), ids(DataqueryOps.Between, 4)})
+    End Sub
 End Class

@@ -108,4 +108,13 @@ Public Class QueryGeneratorTests
         q.inParams.Add(inq)
         Assert.Equal("select name from item where id in (select item_id from sale Where 1=1 and sold between trunc(:1) and to_date(trunc(:2)) + .99999 )", Regex.Replace(q.GetSelectCommand().CommandText, "\s+", " "))
     End Sub
+
+    <Fact>
+    Public Sub NpgsqlBindsInt64BeyondInteger()
+        Dim conn As DbConnection = WithDepts(New PostgresConn("postgres", "postgres", "127.0.0.1", "backend_test").GetConn)
+        Dim lt As New DeptQueryHelper
+        lt.DataQuery.AddCriteria("dept_id", 5000000000L, "Int64", DataqueryOps.LessThan)
+        Assert.Equal({1L, 2L, 3L}, Ids(conn, New NpgsqlQueryGenerator, lt))
+        conn.Close()
+    End Sub
 End Class

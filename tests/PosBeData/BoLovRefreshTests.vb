@@ -105,4 +105,63 @@ Public Class BoLovRefreshTests
         Assert.Equal(before, lastQuery())
         Assert.DoesNotContain(dm.BoLov.GetDepts(), Function(d) d.Name_TX = "Bakery")
     End Sub
+
+    <Fact>
+    Public Sub RefreshGoesOnAfterTheServiceWasUnreachable()
+        Prepare({"Produce"}, "REFRESHCACHETIME", "200")
+        Using dm As DataManager = m_StandIn.NewDataManager()
+            dm.LoadNewObjects()
+            dm.BoLov.GetDepts()
+            Dim initialLoad As Reflection.FieldInfo = GetType(BoLov).GetField("m_InitialLoad", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Assert.True(WaitFor(Function() Not CBool(initialLoad.GetValue(dm.BoLov))), "first pass")
+            ' The passes that run now find no service.
+            Dim address As String = dm.EndPointAddress
+            dm.EndPointAddress = PosBeStandIn.FreeAddress()
+            Threading.Thread.Sleep(2000)
+            Using other As DataManager = m_StandIn.NewDataManager()
+                SaveDepts(other, {"Pantry"})
+            End Using
+            dm.EndPointAddress = address
+
+            Assert.True(WaitFor(Function() dm.BoLov.GetDepts().Any(Function(d) d.Name_TX = "Pantry")), "dept")
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TaxDeactivatedAfterTheFirstPassLeavesTheCachedTaxes()
+        Prepare({"Produce"}, "REFRESHCACHETIME", "200")
+        Using dm As DataManager = m_StandIn.NewDataManager()
+            Dim taxes As New TaxCollection(dm)
+            Dim tax As Tax = taxes.NewTax()
+            tax.Tax_CD = "CITY" : tax.Name_TX = "City" : tax.Tax_Rate_NR = 2D : tax.Activ_YN = "Y"
+            taxes.Update()
+            dm.LoadNewObjects()
+            Assert.Contains("CITY", dm.BoLov.GetTaxCodesNoAll().Select(Function(t) t.Tax_CD))
+            Dim initialLoad As Reflection.FieldInfo = GetType(BoLov).GetField("m_InitialLoad", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Assert.True(WaitFor(Function() Not CBool(initialLoad.GetValue(dm.BoLov))), "first pass")
+            tax.Activ_YN = "N"
+            taxes.Update()
+
+            Assert.True(WaitFor(Function() Not dm.BoLov.GetTaxCodesNoAll().Any(Function(t) t.Tax_CD = "CITY")), "tax")
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CategoryAddedByNameLeavesInactiveCategoriesOutOfTheList()
+        Using dm As DataManager = m_StandIn.NewDataManager()
+            dm.LoadNewObjects()
+            Dim deli As Dept = New DeptCollection(dm).FindOrAddDeptByName("Deli")
+            Dim categories As New CategoryCollection(dm)
+            Dim old As Category = categories.NewCategory()
+            old.Name_TX = "Closed" : old.Dept_ID = deli.Dept_ID : old.Activ_YN = "N"
+            categories.Update()
+            dm.BoLov.GetCategories()
+
+            Dim salads As Category = New CategoryCollection(dm).FindOrAddCategoryByName(CInt(deli.Dept_ID), "Salads")
+
+            Dim names As String() = dm.BoLov.GetCategories().Select(Function(c) c.Name_TX).ToArray()
+            Assert.Contains("Salads", names)
+            Assert.DoesNotContain("Closed", names)
+        End Using
+    End Sub
 End Class

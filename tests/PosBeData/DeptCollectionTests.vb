@@ -71,4 +71,31 @@ Public Class DeptCollectionTests
             Assert.Null(depts.FindOrAddDeptByName(Nothing))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub CategoryFoundOrAddedThroughItsDept()
+        Using dm As DataManager = m_StandIn.NewDataManager()
+            dm.LoadNewObjects()
+            Dim produce As Dept = New DeptCollection(dm).FindOrAddDeptByName("Produce")
+            ' The department's own list finds or adds; an untrimmed name is added once.
+            Dim fruit As Category = produce.Categories.FindOrAddCategoryByName(CInt(produce.Dept_ID), " Fruit ")
+            Assert.True(fruit.Category_ID > 0)
+            Assert.Equal(fruit.Category_ID, produce.Categories.FindOrAddCategoryByName(CInt(produce.Dept_ID), " Fruit ").Category_ID)
+            Dim stored As New CategoryCollection(dm)
+            stored.Query.SetWhere_Dept_ID_Equals(produce.Dept_ID.ToString())
+            stored.LoadDataUsingQuery()
+            Assert.Equal({"Fruit"}, stored.Select(Function(c) c.Name_TX))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UntrimmedNameAddsOneDept()
+        ' A stand-in of its own: the other cases read every stored department.
+        Using standIn As New PosBeStandIn(), dm As DataManager = standIn.NewDataManager()
+            dm.LoadNewObjects()
+            Dim added As Dept = New DeptCollection(dm).FindOrAddDeptByName(" Seafood ")
+            Assert.Equal(added.Dept_ID, New DeptCollection(dm).FindOrAddDeptByName(" Seafood ").Dept_ID)
+            Assert.Equal({"Seafood"}, StoredNames(dm))
+        End Using
+    End Sub
 End Class

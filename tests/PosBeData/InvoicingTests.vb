@@ -110,4 +110,91 @@ Public Class InvoicingTests
             Assert.Equal(3, lines.Count)
         End Using
     End Sub
+    <Fact>
+    Public Sub LinesOfANewReceiptSaveAndLoadThroughTheirOwnList()
+        Using dm As DataManager = m_StandIn.NewDataManager()
+            Dim lines As InventoryReceiveDtlCollection = New InventoryReceiveCollection(dm).NewInventoryReceive().InventoryReceiveDtls
+            Dim line As InventoryReceiveDtl = lines.NewInventoryReceiveDtl()
+            line.Item_ID = 9 : line.Qty_NR = 3
+            lines.Update()
+            lines.Query.SetWhere_Item_ID_Equals("9")
+            lines.LoadDataUsingQuery()
+            Assert.Equal(3D, Assert.Single(lines).Qty_NR)
+        End Using
+    End Sub
+    <Fact>
+    Public Sub LinesOfANewCountSaveAndLoadThroughTheirOwnList()
+        Using dm As DataManager = m_StandIn.NewDataManager()
+            Dim lines As InventoryCountDtlCollection = New InventoryCountCollection(dm).NewInventoryCount().InventoryCountDtls
+            Dim line As InventoryCountDtl = lines.NewInventoryCountDtl()
+            line.Item_ID = 10 : line.Qty_NR = 4
+            lines.Update()
+            lines.Query.SetWhere_Item_ID_Equals("10")
+            lines.LoadDataUsingQuery()
+            Assert.Equal(4D, Assert.Single(lines).Qty_NR)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LinesAddedThroughTheInvoiceAreSavedAndReloadedThere()
+        Using dm As DataManager = m_StandIn.NewDataManager()
+            dm.LoadNewObjects()
+            Dim invoices As New InvoiceCollection(dm)
+            Dim invoice As Invoice = invoices.NewInvoice()
+            invoices.Update()
+            Dim dtl As InvoiceDtl = invoice.InvoiceDtls.NewInvoiceDtl()
+            dtl.Invoice_ID = invoice.Invoice_ID : dtl.Item_ID = 1 : dtl.Qty_NR = 1 : dtl.Amnt_NR = 2.5D
+            invoice.InvoiceDtls.Update()
+
+            invoice.InvoiceDtls.Query.SetWhere_Invoice_ID_Equals(invoice.Invoice_ID.Value)
+            invoice.InvoiceDtls.LoadDataUsingQuery()
+            Assert.Equal(2.5D, Assert.Single(invoice.InvoiceDtls).Amnt_NR)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub KitLinesTakeTheFormulaPriceOnACommaDecimalMachine()
+        Using dm As DataManager = m_StandIn.NewDataManager()
+            dm.LoadNewObjects()
+            Dim items As New ItemCollection(dm)
+            Dim basket As Item = items.NewItem()
+            basket.Name_TX = "Gift basket" : basket.Ref_Item_CD = "KIT"
+            items.Update()
+            Dim prices As New PriceCollection(dm)
+            Dim price As Price = prices.NewPrice()
+            price.Item_ID = basket.Item_ID : price.Ref_Price_CD = "SLPRC" : price.Amnt_NR = 30D : price.Formula_TX = "@PRICE*2"
+            prices.Update()
+            Dim kits As New KitCollection(dm)
+            Dim part As Kit = kits.NewKit()
+            part.Item_ID = basket.Item_ID : part.Kit_Item_ID = 1 : part.Qty_NR = 1 : part.Reg_Kit_Dtl_Price_NR = 20.5D
+            kits.Update()
+            Dim dtl As InvoiceDtl = New InvoiceCollection(dm).NewInvoice().InvoiceDtls.NewInvoiceDtl()
+            dtl.Item_ID = basket.Item_ID
+
+            Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+            Try
+                dtl.CreateInvoiceDtlKits()
+            Finally
+                Threading.Thread.CurrentThread.CurrentCulture = culture
+            End Try
+            Assert.Equal(41D, Assert.Single(dtl.InvoiceDtlKits).Reg_Kit_Dtl_Price_NR)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ACostRowWithoutAnInventoryDateIsSavedAndReloaded()
+        Using dm As DataManager = m_StandIn.NewDataManager()
+            Dim costs As New ItemCostCollection(dm)
+            Dim cost As ItemCost = costs.NewItemCost()
+            cost.Item_ID = 9 : cost.Qty_NR = 3 : cost.Cost_NR = 1.25D
+            costs.Update()
+
+            Dim stored As New ItemCostCollection(dm)
+            stored.Query.SetWhere_Item_ID_Equals(9)
+            stored.LoadDataUsingQuery()
+            Assert.Equal(1.25D, Assert.Single(stored).Cost_NR)
+            Assert.Equal("", stored(0).GetClone().GetDto().Inventory_In_DT & "")
+        End Using
+    End Sub
 End Class

@@ -67,4 +67,29 @@ Public Class RegisterBalanceTests
             Assert.Equal(2D, Assert.Single(oneRegister(0).RegBals).Reg_No_NR)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub EntriesAddedToASavedBatchAreSavedThroughTheBatchList()
+        Using dm As DataManager = m_StandIn.NewDataManager()
+            Dim batches As New AccountingBatchCollection(dm)
+            Dim batch As AccountingBatch = batches.NewAccountingBatch()
+            batch.Batch_Name_TX = "Deposit"
+            batches.Update()
+            Dim entry As AccountingEntry = batch.AccountingEntries.NewAccountingEntry()
+            entry.Accounting_Batch_ID = batch.Accounting_Batch_ID : entry.Amnt_NR = 12.5D
+            batch.AccountingEntries.Update()
+
+            Dim stored As New AccountingEntryCollection(dm)
+            stored.Query.SetWhere_Accounting_Batch_ID_Equals(batch.Accounting_Batch_ID.Value.ToString())
+            stored.LoadDataUsingQuery()
+            Assert.Equal(12.5D, Assert.Single(stored).Amnt_NR)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SalesItemLinkIdsAreEmptyWithoutAccountSets()
+        Using dm As DataManager = m_StandIn.NewDataManager()
+            Assert.Empty(New AccountingHelper(dm).GetAllSalesItemLinkIds())
+        End Using
+    End Sub
 End Class

@@ -199,6 +199,42 @@ Public Class WebOrderImportTests
             Assert.Equal({"PUT /stores/1/products/55 W1", "POST /stores/1/products W2"}, sent)
         End Using
     End Sub
+
+    ''' <summary>
+    ''' A stored customer with one card numbered cardNo, read back with its cards.
+    ''' </summary>
+    Private Shared Function StoredCustomerWithCard(ByVal dm As PosBeData.DataManager, ByVal cardNo As String) As PosBeData.V_Customer
+        Dim customers As New PosBeData.V_CustomerCollection(dm)
+        Dim customer = customers.NewV_Customer()
+        customer.First_Name_TX = "Di"
+        customer.Cards.NewCustomerCard().Card_TX = cardNo
+        customers.Update()
+        Dim found As New PosBeData.V_CustomerCollection(dm)
+        found.LoadDataWithDetails(customer.Cust_ID.Value)
+        Return Assert.Single(found)
+    End Function
+
+    <Fact>
+    Public Sub StoredCardTakesBackItsOwnNumber()
+        Using dm = m_StandIn.NewDataManager()
+            dm.LoadNewObjects()
+            Dim card = Assert.Single(StoredCustomerWithCard(dm, "555-0101").Cards)
+            card.Card_TX = "555-0199"
+            card.Card_TX = "555-0101"
+            Assert.True(card.IsValid)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CustomersCardsReloadByQuery()
+        Using dm = m_StandIn.NewDataManager()
+            dm.LoadNewObjects()
+            Dim customer = StoredCustomerWithCard(dm, "555-0102")
+            customer.Cards.Query.SetWhere_Cust_ID_Equals(customer.Cust_ID.ToString())
+            customer.Cards.LoadDataUsingQuery()
+            Assert.Equal("555-0102", Assert.Single(customer.Cards).Card_TX)
+        End Using
+    End Sub
 End Class
 
 ''' <summary>
