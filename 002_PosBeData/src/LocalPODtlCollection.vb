@@ -105,6 +105,9 @@ Public Class LocalPODtlCollection
         Dim dao As New daoLocalPODtl(Me.DBConn)
 
         dao.ForceUpdateOrInsert(Me, UpdateSyncColumn)
+        For Each o As LocalPODtl In Me
+            o.ForceUpdateChildCollections(o.Local_PO_Dtl_ID)
+        Next
     End Sub
 
     ''' <summary>
