@@ -166,6 +166,9 @@ Public Class LocalSettings
     End Property
     Public Property LogFile As String
         Get
+            If (Me.m_Settings IsNot Nothing AndAlso Not Me.m_Settings.Item("LogFile") Is Nothing) Then
+                Return Me.m_Settings.Item("LogFile")
+            End If
             Return SettingsFullPath & "posbe.log"
         End Get
         Set(ByVal Value As String)
