@@ -58,6 +58,8 @@ Public Class LocalVendorsCollection
     Public Overloads Sub LoadData()
         Dim dao As New daoLocalVendors(Me.DBConn)
 
+        Me.Query.DataQuery.Criteria.Clear()
+        Me.Query.DataQuery.OrderBy = ""
         Me.ClearItems()
         dao.LoadLocalVendorss(Me)
     End Sub
