@@ -136,6 +136,7 @@ Public Class ManagerSessionBaseHelper
         Dim mgrSessionCol As New ManagerSessionCollection(dm)
         'Load all manager sessions that are not logged out and are not past active
         mgrSessionCol.Query.SetWhere_Session_Hash_TX_Equals(SessionHash)
+        mgrSessionCol.Query.SetWhere_LogOut_DT_IsNull()
         mgrSessionCol.Query.SetWhere_Active_YN_Equals("Y")
         mgrSessionCol.LoadDataUsingQuery()
         If mgrSessionCol.Count > 0 Then
@@ -159,6 +160,7 @@ Public Class ManagerSessionBaseHelper
                 Dim mgrSessioncolHash As New ManagerSessionCollection(dm)
                 'Load all manager sessions that are not logged out and are not past active
                 mgrSessioncolHash.Query.SetWhere_Session_Hash_TX_Equals(dm.SessionHash)
+                mgrSessioncolHash.Query.SetWhere_LogOut_DT_IsNull()
                 mgrSessioncolHash.Query.SetWhere_Active_YN_Equals("Y")
                 mgrSessioncolHash.LoadDataUsingQuery()
                 Logging.WriteMessage($"Session Hash query returned {mgrSessioncolHash.Count} records.", dm)
