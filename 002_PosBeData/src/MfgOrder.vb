@@ -159,8 +159,8 @@ Public Class MfgOrder
     End Sub
     ''' <summary>
     ''' This constructor writes the fields directly, so no change notifications are raised and the
-    ''' Org values stay Nothing. It does not call LoadNew, so the detail collections are not added
-    ''' to ChildCollections.
+    ''' Org values stay Nothing. It calls LoadNew after creating the detail collections, so they are
+    ''' added to ChildCollections.
     ''' </summary>
     Public Sub New(
                 ByVal nMfg_Order_ID As Decimal?,
@@ -179,6 +179,7 @@ Public Class MfgOrder
         MyBase.New()
         m_MfgOrderDtlsIn = New MfgOrderDtlCollection(Me)
         m_MfgOrderDtlsOut = New MfgOrderDtlCollection(Me)
+        LoadNew()
         m_Mfg_Order_ID = nMfg_Order_ID
         m_Mfg_Order_DT = nMfg_Order_DT
         m_Ref_Mfg_Order_Sts_CD = nRef_Mfg_Order_Sts_CD
