@@ -116,6 +116,8 @@ End Property
            m_OldActiv_YN = m_Activ_YN
            m_OldStore_ID = m_Store_ID
            m_OldShow_On_POS_YN = m_Show_On_POS_YN
+           m_OldRequired_YN = m_Required_YN
+           m_OldMultiSelect_YN = m_MultiSelect_YN
   
        End If
        m_Editing = True
@@ -134,6 +136,8 @@ End Property
            m_Activ_YN = m_OldActiv_YN
            m_Store_ID = m_OldStore_ID
            m_Show_On_POS_YN = m_OldShow_On_POS_YN
+           m_Required_YN = m_OldRequired_YN
+           m_MultiSelect_YN = m_OldMultiSelect_YN
   
        End If
 	' This check runs even when no edit is in progress, so cancelling a new object always
@@ -329,6 +333,8 @@ End Property
    Private m_OldActiv_YN As String
    Private m_OldStore_ID As System.Nullable(Of Decimal)
    Private m_OldShow_On_POS_YN As String
+   Private m_OldRequired_YN As String
+   Private m_OldMultiSelect_YN As String
 
    Private m_OrgOptions_Category_ID As System.Nullable(Of Decimal)
    Private m_OrgName_TX As String
