@@ -34,13 +34,14 @@ Public Class POSSettings
   Public Sub LoadSettings()
     Try
       ' Readers wait on the same lock, so none sees the collection between replacement and load.
-      ' The new collection is assigned before loading, so if the query throws, that collection
-      ' stays in place.
+      ' The new collection is assigned only after it loads, so if the query throws, the previous
+      ' collection stays in place.
       SyncLock m_Lock
-        m_PosSettings = New PosAdminSettingCollection(m_DataManager)
+        Dim settings = New PosAdminSettingCollection(m_DataManager)
         ' Only active rows are kept, so a row with Activ_YN other than "Y" counts as missing.
-        m_PosSettings.Query.SetWhere_Activ_YN_Equals("Y")
-        m_PosSettings.LoadDataUsingQuery()
+        settings.Query.SetWhere_Activ_YN_Equals("Y")
+        settings.LoadDataUsingQuery()
+        m_PosSettings = settings
       End SyncLock
     Catch ex As Exception
       WriteException("Load PosSettings", ex, m_DataManager)
@@ -55,7 +56,7 @@ Public Class POSSettings
   ''' register (Reg_No_NR empty or 0), then the first row with that name. With StoreID &gt; 0: a row
   ''' for that store with no register, then any row for that store, even a register-specific one.
   ''' Rows with no store are never returned for a positive StoreID. If nothing matches, the settings
-  ''' are reloaded from the database and the search repeats without holding m_Lock. A name that is
+  ''' are reloaded from the database and the search repeats while holding m_Lock. A name that is
   ''' still absent yields a new PosAdminSetting, not Nothing. Every property below passes no
   ''' StoreID, so all of them take the StoreID 0 path.
   ''' </summary>
@@ -103,6 +104,7 @@ Public Class POSSettings
     End SyncLock
 
     'Cannot find a record for that setting. Reload data.
+    SyncLock m_Lock
     LoadSettings()
 
     ' Check store specific setting again first
@@ -140,6 +142,8 @@ Public Class POSSettings
         End If
       End If
     Next
+
+    End SyncLock
 
     'Cannot find a record for that setting
     Return New PosAdminSetting
@@ -232,7 +236,9 @@ Public Class POSSettings
       Try
         ' Value_TX converts implicitly to Integer; text that does not convert throws, and the
         ' default 5 is returned.
-        Return GetSetting("SKULengthInBarcode").Value_TX
+        Dim value As String = GetSetting("SKULengthInBarcode").Value_TX
+        If String.IsNullOrEmpty(value) Then Return 5
+        Return value
       Catch ex As Exception
         WriteException("SKULengthInBarcode setting not found", ex, m_DataManager)
         Return 5
@@ -245,7 +251,9 @@ Public Class POSSettings
       Try
         ' Value_TX converts implicitly to Integer; text that does not convert throws, and the
         ' default 4 is returned.
-        Return GetSetting("PriceLengthInBarcode").Value_TX
+        Dim value As String = GetSetting("PriceLengthInBarcode").Value_TX
+        If String.IsNullOrEmpty(value) Then Return 4
+        Return value
       Catch ex As Exception
         WriteException("PriceLengthInBarcode setting not found", ex, m_DataManager)
         Return 4
@@ -331,7 +339,9 @@ Public Class POSSettings
       Try
         ' Value_TX converts implicitly to Integer; text that does not convert throws, and the
         ' default 2 is returned.
-        Return GetSetting("RegNoLengthInBarcode").Value_TX
+        Dim value As String = GetSetting("RegNoLengthInBarcode").Value_TX
+        If String.IsNullOrEmpty(value) Then Return 2
+        Return value
       Catch ex As Exception
         WriteException("RegNoLengthInBarcode setting not found", ex, m_DataManager)
         Return 2
@@ -388,8 +398,8 @@ Public Class POSSettings
     Get
       Try
         Dim value As String = GetSetting("ReceiptWidth").Value_TX
-        ' An empty value gives 44, but text that CInt cannot convert lands in the Catch and gives
-        ' 0.
+        ' An empty value gives 44, and text that CInt cannot convert lands in the Catch and also
+        ' gives 44.
         If String.IsNullOrEmpty(value) Then
           Return 44
         Else
@@ -397,7 +407,7 @@ Public Class POSSettings
         End If
       Catch ex As Exception
         WriteException("ReceiptWidth setting not found", ex, m_DataManager)
-        Return 0
+        Return 44
       End Try
     End Get
   End Property
@@ -406,8 +416,8 @@ Public Class POSSettings
     Get
       Try
         Dim value As String = GetSetting("KitchenReceiptWidth").Value_TX
-        ' An empty value gives 44, but text that CInt cannot convert lands in the Catch and gives
-        ' 0.
+        ' An empty value gives 44, and text that CInt cannot convert lands in the Catch and also
+        ' gives 44.
         If String.IsNullOrEmpty(value) Then
           Return 44
         Else
@@ -415,7 +425,7 @@ Public Class POSSettings
         End If
       Catch ex As Exception
         WriteException("KitchenReceiptWidth setting not found", ex, m_DataManager)
-        Return 0
+        Return 44
       End Try
     End Get
   End Property
