@@ -271,7 +271,7 @@ Public Class ParseurHelper
                                 ' Smith Jones" gives First "Mary", MI "A", Last "Smith", and the
                                 ' rest is dropped.
                                 If Not String.IsNullOrEmpty(name) AndAlso Not String.IsNullOrEmpty(name.Trim) AndAlso name.Trim.Contains(" ") Then
-                                    Dim names As String() = name.Split(" ")
+                                    Dim names As String() = name.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
                                     If names.Length >= 1 Then
                                         vcc(0).First_Name_TX = names(0)
                                         If names.Length >= 3 Then
@@ -512,7 +512,7 @@ Public Class ParseurHelper
                                                 idtl.Location_ID = locationID
                                                 idtl.Tax_YN = "N"
                                                 idtl.Activ_YN = "Y"
-                                                idtl.Order_Qty_NR = CDec(it.quantity)
+                                                idtl.Order_Qty_NR = idtl.Qty_NR
                                             Else
                                                 Log("Location ID was 0. Invoice detail could not be created for item with description """ & it.description & """.")
                                             End If
@@ -589,7 +589,7 @@ Public Class ParseurHelper
                                             ic2.LoadDataUsingQuery()
                                         End If
 
-                                        If uc.Count > 0 Then
+                                        If uc.Count > 0 AndAlso ucd.Count > 0 Then
                                             'Get the location ID.
                                             With m_DataManager.DataService
                                                 Try
@@ -638,7 +638,7 @@ Public Class ParseurHelper
                                     Log("Couldn't find shipping item; didn't add service fee to order. Fee amount: $" & order.serviceFee)
                                 End If
 
-                                If order.shipAmount IsNot Nothing AndAlso order.shipAmount <> 0 AndAlso m_DataManager.Settings.ShippingItemNo <> String.Empty Then
+                                If order.shipAmount IsNot Nothing AndAlso order.shipAmount <> 0 AndAlso m_DataManager.Settings.ShippingItemNo <> String.Empty AndAlso ic2.Count > 0 AndAlso location <> 0 Then
                                     Dim idtl As InvoiceDtl = i.InvoiceDtls.NewInvoiceDtl
                                     idtl.Item_ID = ic2(0).Item_ID
                                     idtl.Item_Name_TX = ic2(0).Name_TX
