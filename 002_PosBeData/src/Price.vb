@@ -33,7 +33,7 @@ Public Class Price : Inherits BaseBizDataObject
 
     ''' <summary>
     ''' Defaults for a new price: active, the list's default price code, a start time of now, and
-    ''' the store of the list price with the latest end date.
+    ''' the store of the list price with the latest end date, where no end date counts as latest.
     ''' </summary>
     Public Overrides Sub LoadDefaults()
         ' Set Base Defaults
@@ -49,16 +49,17 @@ Public Class Price : Inherits BaseBizDataObject
         ' Find the most open store to apply prices to
         Dim lngId As Integer = 0
         Dim dtmEndTime As Date? = Nothing
+        Dim blnOpenFound As Boolean = False
 
         For Each prc As Price In Me.ParentList
-            ' Comparisons on Date? give Nothing when either side is empty, and If treats Nothing
-            ' as False. So the first price with an end date is taken through the second test.
-            ' After that, only a strictly later end date replaces it, and a price with no end date
-            ' is never chosen. Example: day 5 for store 3, no end for store 4 and day 20 for store
-            ' 7 gives store 7.
-            If dtmEndTime < prc.End_Time_DT Or (prc.End_Time_DT.HasValue AndAlso Not dtmEndTime.HasValue) Then
+            ' The first price is always taken. A price with no end date is the most open, and once
+            ' one is taken no later price replaces it. Otherwise only a strictly later end date
+            ' replaces the one found so far. Example: day 5 for store 3, no end for store 4 and
+            ' day 20 for store 7 gives store 4.
+            If Not blnOpenFound AndAlso (Not prc.End_Time_DT.HasValue OrElse Not dtmEndTime.HasValue OrElse dtmEndTime.Value < prc.End_Time_DT.Value) Then
 
                 dtmEndTime = prc.End_Time_DT
+                blnOpenFound = Not prc.End_Time_DT.HasValue
                 ' If the chosen price has no Store_ID, the store found so far is kept. The result
                 ' can then come from an earlier price than the one whose end date won.
                 If prc.Store_ID.HasValue Then lngId = CInt(prc.Store_ID.Value)
@@ -66,7 +67,7 @@ Public Class Price : Inherits BaseBizDataObject
             End If
         Next
 
-        ' If the list is empty, or no price in it has an end date, lngId stays 0, which AllStores
+        ' If the list is empty, or no chosen price has a Store_ID, lngId stays 0, which AllStores
         ' reads as every store.
         Store_ID = lngId
 
