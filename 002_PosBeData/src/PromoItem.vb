@@ -27,7 +27,7 @@ Partial Public Class PromoItem
         If prop = "PrimaryItemNum" And m_ForceValidate Then
             ' Only space characters are trimmed. A value made only of spaces counts as blank, but
             ' a value holding a tab does not.
-            If PrimaryItemNum.Trim(" "c) = "" Then
+            If String.IsNullOrEmpty(PrimaryItemNum) OrElse PrimaryItemNum.Trim(" "c) = "" Then
                 ' A blank code clears the looked-up details, marks the row inactive, and returns
                 ' before any query runs. Item_ID keeps its previous value. Each assignment goes
                 ' through its setter, so a field that is already blank raises no event.
@@ -1739,6 +1739,8 @@ Partial Public Class PromoItem
         Dim clone As PromoItem = New PromoItem
         ' A new GUID keeps the clone from sharing its source's DtoGUID.
         clone.DtoGUID = System.Guid.NewGuid()
+        ' The copied values are taken as they are, so no item lookup runs while they are set.
+        clone.ForceValidate = False
         clone.Item_ID = Me.Item_ID
         clone.Promo_ID = Me.Promo_ID
         clone.Name_TX = Me.Name_TX
@@ -1782,6 +1784,7 @@ Partial Public Class PromoItem
         clone.Dept_Num_ID = Me.Dept_Num_ID
         clone.TransmitToScale_YN = Me.TransmitToScale_YN
         clone.SendSpecialPrices_YN = Me.SendSpecialPrices_YN
+        clone.ForceValidate = True
 
         Return clone
     End Function
