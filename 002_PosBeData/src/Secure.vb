@@ -28,6 +28,7 @@ Public Class Secure
         ' This is loaded lazily on the first check. Rights changed after that are seen only if
         ' LoadSettings is called again.
         If m_SecurityObjects Is Nothing Then LoadSettings()
+        If m_SecurityObjects Is Nothing Then Return False
         For Each so As SecurityObject In m_SecurityObjects
             ' The form name is compared case-insensitively, but the action code must match Action
             ' exactly, case included.
@@ -40,6 +41,7 @@ Public Class Secure
 
     Public Function IsUserValidForDept(ByVal FormName As String, ByVal Action As String, ByVal DeptID As Integer?) As Boolean
         If m_SecurityObjects Is Nothing Then LoadSettings()
+        If m_SecurityObjects Is Nothing Then Return False
         For Each so As SecurityObject In m_SecurityObjects
             ' A department of Nothing or 0 falls back to the same screen-and-action match as
             ' IsUserValid.
