@@ -103,10 +103,10 @@ Partial Public Class Settings
             Try
                 Dim val As String = String.Empty
                 If Not String.IsNullOrEmpty(IntegrationName) Then
-                    val = GetWebSetting("WebCartUrl", IntegrationName)
+                    val = GetWebSetting("WebCartSendProductExpirationDates", IntegrationName)
                 End If
                 If String.IsNullOrEmpty(val) Then
-                    val = GetSetting("WebCartUrl", Nothing, -1D).Value_TX
+                    val = GetSetting("WebCartSendProductExpirationDates", Nothing, -1D).Value_TX
                 End If
 
                 ' Any non-empty value other than N or FALSE, in any case, counts as True, so "Y",
