@@ -560,11 +560,16 @@ Partial Public Class Settings
     Public ReadOnly Property ShowProductionAndScheduler As Boolean
         Get
             Try
-                ' CBool accepts only "True" or "False" in any case, or numeric text, where "0" is
-                ' False and any other number is True. Empty text, "Y", "N" or "Yes" cannot be
-                ' converted, so the catch logs and returns True, and a stored "N" still turns this
-                ' on.
-                If CBool(GetSetting("ShowProductionAndScheduler", Nothing, -1).Value_TX) Then
+                ' Y, YES, N and NO are read first, in any case. Otherwise CBool accepts only "True"
+                ' or "False" in any case, or numeric text, where "0" is False and any other number
+                ' is True. Empty text or other words cannot be converted, so the catch logs and
+                ' returns True.
+                Dim str As String = GetSetting("ShowProductionAndScheduler", Nothing, -1).Value_TX
+                If str.ToUpper = "N" OrElse str.ToUpper = "NO" Then
+                    Return False
+                ElseIf str.ToUpper = "Y" OrElse str.ToUpper = "YES" Then
+                    Return True
+                ElseIf CBool(str) Then
                     Return True
                 Else
                     Return False
