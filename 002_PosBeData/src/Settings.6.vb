@@ -172,8 +172,8 @@ Partial Public Class Settings
         Get
             Try
                 Dim bolItemListPricePreset As String = GetSetting("VendorCatalogShowSetItemListPriceCheckbox", Nothing, -1D).Value_TX
-                If bolItemListPricePreset IsNot Nothing AndAlso bolItemListPricePreset.ToUpper = "TRUE" _
-                        OrElse bolItemListPricePreset.ToUpper = "Y" OrElse bolItemListPricePreset.ToUpper = "YES" Then
+                If bolItemListPricePreset IsNot Nothing AndAlso (bolItemListPricePreset.ToUpper = "TRUE" _
+                        OrElse bolItemListPricePreset.ToUpper = "Y" OrElse bolItemListPricePreset.ToUpper = "YES") Then
                     Return True
                 Else
                     Return False
