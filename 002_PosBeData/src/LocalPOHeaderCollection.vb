@@ -107,7 +107,7 @@ Public Class LocalPOHeaderCollection
     ''' </summary>
     Public Sub ForceUpdate(ByVal UpdateSyncColumn As Boolean)
         Dim dao As New daoLocalPOHeader(Me.DBConn)
-        dao.ForceUpdateOrInsert(Me, True)
+        dao.ForceUpdateOrInsert(Me, UpdateSyncColumn)
         For Each o As LocalPOHeader In Me
             o.ForceUpdateChildCollections(o.Local_PO_ID)
         Next
