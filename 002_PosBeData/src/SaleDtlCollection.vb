@@ -215,9 +215,10 @@ Public Class SaleDtlCollection
 
 #Region "GetClone"
     Public Function GetClone() As SaleDtlCollection
-        ' The clone shares DataManager. Items are added with Add rather than the factory, so
-        ' this code sets no ParentList on them.
+        ' The clone shares DataManager, or the parent sale it falls back to. Items are added with
+        ' Add rather than the factory, so this code sets no ParentList on them.
         Dim NewCollection As New SaleDtlCollection(m_DataManager)
+        NewCollection.m_ParentV_Sale = m_ParentV_Sale
         For Each item As SaleDtl In Me
             NewCollection.Add(item.GetClone)
         Next
