@@ -101,9 +101,11 @@ Public Class SettingCollection
         Else
             dtoList = edv.GetSettingWithDetails(id, m_DataManager.UserAuth).ToArray
         End If
-        For Each dto As dtoSetting In dtoList
-            NewSetting(False).LoadDataFromDto(dto)
-        Next
+        If Not dtoList Is Nothing Then
+            For Each dto As dtoSetting In dtoList
+                NewSetting(False).LoadDataFromDto(dto)
+            Next
+        End If
     End Sub
 
 
