@@ -197,7 +197,11 @@ Public Class CSVOrderImportHelper
                                 If itemColl.Count > 0 Then
                                     Dim newDtl = newInv.InvoiceDtls.NewInvoiceDtl
                                     Dim ws As PosBeServiceClient = m_DataManager.DataService
-                                    newDtl.Location_ID = ws.GetLocationFromWarehouse(m_DataManager.UserInfo.Warehouse_ID, itemColl(0).Item_ID.Value, String.Empty, "Y", m_DataManager.UserAuth)
+                                    Try
+                                        newDtl.Location_ID = ws.GetLocationFromWarehouse(m_DataManager.UserInfo.Warehouse_ID, itemColl(0).Item_ID.Value, String.Empty, "Y", m_DataManager.UserAuth)
+                                    Finally
+                                        ws.Close()
+                                    End Try
                                     newDtl.Item_ID = itemColl(0).Item_ID
                                     newDtl.Item_Name_TX = itemColl(0).Name_TX
                                     newDtl.Qty_NR = item.Quantity
@@ -286,7 +290,11 @@ Public Class CSVOrderImportHelper
                             newDtl.Qty_NR = 1D
                             newDtl.Amnt_NR = order.Shippingamount
                             Dim ws As PosBeServiceClient = m_DataManager.DataService
-                            newDtl.Location_ID = ws.GetLocationFromWarehouse(m_DataManager.UserInfo.Warehouse_ID, itemColl(0).Item_ID.Value, String.Empty, "Y", m_DataManager.UserAuth)
+                            Try
+                                newDtl.Location_ID = ws.GetLocationFromWarehouse(m_DataManager.UserInfo.Warehouse_ID, itemColl(0).Item_ID.Value, String.Empty, "Y", m_DataManager.UserAuth)
+                            Finally
+                                ws.Close()
+                            End Try
                             newDtl.Tax_YN = "N"
                             If order.Taxamount > 0 AndAlso itemColl(0).Tax_YN = "Y" Then newDtl.Tax_YN = "Y"
                             newDtl.Activ_YN = "Y"

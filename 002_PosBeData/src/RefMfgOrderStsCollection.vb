@@ -113,7 +113,14 @@ Public Class RefMfgOrderStsCollection
 		ClearItems()
 
 		' Rows are created without defaults because each DTO brings its own GUID and values.
-		For Each dto As PosCommon.dtoRefMfgOrderSts In m_DataManager.DataService.GetRefMfgOrderStss(m_QueryHelper.DataQuery, m_DataManager.UserAuth)
+		Dim client As PosBeServiceClient = m_DataManager.DataService
+		Dim results() As PosCommon.dtoRefMfgOrderSts
+		Try
+			results = client.GetRefMfgOrderStss(m_QueryHelper.DataQuery, m_DataManager.UserAuth)
+		Finally
+			client.Close()
+		End Try
+		For Each dto As PosCommon.dtoRefMfgOrderSts In results
 			NewRefMfgOrderSts(False).LoadDataFromDto(dto)
 		Next
 	End Sub
@@ -130,7 +137,14 @@ Public Class RefMfgOrderStsCollection
 		ClearItems()
 
 		' The list is replaced, not merged, with whatever the service returns for this id.
-		For Each dto As PosCommon.dtoRefMfgOrderSts In m_DataManager.DataService.GetRefMfgOrderStsWithDetails(Id, m_DataManager.UserAuth)
+		Dim client As PosBeServiceClient = m_DataManager.DataService
+		Dim results() As PosCommon.dtoRefMfgOrderSts
+		Try
+			results = client.GetRefMfgOrderStsWithDetails(Id, m_DataManager.UserAuth)
+		Finally
+			client.Close()
+		End Try
+		For Each dto As PosCommon.dtoRefMfgOrderSts In results
 			NewRefMfgOrderSts(False).LoadDataFromDto(dto)
 		Next
 	End Sub

@@ -113,7 +113,14 @@ Public Class RefMfgTypeCollection
 		ClearItems()
 
 		' Rows are created without defaults because each DTO brings its own GUID and values.
-		For Each dto As PosCommon.dtoRefMfgType In m_DataManager.DataService.GetRefMfgTypes(m_QueryHelper.DataQuery, m_DataManager.UserAuth)
+		Dim client As PosBeServiceClient = m_DataManager.DataService
+		Dim results() As PosCommon.dtoRefMfgType
+		Try
+			results = client.GetRefMfgTypes(m_QueryHelper.DataQuery, m_DataManager.UserAuth)
+		Finally
+			client.Close()
+		End Try
+		For Each dto As PosCommon.dtoRefMfgType In results
 			NewRefMfgType(False).LoadDataFromDto(dto)
 		Next
 	End Sub
@@ -131,7 +138,14 @@ Public Class RefMfgTypeCollection
 
 		' The id here is a Decimal. The list is replaced, not merged, with what the service
 		' returns.
-		For Each dto As PosCommon.dtoRefMfgType In m_DataManager.DataService.GetRefMfgTypeWithDetails(Id, m_DataManager.UserAuth)
+		Dim client As PosBeServiceClient = m_DataManager.DataService
+		Dim results() As PosCommon.dtoRefMfgType
+		Try
+			results = client.GetRefMfgTypeWithDetails(Id, m_DataManager.UserAuth)
+		Finally
+			client.Close()
+		End Try
+		For Each dto As PosCommon.dtoRefMfgType In results
 			NewRefMfgType(False).LoadDataFromDto(dto)
 		Next
 	End Sub

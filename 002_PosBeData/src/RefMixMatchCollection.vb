@@ -113,7 +113,14 @@ Public Class RefMixMatchCollection
 		ClearItems()
 
 		' Rows are created without defaults because each DTO brings its own GUID and values.
-		For Each dto As PosCommon.dtoRefMixMatch In m_DataManager.DataService.GetRefMixMatchs(m_QueryHelper.DataQuery, m_DataManager.UserAuth)
+		Dim client As PosBeServiceClient = m_DataManager.DataService
+		Dim results() As PosCommon.dtoRefMixMatch
+		Try
+			results = client.GetRefMixMatchs(m_QueryHelper.DataQuery, m_DataManager.UserAuth)
+		Finally
+			client.Close()
+		End Try
+		For Each dto As PosCommon.dtoRefMixMatch In results
 			NewRefMixMatch(False).LoadDataFromDto(dto)
 		Next
 	End Sub
@@ -130,7 +137,14 @@ Public Class RefMixMatchCollection
 		ClearItems()
 
 		' The list is replaced, not merged, with whatever the service returns for this id.
-		For Each dto As PosCommon.dtoRefMixMatch In m_DataManager.DataService.GetRefMixMatchWithDetails(Id, m_DataManager.UserAuth)
+		Dim client As PosBeServiceClient = m_DataManager.DataService
+		Dim results() As PosCommon.dtoRefMixMatch
+		Try
+			results = client.GetRefMixMatchWithDetails(Id, m_DataManager.UserAuth)
+		Finally
+			client.Close()
+		End Try
+		For Each dto As PosCommon.dtoRefMixMatch In results
 			NewRefMixMatch(False).LoadDataFromDto(dto)
 		Next
 	End Sub

@@ -254,7 +254,12 @@ Public Class RegBal
         ' Int32 range and rounds any fraction to the nearest even integer. The second argument is
         ' always "N".
         If Reg_Bal_ID.HasValue Then
-            m_ParentList.DataManager.DataService.CalcRegBalTotals(CInt(Reg_Bal_ID.Value), "N", IgnoreLastCalculatedDateYN, m_ParentList.DataManager.UserAuth)
+            Dim ds As PosBeServiceClient = m_ParentList.DataManager.DataService
+            Try
+                ds.CalcRegBalTotals(CInt(Reg_Bal_ID.Value), "N", IgnoreLastCalculatedDateYN, m_ParentList.DataManager.UserAuth)
+            Finally
+                ds.Close()
+            End Try
         End If
     End Sub
 

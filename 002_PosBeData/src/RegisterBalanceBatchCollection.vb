@@ -183,7 +183,12 @@ Public Class RegBalBatchDepositCollection
 
     ' This always calls the remote DataService, even when an EmitterDataService is set. The
     ' total comes back from the service and is not computed from this collection's items.
-    lTotal = Me.m_DataManager.DataService.CalcRegBalDepositBatchTotals(BatchDt, Me.m_DataManager.UserAuth, CreateAccountingBatchYN)
+    Dim ds As PosBeServiceClient = Me.m_DataManager.DataService
+    Try
+        lTotal = ds.CalcRegBalDepositBatchTotals(BatchDt, Me.m_DataManager.UserAuth, CreateAccountingBatchYN)
+    Finally
+        ds.Close()
+    End Try
     Return lTotal
   End Function
 #End Region
@@ -357,7 +362,12 @@ Public Class RegBalBatchSettleCollection
     ' Dates at or before the cutoff, including an unset DateTime (MinValue), return without
     ' calling the service or raising an error.
     If BatchDt > "1/1/2000" Then
-      Me.m_DataManager.DataService.CalcRegBalSettleBatchTotals(BatchDt, Me.m_DataManager.UserAuth)
+      Dim ds As PosBeServiceClient = Me.m_DataManager.DataService
+      Try
+          ds.CalcRegBalSettleBatchTotals(BatchDt, Me.m_DataManager.UserAuth)
+      Finally
+          ds.Close()
+      End Try
     End If
   End Sub
 

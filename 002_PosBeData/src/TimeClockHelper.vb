@@ -108,7 +108,12 @@ Public Class TimeClockHelper
             refPunchCd = "OUT"
         End If
 
-        Dim result As Integer = _dataService.Punch(System.Convert.ToInt32(m_Datamanager.UserInfo.UserId), punchTime, Date.Now, refPunchCd, systemsHelper.GetIPv4Address, systemsHelper.GetComputerName, "Y", 0, m_Datamanager.UserAuth, "REG")
+        Dim result As Integer
+        Try
+            result = _dataService.Punch(System.Convert.ToInt32(m_Datamanager.UserInfo.UserId), punchTime, Date.Now, refPunchCd, systemsHelper.GetIPv4Address, systemsHelper.GetComputerName, "Y", 0, m_Datamanager.UserAuth, "REG")
+        Finally
+            _dataService.Close()
+        End Try
 
         Return result
 
@@ -151,7 +156,12 @@ Public Class TimeClockHelper
             ComputerName = systemsHelper.GetComputerName()
         End If
 
-        Dim result As Integer = _dataService.Punch(UserId, PunchTime, ClientNow, RefPunchCd, IPv4Address, ComputerName, ApprovedYN, ChangeFromId, m_Datamanager.UserAuth, punchType)
+        Dim result As Integer
+        Try
+            result = _dataService.Punch(UserId, PunchTime, ClientNow, RefPunchCd, IPv4Address, ComputerName, ApprovedYN, ChangeFromId, m_Datamanager.UserAuth, punchType)
+        Finally
+            _dataService.Close()
+        End Try
 
         Logging.WriteMessage("Punch Result is: " & result.ToString, m_Datamanager)
 
@@ -1342,7 +1352,12 @@ Public Class TimeClockHelper
 
         Dim _dataService = m_Datamanager.DataService
 
-        Dim serverTime As Date = _dataService.GetCurrentUTCDateTime(m_Datamanager.UserAuth)
+        Dim serverTime As Date
+        Try
+            serverTime = _dataService.GetCurrentUTCDateTime(m_Datamanager.UserAuth)
+        Finally
+            _dataService.Close()
+        End Try
 
         Return serverTime
 
@@ -1794,7 +1809,11 @@ Public Class TimeClockHelper
 
         Dim systemsHelper As New SystemsHelper
 
-        dataService.AddPunches(userIds, refPunchType, hours, startDateTime, systemsHelper.GetComputerName, systemsHelper.GetIPv4Address, m_Datamanager.UserInfo.UserId, m_Datamanager.UserAuth)
+        Try
+            dataService.AddPunches(userIds, refPunchType, hours, startDateTime, systemsHelper.GetComputerName, systemsHelper.GetIPv4Address, m_Datamanager.UserInfo.UserId, m_Datamanager.UserAuth)
+        Finally
+            dataService.Close()
+        End Try
 
     End Sub
 
