@@ -99,8 +99,11 @@ Public Class TabletUPCCollection
             dataList = Me.DataManager.EmitterDataService.GetTabletUPCs(Query.DataQuery, Me.DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = Me.DataManager.DataService
-            dataList = DirectCast(svc, PosBeServiceClient).GetTabletUPCs(Query.DataQuery, Me.DataManager.UserAuth)
-            DirectCast(svc, PosBeServiceClient).Close()
+            Try
+                dataList = DirectCast(svc, PosBeServiceClient).GetTabletUPCs(Query.DataQuery, Me.DataManager.UserAuth)
+            Finally
+                DirectCast(svc, PosBeServiceClient).Close()
+            End Try
         End If
 
         For Each dto As dtoTabletUPC In dataList
@@ -122,8 +125,11 @@ Public Class TabletUPCCollection
             Dim svc As PosBeServiceClient = Me.DataManager.DataService
             ' The remote call takes an Int32. Convert.ToInt32 rounds to even, so 2.5 becomes 2 and
             ' 3.5 becomes 4, and ids beyond Int32 range throw OverflowException.
-            dataList = DirectCast(svc, PosBeServiceClient).GetTabletUPCWithDetails(Convert.ToInt32(Id), Me.DataManager.UserAuth)
-            DirectCast(svc, PosBeServiceClient).Close()
+            Try
+                dataList = DirectCast(svc, PosBeServiceClient).GetTabletUPCWithDetails(Convert.ToInt32(Id), Me.DataManager.UserAuth)
+            Finally
+                DirectCast(svc, PosBeServiceClient).Close()
+            End Try
         End If
 
         For Each dto As dtoTabletUPC In dataList
@@ -147,8 +153,11 @@ Public Class TabletUPCCollection
             mergeList = Me.DataManager.EmitterDataService.UpdateTabletUPCs(dtoList.ToArray, Me.DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = Me.DataManager.DataService
-            mergeList = DirectCast(svc, PosBeServiceClient).UpdateTabletUPCs(dtoList.ToArray, Me.DataManager.UserAuth)
-            DirectCast(svc, PosBeServiceClient).Close()
+            Try
+                mergeList = DirectCast(svc, PosBeServiceClient).UpdateTabletUPCs(dtoList.ToArray, Me.DataManager.UserAuth)
+            Finally
+                DirectCast(svc, PosBeServiceClient).Close()
+            End Try
         End If
 
         MergeDtos(mergeList)

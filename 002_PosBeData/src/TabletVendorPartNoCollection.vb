@@ -99,8 +99,11 @@ Public Class TabletVendorPartNoCollection
             dataList = Me.DataManager.EmitterDataService.GetTabletVendorPartNos(Query.DataQuery, Me.DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = Me.DataManager.DataService
-            dataList = DirectCast(svc, PosBeServiceClient).GetTabletVendorPartNos(Query.DataQuery, Me.DataManager.UserAuth)
-            DirectCast(svc, PosBeServiceClient).Close()
+            Try
+                dataList = DirectCast(svc, PosBeServiceClient).GetTabletVendorPartNos(Query.DataQuery, Me.DataManager.UserAuth)
+            Finally
+                DirectCast(svc, PosBeServiceClient).Close()
+            End Try
         End If
 
         For Each dto As dtoTabletVendorPartNo In dataList
@@ -123,8 +126,11 @@ Public Class TabletVendorPartNoCollection
             ' Only the remote call narrows the id to Int32. Convert.ToInt32 rounds halves to even,
             ' so 7.5 gives 8 and 6.5 gives 6, and values outside Int32 range throw
             ' OverflowException.
-            dataList = DirectCast(svc, PosBeServiceClient).GetTabletVendorPartNoWithDetails(Convert.ToInt32(Id), Me.DataManager.UserAuth)
-            DirectCast(svc, PosBeServiceClient).Close()
+            Try
+                dataList = DirectCast(svc, PosBeServiceClient).GetTabletVendorPartNoWithDetails(Convert.ToInt32(Id), Me.DataManager.UserAuth)
+            Finally
+                DirectCast(svc, PosBeServiceClient).Close()
+            End Try
         End If
 
         For Each dto As dtoTabletVendorPartNo In dataList
@@ -148,8 +154,11 @@ Public Class TabletVendorPartNoCollection
             mergeList = Me.DataManager.EmitterDataService.UpdateTabletVendorPartNos(dtoList.ToArray, Me.DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = Me.DataManager.DataService
-            mergeList = DirectCast(svc, PosBeServiceClient).UpdateTabletVendorPartNos(dtoList.ToArray, Me.DataManager.UserAuth)
-            DirectCast(svc, PosBeServiceClient).Close()
+            Try
+                mergeList = DirectCast(svc, PosBeServiceClient).UpdateTabletVendorPartNos(dtoList.ToArray, Me.DataManager.UserAuth)
+            Finally
+                DirectCast(svc, PosBeServiceClient).Close()
+            End Try
         End If
 
         MergeDtos(mergeList)

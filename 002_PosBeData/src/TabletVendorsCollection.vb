@@ -99,8 +99,11 @@ Public Class TabletVendorsCollection
             dataList = Me.DataManager.EmitterDataService.GetTabletVendorss(Query.DataQuery, Me.DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = Me.DataManager.DataService
-            dataList = DirectCast(svc, PosBeServiceClient).GetTabletVendorss(Query.DataQuery, Me.DataManager.UserAuth)
-            DirectCast(svc, PosBeServiceClient).Close()
+            Try
+                dataList = DirectCast(svc, PosBeServiceClient).GetTabletVendorss(Query.DataQuery, Me.DataManager.UserAuth)
+            Finally
+                DirectCast(svc, PosBeServiceClient).Close()
+            End Try
         End If
 
         For Each dto As dtoTabletVendors In dataList
@@ -122,8 +125,11 @@ Public Class TabletVendorsCollection
             Dim svc As PosBeServiceClient = Me.DataManager.DataService
             ' The remote service takes an Int32. Convert.ToInt32 rounds half to even, so 4.5
             ' becomes 4 and 5.5 becomes 6, and ids past Int32 range throw OverflowException.
-            dataList = DirectCast(svc, PosBeServiceClient).GetTabletVendorsWithDetails(Convert.ToInt32(Id), Me.DataManager.UserAuth)
-            DirectCast(svc, PosBeServiceClient).Close()
+            Try
+                dataList = DirectCast(svc, PosBeServiceClient).GetTabletVendorsWithDetails(Convert.ToInt32(Id), Me.DataManager.UserAuth)
+            Finally
+                DirectCast(svc, PosBeServiceClient).Close()
+            End Try
         End If
 
         For Each dto As dtoTabletVendors In dataList
@@ -147,8 +153,11 @@ Public Class TabletVendorsCollection
             mergeList = Me.DataManager.EmitterDataService.UpdateTabletVendorss(dtoList.ToArray, Me.DataManager.UserAuth).ToArray
         Else
             Dim svc As PosBeServiceClient = Me.DataManager.DataService
-            mergeList = DirectCast(svc, PosBeServiceClient).UpdateTabletVendorss(dtoList.ToArray, Me.DataManager.UserAuth)
-            DirectCast(svc, PosBeServiceClient).Close()
+            Try
+                mergeList = DirectCast(svc, PosBeServiceClient).UpdateTabletVendorss(dtoList.ToArray, Me.DataManager.UserAuth)
+            Finally
+                DirectCast(svc, PosBeServiceClient).Close()
+            End Try
         End If
 
         MergeDtos(mergeList)

@@ -11,8 +11,12 @@ Public Class TimeHelper
     Public Sub SyncServerTime()
         Try
             Dim c As PosBeServiceClient = m_DataManager.DataService
-            Dim NowUTC As Date = c.GetCurrentUTCDateTime(m_DataManager.UserAuth)
-            Call c.Close()
+            Dim NowUTC As Date
+            Try
+                NowUTC = c.GetCurrentUTCDateTime(m_DataManager.UserAuth)
+            Finally
+                Call c.Close()
+            End Try
             Call PosCommon.DateTimeUtil.SetTime(NowUTC)
 
             ' This logs the UTC value, not local time.
