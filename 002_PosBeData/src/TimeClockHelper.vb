@@ -1819,7 +1819,12 @@ Public Class TimeClockHelper
 
     Function GetTimePeriodId(ByVal inDate As DateTime) As Integer
 
-        Return m_Datamanager.DataService.spGetTimePeriod(inDate, m_Datamanager.UserAuth)
+        Dim dataService As PosBeServiceClient = m_Datamanager.DataService
+        Try
+            Return dataService.spGetTimePeriod(inDate, m_Datamanager.UserAuth)
+        Finally
+            dataService.Close()
+        End Try
 
     End Function
 
