@@ -137,9 +137,10 @@ Partial Public Class Settings
                 If val Is Nothing Then
                     val = String.Empty
                 End If
-                ' CBool accepts "True"/"False" in any case and numeric text ("0" is False, "1" is
-                ' True). Empty text or words like "Y" throw InvalidCastException, which the catch
-                ' turns into False.
+                ' Y or YES, in any case, is True. Otherwise CBool accepts "True"/"False" in any case
+                ' and numeric text ("0" is False, "1" is True). Empty text or words like "N" throw
+                ' InvalidCastException, which the catch turns into False.
+                If val.ToUpper = "Y" OrElse val.ToUpper = "YES" Then Return True
                 Return CBool(val)
 
             Catch ex As Exception

@@ -71,10 +71,13 @@ Partial Public Class Settings
     Public ReadOnly Property HideMfgButtonOnInvoice As Boolean
         Get
             Try
-                ' The string is converted to Boolean implicitly, which accepts "True", "False" or
-                ' a numeric string such as "0". Any other text, such as "Y" or an empty value,
-                ' throws, and the Catch then returns True.
-                Dim bolHideMfgButtonOnInvoice As Boolean = GetSetting("HideMfgButtonOnInvoice", Nothing, -1D).Value_TX
+                ' N or NO, in any case, shows the button. Otherwise the string is converted to
+                ' Boolean implicitly, which accepts "True", "False" or a numeric string such as
+                ' "0". Any other text, such as "Y" or an empty value, throws, and the Catch then
+                ' returns True.
+                Dim strHideMfgButtonOnInvoice As String = GetSetting("HideMfgButtonOnInvoice", Nothing, -1D).Value_TX
+                If strHideMfgButtonOnInvoice <> String.Empty AndAlso (strHideMfgButtonOnInvoice.ToUpper = "N" OrElse strHideMfgButtonOnInvoice.ToUpper = "NO") Then Return False
+                Dim bolHideMfgButtonOnInvoice As Boolean = strHideMfgButtonOnInvoice
                 If bolHideMfgButtonOnInvoice Then
                     Return True
                 Else
