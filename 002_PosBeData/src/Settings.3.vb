@@ -477,7 +477,9 @@ Partial Public Class Settings
             Try
                 ' Unlike the label lengths, zero is accepted here. "0" returns 0, and only a
                 ' negative value such as "-1" falls back to 90.
-                Dim length As Decimal = CDec(GetSetting("WarnCompleteDate", Nothing, -1D).Value_TX)
+                Dim value As String = GetSetting("WarnCompleteDate", Nothing, -1D).Value_TX
+                If String.IsNullOrEmpty(value) Then Return 90D
+                Dim length As Decimal = CDec(value)
                 If length >= 0 Then
                     Return length
                 End If

@@ -37,7 +37,9 @@ Partial Public Class Settings
             Try
                 ' CDec throws on empty or non-numeric text, so those values fall back to 10000
                 ' without being logged.
-                Return CDec(GetSetting("InventoryAdjustQuantityAmountPrompt", Nothing, -1).Value_TX)
+                Dim value As String = GetSetting("InventoryAdjustQuantityAmountPrompt", Nothing, -1).Value_TX
+                If String.IsNullOrEmpty(value) Then Return 10000
+                Return CDec(value)
             Catch ex As Exception
                 Return 10000
             End Try
@@ -46,7 +48,9 @@ Partial Public Class Settings
     Public ReadOnly Property LongShiftHours As Decimal
         Get
             Try
-                Return CDec(GetSetting("LongShiftHours", Nothing, -1).Value_TX)
+                Dim value As String = GetSetting("LongShiftHours", Nothing, -1).Value_TX
+                If String.IsNullOrEmpty(value) Then Return 16
+                Return CDec(value)
             Catch ex As Exception
                 Return 16
             End Try
@@ -132,7 +136,9 @@ Partial Public Class Settings
                 ' CInt rounds fractional text to the nearest even integer, so "2.5" gives 2 and
                 ' "3.5" gives 4. Empty, non-numeric or out-of-range text throws and falls back to
                 ' 30.
-                Return CInt(GetSetting("SuspendedSaleViewerRefreshInterval", Nothing, -1).Value_TX)
+                Dim value As String = GetSetting("SuspendedSaleViewerRefreshInterval", Nothing, -1).Value_TX
+                If String.IsNullOrEmpty(value) Then Return 30
+                Return CInt(value)
             Catch ex As Exception
                 Logging.WriteException("SuspendedSaleViewerRefreshInterval setting not found", ex, m_DataManager)
                 Return 30
@@ -502,7 +508,9 @@ Partial Public Class Settings
     Public ReadOnly Property PickListNumberOfDaysNewItemFromFirstReceive As Decimal
         Get
             Try
-                Dim days As Decimal = CDec(GetSetting("PickListNumberOfDaysNewItemFromFirstReceive", Nothing, -1).Value_TX)
+                Dim value As String = GetSetting("PickListNumberOfDaysNewItemFromFirstReceive", Nothing, -1).Value_TX
+                If String.IsNullOrEmpty(value) Then Return 7
+                Dim days As Decimal = CDec(value)
                 ' Values above -2 are kept as stored, so -1, 0 and fractions such as -1.5 pass
                 ' through, while -2 and below become 7. For example, "-1" gives -1 and "-3" gives
                 ' 7. Text that is not a number also gives 7, through the catch.
@@ -520,7 +528,9 @@ Partial Public Class Settings
     Public ReadOnly Property DefaultItemMaintenanceTab As Integer
         Get
             Try
-                Return CInt(GetSetting("DefaultItemMaintenanceTab", Nothing, -1).Value_TX)
+                Dim value As String = GetSetting("DefaultItemMaintenanceTab", Nothing, -1).Value_TX
+                If String.IsNullOrEmpty(value) Then Return 1
+                Return CInt(value)
             Catch ex As Exception
                 Logging.WriteException("DefaultItemMaintenanceTab setting not found", ex, m_DataManager)
                 Return 1
@@ -550,7 +560,9 @@ Partial Public Class Settings
     Public ReadOnly Property DashboardRefreshInterval As Integer
         Get
             Try
-                Return CInt(GetSetting("DashboardRefreshInterval", Nothing, -1).Value_TX)
+                Dim value As String = GetSetting("DashboardRefreshInterval", Nothing, -1).Value_TX
+                If String.IsNullOrEmpty(value) Then Return 600000
+                Return CInt(value)
             Catch ex As Exception
                 Logging.WriteException("DashboardRefreshInterval setting not found", ex, m_DataManager)
                 Return 600000

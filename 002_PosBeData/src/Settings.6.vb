@@ -111,9 +111,11 @@ Partial Public Class Settings
     Public ReadOnly Property ScheduledTaskMaxRunTime As Integer
         Get
             Try
-                ' Unlike the other interval settings, a stored 0 is returned as is. Only a failed
-                ' read or conversion gives 3600.
-                Dim intScheduledTaskMaxRunTime As Integer = GetSetting("ScheduledTaskMaxRunTime", Nothing, -1D).Value_TX
+                ' Unlike the other interval settings, a stored 0 is returned as is. Only a missing
+                ' or empty value, or a failed read or conversion, gives 3600.
+                Dim value As String = GetSetting("ScheduledTaskMaxRunTime", Nothing, -1D).Value_TX
+                If String.IsNullOrEmpty(value) Then Return 3600
+                Dim intScheduledTaskMaxRunTime As Integer = value
                 Return intScheduledTaskMaxRunTime
             Catch ex As Exception
                 Logging.WriteException("ScheduledTaskMaxRunTime setting not found", ex, m_DataManager)

@@ -603,8 +603,10 @@ Partial Public Class Settings
       Try
         ' Value_TX is text, so it is converted to Integer implicitly. For example, "10" gives 10.
         ' Text that is not a number throws InvalidCastException and falls to the catch, giving 8.
-        ' A missing value (Nothing) converts to 0, not 8.
-        Return GetSetting("InvoiceItemOptionsFontSize", Nothing, -1D).Value_TX
+        ' A missing or empty value also gives 8.
+        Dim value As String = GetSetting("InvoiceItemOptionsFontSize", Nothing, -1D).Value_TX
+        If String.IsNullOrEmpty(value) Then Return 8
+        Return value
       Catch ex As Exception
         Logging.WriteException("InvoiceItemOptionsFontSize setting not found", ex, m_DataManager)
         Return 8
