@@ -118,6 +118,10 @@ Partial Public Class V_ItemLocator
     Private m_OldProduct_Group_TX As String
     Private m_OldCase_Qty_NR As Nullable(Of Decimal)
     Private m_OldSerialize_YN As String
+    Private m_OldOrder_Min_Nr As Decimal?
+    Private m_OldOrder_Max_Nr As Decimal?
+    Private m_OldMinMax_Start_Dt As Date?
+    Private m_OldMinMax_End_Dt As Date?
 
 #End Region
 
@@ -342,6 +346,10 @@ Partial Public Class V_ItemLocator
             m_OldProduct_Group_TX = m_Product_Group_TX
             m_OldCase_Qty_NR = m_Case_Qty_NR
             m_OldSerialize_YN = m_Serialize_YN
+            m_OldOrder_Min_Nr = m_Order_Min_Nr
+            m_OldOrder_Max_Nr = m_Order_Max_Nr
+            m_OldMinMax_Start_Dt = m_MinMax_Start_Dt
+            m_OldMinMax_End_Dt = m_MinMax_End_Dt
 
         End If
         ' This is set even on repeated calls. CancelEdit is what clears it.
@@ -453,6 +461,10 @@ Partial Public Class V_ItemLocator
             m_Product_Group_TX = m_OldProduct_Group_TX
             m_Case_Qty_NR = m_OldCase_Qty_NR
             m_Serialize_YN = m_OldSerialize_YN
+            m_Order_Min_Nr = m_OldOrder_Min_Nr
+            m_Order_Max_Nr = m_OldOrder_Max_Nr
+            m_MinMax_Start_Dt = m_OldMinMax_Start_Dt
+            m_MinMax_End_Dt = m_OldMinMax_End_Dt
 
         End If
         ' This runs whether or not an edit was in progress: cancelling a new object takes it back
