@@ -98,10 +98,11 @@ Public Class AccountingBatch
   ByVal nActiv_YN As String,
   ByVal nAccounting_Link_ID As String
     )
-    ' This constructor does not call LoadNew, so the entry collection is not added to
-    ' ChildCollections here. Fields are written directly, so no notifications fire, and the
+    ' This constructor calls LoadNew after creating the entry collection, so it is added to
+    ' ChildCollections. Fields are written directly, so no notifications fire, and the
     ' Original properties stay empty until AcceptChanges.
     m_AccountingEntries = New AccountingEntryCollection(Me)
+    LoadNew()
 
     m_Accounting_Batch_ID = nAccounting_Batch_ID
     m_Batch_Name_TX = nBatch_Name_TX

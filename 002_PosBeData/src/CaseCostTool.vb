@@ -379,8 +379,8 @@ Public Class CaseCostTool
     ''' <summary>
     ''' Fills every field directly, bypassing the property setters. No change notifications fire,
     ''' and the setters' empty-string rule does not apply, so "" is stored as given. Originals stay
-    ''' Nothing until AcceptChanges is called. Unlike New(), this constructor does not call LoadNew,
-    ''' so CaseCostDtls is not added to ChildCollections.
+    ''' Nothing until AcceptChanges is called. Like New(), this constructor calls LoadNew, so
+    ''' CaseCostDtls is added to ChildCollections.
     ''' </summary>
     Public Sub New(ByVal nItem_ID As System.Nullable(Of Decimal), _
             ByVal nName_TX As String, _
@@ -465,6 +465,7 @@ Public Class CaseCostTool
         ' Created before any field is set, so CaseCostDtls is never Nothing on objects built this
         ' way.
         m_CaseCostDtls = New CaseCostToolCollection(Me)
+        LoadNew()
         m_Item_ID = nItem_ID
         m_Name_TX = nName_TX
         m_Desc_TX = nDesc_TX

@@ -88,8 +88,7 @@ Public Class Category
     End Sub
 
     ''' <summary>
-    ''' Only the parameterless constructor calls this. The field-by-field constructor does not, so
-    ''' an object built with it has a SubCategories collection that is not in ChildCollections.
+    ''' Both constructors call this, so SubCategories is always in ChildCollections.
     ''' </summary>
     Public Overrides Sub LoadNew()
         'Called by New
@@ -197,8 +196,8 @@ Public Class Category
 
     ''' <summary>
     ''' The backing fields are assigned directly. There are no change notifications, "" is stored as
-    ''' given, and LoadNew is not called. The Original* values stay Nothing until AcceptChanges
-    ''' runs.
+    ''' given, and LoadNew registers the subcategory collection. The Original* values stay Nothing
+    ''' until AcceptChanges runs.
     ''' </summary>
     Public Sub New(ByVal nCategory_ID As System.Nullable(Of Decimal), _
                    ByVal nName_TX As String, _
@@ -233,6 +232,7 @@ Public Class Category
                    ByVal nTax_Code_ID As System.Nullable(Of Decimal), _
                    ByVal nDefault_Target_Margin_NR As System.Nullable(Of Decimal))
 
+        LoadNew()
         m_Category_ID = nCategory_ID
         m_Name_TX = nName_TX
         m_Dept_ID = nDept_ID

@@ -121,8 +121,8 @@ Public Class Dept
 
 	''' <summary>
 	''' Backing fields are assigned directly, so no notifications are raised. AcceptChanges is
-	''' not called, so the Original values stay Nothing until it is. LoadNew is not called
-	''' either, so Categories is not added to ChildCollections here.
+	''' not called, so the Original values stay Nothing until it is. LoadNew is called after
+	''' Categories is created, so it is added to ChildCollections here too.
 	''' </summary>
 	Public Sub New( _
 				ByVal nDept_ID As System.Nullable(Of Decimal), _
@@ -139,6 +139,7 @@ Public Class Dept
 			)
 
 		Me.m_Categories = New CategoryCollection(Me)
+		LoadNew()
 
 		Me.m_Dept_ID = nDept_ID
 		Me.m_Name_TX = nName_TX

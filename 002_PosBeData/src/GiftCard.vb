@@ -80,10 +80,11 @@ Public Class GiftCard
     End Sub
     ''' <summary>
     ''' This constructor writes the fields directly, so no change notifications fire and no Original
-    ''' or Old values are set. It also does not call LoadNew, so the detail collection is not added
-    ''' to ChildCollections.
+    ''' or Old values are set. It calls LoadNew, so the detail collection is added to
+    ''' ChildCollections.
     ''' </summary>
     Public Sub New(ByVal nGift_Card_ID As Nullable(Of Decimal), ByVal ncard_no_tx As String, ByVal nname_tx As String, ByVal nCreat_DT As Nullable(Of DateTime), ByVal nCreat_BY As String, ByVal nMod_DT As Nullable(Of DateTime), ByVal nMod_BY As String, ByVal nActiv_YN As String, ByVal nWeb_Link_ID As Nullable(Of Decimal), ByVal nBal_NR As Nullable(Of Decimal), ByVal nIssue_DT As Nullable(Of DateTime), ByVal nLast_Activity_DT As Nullable(Of DateTime), ByVal nLast_Activity_Mod_DT As Nullable(Of DateTime))
+        LoadNew()
         m_Gift_Card_ID = nGift_Card_ID
         m_card_no_tx = ncard_no_tx
         m_name_tx = nname_tx

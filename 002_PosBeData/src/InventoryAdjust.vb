@@ -93,12 +93,13 @@ Public Class InventoryAdjust
 
     ''' <summary>
     ''' Fields are assigned directly, so no notifications are raised and the Original* values stay
-    ''' Nothing until AcceptChanges runs. This constructor does not call LoadNew.
+    ''' Nothing until AcceptChanges runs. This constructor calls LoadNew after creating the lines.
     ''' </summary>
     Public Sub New(ByVal nInventory_Adjust_ID As Nullable(Of Decimal), ByVal nName_TX As String, ByVal nRef_Adjust_Sts_CD As String, ByVal nInventory_Adjust_DT As Nullable(Of Date), ByVal nCreat_DT As Nullable(Of Date), ByVal nCreat_BY As String, ByVal nMod_DT As Nullable(Of Date), ByVal nMod_BY As String, ByVal nActiv_YN As String, ByVal nStatus As String)
 
 #Region "Constructor - Initialize Collections"
         m_InventoryAdjustDtls = New InventoryAdjustDtlCollection(Me)
+        LoadNew()
 #End Region
 
         m_Inventory_Adjust_ID = nInventory_Adjust_ID

@@ -146,12 +146,13 @@ Public Class InventoryCount
 
     ''' <summary>
     ''' Writes fields directly and bypasses the setters, so nothing is notified and the original
-    ''' values stay empty until AcceptChanges. LoadNew is not called here, so the lines are not
-    ''' added to ChildCollections.
+    ''' values stay empty until AcceptChanges. LoadNew is called after the lines are created, so
+    ''' they are added to ChildCollections.
     ''' </summary>
     Public Sub New(ByVal nInventory_Count_ID As Nullable(Of Decimal), ByVal nName_TX As String, ByVal nRef_Count_Sts_CD As String, ByVal nInventory_Count_DT As Nullable(Of DateTime), ByVal nCreat_DT As Nullable(Of DateTime), ByVal nCreat_BY As String, ByVal nMod_DT As Nullable(Of DateTime), ByVal nMod_BY As String, ByVal nActiv_YN As String, ByVal nStatus As String)
         MyBase.New()
         Me.m_InventoryCountDtls = New InventoryCountDtlCollection(Me)
+        LoadNew()
 
         m_Inventory_Count_ID = nInventory_Count_ID
         m_Name_TX = nName_TX

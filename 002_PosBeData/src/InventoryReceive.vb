@@ -79,11 +79,12 @@ Public Class InventoryReceive
 
 	''' <summary>
 	''' Fields are assigned directly, so no notifications are raised and the Old and Org copies
-	''' stay empty until BeginEdit or AcceptChanges. Unlike the parameterless constructor, this
-	''' one does not call LoadNew, so the detail collection is not added to ChildCollections.
+	''' stay empty until BeginEdit or AcceptChanges. Like the parameterless constructor, this one
+	''' calls LoadNew, so the detail collection is added to ChildCollections.
 	''' </summary>
 	Public Sub New(ByVal nInventory_Receive_ID As System.Nullable(Of Decimal), ByVal nVendor_ID As System.Nullable(Of Decimal), ByVal nInventory_Receive_DT As System.Nullable(Of DateTime), ByVal nPO_ID As System.Nullable(Of Decimal), ByVal nCreat_DT As System.Nullable(Of DateTime), ByVal nCreat_BY As String, ByVal nMod_DT As System.Nullable(Of DateTime), ByVal nMod_BY As String, ByVal nActiv_YN As String, ByVal nRef_Receive_Sts_CD As String, ByVal nStatus As String, ByVal nVendor_Name_TX As String, ByVal nPO_No_TX As String, ByVal nWarehouse_ID As System.Nullable(Of Decimal), ByVal nWarehouse_Name_TX As String, ByVal nLast_Computer_Name_TX As String, ByVal nDefault_Warehouse_ID As System.Nullable(Of Decimal), ByVal nDefault_Warehouse_Name_TX As String, ByVal nPO_Memo_TX As String, ByVal nTotalValue As System.Nullable(Of Decimal))
 		m_InventoryReceiveDtls = New InventoryReceiveDtlCollection(Me)
+		LoadNew()
 		m_Inventory_Receive_ID = nInventory_Receive_ID
 		m_Vendor_ID = nVendor_ID
 		m_Inventory_Receive_DT = nInventory_Receive_DT

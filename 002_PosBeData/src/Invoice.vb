@@ -829,13 +829,14 @@ Public Class Invoice
 
     ''' <summary>
     ''' Fields are written directly, so no notifications fire and the setter rules do not apply.
-    ''' This constructor does not call LoadNew, so its detail collection is not in ChildCollections.
+    ''' This constructor calls LoadNew, so its detail collection is in ChildCollections.
     ''' It does not call AcceptChanges, so every Original value stays Nothing until AcceptChanges
     ''' runs.
     ''' </summary>
     Public Sub New(nInvoice_ID As Nullable(Of Decimal), nCust_ID As Nullable(Of Decimal), nRef_Invoice_Sts_CD As String, nRef_Ship_CD As String, nRef_Terms_ID As Nullable(Of Decimal), nCust_PO_TX As String, nStore_ID As Nullable(Of Decimal), nInvoice_DT As Nullable(Of Date), nShip_DT As Nullable(Of Date), nDue_DT As Nullable(Of Date), nCreat_DT As Nullable(Of Date), nCreat_BY As String, nMod_DT As Nullable(Of Date), nMod_BY As String, nActiv_YN As String, nBill_To_Name_TX As String, nBill_To_Address_ID As Nullable(Of Decimal), nShip_To_Name_TX As String, nShip_To_Address_ID As Nullable(Of Decimal), nStatus As String, nInvoice_Header_Message_TX As String, nShip_To_Address_TX As String, nShip_To_City_TX As String, nShip_To_State_TX As String, nShip_To_Zip_TX As String, nShip_To_Country_TX As String, nBill_To_Address_TX As String, nBill_To_City_TX As String, nBill_To_State_TX As String, nBill_To_Zip_TX As String, nBill_To_Country_TX As String, nFullName As String, nTaxable_Amnt_NR As Nullable(Of Decimal), nNon_Taxable_Amnt_NR As Nullable(Of Decimal), nSale_ID As Nullable(Of Decimal), nNote_TX As String, nCust_Card_ID As Nullable(Of Decimal), nOrder_Notes_TX As String, nInvoiceNo_TX As String, nPack_DT As Nullable(Of Date), nPack_BY As String, nInvoice_Discount_NR As Nullable(Of Decimal), nEnteredBy_User_ID As Nullable(Of Decimal), nOrder_DT As Nullable(Of Date), nRequestedShip_DT As Nullable(Of Date), nShip_Contact_TX As String, nWeb_Link_ID As String, nTax_NR As Nullable(Of Decimal), nCalcTax_YN As String, nref_discount_level_id As Nullable(Of Decimal), nDiscount_Amnt_NR As Nullable(Of Decimal), nRef_Discount_Type_CD As String, ninvoice_total_nr As Nullable(Of Decimal), nWeb_Status_CD As String, nTax_Provider_ID_TX As String, nTaxProviderUpdated_YN As String, nTaxProviderExemptID As Nullable(Of Decimal), nFin_Charge_Inv_TX As String, nPrePayments As Nullable(Of Decimal), nPaymentTotal As Nullable(Of Decimal), nSalePerson As String, nCard_Name_TX As String, nCard_TX As String, nShipVia As String, nTerms_Name_TX As String, nCustsGroup As String, nRef_Kitchen_Status_CD As String)
         m_InvoiceDtls = New InvoiceDtlCollection(Me)
         Selected = False
+        LoadNew()
         m_Invoice_ID = nInvoice_ID
         m_Cust_ID = nCust_ID
         m_Ref_Invoice_Sts_CD = nRef_Invoice_Sts_CD

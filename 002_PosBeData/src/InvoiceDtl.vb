@@ -309,6 +309,7 @@ Partial Public Class InvoiceDtl
         CaseQty = 0
         ItemNamewithCustomerName = String.Empty
         Selected = False
+        LoadNew()
         ' The values are not copied into the original snapshot, so the Original properties stay
         ' null until AcceptChanges.
         m_Invoice_Dtl_ID = nInvoice_Dtl_ID

@@ -147,7 +147,8 @@ Public Class Lot
     ''' <summary>
     ''' Fields are set directly, bypassing the setters, so no change notifications are raised and
     ''' empty strings are stored as given. AcceptChanges is not called, so the Original values stay
-    ''' Nothing until it is. LoadNew is not called, so LotDtls is not added to ChildCollections.
+    ''' Nothing until it is. LoadNew is called after LotDtls is created, so it is added to
+    ''' ChildCollections.
     ''' </summary>
     Public Sub New (
             ByVal nLot_ID As Decimal?, _
@@ -171,6 +172,7 @@ Public Class Lot
         ' so you should initialize any values to their 
         ' default values.
         m_LotDtls = New LotDtlCollection(Me)
+        LoadNew()
         m_Lot_ID = nLot_ID
         m_Lot_Name_TX = nLot_Name_TX
         m_Vendor_ID = nVendor_ID

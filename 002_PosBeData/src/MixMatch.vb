@@ -126,9 +126,10 @@ Public Class MixMatch
     ' full constructor
     Public Sub New(ByVal nMix_Match_ID As Decimal?, ByVal nName_TX As String, ByVal nRef_Mix_Match_CD As String, ByVal nCreat_DT As DateTime?, ByVal nCreat_BY As String, ByVal nMod_DT As DateTime?, ByVal nMod_BY As String, ByVal nActiv_YN As String, ByVal nCoupon_TX As String, ByVal nRef_Discount_ID As Decimal?, ByVal nDiscount_All_Items_YN As String)
         ' Fields are assigned directly, so no notifications are raised and the Original values
-        ' stay Nothing until AcceptChanges. Unlike the default constructor, this one does not call
-        ' LoadNew, so the criteria collection is not added to ChildCollections.
+        ' stay Nothing until AcceptChanges. Like the default constructor, this one calls LoadNew,
+        ' so the criteria collection is added to ChildCollections.
         m_MixMatchCriterias = New MixMatchCriteriaCollection(Me)
+        LoadNew()
         m_Mix_Match_ID = nMix_Match_ID
         m_Name_TX = nName_TX
         m_Ref_Mix_Match_CD = nRef_Mix_Match_CD

@@ -73,6 +73,7 @@ Public Class MixMatchCriteria
     ''' unset until AcceptChanges.
     ''' </summary>
     Public Sub New(ByVal nMix_Match_Group_ID As System.Nullable(Of Decimal), ByVal nMix_Match_ID As System.Nullable(Of Decimal), ByVal nQty As System.Nullable(Of Decimal), ByVal nName_TX As String, ByVal nCreat_DT As System.Nullable(Of DateTime), ByVal nCreat_BY As String, ByVal nMod_DT As System.Nullable(Of DateTime), ByVal nMod_BY As String, ByVal nActiv_YN As String, ByVal nRef_Mix_Match_Criteria_CD As String)
+        LoadNew()
         m_Mix_Match_Group_ID = nMix_Match_Group_ID
         m_Mix_Match_ID = nMix_Match_ID
         m_Qty = nQty

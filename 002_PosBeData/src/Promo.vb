@@ -166,10 +166,11 @@ Public Class Promo
 
     ''' <summary>
     ''' This constructor writes the fields directly. No change notices are raised, and neither the
-    ''' Old nor the Org values are set here. Unlike the parameterless constructor, it does not call
-    ''' LoadNew, so PromoItems is not added to ChildCollections.
+    ''' Old nor the Org values are set here. Like the parameterless constructor, it calls LoadNew,
+    ''' so PromoItems is added to ChildCollections.
     ''' </summary>
     Public Sub New(ByVal nPromo_ID As Nullable(Of Decimal), ByVal nPromo_Name_TX As String, ByVal nStore_ID As Nullable(Of Decimal), ByVal nStart_DT As Nullable(Of Date), ByVal nEnd_DT As Nullable(Of Date), ByVal nPromo_Type As String, ByVal nCreat_DT As Nullable(Of Date), ByVal nCreat_BY As String, ByVal nMod_DT As Nullable(Of Date), ByVal nMod_BY As String, ByVal nActiv_YN As String, ByVal nReg_Price_NR As Nullable(Of Decimal), ByVal nPromo_Price_NR As Nullable(Of Decimal), ByVal nMixMatchPrice_NR As Nullable(Of Decimal), ByVal nPromo_Qty_NR As Nullable(Of Decimal), ByVal nPromo_Split_Price_NR As Nullable(Of Decimal), ByVal nPromo_Tier_Type As String, ByVal nPromo_PriceChange_Type As String, ByVal nPrompt_Before_Add_YN As String, ByVal nAuto_Add_YN As String, ByVal nCombination_YN As String, ByVal nRef_Mix_Match_CD As String, ByVal nAuto_Remove_YN As String, ByVal nPromo_On_Hold_YN As String, ByVal nPrice_Groups As String)
+      LoadNew()
       m_Promo_ID = nPromo_ID
       m_Promo_Name_TX = nPromo_Name_TX
       m_Store_ID = nStore_ID

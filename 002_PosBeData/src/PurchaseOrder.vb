@@ -179,13 +179,14 @@ Public Class PurchaseOrder
     ''' <summary>
     ''' Builds an order straight from stored values. Fields are written directly, so no change
     ''' notifications are raised. AcceptChanges is not called, so the Original values stay Nothing
-    ''' until it is. Unlike the parameterless constructor, this one does not call LoadNew, so the
-    ''' detail collection is not added to ChildCollections. Unreceived_Amount_NR is not among the
+    ''' until it is. Like the parameterless constructor, this one calls LoadNew, so the detail
+    ''' collection is added to ChildCollections. Unreceived_Amount_NR is not among the
     ''' parameters and reads as zero.
     ''' </summary>
     Public Sub New(ByVal nPO_ID As Nullable(Of Decimal), ByVal nPO_No_TX As String, ByVal nVendor_ID As Nullable(Of Decimal), ByVal nVendor_Name_TX As String, ByVal nVendor_Address_ID As Nullable(Of Decimal), ByVal nRef_PO_Sts_CD As String, ByVal nPO_DT As Nullable(Of DateTime), ByVal nShip_DT As Nullable(Of DateTime), ByVal nCancel_DT As Nullable(Of DateTime), ByVal nShip_To_Warehouse_ID As Nullable(Of Decimal), ByVal nShip_To_Name_TX As String, ByVal nShip_To_Address_ID As Nullable(Of Decimal), ByVal nRef_Terms_ID As Nullable(Of Decimal), ByVal nPay_To_Vendor_ID As Nullable(Of Decimal), ByVal nPay_To_Name_TX As String, ByVal nPay_To_Address_ID As Nullable(Of Decimal), ByVal nCreat_DT As Nullable(Of DateTime), ByVal nCreat_BY As String, ByVal nMod_DT As Nullable(Of DateTime), ByVal nMod_BY As String, ByVal nActiv_YN As String, ByVal nVendor_Address_TX As String, ByVal nVendor_Address_City_TX As String, ByVal nVendor_Address_State_TX As String, ByVal nVendor_Address_Zip_TX As String, ByVal nVendor_Address_Country_TX As String, ByVal nShip_To_Address_TX As String, ByVal nShip_To_Address_City_TX As String, ByVal nShip_To_Address_State_TX As String, ByVal nShip_To_Address_Zip_TX As String, ByVal nShip_To_Address_Country As String, ByVal nShip_To_Phone_TX As String, ByVal nPay_To_Address_TX As String, ByVal nPay_To_Address_City_TX As String, ByVal nPay_To_Address_State_TX As String, ByVal nPay_To_Address_Zip_TX As String, ByVal nPay_To_Address_Country As String, ByVal nTotalCost_NR As Nullable(Of Decimal), ByVal nShip_Type_CD As String, ByVal nNotes_TX As String, ByVal nOwn_BY As Nullable(Of Decimal), ByVal nStatus As String, ByVal nVendor_Order_No_TX As String, ByVal nVendor_Account_TX As String, ByVal nCreated_From_Invoice_ID As Nullable(Of Decimal), ByVal ninvoiceno_tx As String, ByVal nCreated_From_Mfg_Order_ID As Nullable(Of Decimal), ByVal nMfg_Order_Name_TX As String, ByVal nShipVia As String, ByVal nTerms_Name_TX As String)
         m_PurchaseOrderDtls = New PurchaseOrderDtlCollection(Me)
         Selected = False
+        LoadNew()
         m_PO_ID = nPO_ID
         m_PO_No_TX = nPO_No_TX
         m_Vendor_ID = nVendor_ID

@@ -386,6 +386,7 @@ Public Class PurchaseToolItemDtl
         ' should be initialized once and not replaced
         m_PurchaseToolWarehouseDtls = New PurchaseToolWarehouseDtlCollection(Me)
         m_PurchaseToolSalesDtls = New PurchaseToolSaleDtlCollection(Me)
+        Me.LoadNew()
 
         ' Direct field writes bypass the change checks, so "" and Nothing are stored exactly as
         ' passed.

@@ -10,8 +10,8 @@ Public Class RegBalSummary
 #Region " Child Collections "
 
   ''' <summary>
-  ''' Created with this summary as owner. Only the parameterless constructor registers it as a child
-  ''' collection, through LoadNew.
+  ''' Created with this summary as owner. Both constructors register it as a child collection,
+  ''' through LoadNew.
   ''' </summary>
   Private m_RegBals As New RegBalCollection(Me)
 
@@ -186,6 +186,7 @@ Public Class RegBalSummary
     ByVal nMod_DT As Nullable(Of DateTime), _
     ByVal nMod_BY As String _
   )
+    LoadNew()
     m_Reg_Bal_Summary_ID = nReg_Bal_Summary_ID
     m_Store_ID = nStore_ID
     m_Trans_DT = nTrans_DT

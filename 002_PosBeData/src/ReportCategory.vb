@@ -96,9 +96,10 @@ Public Class ReportCategory
 
     ''' <summary>
     ''' The fields are set directly, bypassing the setters. This raises no notifications, leaves the
-    ''' Original values empty and does not call LoadNew.
+    ''' Original values empty and calls LoadNew.
     ''' </summary>
     Public Sub New(ByVal nReport_Category_CD As String, ByVal nReport_Category_Name_TX As String, ByVal nCreat_DT As Date?, ByVal nCreat_BY As String, ByVal nMod_DT As Date?, ByVal nMod_BY As String, ByVal nActiv_YN As String, ByVal nShowOnMenu_YN As String)
+        LoadNew()
         m_Report_Category_CD = nReport_Category_CD
         m_Report_Category_Name_TX = nReport_Category_Name_TX
         m_Creat_DT = nCreat_DT

@@ -72,8 +72,8 @@ Public Class ScaleLocation
         LoadNew()
     End Sub
     ''' <summary>
-    ''' The backing fields are set directly, so no NotifyPropertyChanged is raised. LoadNew is not
-    ''' called, so Scales is not added to ChildCollections, and the Original* values stay Nothing
+    ''' The backing fields are set directly, so no NotifyPropertyChanged is raised. LoadNew is
+    ''' called, so Scales is added to ChildCollections, and the Original* values stay Nothing
     ''' until AcceptChanges.
     ''' </summary>
     Public Sub New(ByVal nScale_Location_ID As Decimal?, ByVal nValue_TX As String, ByVal nType_CD As String, ByVal nCreat_DT As Date?, ByVal nCreat_BY As String, ByVal nMod_DT As Date?, ByVal nMod_BY As String, ByVal nActiv_YN As String, ByVal nStore_ID As Decimal?, ByVal nPath_TX As String, ByVal nName_TX As String, ByVal nRef_Scale_Dept_ID As Decimal?)
@@ -81,6 +81,7 @@ Public Class ScaleLocation
         MyBase.New()
         _Selected = False
         m_Scales = New ScaleCollection(Me)
+        LoadNew()
         m_Scale_Location_ID = nScale_Location_ID
         m_Value_TX = nValue_TX
         m_Type_CD = nType_CD

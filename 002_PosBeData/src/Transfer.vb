@@ -34,8 +34,8 @@ Public Class Transfer
     End Property
 
     ''' <summary>
-    ''' LoadNew registers the lines collection in ChildCollections, which the parameterized
-    ''' constructor does not do.
+    ''' LoadNew registers the lines collection in ChildCollections, as the parameterized
+    ''' constructor does too.
     ''' </summary>
     Public Sub New()
         m_TransferDtls = New TransferDtlCollection(Me)
@@ -44,8 +44,8 @@ Public Class Transfer
     End Sub
     ''' <summary>
     ''' Fields are assigned directly, bypassing the setters, so no notifications are raised. The
-    ''' Original* values stay Nothing until AcceptChanges runs. LoadNew is not called here, so
-    ''' m_TransferDtls is not added to ChildCollections by this constructor.
+    ''' Original* values stay Nothing until AcceptChanges runs. LoadNew is called here, so
+    ''' m_TransferDtls is added to ChildCollections by this constructor too.
     ''' </summary>
     Public Sub New(
                   ByVal nTransfer_ID As System.Nullable(Of Decimal),
@@ -64,6 +64,7 @@ Public Class Transfer
                   ByVal nDestinationWarehouseName As String)
 
         m_TransferDtls = New TransferDtlCollection(Me)
+        LoadNew()
 
         m_Transfer_ID = nTransfer_ID
         m_Name_TX = nName_TX

@@ -17,8 +17,8 @@ Inherits BaseBizDataObject
 
 Private m_UserPws As UserPasswordCollection
 Public Overrides Sub LoadNew()
-    ' This adds the instance held in m_UserPws at the time of the call. Only the parameterless
-    ' constructor calls it.
+    ' This adds the instance held in m_UserPws at the time of the call. Both constructors call
+    ' it.
     ChildCollections.Add(m_UserPws)
 End Sub
 
@@ -125,9 +125,10 @@ Sub New( _
     MyBase.New()
     ' This constructor stores each argument straight into its field, bypassing the setter rules.
     ' No PropertyChanged is raised, and "" stays "" rather than being folded into Nothing. LoadNew
-    ' is not called, so this collection is not added to ChildCollections. The Original values stay
+    ' is called, so this collection is added to ChildCollections. The Original values stay
     ' Nothing until AcceptChanges runs.
     m_UserPws = new UserPasswordCollection(Me)
+    LoadNew()
     m_UserId = nUserId
     m_Name = nName
     m_POS_Security_GP = nPOS_Security_GP

@@ -206,12 +206,13 @@ Public Class V_Customer
     ''' <summary>
     ''' Fills every backing field directly, bypassing the setters. There are no notifications and no
     ''' empty-value filtering, so "" stays "". No snapshot is taken, so the Original* properties
-    ''' return Nothing until AcceptChanges runs. DtoGUID stays Guid.Empty, and LoadNew is not
-    ''' called, so the child collections are not registered in ChildCollections. All arguments are
+    ''' return Nothing until AcceptChanges runs. DtoGUID stays Guid.Empty, and LoadNew is
+    ''' called, so the child collections are registered in ChildCollections. All arguments are
     ''' positional and required, in the same order as the fields.
     ''' </summary>
     Public Sub New(nCust_ID As Nullable(Of Decimal), nFirst_Name_TX As String, nMI_TX As String, nLast_Name_TX As String, nCompany_Name_TX As String, nSalesTax_FEIN_TX As String, nDOB_DT As Nullable(Of DateTime), nDL_TX As String, nAccept_Checks_YN As String, nNotes_TX As String, nLast_Sale_DT As Nullable(Of DateTime), nBalance_NR As Nullable(Of Decimal), nCredit_Limit_NR As Nullable(Of Decimal), nCreat_BY As String, nCreat_DT As Nullable(Of DateTime), nMod_BY As String, nMod_DT As Nullable(Of DateTime), nActiv_YN As String, nStoreLiveCloud_LastLocalUpdate_DT As Nullable(Of DateTime), nEmail_TX As String, nWeb_TX As String, nCreateName As String, nModName As String, nAddress_TX As String, nCity_TX As String, nState_TX As String, nZip_TX As String, nCountry_TX As String, nRef_Address_CD As String, nHome_Phone As String, nHome_Extension_TX As String, nCell_Phone As String, nCell_Extension_TX As String, nFax_Phone As String, nFax_Extension_TX As String, nDefault_Phone As String, nDefault_Terms_Name_TX As String, nRef_Ship_Name_TX As String, nSalesPerson_User_Name_TX As String, nPrimary_Customer_Card_TX As String, nRef_Discount_Level_Name As String, nFullName As String, nAccounting_Link_ID As String, nLast_Sync_DT As Nullable(Of DateTime), nDefault_Terms_ID As Nullable(Of Decimal), nAddress_ID As Nullable(Of Decimal), nRef_Discount_Level_ID As Nullable(Of Decimal), nTax_Exempt_YN As String, nTax_Exempt_TX As String, nLinkTo_Vendor_ID As Nullable(Of Decimal), nPrintReceipt_YN As String, nWeb_Link_ID As String, nCard_No_Tx As String, nCard_Key_TX As String, nCard_Token_TX As String, nCard_Exp_TX As String, nSalesPerson_User_ID As Nullable(Of Decimal), nAllow_BackOrders_YN As String, nRef_Ship_CD As String, nRef_Customer_CD As String, nRef_Customer_Name_TX As String, nTT_Employee_ID As Nullable(Of Decimal), nStoreLiveCloud_Cust_ID As Nullable(Of Decimal), nlblCustomText29 As String, nJira_Account_ID As String, nDisplay_Note_YN As String, nAdmin_Store_ID As Nullable(Of Decimal), nCustsGroup As String, nLicense_Expiration_DT As Nullable(Of DateTime))
 
+        Me.LoadNew()
         m_Cust_ID = nCust_ID
         m_First_Name_TX = nFirst_Name_TX
         m_MI_TX = nMI_TX

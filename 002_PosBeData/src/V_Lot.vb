@@ -71,9 +71,9 @@ Public Class V_Lot
 		ByVal nInventory_Receive_ID As Nullable(Of Decimal), ByVal nBox_Qty_NR As Nullable(Of Decimal), ByVal nRef_Lot_CD As String)
 		' This is nessesary to create teh child collections.
 		Me.m_V_LotDtls = New V_LotDtlCollection(Me)
+		Me.LoadNew()
 		' The fields are written directly, so no notification fires and the Original values stay
-		' Nothing until AcceptChanges runs. LoadNew is not called here, so the detail collection
-		' is not added to ChildCollections.
+		' Nothing until AcceptChanges runs. LoadNew adds the detail collection to ChildCollections.
 		Me.m_Lot_ID = nLot_ID
 		Me.m_Lot_Name_TX = nLot_Name_TX
 		Me.m_Vendor_ID = nVendor_ID

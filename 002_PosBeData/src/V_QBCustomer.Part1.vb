@@ -7,7 +7,7 @@ Partial Public Class V_QBCustomer
 #Region " Constructors "
     ''' <summary>
     ''' LoadNew puts the address and card collections in ChildCollections. The field-by-field
-    ''' constructor below does not call it.
+    ''' constructor below calls it too.
     ''' </summary>
     Public Sub New()
         MyBase.New()
@@ -16,7 +16,7 @@ Partial Public Class V_QBCustomer
 
     ''' <summary>
     ''' Fields are assigned directly, bypassing the setters, so no change notifications fire and
-    ''' empty strings are kept as given. LoadNew is not called. The Original* values stay empty
+    ''' empty strings are kept as given. LoadNew is called. The Original* values stay empty
     ''' until AcceptChanges runs.
     ''' </summary>
     Public Sub New(ByVal nCust_ID As Nullable(Of Decimal), _
@@ -62,6 +62,7 @@ Partial Public Class V_QBCustomer
                     ByVal nWeb_Link_ID As String, _
                     ByVal nTerms_Accounting_Link_ID As String)
         MyBase.New()
+        LoadNew()
         Me.m_Cust_ID = nCust_ID
         Me.m_First_Name_TX = nFirst_Name_TX
         Me.m_MI_TX = nMI_TX

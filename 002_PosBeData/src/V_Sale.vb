@@ -16,8 +16,8 @@ Public Class V_Sale
 #Region " Child Dto Loading "
 
     ''' <summary>
-    ''' Registers the three child collections with the base class. Only the parameterless
-    ''' constructor calls this; the field-by-field constructor does not.
+    ''' Registers the three child collections with the base class. Both the parameterless and the
+    ''' field-by-field constructor call this.
     ''' </summary>
     Public Overrides Sub LoadNew()
         ChildCollections.Add(m_SaleDtls)
@@ -143,6 +143,7 @@ Public Class V_Sale
                    ByVal nSale_Sts_CD As String, _
                    ByVal nStoreName As Nullable(Of Decimal), _
                    ByVal nStore_Number_TX As String)
+        LoadNew()
         m_Sale_ID = nSale_ID
         m_Store_ID = nStore_ID
         m_Reg_Num_NR = nReg_Num_NR

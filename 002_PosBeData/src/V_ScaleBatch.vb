@@ -29,8 +29,8 @@ Public Class V_ScaleBatch
 
     Public Overrides Sub LoadNew()
 
-        ' This registers the detail collection with the base object's ChildCollections. Only the
-        ' parameterless constructor calls this.
+        ' This registers the detail collection with the base object's ChildCollections. Both
+        ' constructors call this.
         ChildCollections.Add(m_ScaleBatchDetails)
 
     End Sub
@@ -102,8 +102,8 @@ Public Class V_ScaleBatch
     End Sub
     ''' <summary>
     ''' This assigns the backing fields directly. It raises no change notifications, and there is no
-    ''' Original* baseline until AcceptChanges. It does not call LoadNew, so the detail collection
-    ''' is not added to ChildCollections. Unlike the setters, it stores empty strings as given.
+    ''' Original* baseline until AcceptChanges. It calls LoadNew, so the detail collection is
+    ''' added to ChildCollections. Unlike the setters, it stores empty strings as given.
     ''' </summary>
     Public Sub New(ByVal nScale_Batch_ID As System.Nullable(Of Decimal),
 ByVal nScale_Location_ID As System.Nullable(Of Decimal),
@@ -125,6 +125,7 @@ ByVal nPath_TX As String,
 ByVal nPrice_Change_CD As String,
 ByVal nLocation_Name_TX As String)
 
+        LoadNew()
         m_Scale_Batch_ID = nScale_Batch_ID
         m_Scale_Location_ID = nScale_Location_ID
         m_Scale_ID = nScale_ID

@@ -186,12 +186,13 @@ Public Class V_VendorMfg
 	End Sub
 	''' <summary>
 	''' Writes the fields directly, so no notifications fire and the Original values stay Nothing
-	''' until AcceptChanges. LoadNew is not called here, so the child collections are not added to
+	''' until AcceptChanges. LoadNew is called here, so the child collections are added to
 	''' ChildCollections.
 	''' </summary>
 	Public Sub New(ByVal nVendor_ID As System.Nullable(Of Decimal), ByVal nVendor_Name_TX As String, ByVal nVendor_YN As String, ByVal nMfg_YN As String, ByVal nNotes_TX As String, ByVal nCreat_BY As String, ByVal nCreat_DT As System.Nullable(Of Date), ByVal nMod_BY As String, ByVal nMod_DT As System.Nullable(Of Date), ByVal nActiv_YN As String, ByVal nCreateName As String, ByVal nModName As String, ByVal nAddress_TX As String, ByVal nCity_TX As String, ByVal nState_TX As String, ByVal nZip_TX As String, ByVal nCountry_TX As String, ByVal nRef_Address_CD As String, ByVal nHome_Phone As String, ByVal nHome_Extension_TX As String, ByVal nCell_Phone As String, ByVal nCell_Extension_TX As String, ByVal nFax_Phone As String, ByVal nFax_Extension_TX As String, ByVal nEmail_TX As String, ByVal nWeb_TX As String, ByVal nMfg_Type_CD As System.Nullable(Of Decimal), ByVal nName_TX As String, ByVal nDefault_Terms_ID As System.Nullable(Of Decimal), ByVal nAddress_ID As System.Nullable(Of Decimal), ByVal nVendor_Account_TX As String, ByVal nAccounting_Link_ID As String, ByVal nLast_Sync_DT As System.Nullable(Of Date), ByVal nImport_Username_TX As String, ByVal nImport_Password_TX As String, ByVal nImport_Code_TX As String, ByVal nDefault_PayTo_Vendor_ID As System.Nullable(Of Decimal))
 		m_Addresses = New VendorAddressCollection(Me)
 		m_Contacts = New V_Vendor_ContactCollection(Me)
+		LoadNew()
 		m_Vendor_ID = nVendor_ID
 		m_Vendor_Name_TX = nVendor_Name_TX
 		m_Vendor_YN = nVendor_YN
