@@ -764,12 +764,13 @@ End Function
 
 Public Function GetClone() As CustomerCard
 	' The clone gets a new DtoGUID but keeps Cust_Card_ID. ParentList, IsDeleted and change
-	' state are not copied. They come from the clone's own construction.
+	' state are not copied. They come from the clone's own construction. Card_TX is written to its
+	' field, so no duplicate check runs through the clone's unset parent list.
 	Return New CustomerCard() With { _
                    .DtoGUID = Guid.NewGuid(), _
 	            .Cust_Card_ID = Me.Cust_Card_ID, _
 	            .Cust_ID = Me.Cust_ID, _
-	            .Card_TX = Me.Card_TX, _
+	            .m_Card_TX = Me.Card_TX, _
 	            .Card_Name_TX = Me.Card_Name_TX, _
 	            .Creat_DT = Me.Creat_DT, _
 	            .Creat_BY = Me.Creat_BY, _

@@ -1123,13 +1123,14 @@ Public Class InventoryAdjustDtl
     ''' <summary>
     ''' The copy gets a new DtoGUID so it is told apart from the source, but it keeps the same
     ''' Inventory_Adjust_Dtl_ID. ParentList, IsDeleted and the Original values are not copied.
+    ''' Item_ID is written to its field, so no cost lookup runs through the clone's unset parent list.
     ''' </summary>
     Public Function GetClone() As InventoryAdjustDtl
         Return New InventoryAdjustDtl() With {
             .DtoGUID = System.Guid.NewGuid(),
             .Inventory_Adjust_Dtl_ID = Me.Inventory_Adjust_Dtl_ID,
             .Inventory_Adjust_ID = Me.Inventory_Adjust_ID,
-            .Item_ID = Me.Item_ID,
+            .m_Item_ID = Me.Item_ID,
             .Qty_NR = Me.Qty_NR,
             .Cost_NR = Me.Cost_NR,
             .Location_ID = Me.Location_ID,

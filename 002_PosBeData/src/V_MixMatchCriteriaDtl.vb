@@ -663,23 +663,24 @@ Public Class V_MixMatchCriteriaDtl
   End Function 'GetDto
 
   ''' <summary>
-  ''' Copies only the current field values through the setters. DtoGUID, ParentList, IsDeleted and
-  ''' the Original values are not carried over, and the clone starts from the LoadNew call in the
-  ''' parameterless constructor.
+  ''' Copies only the current field values through the setters; Item_ID and UPC_TX are written to
+  ''' their fields, so no item lookup runs through the clone's unset parent list. DtoGUID,
+  ''' ParentList, IsDeleted and the Original values are not carried over, and the clone starts from
+  ''' the LoadNew call in the parameterless constructor.
   ''' </summary>
   Public Function GetClone() As PosBeData.V_MixMatchCriteriaDtl
     Dim newbie As PosBeData.V_MixMatchCriteriaDtl
     newbie = New PosBeData.V_MixMatchCriteriaDtl
     newbie.Mix_Match_Dtl_ID = Me.Mix_Match_Dtl_ID
     newbie.Mix_Match_Group_ID = Me.Mix_Match_Group_ID
-    newbie.Item_ID = Me.Item_ID
+    newbie.m_Item_ID = Me.Item_ID
     newbie.Creat_BY = Me.Creat_BY
     newbie.Creat_DT = Me.Creat_DT
     newbie.Mod_BY = Me.Mod_BY
     newbie.Mod_DT = Me.Mod_DT
     newbie.Activ_YN = Me.Activ_YN
     newbie.Name_TX = Me.Name_TX
-    newbie.UPC_TX = Me.UPC_TX
+    newbie.m_UPC_TX = Me.UPC_TX
     newbie.Style_TX = Me.Style_TX
     newbie.Size_TX = Me.Size_TX
     Return newbie

@@ -633,13 +633,14 @@ Public Class VendorInvoiceExpense
 	Public Function GetClone() As VendorInvoiceExpense
 		' The clone gets a new DtoGUID so it does not match the source's DTO. It copies the
 		' expense ID and all column values, but not IsDeleted, the Original* baseline or
-		' ParentList. Its fields are set through the setters after New() has run LoadNew.
+		' ParentList. Its fields are set through the setters after New() has run LoadNew, except
+		' Amnt_NR, which is written to its field so no totals update runs through the unset parent list.
 		Return New VendorInvoiceExpense() With
 				{.DtoGUID = Guid.NewGuid(),
 				.Vendor_Invoice_Expense_ID = Me.Vendor_Invoice_Expense_ID,
 				.Vendor_Invoice_ID = Me.Vendor_Invoice_ID,
 				.Ref_Vendor_Invoice_Expense_CD = Me.Ref_Vendor_Invoice_Expense_CD,
-				.Amnt_NR = Me.Amnt_NR,
+				.m_Amnt_NR = Me.Amnt_NR,
 				.Creat_DT = Me.Creat_DT,
 				.Creat_BY = Me.Creat_BY,
 				.Mod_DT = Me.Mod_DT,
