@@ -68,6 +68,8 @@ Public Class LocalAddressCollection
 #Region "Base CRUD"
     Public Sub LoadData()
         Dim daoLocalAddress As New daoLocalAddress(Me.DBConn)
+        Query.DataQuery.Criteria.Clear()
+        Query.DataQuery.OrderBy = ""
         ' Clearing comes first, so if the load throws, the list is left empty rather than holding
         ' old rows.
         Me.ClearItems()

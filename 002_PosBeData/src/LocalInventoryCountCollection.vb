@@ -60,6 +60,8 @@ Public Class LocalInventoryCountCollection
 #Region "Base CRUD"
     Public Sub LoadData()
         Dim daoLocalInventoryCount As New daoLocalInventoryCount(Me.DBConn)
+        Query.DataQuery.Criteria.Clear()
+        Query.DataQuery.OrderBy = ""
         Me.ClearItems()
         daoLocalInventoryCount.LoadLocalInventoryCounts(Me)
     End Sub

@@ -66,6 +66,8 @@ Public Class LocalInventoryCountDtlCollection
 #Region "Base CRUD"
     Public Sub LoadData()
         Dim daoLocalInventoryCountDtl As New daoLocalInventoryCountDtl(Me.DBConn)
+        Query.DataQuery.Criteria.Clear()
+        Query.DataQuery.OrderBy = ""
         Me.ClearItems()
         daoLocalInventoryCountDtl.LoadLocalInventoryCountDtls(Me)
     End Sub

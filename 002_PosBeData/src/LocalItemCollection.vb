@@ -62,6 +62,8 @@ Public Class LocalItemCollection
 #Region "Base CRUD"
     Public Sub LoadData()
         Dim daoLocalItem As New daoLocalItem(Me.DBConn)
+        Query.DataQuery.Criteria.Clear()
+        Query.DataQuery.OrderBy = ""
         Me.ClearItems()
         daoLocalItem.LoadLocalItems(Me)
     End Sub

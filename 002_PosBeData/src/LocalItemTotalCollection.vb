@@ -62,6 +62,8 @@ Public Class LocalItemTotalCollection
 #Region "Base CRUD"
     Public Sub LoadData()
         Dim daoLocalItemTotal As New daoLocalItemTotal(Me.DBConn)
+        Query.DataQuery.Criteria.Clear()
+        Query.DataQuery.OrderBy = ""
         Me.ClearItems()
         daoLocalItemTotal.LoadLocalItemTotals(Me)
     End Sub

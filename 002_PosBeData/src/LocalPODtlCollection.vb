@@ -63,6 +63,8 @@ Public Class LocalPODtlCollection
     Public Overloads Sub LoadData()
         Dim dao As New daoLocalPODtl(Me.DBConn)
 
+        Me.Query.DataQuery.Criteria.Clear()
+        Me.Query.DataQuery.OrderBy = ""
         Me.ClearItems()
         dao.LoadLocalPODtls(Me)
     End Sub

@@ -8,7 +8,7 @@ Public Class LocalPOHeaderCollection
     Inherits BindingListView(Of LocalPOHeader)
     Dim m_QueryHelper As New LocalPOHeaderQueryHelper()
     ''' <summary>
-    ''' Only LoadDataUsingQuery applies this order. LoadData leaves the query's order as it is.
+    ''' Only LoadDataUsingQuery applies this order. LoadData clears the query's order.
     ''' </summary>
     Dim m_OrderByField As String = "PO_DT desc"
     Dim m_DataManager As DataManager
@@ -63,6 +63,8 @@ Public Class LocalPOHeaderCollection
     'Load and Update methods
     Public Overloads Sub LoadData()
         Dim headerColDao As New daoLocalPOHeader(Me.DBConn)
+        Me.Query.DataQuery.Criteria.Clear()
+        Me.Query.DataQuery.OrderBy = ""
         Me.ClearItems()
         headerColDao.LoadLocalPOHeaders(Me)
     End Sub

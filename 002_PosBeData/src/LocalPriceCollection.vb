@@ -58,6 +58,8 @@ Public Class LocalPriceCollection
     Public Overloads Sub LoadData()
         Dim dao As New daoLocalPrice(Me.DBConn)
 
+        Me.Query.DataQuery.Criteria.Clear()
+        Me.Query.DataQuery.OrderBy = ""
         Me.ClearItems()
         dao.LoadLocalPrices(Me)
     End Sub

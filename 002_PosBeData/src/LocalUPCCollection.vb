@@ -57,6 +57,8 @@ Public Class LocalUPCCollection
     Public Overloads Sub LoadData()
         Dim dao As New daoLocalUPC(Me.DBConn)
 
+        Me.Query.DataQuery.Criteria.Clear()
+        Me.Query.DataQuery.OrderBy = ""
         Me.ClearItems()
         dao.LoadLocalUPCs(Me)
     End Sub

@@ -58,6 +58,8 @@ Public Class LocalVendorPartNoCollection
     Public Overloads Sub LoadData()
         Dim dao As New daoLocalVendorPartNo(Me.DBConn)
 
+        Me.Query.DataQuery.Criteria.Clear()
+        Me.Query.DataQuery.OrderBy = ""
         Me.ClearItems()
         dao.LoadLocalVendorPartNos(Me)
     End Sub

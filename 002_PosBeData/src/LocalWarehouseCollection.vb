@@ -68,6 +68,8 @@ Public Class LocalWarehouseCollection
 
     Public Sub LoadData()
         Dim idaoLocalWarehouse As New daoLocalWarehouse(Me.DBConn)
+        Me.Query.DataQuery.Criteria.Clear()
+        Me.Query.DataQuery.OrderBy = ""
         ' Clearing first makes a reload replace the items instead of appending to them.
         Me.ClearItems()
         idaoLocalWarehouse.LoadLocalWarehouses(Me)
