@@ -343,8 +343,9 @@ Public Class RegBal
     '  must be passed into this subroutine.
     Public Sub New(ByVal nReg_Bal_ID As Decimal?, ByVal nReg_Bal_Summary_ID As Decimal?, ByVal nReg_No_NR As Decimal?, ByVal nPos_Sales_NR As Decimal?, ByVal nStart_Cash_NR As Decimal?, ByVal nOver_Short_NR As Decimal?, ByVal nMfg_Discnt_NR As Decimal?, ByVal nMfg_Discnt_Adj_NR As Decimal?, ByVal nTax_NR As Decimal?, ByVal nSales_NR As Decimal?, ByVal nTrans_Count_Nr As Decimal?, ByVal nOverShortPerTran As Decimal?, ByVal nCreat_DT As Date?, ByVal nCreat_BY As String, ByVal nMod_DT As Date?, ByVal nMod_BY As String, ByVal nUser_ID As Decimal?, ByVal nMemo_TX As String, ByVal nLast_Calculated_DT As Date?)
         ' This constructor writes the backing fields directly. No change notifications are raised,
-        ' and LoadNew is not called, so no child collections are registered with the base. The
-        ' Original values stay Nothing until AcceptChanges runs.
+        ' and LoadNew registers the child collections with the base. The Original values stay
+        ' Nothing until AcceptChanges runs.
+        LoadNew()
         m_Reg_Bal_ID = nReg_Bal_ID
         m_Reg_Bal_Summary_ID = nReg_Bal_Summary_ID
         m_Reg_No_NR = nReg_No_NR
