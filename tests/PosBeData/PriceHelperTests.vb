@@ -30,4 +30,24 @@ Public Class PriceHelperTests
             Assert.Equal({"100 2.50", "101 3.00", "102 4.00"}, found.Select(Function(p) String.Format("{0} {1:0.00}", p.Item_ID, p.Amnt_NR)))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ANewPriceTakesTheStoreOfTheOpenEndedListPrice()
+        Using dm As DataManager = m_StandIn.NewDataManager()
+            ' Item 200 ends on day 5 in store 3, has no end in store 4 and ends on day 20 in store 7.
+            Dim prices As New PriceCollection(dm)
+            For Each row In {Tuple.Create(3D, CType(Today.AddDays(5), Date?)), Tuple.Create(4D, CType(Nothing, Date?)), Tuple.Create(7D, CType(Today.AddDays(20), Date?))}
+                Dim p As Price = prices.NewPrice()
+                p.Item_ID = 200 : p.Amnt_NR = 1D : p.Store_ID = row.Item1 : p.End_Time_DT = row.Item2
+            Next
+            prices.Update()
+
+            Dim itemPrices As New PriceCollection(dm)
+            itemPrices.Query.SetWhere_Item_ID_Equals("200")
+            itemPrices.Query.DataQuery.OrderBy = "Price_ID"
+            itemPrices.LoadDataUsingQuery()
+            Assert.Equal(3, itemPrices.Count)
+            Assert.Equal(4D, itemPrices.NewPrice().Store_ID.Value)
+        End Using
+    End Sub
 End Class

@@ -64,4 +64,17 @@ Public Class TimeClockPunchTests
             Next
         End Using
     End Sub
+
+    <Fact>
+    Public Sub WithNoLongShiftHoursSettingAPunchAfterAClockInIsAnOut()
+        Using dm As DataManager = m_StandIn.NewDataManager()
+            ' User 5 of its own, with no punch of the other tests; no LongShiftHours setting is stored.
+            dm.UserInfo.UserId = 5
+            dm.LoadNewObjects()
+            Dim clock As New TimeClockHelper(dm)
+            Assert.True(clock.SubmitBasicPunch(Now.AddHours(-1)) > 0)
+            Assert.True(clock.SubmitBasicPunch(Now) > 0)
+            Assert.Equal({"IN", "OUT"}, clock.GetPunches(userId:=5, orderBy:=" Punch_DT asc ").Select(Function(p) p.Ref_Punch_CD))
+        End Using
+    End Sub
 End Class

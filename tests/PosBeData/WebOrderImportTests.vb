@@ -163,6 +163,42 @@ Public Class WebOrderImportTests
     End Sub
 
     <Fact>
+    Public Sub ParseurOrderOfANameWithTwoSpacesBecomesAnInvoice()
+        Using dm = NewShop()
+            ' Parser 9 has one document: an order of a customer whose name has two spaces in a row.
+            Using parser As New LoopbackResponder(
+                Function(request, body)
+                    If request <> "GET /parser/9/document_set" Then Throw New InvalidOperationException(request)
+                    Return "{""results"":[{""id"":1,""result"":{""orderNumber"":""801"",""dropoffName"":""Mary  Smith"",""dropoffCity"":""Troy"",""dropoffState"":""NY"",""dropoffAddress"":""4 Elm St""}}],""next"":null}"
+                End Function)
+                Dim integrations As New PosBeData.WebIntegrationCollection(dm)
+                Dim feed = integrations.NewWebIntegration()
+                feed.Integration_Name_TX = "Mail" : feed.Web_Type_CD = "PARSEUR" : feed.URL_TX = parser.Url : feed.User_TX = "9" : feed.Web_Order_Prefix_TX = "PS"
+                integrations.Update()
+
+                ' DownloadOrders, an Async Sub, runs on (off the test's context) after SyncWebsite returns; it ends by saving its sync date.
+                Threading.Tasks.Task.Run(Sub() Call New PosBeData.EcommerceHelper("Mail").SyncWebsite(dm)).Wait()
+                Dim synced As PosBeData.SyncCollection = Nothing
+                For tries As Integer = 1 To 300
+                    synced = New PosBeData.SyncCollection(dm)
+                    synced.Query.SetWhere_SyncTable_TX_Equals("ParseurSync")
+                    synced.LoadDataUsingQuery()
+                    If synced.Count > 0 Then Exit For
+                    Threading.Thread.Sleep(100)
+                Next
+                Assert.Single(synced)
+            End Using
+
+            Dim lines As String() = Nothing
+            Dim invoice = StoredInvoice(dm, "PS801", lines)
+            Assert.Equal("Mary  Smith", invoice.Ship_To_Name_TX)
+            Dim customers As New PosBeData.V_CustomerCollection(dm)
+            customers.LoadDataWithDetails(invoice.Cust_ID.Value)
+            Assert.Equal({"Mary", "Smith"}, {customers(0).First_Name_TX, customers(0).Last_Name_TX})
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CsCartGetsTheWebItemsOfTheStoreView()
         Using dm = NewShop()
             Dim items As New PosBeData.V_ItemLocatorCollection(dm)
