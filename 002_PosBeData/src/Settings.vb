@@ -17,9 +17,10 @@ Partial Public Class Settings
         ' Only active rows are cached. Every lookup below reads this snapshot, never the database.
         Try
             SyncLock m_Lock
-                m_Settings = New SettingCollection(m_DataManager)
-                m_Settings.Query.SetWhere_Activ_YN_Equals("Y")
-                m_Settings.LoadDataUsingQuery()
+                Dim loadedSettings As New SettingCollection(m_DataManager)
+                loadedSettings.Query.SetWhere_Activ_YN_Equals("Y")
+                loadedSettings.LoadDataUsingQuery()
+                m_Settings = loadedSettings
                 ' The LocalSettings copy is written only when this manager reads the database
                 ' directly. A missing POSTMARKSERVERTOKEN is stored as an empty string.
                 If Not m_DataManager.IsRemoteDataManager Then
@@ -46,6 +47,7 @@ Partial Public Class Settings
             End SyncLock
         Catch ex As Exception
             Logging.WriteException("LoadSettings", ex, m_DataManager)
+            If m_Settings Is Nothing Then m_Settings = New SettingCollection(m_DataManager)
         End Try
     End Sub
 
@@ -310,7 +312,7 @@ Partial Public Class Settings
             If m_WebSettings Is Nothing Then LoadWebSettings()
 
             Dim Result As String = String.Empty
-            If Not String.IsNullOrEmpty(SettingName) Then
+            If Not String.IsNullOrEmpty(SettingName) AndAlso m_WebSettings IsNot Nothing Then
                 For Each setting As WebIntegration In m_WebSettings
                     ' IntegrationName is matched case-sensitively, but SettingName is not. Only
                     ' the first row for the integration is read. An unknown SettingName returns an
