@@ -185,7 +185,7 @@ Public Class ThreeDCartHelper
                                 ' shipments. A blank first line stores only the second line.
                                 If ThreeDCartOrder.ShipmentList.Count > 0 Then
                                     customers.Item(0).Email_TX = ThreeDCartOrder.ShipmentList(0).ShipmentEmail
-                                    If ThreeDCartOrder.ShipmentList(0).ShipmentAddress.Trim = String.Empty Then
+                                    If String.IsNullOrWhiteSpace(ThreeDCartOrder.ShipmentList(0).ShipmentAddress) Then
                                         customers(0).Address_TX = ThreeDCartOrder.ShipmentList(0).ShipmentAddress2
                                     Else
                                         customers(0).Address_TX = String.Concat(ThreeDCartOrder.ShipmentList(0).ShipmentAddress, vbCrLf, ThreeDCartOrder.ShipmentList(0).ShipmentAddress2)
