@@ -9,7 +9,7 @@ Public Module UnitHelper
         Dim weightUnits() As String = New String() {"lb", "oz", "g", "pound", "ounce", "gram"}
         Dim unitnew = unit
         unitnew = Regex.Replace(unitnew, "[^a-zA-Z]", "")
-        unitnew = Regex.Replace(unitnew, "s$", "")
+        unitnew = Regex.Replace(unitnew, "[sS]$", "")
         unitnew = unitnew.ToLower
         Return weightUnits.Contains(unitnew)
 
