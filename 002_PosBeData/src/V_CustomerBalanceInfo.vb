@@ -37,7 +37,7 @@ Public Class V_CustomerBalanceInfo
             ' Check_TX is tested first, so a row with no check number never reads PymtType. The
             ' match ignores case: PymtType "Check" with Check_TX "1042" gives "Check # 1042",
             ' while "Cash" with a check number stays "Cash".
-            If Not String.IsNullOrEmpty(Check_TX) AndAlso PymtType.ToUpper.Contains("CHECK") Then
+            If Not String.IsNullOrEmpty(Check_TX) AndAlso PymtType IsNot Nothing AndAlso PymtType.ToUpper.Contains("CHECK") Then
                 TempString &= " # " & Check_TX
             End If
             Return TempString
