@@ -719,12 +719,11 @@ Public Class V_InventoryTurnsByCategoryReport
         Me.m_Warehouse_ID = dto.Warehouse_ID
         Me.m_Warehouse_Name_TX = dto.Warehouse_Name_TX
         Me.m_Category_ID = dto.Category_ID
-        ' Category and Dept go through their setters, so the Nothing and empty rule applies and
-        ' PropertyChanged may be raised. The other fields are copied straight into their backing
+        ' All fields, Category and Dept included, are copied straight into their backing
         ' fields.
-        Me.Category = dto.Category
+        Me.m_Category = dto.Category
         Me.m_Dept_ID = dto.Dept_ID
-        Me.Dept = dto.Dept
+        Me.m_Dept = dto.Dept
         Me.m_Turns = dto.Turns
         EndDataLoad()
 
