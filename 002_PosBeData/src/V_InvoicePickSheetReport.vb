@@ -76,6 +76,9 @@ Public Partial Class V_InvoicePickSheetReport
                 If Me.Order_Multiple_NR IsNot Nothing Then
                     TotalMultiple = Me.Order_Multiple_NR
                 End If
+                If Me.order_qty_nr = 0 Then
+                    Return 0
+                End If
                 Return TotalMultiple / Me.order_qty_nr
             End If
             Return 0
