@@ -60,7 +60,7 @@ Partial Public Class V_Item
                                 pb.Activ_YN = "N"
                             End If
                         Next
-                        Me.ParentList.Update()
+                        If Me.ParentList IsNot Nothing Then Me.ParentList.Update()
                     Else
                         ' Declining turns off both prompt-for-price and variable weight, so the
                         ' item keeps its mix/match pricing.
