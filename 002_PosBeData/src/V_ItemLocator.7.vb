@@ -358,11 +358,12 @@ Public Class V_ItemMonthSale
 
 	Public Overloads ReadOnly Property MonthYear() As String
 		Get
-			' CDate parses the built text with the current culture, so this depends on a
-			' month-first reading. For example, Month 3 builds "3/01/" plus the year and shows as
-			' "Mar-" plus the four-digit year. The day is fixed at 01 because only the month and
-			' year are shown.
-			Return (CDate((CStr(Month) & "/01/" & CStr(Year)))).ToString("MMM-yyyy")
+			' The date is built from the month and year numbers directly, so it does not depend on
+			' the culture's date order. For example, Month 3 shows as "Mar-" plus the four-digit
+			' year. The day is fixed at 1 because only the month and year are shown. A row with no
+			' month or year shows an empty label.
+			If Month Is Nothing OrElse Year Is Nothing Then Return String.Empty
+			Return New Date(CInt(Year.Value), CInt(Month.Value), 1).ToString("MMM-yyyy")
 		End Get
 	End Property
 
