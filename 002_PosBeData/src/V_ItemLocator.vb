@@ -67,7 +67,7 @@ Partial Public Class V_ItemLocator
 				End If
 
 				NotifyPropertyChangedNoValidateNoHasChangeNotify("OrderQty")
-			Else
+			ElseIf Not value Then
 				OrderQty = 0
 				NotifyPropertyChangedNoValidateNoHasChangeNotify("OrderQty")
 			End If
