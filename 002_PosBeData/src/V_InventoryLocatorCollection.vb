@@ -231,16 +231,16 @@ Public Class V_InventoryLocatorCollection
             Dim ItemIds As String = ""
 
             ' Builds comma-separated id lists for the SQL IN clauses, skipping zero or
-            ' negative ids. An id is skipped when its text plus a comma already appears in the
-            ' list.
+            ' negative ids. An id is skipped when it is already an entry in the list: the list
+            ' searched starts with a comma, so ",15," does not count as holding 5.
             For Each v In Me
                 If v.Item_ID > 0 Then
-                    If Not ItemIds.Contains(v.Item_ID.ToString + ",") Then
+                    If Not ("," + ItemIds).Contains("," + v.Item_ID.ToString + ",") Then
                         ItemIds += v.Item_ID.ToString + ","
                     End If
                 End If
                 If v.Warehouse_ID > 0 Then
-                    If Not WarehouseIds.Contains(v.Warehouse_ID.ToString + ",") Then
+                    If Not ("," + WarehouseIds).Contains("," + v.Warehouse_ID.ToString + ",") Then
                         WarehouseIds += v.Warehouse_ID.ToString + ","
                     End If
                 End If
@@ -254,12 +254,17 @@ Public Class V_InventoryLocatorCollection
             If WarehouseIds <> String.Empty Then
                 WarehouseIds = WarehouseIds.Remove(WarehouseIds.LastIndexOf(","))
             End If
+            ' With no item or no warehouse the IN lists would be empty, which is not valid SQL.
+            If ItemIds = String.Empty OrElse WarehouseIds = String.Empty Then
+                Return
+            End If
 
             ' Committed quantity of kit components: invoice line quantity times the kit's
-            ' component quantity. For example, 3 kits on invoice with 2 per kit gives 6. Only
-            ' invoices whose status has Affects_Committed_Qty_YN = 'Y' count.
+            ' component quantity, for the kit rows tied to that invoice line. For example, 3 kits
+            ' on invoice with 2 per kit gives 6. Only invoices whose status has
+            ' Affects_Committed_Qty_YN = 'Y' count.
             Dim onInvoiceKitQueryStr As String = "
-                SELECT Invoice_Dtl.Item_ID, Warehouse_Location.Warehouse_ID, SUM(Invoice_Dtl.Qty_NR * Kit.Qty_NR) AS Qty_NR
+                SELECT Kit.Kit_Item_ID AS Item_ID, Warehouse_Location.Warehouse_ID, SUM(Invoice_Dtl.Qty_NR * Kit.Qty_NR) AS Qty_NR
                 FROM   Invoice
                        INNER JOIN Invoice_Dtl ON Invoice.Invoice_ID = Invoice_Dtl.Invoice_ID
                        INNER JOIN Warehouse_Location ON Invoice_Dtl.Location_ID = Warehouse_Location.Warehouse_Location_ID
@@ -269,13 +274,14 @@ Public Class V_InventoryLocatorCollection
                        AND Kit.Activ_YN = 'Y'
                        AND Warehouse_Location.Warehouse_ID IN (" + WarehouseIds + ")
                        AND Kit.Kit_Item_ID IN (" + ItemIds + ")
-                GROUP BY Invoice_Dtl.Item_ID, Warehouse_ID
-                ORDER BY Invoice_Dtl.Item_ID ASC;"
+                       AND Kit.Invoice_Dtl_ID = Invoice_Dtl.Invoice_Dtl_ID
+                GROUP BY Kit.Kit_Item_ID, Warehouse_ID
+                ORDER BY Kit.Kit_Item_ID ASC;"
 
-            ' Same as the kit query, but limited to kit rows with no Invoice_Dtl_ID and to
-            ' invoice lines that no Kit row references.
+            ' Unlike the kit query, which takes the kit rows tied to their invoice line, this
+            ' takes kit rows with no Invoice_Dtl_ID, for invoice lines that no Kit row references.
             Dim onInvoiceKitStockQueryStr As String = "
-                SELECT Invoice_Dtl.Item_ID, Warehouse_Location.Warehouse_ID, SUM(Invoice_Dtl.Qty_NR * Kit.Qty_NR) AS Qty_NR
+                SELECT Kit.Kit_Item_ID AS Item_ID, Warehouse_Location.Warehouse_ID, SUM(Invoice_Dtl.Qty_NR * Kit.Qty_NR) AS Qty_NR
                 FROM   Invoice
                        INNER JOIN Invoice_Dtl ON Invoice.Invoice_ID = Invoice_Dtl.Invoice_ID
                        INNER JOIN Warehouse_Location ON Invoice_Dtl.Location_ID = Warehouse_Location.Warehouse_Location_ID
@@ -287,8 +293,8 @@ Public Class V_InventoryLocatorCollection
                        AND Kit.Kit_Item_ID IN (" + ItemIds + ")
                        AND Kit.Invoice_Dtl_ID IS NULL
                        AND Invoice_Dtl.Invoice_Dtl_ID NOT IN (SELECT Invoice_Dtl_ID FROM Kit WHERE ISNULL(Invoice_Dtl_ID, 0) > 0)
-                GROUP BY Invoice_Dtl.Item_ID, Warehouse_ID
-                ORDER BY Invoice_Dtl.Item_ID ASC;"
+                GROUP BY Kit.Kit_Item_ID, Warehouse_ID
+                ORDER BY Kit.Kit_Item_ID ASC;"
 
             ' Quantity committed directly on invoice lines for the loaded items, with no kit
             ' expansion.
@@ -312,7 +318,7 @@ Public Class V_InventoryLocatorCollection
                 SELECT t.Item_ID, t.Warehouse_ID, SUM(ISNULL(t.Qty_NR,0)) - SUM(ISNULL(t5.Qty_NR, 0)) AS Qty_NR
                 FROM   dbo.PO_Detail AS t 
 						INNER JOIN dbo.PO_Header AS t2 ON t.PO_ID = t2.PO_ID 
-						LEFT OUTER JOIN dbo.Inventory_Receive_Dtl AS t5 ON t5.PO_Dtl_ID = t.PO_Detail_ID
+						LEFT OUTER JOIN (SELECT PO_Dtl_ID, SUM(Qty_NR) AS Qty_NR FROM dbo.Inventory_Receive_Dtl GROUP BY PO_Dtl_ID) AS t5 ON t5.PO_Dtl_ID = t.PO_Detail_ID
                 WHERE t.Item_ID IN (" + ItemIds + ")
 						AND t.Warehouse_ID IN (" + WarehouseIds + ")
 						AND t.Activ_YN = 'Y' 
@@ -323,18 +329,18 @@ Public Class V_InventoryLocatorCollection
             ' On-order quantity of kit components: the unreceived purchase order quantity
             ' times the kit's component quantity.
             Dim onOrderStockStr As String = "
-                SELECT t.Item_ID, t3.Warehouse_ID, SUM((t3.Qty_NR - ISNULL(t5.Qty_NR, 0)) * t.Qty_NR) AS Qty_NR
+                SELECT t.Kit_Item_ID AS Item_ID, t3.Warehouse_ID, SUM((t3.Qty_NR - ISNULL(t5.Qty_NR, 0)) * t.Qty_NR) AS Qty_NR
                 FROM   dbo.Kit AS t 
 						INNER      JOIN dbo.PO_Detail AS t3 ON t.Item_ID = t3.Item_ID 
 						INNER      JOIN dbo.PO_Header AS t2 ON t3.PO_ID = t2.PO_ID 
-						LEFT OUTER JOIN dbo.Inventory_Receive_Dtl AS t5 ON t5.PO_Dtl_ID = t3.PO_Detail_ID
+						LEFT OUTER JOIN (SELECT PO_Dtl_ID, SUM(Qty_NR) AS Qty_NR FROM dbo.Inventory_Receive_Dtl GROUP BY PO_Dtl_ID) AS t5 ON t5.PO_Dtl_ID = t3.PO_Detail_ID
                 WHERE t.Kit_Item_ID IN (" + ItemIds + ")
 						AND t3.Warehouse_ID IN (" + WarehouseIds + ")
 						AND t.Activ_YN = 'Y' 
 						AND t3.Activ_YN = 'Y' 
 						AND (t2.Ref_PO_Sts_CD = 'ORDERED' OR t2.Ref_PO_Sts_CD = 'BACKORDERED')
-                GROUP BY t.Item_ID, t3.Warehouse_ID
-                ORDER BY t.Item_ID ASC"
+                GROUP BY t.Kit_Item_ID, t3.Warehouse_ID
+                ORDER BY t.Kit_Item_ID ASC"
 
 
             ' All five queries are started before any is awaited, so they run on pool threads

@@ -45,10 +45,14 @@ Partial Public Class V_InventoryLocatorWarehouseCollection
             If Warehouse_IDs <> String.Empty Then
                 Warehouse_IDs = Warehouse_IDs.Remove(Warehouse_IDs.LastIndexOf(","))
             End If
+            ' With no item or no warehouse the IN lists would be empty, which is not valid SQL.
+            If Item_IDs = String.Empty OrElse Warehouse_IDs = String.Empty Then
+                Return
+            End If
 
             'fire off the bulk queries
             Dim kitsOnInvoice As Task(Of V_OnInvoiceQtyCollection) = Task.Run(Function() RunQuery(vbCrLf &
-                "                SELECT Invoice_Dtl.Item_ID, Warehouse_Location.Warehouse_ID, SUM(Invoice_Dtl.Qty_NR * Kit.Qty_NR) AS Qty_NR" & vbCrLf &
+                "                SELECT Kit.Kit_Item_ID AS Item_ID, Warehouse_Location.Warehouse_ID, SUM(Invoice_Dtl.Qty_NR * Kit.Qty_NR) AS Qty_NR" & vbCrLf &
                 "                FROM   Invoice" & vbCrLf &
                 "                       INNER JOIN Invoice_Dtl ON Invoice.Invoice_ID = Invoice_Dtl.Invoice_ID" & vbCrLf &
                 "                       INNER JOIN Warehouse_Location ON Invoice_Dtl.Location_ID = Warehouse_Location.Warehouse_Location_ID" & vbCrLf &
@@ -58,13 +62,14 @@ Partial Public Class V_InventoryLocatorWarehouseCollection
                 "                       AND Kit.Activ_YN = 'Y'" & vbCrLf &
                 "                       AND Warehouse_Location.Warehouse_ID IN (" & Warehouse_IDs & ")" & vbCrLf &
                 "                       AND Kit.Kit_Item_ID IN (" & Item_IDs & ")" & vbCrLf &
-                "                GROUP BY Invoice_Dtl.Item_ID, Warehouse_ID" & vbCrLf &
-                "                ORDER BY Invoice_Dtl.Item_ID ASC;"))
+                "                       AND Kit.Invoice_Dtl_ID = Invoice_Dtl.Invoice_Dtl_ID" & vbCrLf &
+                "                GROUP BY Kit.Kit_Item_ID, Warehouse_ID" & vbCrLf &
+                "                ORDER BY Kit.Kit_Item_ID ASC;"))
 
-            ' This differs from the query above only in the last two conditions. It takes kit rows
-            ' with no Invoice_Dtl_ID, and only invoice lines that no kit row points to.
+            ' Unlike the query above, which takes only kit rows tied to their invoice line, this takes
+            ' kit rows with no Invoice_Dtl_ID, and only invoice lines that no kit row points to.
             Dim defaultKitsOnInvoice As Task(Of V_OnInvoiceQtyCollection) = Task.Run(Function() RunQuery(vbCrLf &
-                "                SELECT Invoice_Dtl.Item_ID, Warehouse_Location.Warehouse_ID, SUM(Invoice_Dtl.Qty_NR * Kit.Qty_NR) AS Qty_NR" & vbCrLf &
+                "                SELECT Kit.Kit_Item_ID AS Item_ID, Warehouse_Location.Warehouse_ID, SUM(Invoice_Dtl.Qty_NR * Kit.Qty_NR) AS Qty_NR" & vbCrLf &
                 "                FROM   Invoice" & vbCrLf &
                 "                       INNER JOIN Invoice_Dtl ON Invoice.Invoice_ID = Invoice_Dtl.Invoice_ID" & vbCrLf &
                 "                       INNER JOIN Warehouse_Location ON Invoice_Dtl.Location_ID = Warehouse_Location.Warehouse_Location_ID" & vbCrLf &
@@ -76,8 +81,8 @@ Partial Public Class V_InventoryLocatorWarehouseCollection
                 "                       AND Kit.Kit_Item_ID IN (" & Item_IDs & ")" & vbCrLf &
                 "                       AND Kit.Invoice_Dtl_ID IS NULL" & vbCrLf &
                 "                       AND Invoice_Dtl.Invoice_Dtl_ID NOT IN (SELECT Invoice_Dtl_ID FROM Kit WHERE ISNULL(Invoice_Dtl_ID, 0) > 0)" & vbCrLf &
-                "                GROUP BY Invoice_Dtl.Item_ID, Warehouse_ID" & vbCrLf &
-                "                ORDER BY Invoice_Dtl.Item_ID ASC;"))
+                "                GROUP BY Kit.Kit_Item_ID, Warehouse_ID" & vbCrLf &
+                "                ORDER BY Kit.Kit_Item_ID ASC;"))
 
             ' Invoice lines for the items themselves, with no kit multiplication.
             Dim regularOnInvoice As Task(Of V_OnInvoiceQtyCollection) = Task.Run(Function() RunQuery(vbCrLf &
@@ -99,7 +104,7 @@ Partial Public Class V_InventoryLocatorWarehouseCollection
                 "                SELECT t.Item_ID, t.Warehouse_ID, SUM(ISNULL(t.Qty_NR,0)) - SUM(ISNULL(t5.Qty_NR, 0)) AS Qty_NR" & vbCrLf &
                 "                FROM   dbo.PO_Detail AS t " & vbCrLf &
                 vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "INNER JOIN dbo.PO_Header AS t2 ON t.PO_ID = t2.PO_ID " & vbCrLf &
-                vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "LEFT OUTER JOIN dbo.Inventory_Receive_Dtl AS t5 ON t5.PO_Dtl_ID = t.PO_Detail_ID" & vbCrLf &
+                vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "LEFT OUTER JOIN (SELECT PO_Dtl_ID, SUM(Qty_NR) AS Qty_NR FROM dbo.Inventory_Receive_Dtl GROUP BY PO_Dtl_ID) AS t5 ON t5.PO_Dtl_ID = t.PO_Detail_ID" & vbCrLf &
                 "                WHERE t.Item_ID IN (" & Item_IDs & ")" & vbCrLf &
                 vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "AND t.Warehouse_ID IN (" & Warehouse_IDs & ")" & vbCrLf &
                 vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "AND t.Activ_YN = 'Y' " & vbCrLf &
@@ -110,18 +115,18 @@ Partial Public Class V_InventoryLocatorWarehouseCollection
             ' The component quantity still on order is the open PO quantity times the kit
             ' quantity. For example, (10 − 4) × 2 gives 12.
             Dim kitsOnPO As Task(Of V_OnInvoiceQtyCollection) = Task.Run(Function() RunQuery(vbCrLf &
-                "                SELECT t.Item_ID, t3.Warehouse_ID, SUM((t3.Qty_NR - ISNULL(t5.Qty_NR, 0)) * t.Qty_NR) AS Qty_NR" & vbCrLf &
+                "                SELECT t.Kit_Item_ID AS Item_ID, t3.Warehouse_ID, SUM((t3.Qty_NR - ISNULL(t5.Qty_NR, 0)) * t.Qty_NR) AS Qty_NR" & vbCrLf &
                 "                FROM   dbo.Kit AS t " & vbCrLf &
                 vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "INNER      JOIN dbo.PO_Detail AS t3 ON t.Item_ID = t3.Item_ID " & vbCrLf &
                 vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "INNER      JOIN dbo.PO_Header AS t2 ON t3.PO_ID = t2.PO_ID " & vbCrLf &
-                vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "LEFT OUTER JOIN dbo.Inventory_Receive_Dtl AS t5 ON t5.PO_Dtl_ID = t3.PO_Detail_ID" & vbCrLf &
+                vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "LEFT OUTER JOIN (SELECT PO_Dtl_ID, SUM(Qty_NR) AS Qty_NR FROM dbo.Inventory_Receive_Dtl GROUP BY PO_Dtl_ID) AS t5 ON t5.PO_Dtl_ID = t3.PO_Detail_ID" & vbCrLf &
                 "                WHERE t.Kit_Item_ID IN (" & Item_IDs & ")" & vbCrLf &
                 vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "AND t3.Warehouse_ID IN (" & Warehouse_IDs & ")" & vbCrLf &
                 vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "AND t.Activ_YN = 'Y' " & vbCrLf &
                 vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "AND t3.Activ_YN = 'Y' " & vbCrLf &
                 vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "AND (t2.Ref_PO_Sts_CD = 'ORDERED' OR t2.Ref_PO_Sts_CD = 'BACKORDERED')" & vbCrLf &
-                "                GROUP BY t.Item_ID, t3.Warehouse_ID" & vbCrLf &
-                "                ORDER BY t.Item_ID ASC"))
+                "                GROUP BY t.Kit_Item_ID, t3.Warehouse_ID" & vbCrLf &
+                "                ORDER BY t.Kit_Item_ID ASC"))
 
             ' All five tasks were started before the first Await, so the queries run at the same
             ' time. The order of these Awaits only sets when each result is read.
