@@ -137,9 +137,12 @@ Public Class TaxCollection
                 dataservice.Close()
             End Try
         End If
-        For Each dto As PosCommon.dtoTax In dtoarray
-            Me.NewTax(False).LoadDataFromDto(dto)
-        Next
+        ' As in LoadDataUsingQuery, no array from the service leaves the list empty.
+        If dtoarray IsNot Nothing Then
+            For Each dto As PosCommon.dtoTax In dtoarray
+                Me.NewTax(False).LoadDataFromDto(dto)
+            Next
+        End If
 
     End Sub
 
