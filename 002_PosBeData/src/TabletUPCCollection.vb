@@ -92,51 +92,56 @@ Public Class TabletUPCCollection
         ' Events stay off while the list is refilled, so bound controls see one reset rather than
         ' a change per row.
         RaiseListChangedEvents = False
-        ClearItems()
+        Try
+            ClearItems()
 
-        Dim dataList() As dtoTabletUPC
-        If (Me.DataManager.EmitterDataService IsNot Nothing) Then
-            dataList = Me.DataManager.EmitterDataService.GetTabletUPCs(Query.DataQuery, Me.DataManager.UserAuth).ToArray
-        Else
-            Dim svc As PosBeServiceClient = Me.DataManager.DataService
-            Try
-                dataList = DirectCast(svc, PosBeServiceClient).GetTabletUPCs(Query.DataQuery, Me.DataManager.UserAuth)
-            Finally
-                DirectCast(svc, PosBeServiceClient).Close()
-            End Try
-        End If
+            Dim dataList() As dtoTabletUPC
+            If (Me.DataManager.EmitterDataService IsNot Nothing) Then
+                dataList = Me.DataManager.EmitterDataService.GetTabletUPCs(Query.DataQuery, Me.DataManager.UserAuth).ToArray
+            Else
+                Dim svc As PosBeServiceClient = Me.DataManager.DataService
+                Try
+                    dataList = DirectCast(svc, PosBeServiceClient).GetTabletUPCs(Query.DataQuery, Me.DataManager.UserAuth)
+                Finally
+                    DirectCast(svc, PosBeServiceClient).Close()
+                End Try
+            End If
 
-        For Each dto As dtoTabletUPC In dataList
-            NewTabletUPC(False).LoadDataFromDto(dto)
-        Next
-
-        RaiseListChangedEvents = True
-        ResetBindings()
+            For Each dto As dtoTabletUPC In dataList
+                NewTabletUPC(False).LoadDataFromDto(dto)
+            Next
+        Finally
+            RaiseListChangedEvents = True
+            ResetBindings()
+        End Try
     End Sub
 
     Public Overrides Sub LoadDataWithDetails(ByVal Id As Decimal)
         RaiseListChangedEvents = False
-        ClearItems()
-        Dim dataList() As dtoTabletUPC
+        Try
+            ClearItems()
+            Dim dataList() As dtoTabletUPC
 
-        If (Me.DataManager.EmitterDataService IsNot Nothing) Then
-            dataList = Me.DataManager.EmitterDataService.GetTabletUPCWithDetails(Id, Me.DataManager.UserAuth).ToArray
-        Else
-            Dim svc As PosBeServiceClient = Me.DataManager.DataService
-            ' The remote call takes an Int32. Convert.ToInt32 rounds to even, so 2.5 becomes 2 and
-            ' 3.5 becomes 4, and ids beyond Int32 range throw OverflowException.
-            Try
-                dataList = DirectCast(svc, PosBeServiceClient).GetTabletUPCWithDetails(Convert.ToInt32(Id), Me.DataManager.UserAuth)
-            Finally
-                DirectCast(svc, PosBeServiceClient).Close()
-            End Try
-        End If
+            If (Me.DataManager.EmitterDataService IsNot Nothing) Then
+                dataList = Me.DataManager.EmitterDataService.GetTabletUPCWithDetails(Id, Me.DataManager.UserAuth).ToArray
+            Else
+                Dim svc As PosBeServiceClient = Me.DataManager.DataService
+                ' The remote call takes an Int32. Convert.ToInt32 rounds to even, so 2.5 becomes 2 and
+                ' 3.5 becomes 4, and ids beyond Int32 range throw OverflowException.
+                Try
+                    dataList = DirectCast(svc, PosBeServiceClient).GetTabletUPCWithDetails(Convert.ToInt32(Id), Me.DataManager.UserAuth)
+                Finally
+                    DirectCast(svc, PosBeServiceClient).Close()
+                End Try
+            End If
 
-        For Each dto As dtoTabletUPC In dataList
-            NewTabletUPC(False).LoadDataFromDto(dto)
-        Next
-        RaiseListChangedEvents = True
-        ResetBindings()
+            For Each dto As dtoTabletUPC In dataList
+                NewTabletUPC(False).LoadDataFromDto(dto)
+            Next
+        Finally
+            RaiseListChangedEvents = True
+            ResetBindings()
+        End Try
 
     End Sub
 

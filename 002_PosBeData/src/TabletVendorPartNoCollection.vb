@@ -92,52 +92,57 @@ Public Class TabletVendorPartNoCollection
         ' List change events are held back during the refill so bound controls get a single reset
         ' instead of one event per row.
         RaiseListChangedEvents = False
-        ClearItems()
+        Try
+            ClearItems()
 
-        Dim dataList() As dtoTabletVendorPartNo
-        If (Me.DataManager.EmitterDataService IsNot Nothing) Then
-            dataList = Me.DataManager.EmitterDataService.GetTabletVendorPartNos(Query.DataQuery, Me.DataManager.UserAuth).ToArray
-        Else
-            Dim svc As PosBeServiceClient = Me.DataManager.DataService
-            Try
-                dataList = DirectCast(svc, PosBeServiceClient).GetTabletVendorPartNos(Query.DataQuery, Me.DataManager.UserAuth)
-            Finally
-                DirectCast(svc, PosBeServiceClient).Close()
-            End Try
-        End If
+            Dim dataList() As dtoTabletVendorPartNo
+            If (Me.DataManager.EmitterDataService IsNot Nothing) Then
+                dataList = Me.DataManager.EmitterDataService.GetTabletVendorPartNos(Query.DataQuery, Me.DataManager.UserAuth).ToArray
+            Else
+                Dim svc As PosBeServiceClient = Me.DataManager.DataService
+                Try
+                    dataList = DirectCast(svc, PosBeServiceClient).GetTabletVendorPartNos(Query.DataQuery, Me.DataManager.UserAuth)
+                Finally
+                    DirectCast(svc, PosBeServiceClient).Close()
+                End Try
+            End If
 
-        For Each dto As dtoTabletVendorPartNo In dataList
-            NewTabletVendorPartNo(False).LoadDataFromDto(dto)
-        Next
-
-        RaiseListChangedEvents = True
-        ResetBindings()
+            For Each dto As dtoTabletVendorPartNo In dataList
+                NewTabletVendorPartNo(False).LoadDataFromDto(dto)
+            Next
+        Finally
+            RaiseListChangedEvents = True
+            ResetBindings()
+        End Try
     End Sub
 
     Public Overrides Sub LoadDataWithDetails(ByVal Id As Decimal)
         RaiseListChangedEvents = False
-        ClearItems()
-        Dim dataList() As dtoTabletVendorPartNo
+        Try
+            ClearItems()
+            Dim dataList() As dtoTabletVendorPartNo
 
-        If (Me.DataManager.EmitterDataService IsNot Nothing) Then
-            dataList = Me.DataManager.EmitterDataService.GetTabletVendorPartNoWithDetails(Id, Me.DataManager.UserAuth).ToArray
-        Else
-            Dim svc As PosBeServiceClient = Me.DataManager.DataService
-            ' Only the remote call narrows the id to Int32. Convert.ToInt32 rounds halves to even,
-            ' so 7.5 gives 8 and 6.5 gives 6, and values outside Int32 range throw
-            ' OverflowException.
-            Try
-                dataList = DirectCast(svc, PosBeServiceClient).GetTabletVendorPartNoWithDetails(Convert.ToInt32(Id), Me.DataManager.UserAuth)
-            Finally
-                DirectCast(svc, PosBeServiceClient).Close()
-            End Try
-        End If
+            If (Me.DataManager.EmitterDataService IsNot Nothing) Then
+                dataList = Me.DataManager.EmitterDataService.GetTabletVendorPartNoWithDetails(Id, Me.DataManager.UserAuth).ToArray
+            Else
+                Dim svc As PosBeServiceClient = Me.DataManager.DataService
+                ' Only the remote call narrows the id to Int32. Convert.ToInt32 rounds halves to even,
+                ' so 7.5 gives 8 and 6.5 gives 6, and values outside Int32 range throw
+                ' OverflowException.
+                Try
+                    dataList = DirectCast(svc, PosBeServiceClient).GetTabletVendorPartNoWithDetails(Convert.ToInt32(Id), Me.DataManager.UserAuth)
+                Finally
+                    DirectCast(svc, PosBeServiceClient).Close()
+                End Try
+            End If
 
-        For Each dto As dtoTabletVendorPartNo In dataList
-            NewTabletVendorPartNo(False).LoadDataFromDto(dto)
-        Next
-        RaiseListChangedEvents = True
-        ResetBindings()
+            For Each dto As dtoTabletVendorPartNo In dataList
+                NewTabletVendorPartNo(False).LoadDataFromDto(dto)
+            Next
+        Finally
+            RaiseListChangedEvents = True
+            ResetBindings()
+        End Try
 
     End Sub
 

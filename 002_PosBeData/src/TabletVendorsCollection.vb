@@ -92,51 +92,56 @@ Public Class TabletVendorsCollection
         ' Events are suspended while rows are cleared and reloaded, so bound controls see one
         ' reset at the end.
         RaiseListChangedEvents = False
-        ClearItems()
+        Try
+            ClearItems()
 
-        Dim dataList() As dtoTabletVendors
-        If (Me.DataManager.EmitterDataService IsNot Nothing) Then
-            dataList = Me.DataManager.EmitterDataService.GetTabletVendorss(Query.DataQuery, Me.DataManager.UserAuth).ToArray
-        Else
-            Dim svc As PosBeServiceClient = Me.DataManager.DataService
-            Try
-                dataList = DirectCast(svc, PosBeServiceClient).GetTabletVendorss(Query.DataQuery, Me.DataManager.UserAuth)
-            Finally
-                DirectCast(svc, PosBeServiceClient).Close()
-            End Try
-        End If
+            Dim dataList() As dtoTabletVendors
+            If (Me.DataManager.EmitterDataService IsNot Nothing) Then
+                dataList = Me.DataManager.EmitterDataService.GetTabletVendorss(Query.DataQuery, Me.DataManager.UserAuth).ToArray
+            Else
+                Dim svc As PosBeServiceClient = Me.DataManager.DataService
+                Try
+                    dataList = DirectCast(svc, PosBeServiceClient).GetTabletVendorss(Query.DataQuery, Me.DataManager.UserAuth)
+                Finally
+                    DirectCast(svc, PosBeServiceClient).Close()
+                End Try
+            End If
 
-        For Each dto As dtoTabletVendors In dataList
-            NewTabletVendors(False).LoadDataFromDto(dto)
-        Next
-
-        RaiseListChangedEvents = True
-        ResetBindings()
+            For Each dto As dtoTabletVendors In dataList
+                NewTabletVendors(False).LoadDataFromDto(dto)
+            Next
+        Finally
+            RaiseListChangedEvents = True
+            ResetBindings()
+        End Try
     End Sub
 
     Public Overrides Sub LoadDataWithDetails(ByVal Id As Decimal)
         RaiseListChangedEvents = False
-        ClearItems()
-        Dim dataList() As dtoTabletVendors
+        Try
+            ClearItems()
+            Dim dataList() As dtoTabletVendors
 
-        If (Me.DataManager.EmitterDataService IsNot Nothing) Then
-            dataList = Me.DataManager.EmitterDataService.GetTabletVendorsWithDetails(Id, Me.DataManager.UserAuth).ToArray
-        Else
-            Dim svc As PosBeServiceClient = Me.DataManager.DataService
-            ' The remote service takes an Int32. Convert.ToInt32 rounds half to even, so 4.5
-            ' becomes 4 and 5.5 becomes 6, and ids past Int32 range throw OverflowException.
-            Try
-                dataList = DirectCast(svc, PosBeServiceClient).GetTabletVendorsWithDetails(Convert.ToInt32(Id), Me.DataManager.UserAuth)
-            Finally
-                DirectCast(svc, PosBeServiceClient).Close()
-            End Try
-        End If
+            If (Me.DataManager.EmitterDataService IsNot Nothing) Then
+                dataList = Me.DataManager.EmitterDataService.GetTabletVendorsWithDetails(Id, Me.DataManager.UserAuth).ToArray
+            Else
+                Dim svc As PosBeServiceClient = Me.DataManager.DataService
+                ' The remote service takes an Int32. Convert.ToInt32 rounds half to even, so 4.5
+                ' becomes 4 and 5.5 becomes 6, and ids past Int32 range throw OverflowException.
+                Try
+                    dataList = DirectCast(svc, PosBeServiceClient).GetTabletVendorsWithDetails(Convert.ToInt32(Id), Me.DataManager.UserAuth)
+                Finally
+                    DirectCast(svc, PosBeServiceClient).Close()
+                End Try
+            End If
 
-        For Each dto As dtoTabletVendors In dataList
-            NewTabletVendors(False).LoadDataFromDto(dto)
-        Next
-        RaiseListChangedEvents = True
-        ResetBindings()
+            For Each dto As dtoTabletVendors In dataList
+                NewTabletVendors(False).LoadDataFromDto(dto)
+            Next
+        Finally
+            RaiseListChangedEvents = True
+            ResetBindings()
+        End Try
 
     End Sub
 
