@@ -197,9 +197,10 @@ Public Class AccountingEntryCollection
         Next
     End Sub
     Public Function GetClone() As AccountingEntryCollection
-        ' Built from the field, so the clone carries no parent batch, and it has a DataManager
-        ' only if this list had one. Pending deletions are not copied.
+        ' Built from the field and also given the parent batch, so a clone of a batch-owned list
+        ' still finds its DataManager. Pending deletions are not copied.
         Dim oNewCollection As New AccountingEntryCollection(Me.m_DataManager)
+        oNewCollection.m_ParentAccountingBatch = m_ParentAccountingBatch
         For Each oAccountingEntry As AccountingEntry In Me
             oNewCollection.Add(oAccountingEntry.GetClone)
         Next

@@ -195,6 +195,7 @@ Public Class CategoryCollection
 
     Public Function GetClone() As CategoryCollection
         Dim Result As New CategoryCollection(m_DataManager)
+        Result.m_ParentDept = m_ParentDept
 
         For Each O As Category In Me
             Result.Add(O.GetClone())
@@ -206,6 +207,7 @@ Public Class CategoryCollection
     ''' </summary>
     Public Function GetClone(DeptId As Decimal) As CategoryCollection
         Dim Result As New CategoryCollection(m_DataManager)
+        Result.m_ParentDept = m_ParentDept
 
         For Each O As Category In Me
             If O.Dept_ID.HasValue Then

@@ -203,11 +203,12 @@ Public Class RegBalBatchSetupDtlCollection
 
     ''' <summary>
     ''' Only the current items are cloned, each with GetClone. DeletedItems are not copied, so
-    ''' Update on the clone sends no deletions. The clone gets this list's own DataManager field,
-    ''' not the parent link.
+    ''' Update on the clone sends no deletions. The clone gets this list's own DataManager field
+    ''' and the parent link, so a clone of a parent-owned list still finds its DataManager.
     ''' </summary>
     Public Function GetClone() As RegBalBatchSetupDtlCollection
         Dim newCollection As New RegBalBatchSetupDtlCollection(m_DataManager)
+        newCollection.m_ParentRegBalBatchSetup = m_ParentRegBalBatchSetup
 
         For Each itm As RegBalBatchSetupDtl In Me
             newCollection.Add(itm.GetClone)
@@ -388,10 +389,12 @@ Public Class RegBalBillBreakDownCollection
     End Sub
 
     ''' <summary>
-    ''' Copies current items only. DeletedItems and the parent link are not carried over.
+    ''' Copies current items only. DeletedItems are not carried over, but the DataManager field and
+    ''' the parent link are, so a clone of a parent-owned list still finds its DataManager.
     ''' </summary>
     Public Function GetClone() As RegBalBillBreakDownCollection
         Dim newCollection As New RegBalBillBreakDownCollection(m_DataManager)
+        newCollection.m_ParentRegBal = m_ParentRegBal
 
         For Each itm As RegBalBillBreakdown In Me
             newCollection.Add(itm.GetClone)

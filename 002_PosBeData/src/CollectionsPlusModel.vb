@@ -430,9 +430,10 @@ Public Class ItemOptionCollection
     Public Function GetClone() As ItemOptionCollection
 
 
-        ' Only current members are copied. A child list's parent V_Item is not passed on to the
-        ' copy.
+        ' Only current members are copied. The copy keeps this list's DataManager field and its
+        ' parent V_Item, so a clone of a V_Item-owned list still finds its DataManager.
         Dim c As New ItemOptionCollection(m_DataManager)
+        c.m_ParentV_Item = m_ParentV_Item
         For Each dbo As ItemOption In Me
             c.Add(dbo.GetClone)
         Next

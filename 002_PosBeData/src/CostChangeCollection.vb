@@ -566,11 +566,13 @@ Public Class CostChangeCollection
     End Sub
 
     ''' <summary>
-    ''' The copy shares this collection's data manager. Entries are cloned one by one, and
+    ''' The copy shares this collection's data manager field and its parent CostChange, so a clone
+    ''' of a parent-owned list still finds its data manager. Entries are cloned one by one, and
     ''' DeletedItems is not carried over.
     ''' </summary>
     Public Function GetClone() As CostChangeCollection
         Dim tCol As New CostChangeCollection(Me.m_DataManager)
+        tCol.m_ParentCostChange = m_ParentCostChange
         For Each i In Me
             tCol.Add(i.GetClone)
         Next

@@ -218,11 +218,12 @@ Public Class InventoryCountDtlCollection
 
 
     ''' <summary>
-    ''' The clone keeps m_DataManager but not the parent, and copies current lines only.
-    ''' DeletedItems are not carried over.
+    ''' The clone keeps m_DataManager and the parent (so a clone of a parent-owned list still finds
+    ''' its DataManager), and copies current lines only. DeletedItems are not carried over.
     ''' </summary>
     Public Function GetClone() As InventoryCountDtlCollection
         Dim newO = New InventoryCountDtlCollection(m_DataManager)
+        newO.m_ParentInventoryCount = m_ParentInventoryCount
         For Each dBo In Me
             newO.Add(dBo.GetClone())
         Next

@@ -217,6 +217,7 @@ Public Class InventoryReceiveDtlCollection
     Public Function GetClone() As InventoryReceiveDtlCollection
         ' Only current lines are cloned, not DeletedItems.
         Dim col As New InventoryReceiveDtlCollection(Me.m_DataManager)
+        col.m_ParentInventoryReceive = m_ParentInventoryReceive
         For Each bo As InventoryReceiveDtl In Me
             col.Add(bo.GetClone)
         Next

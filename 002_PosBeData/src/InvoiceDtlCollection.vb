@@ -200,8 +200,10 @@ Public Class InvoiceDtlCollection
         End If
     End Function
     Public Function GetClone() As InvoiceDtlCollection
-        ' The copy keeps only the directly given data manager, not the parent invoice.
+        ' The copy keeps the directly given data manager and the parent invoice, so a clone of an
+        ' invoice-owned list still finds its data manager.
         Dim coll As New InvoiceDtlCollection(m_DataManager)
+        coll.m_ParentInvoice = m_ParentInvoice
         For Each item As InvoiceDtl In Me
             coll.Add(item.GetClone)
         Next

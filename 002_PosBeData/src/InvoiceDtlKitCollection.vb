@@ -170,8 +170,10 @@ Public Class InvoiceDtlKitCollection
         Next
     End Sub
     Public Function GetClone() As InvoiceDtlKitCollection
-        ' The copy has no parent line, only the data manager given directly.
+        ' The copy keeps the parent line and the data manager given directly, so a clone of a
+        ' line-owned list still finds its data manager.
         Dim coll As New InvoiceDtlKitCollection(m_DataManager)
+        coll.m_ParentInvoiceDtl = m_ParentInvoiceDtl
         For Each item As InvoiceDtlKit In Me
             coll.Add(item.GetClone)
         Next

@@ -186,10 +186,12 @@ Public Class ItemImageCollection
     End Sub
 
     ''' <summary>
-    ''' The clone receives only m_DataManager, not the parent item.
+    ''' The clone receives m_DataManager and the parent item, so a clone of an item-owned list
+    ''' still finds its DataManager.
     ''' </summary>
     Public Function GetClone() As ItemImageCollection
         Dim l As New ItemImageCollection(m_DataManager)
+        l.m_ParentV_Item = m_ParentV_Item
         For Each s As ItemImage In Me
             l.Add(s.GetClone)
         Next

@@ -185,10 +185,12 @@ Public Class ItemLocationCollection
     End Sub
 
     ''' <summary>
-    ''' Only m_DataManager is carried over, and the parent item is not.
+    ''' m_DataManager and the parent item are both carried over, so a clone of an item-owned list
+    ''' still finds its DataManager.
     ''' </summary>
     Public Function GetClone() As ItemLocationCollection
         Dim l As New ItemLocationCollection(m_DataManager)
+        l.m_ParentV_Item = m_ParentV_Item
         For Each s As ItemLocation In Me
             l.Add(s.GetClone)
         Next

@@ -198,11 +198,12 @@ Public Class KitCollection
     End Sub
 
     ''' <summary>
-    ''' The parent V_Item is not kept, so a clone of a V_Item-owned list has no DataManager.
-    ''' Query, OrderbyField and DeletedItems start empty.
+    ''' The DataManager field and the parent V_Item are kept, so a clone of a V_Item-owned list
+    ''' still finds its DataManager. Query, OrderbyField and DeletedItems start empty.
     ''' </summary>
     Public Function GetClone() As KitCollection
         Dim newObject As New KitCollection(m_DataManager)
+        newObject.m_ParentV_Item = m_ParentV_Item
         For Each dBo In Me
             newObject.Add(dBo.GetClone)
         Next

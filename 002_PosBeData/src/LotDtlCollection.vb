@@ -175,10 +175,11 @@ Public Class LotDtlCollection
 
     ''' <summary>
     ''' Only current entries are copied, not DeletedItems. The clone gets m_DataManager, which is
-    ''' Nothing for a lot-owned list, and it gets no parent Lot.
+    ''' Nothing for a lot-owned list, and also the parent Lot, so it still finds its DataManager.
     ''' </summary>
     Public Function GetClone() As LotDtlCollection
         Dim newColl As New LotDtlCollection(m_DataManager)
+        newColl.m_ParentLot = m_ParentLot
 
         For Each child As LotDtl In Me
             newColl.Add(child.GetClone)

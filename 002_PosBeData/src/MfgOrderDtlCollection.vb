@@ -180,11 +180,13 @@ Public Class MfgOrderDtlCollection
     End Sub
 
     ''' <summary>
-    ''' Copies the current rows only. Pending deletes, the query, the sort field and the parent
-    ''' order are not carried over.
+    ''' Copies the current rows only. Pending deletes, the query and the sort field are not carried
+    ''' over. The DataManager field and the parent order are, so a clone of an order-owned list
+    ''' still finds its DataManager.
     ''' </summary>
     Public Function GetClone() As MfgOrderDtlCollection
         Dim cloneItem As New MfgOrderDtlCollection(m_DataManager)
+        cloneItem.m_ParentMfgOrder = m_ParentMfgOrder
         For Each dBo As MfgOrderDtl In Me
             cloneItem.Add(dBo.GetClone)
         Next

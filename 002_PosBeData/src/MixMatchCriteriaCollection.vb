@@ -193,11 +193,12 @@ Public Class MixMatchCriteriaCollection
     End Sub
 
     ''' <summary>
-    ''' Only m_DataManager is carried over, not m_ParentMixMatch. The query helper and order field
-    ''' start fresh.
+    ''' m_DataManager and m_ParentMixMatch are carried over, so a clone of a MixMatch-owned list
+    ''' still finds its DataManager. The query helper and order field start fresh.
     ''' </summary>
     Public Function GetClone() As MixMatchCriteriaCollection
         Dim l As New MixMatchCriteriaCollection(m_DataManager)
+        l.m_ParentMixMatch = m_ParentMixMatch
         For Each j As MixMatchCriteria In Me
             l.Add(j.GetClone)
         Next

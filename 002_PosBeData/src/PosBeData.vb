@@ -455,9 +455,10 @@ Public Class InventoryAdjustDtlCollection
 
 
     Public Function GetClone() As InventoryAdjustDtlCollection
-        ' The clone keeps only the DataManager field, not the parent, and DeletedItems are not
-        ' copied.
+        ' The clone keeps the DataManager field and the parent, so a clone of a parent-owned list
+        ' still finds its DataManager. DeletedItems are not copied.
         Dim clone As New InventoryAdjustDtlCollection(m_DataManager)
+        clone.m_ParentInventoryAdjust = m_ParentInventoryAdjust
         For Each f In Me
             clone.Add(f.GetClone)
         Next

@@ -198,8 +198,10 @@ Public Class PurchaseOrderDtlCollection
     End Function
 
     Public Function GetClone() As PurchaseOrderDtlCollection
-        ' The clone receives only this list's own DataManager field and no parent order.
+        ' The clone receives this list's own DataManager field and its parent order, so a clone of
+        ' an order-owned list still finds its DataManager.
         Dim tc As New PurchaseOrderDtlCollection(m_DataManager)
+        tc.m_ParentPurchaseOrder = m_ParentPurchaseOrder
         For Each t As PurchaseOrderDtl In Me
             tc.Add(t.GetClone)
         Next

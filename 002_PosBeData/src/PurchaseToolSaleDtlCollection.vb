@@ -197,12 +197,13 @@ Public Class PurchaseToolSaleDtlCollection
     End Sub
 
     ''' <summary>
-    ''' The clone is built from the DataManager field alone, so a list created from a parent yields
-    ''' a clone with neither a DataManager nor a parent. Deleted items, the query and the sort field
-    ''' start fresh.
+    ''' The clone is built from the DataManager field and also gets the parent, so a list created
+    ''' from a parent yields a clone that still finds its DataManager. Deleted items, the query and
+    ''' the sort field start fresh.
     ''' </summary>
     Public Function GetClone() As PurchaseToolSaleDtlCollection
         Dim cloneIt As New PurchaseToolSaleDtlCollection(Me.m_DataManager)
+        cloneIt.m_ParentPurchaseToolItemDtl = m_ParentPurchaseToolItemDtl
         For Each dBo In Me
             cloneIt.Add(dBo.GetClone)
 

@@ -188,6 +188,7 @@ Public Class PymtCollection
     Public Function GetClone() As PymtCollection
         ' Only current rows are copied. Pending deletes, the query and OrderbyField are not.
         Dim ret As New PymtCollection(m_DataManager)
+        ret.m_ParentV_Sale = m_ParentV_Sale
         For Each o As Pymt In Me
             ret.Add(o.GetClone)
         Next

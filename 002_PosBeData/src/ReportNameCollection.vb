@@ -164,9 +164,10 @@ Public Class ReportNameCollection
 
 
     Public Function GetClone() As ReportNameCollection
-        ' Built on m_DataManager, so a copy of a category-owned list has no DataManager and no
-        ' parent.
+        ' Built on m_DataManager and given the parent category, so a copy of a category-owned list
+        ' still finds its DataManager.
         Dim col As New ReportNameCollection(m_DataManager)
+        col.m_ParentReportCategory = m_ParentReportCategory
         For Each oBo In Me
             col.Add(oBo.GetClone())
         Next

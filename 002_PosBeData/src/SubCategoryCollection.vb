@@ -221,6 +221,7 @@ Public Class SubCategoryCollection
 
     Public Function GetClone() As SubCategoryCollection
         Dim clone As New SubCategoryCollection(m_DataManager)
+        clone.m_ParentCategory = m_ParentCategory
         For Each bizObject In Me
             clone.Add(bizObject.GetClone)
         Next
@@ -232,6 +233,7 @@ Public Class SubCategoryCollection
     Public Function GetClone(CatId As Decimal) As SubCategoryCollection
 
         Dim clone As New SubCategoryCollection(m_DataManager)
+        clone.m_ParentCategory = m_ParentCategory
         For Each bizObject In Me
             If bizObject.Category_ID.HasValue Then
                 If bizObject.Category_ID.Value = CatId Then

@@ -208,11 +208,13 @@ Public Class TransferDtlCollection
 
 #Region "Clone"
     ''' <summary>
-    ''' The clone gets m_DataManager as stored, without the parent fallback. It gets no
-    ''' DeletedItems, so deletions are not sent from the clone.
+    ''' The clone gets m_DataManager as stored and the parent transfer, so the parent fallback
+    ''' still finds its DataManager. It gets no DeletedItems, so deletions are not sent from the
+    ''' clone.
     ''' </summary>
     Public Function GetClone() As TransferDtlCollection
         GetClone = New TransferDtlCollection(m_DataManager)
+        GetClone.m_ParentTransfer = m_ParentTransfer
         For Each s As TransferDtl In Me
             GetClone.Add(s.GetClone)
         Next

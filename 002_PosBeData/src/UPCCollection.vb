@@ -212,11 +212,13 @@ Public Class UPCCollection
 
 #Region "Clone"
     ''' <summary>
-    ''' Members are cloned one by one with the same DataManager. DeletedItems, the query and
+    ''' Members are cloned one by one with the same DataManager field and parent V_Item, so a clone
+    ''' of a V_Item-owned list still finds its DataManager. DeletedItems, the query and
     ''' OrderbyField start fresh in the clone.
     ''' </summary>
     Public Function GetClone() As UPCCollection
         GetClone = New UPCCollection(m_DataManager)
+        GetClone.m_ParentV_Item = m_ParentV_Item
         For Each s As UPC In Me
             GetClone.Add(s.GetClone)
         Next

@@ -443,6 +443,7 @@ Public Class UserPasswordCollection
     ''' </summary>
     Public Function GetClone() As UserPasswordCollection
         Dim newColl As New UserPasswordCollection(m_DataManager) 'we will return a copy of the collection
+        newColl.m_ParentUser = m_ParentUser
 
         For Each dbo In Me
             newColl.Add(dbo.GetClone())
@@ -641,6 +642,7 @@ Public Class VendorAddressCollection
     ''' </summary>
     Public Function GetClone() As VendorAddressCollection
         Dim newColl As New VendorAddressCollection(m_DataManager) 'we will return a copy of the collection
+        newColl.m_ParentV_VendorMfg = m_ParentV_VendorMfg
 
         For Each dbo In Me
             newColl.Add(dbo.GetClone())

@@ -196,6 +196,7 @@ Public Class V_Customer_ContactCollection
 
   Public Function GetClone() As V_Customer_ContactCollection
     Dim ReturnList As New V_Customer_ContactCollection(m_DataManager)
+    ReturnList.m_ParentV_Customer = m_ParentV_Customer
     For Each iObj As V_Customer_Contact In Me
       ' Added with Add rather than NewV_Customer_Contact, so this method sets no ParentList, GUID
       ' or defaults.

@@ -169,9 +169,11 @@ Public Class V_InventoryCollection
     End Sub
 
     Public Function GetClone() As V_InventoryCollection
-        ' The clone keeps m_DataManager and cloned rows. Query settings, OrderbyField, ItemId
+        ' The clone keeps m_DataManager, the parent V_Item and cloned rows, so a clone of a
+        ' V_Item-owned list still finds its DataManager. Query settings, OrderbyField, ItemId
         ' and DeletedItems are not copied.
         Dim fle As New V_InventoryCollection(m_DataManager)
+        fle.m_ParentV_Item = m_ParentV_Item
         For Each item As V_Inventory In Me
             fle.Add(item.GetClone())
         Next

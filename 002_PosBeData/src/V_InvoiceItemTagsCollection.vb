@@ -167,9 +167,10 @@ Public Class V_InvoiceItemTagsCollection
         Next
     End Sub
     Public Function GetClone() As V_InvoiceItemTagsCollection
-        ' The copy is built from the data manager alone, so it has no parent InvoiceDtl. Deleted
-        ' rows are not copied.
+        ' The copy is built from the data manager field and keeps the parent InvoiceDtl, so a copy
+        ' of an InvoiceDtl-owned list still finds its data manager. Deleted rows are not copied.
         Dim xList As New V_InvoiceItemTagsCollection(Me.m_DataManager)
+        xList.m_ParentInvoiceDtl = m_ParentInvoiceDtl
         For Each obj In Me
             xList.Add(obj.GetClone())
         Next

@@ -194,7 +194,9 @@ Public Class V_LotDtlCollection
         'in a new instance of the collection object.
 
         Dim myClone As New PosBeData.V_LotDtlCollection(m_DataManager)
-        ' Only live rows are cloned. The new list gets this list's DataManager field.
+        myClone.m_ParentV_Lot = m_ParentV_Lot
+        ' Only live rows are cloned. The new list gets this list's DataManager field and parent
+        ' V_Lot, so a clone of a V_Lot-owned list still finds its DataManager.
         For Each myV As V_LotDtl In Me
             myClone.Add(myV.GetClone())
         Next

@@ -173,11 +173,13 @@ Public Class V_MixMatchCriteriaDtlCollection
         Next
     End Sub
     ''' <summary>
-    ''' The copy shares this list's data manager field. Items are added with Add rather than
+    ''' The copy shares this list's data manager field and parent MixMatchCriteria, so a copy of a
+    ''' criteria-owned list still finds its data manager. Items are added with Add rather than
     ''' NewV_MixMatchCriteriaDtl, so this method does not set their ParentList.
     ''' </summary>
     Public Function GetClone() As V_MixMatchCriteriaDtlCollection
         Dim oV_MixMatchCriteriaDtlColl As New V_MixMatchCriteriaDtlCollection(m_DataManager)
+        oV_MixMatchCriteriaDtlColl.m_ParentMixMatchCriteria = m_ParentMixMatchCriteria
         For Each oV_MixMatchCriteriaDtl In Me
             oV_MixMatchCriteriaDtlColl.Add(oV_MixMatchCriteriaDtl.GetClone)
         Next

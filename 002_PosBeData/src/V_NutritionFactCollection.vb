@@ -218,6 +218,7 @@ Public Class V_NutritionFactCollection
     Public Function GetClone() As V_NutritionFactCollection
 
         Dim oV_NutritionFactColl As New V_NutritionFactCollection(m_DataManager)
+        oV_NutritionFactColl.m_ParentV_Item = m_ParentV_Item
 
         Dim DescriptorCollection As System.ComponentModel.PropertyDescriptorCollection
         ' Descriptors are read once from a throwaway instance and reused for every item.

@@ -182,6 +182,7 @@ Public Class V_PromoDtlCollection
     ''' </summary>
     Public Function GetClone() As V_PromoDtlCollection
         Dim newO As V_PromoDtlCollection = New V_PromoDtlCollection(Me.m_DataManager)
+        newO.m_ParentPromo = m_ParentPromo
         For Each oBo As PosBeData.V_PromoDtl In Me
             newO.Add(oBo.GetClone())
         Next

@@ -165,9 +165,10 @@ Public Class V_SaleDtlSuspendCollection
 
     Public Function GetClone() As V_SaleDtlSuspendCollection
 
-        ' The copy gets m_DataManager only, with no parent link, a fresh query helper and an empty
-        ' order field.
+        ' The copy gets m_DataManager and the parent link (so a clone of a parent-owned list still
+        ' finds its DataManager), a fresh query helper and an empty order field.
         Dim result As New V_SaleDtlSuspendCollection(m_DataManager)
+        result.m_ParentV_Sale_Suspend = m_ParentV_Sale_Suspend
 
         For Each O In Me
             result.Add(O.GetClone)

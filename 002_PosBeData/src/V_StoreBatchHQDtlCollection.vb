@@ -166,9 +166,10 @@ Public Class V_StoreBatchHQDtlCollection
 
 
     Public Function GetClone() As V_StoreBatchHQDtlCollection
-        ' The clone takes m_DataManager only; the parent batch link is not copied, and neither are
-        ' DeletedItems, the query or the sort field.
+        ' The clone takes m_DataManager and the parent batch link, so a clone of a batch-owned list
+        ' still finds its DataManager. DeletedItems, the query and the sort field are not copied.
         Dim newCollection As New V_StoreBatchHQDtlCollection(m_DataManager)
+        newCollection.m_ParentV_StoreBatchHQ = m_ParentV_StoreBatchHQ
         For Each bo As V_StoreBatchHQDtl In Me
             newCollection.Add(bo.GetClone)
         Next

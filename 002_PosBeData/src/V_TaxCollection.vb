@@ -189,8 +189,10 @@ Public Class V_TaxCollection
   End Sub
 
   Public Function GetClone() As V_TaxCollection
-    ' The clone gets m_DataManager but not the parent sale.
+    ' The clone gets m_DataManager and the parent sale, so a clone of a sale-owned list still
+    ' finds its DataManager.
     Dim cln As New V_TaxCollection(m_DataManager)
+    cln.m_ParentV_Sale = m_ParentV_Sale
     For Each i As V_Tax In Me
       cln.Add(i.GetClone)
     Next

@@ -207,9 +207,11 @@ Public Class V_User_ContactCollection
 #End Region
 #Region " Clone "
     Public Function GetClone() As V_User_ContactCollection
-        ' The copy shares this DataManager and copies only live members, not DeletedItems, the
+        ' The copy shares this DataManager field and the parent V_User, so a copy of a user-owned
+        ' list still finds its DataManager. It copies only live members, not DeletedItems, the
         ' query or the order-by field.
         Dim clonedCol As New V_User_ContactCollection(m_DataManager)
+        clonedCol.m_ParentV_User = m_ParentV_User
         For Each dbObject As V_User_Contact In Me
             clonedCol.Add(dbObject.GetClone)
         Next

@@ -186,6 +186,7 @@ Public Class V_VendorPartNoCollection
 
 	Public Function GetClone() As V_VendorPartNoCollection
 		Dim newCol As New V_VendorPartNoCollection(m_DataManager)
+		newCol.m_ParentV_Item = m_ParentV_Item
 		For Each bo In Me
 			newCol.Add(bo.GetClone)
 		Next

@@ -200,11 +200,13 @@ Public Class V_Vendor_ContactCollection
     End Sub
 
     ''' <summary>
-    ''' The copy shares this list's DataManager but starts with its own default query helper and
-    ''' order field.
+    ''' The copy shares this list's DataManager field and parent V_VendorMfg, so a copy of a
+    ''' vendor-owned list still finds its DataManager, but starts with its own default query
+    ''' helper and order field.
     ''' </summary>
     Public Function GetClone() As V_Vendor_ContactCollection
         Dim c As New V_Vendor_ContactCollection(m_DataManager)
+        c.m_ParentV_VendorMfg = m_ParentV_VendorMfg
         For Each member As V_Vendor_Contact In Me
             c.Add(member.GetClone())
         Next
