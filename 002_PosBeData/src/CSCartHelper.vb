@@ -350,7 +350,7 @@ Public Class CSCartHelper
 			If Customers.Count > 0 Then
 				Customers(0).Email_TX = CSOrder.email
 				Customers(0).Home_Phone = CSOrder.phone
-				If CSOrder.b_address_2.Trim = String.Empty Then
+				If String.IsNullOrWhiteSpace(CSOrder.b_address_2) Then
 					Customers(0).Address_TX = CSOrder.b_address
 				Else
 					Customers(0).Address_TX = CSOrder.b_address & vbCrLf & CSOrder.b_address_2
@@ -388,14 +388,14 @@ Public Class CSCartHelper
 				NewInvoice.Order_Notes_TX = CSOrder.notes
 				NewInvoice.Bill_To_Name_TX = CSOrder.b_firstname & " " & CSOrder.b_lastname
 				NewInvoice.Bill_To_Address_TX = CSOrder.b_address
-				If CSOrder.b_address_2.Trim <> String.Empty Then NewInvoice.Bill_To_Address_TX &= vbCrLf & CSOrder.b_address_2
+				If Not String.IsNullOrWhiteSpace(CSOrder.b_address_2) Then NewInvoice.Bill_To_Address_TX &= vbCrLf & CSOrder.b_address_2
 				NewInvoice.Bill_To_City_TX = CSOrder.b_city
 				NewInvoice.Bill_To_State_TX = CSOrder.b_state
 				NewInvoice.Bill_To_Zip_TX = CSOrder.b_zipcode
 				NewInvoice.Bill_To_Country_TX = CSOrder.b_county
 				NewInvoice.Ship_To_Name_TX = CSOrder.s_firstname & " " & CSOrder.s_lastname
 				NewInvoice.Ship_To_Address_TX = CSOrder.s_address
-				If CSOrder.s_address_2.Trim <> String.Empty Then NewInvoice.Ship_To_Address_TX &= vbCrLf & CSOrder.s_address_2
+				If Not String.IsNullOrWhiteSpace(CSOrder.s_address_2) Then NewInvoice.Ship_To_Address_TX &= vbCrLf & CSOrder.s_address_2
 				NewInvoice.Ship_To_City_TX = CSOrder.s_city
 				NewInvoice.Ship_To_State_TX = CSOrder.s_state
 				NewInvoice.Ship_To_Zip_TX = CSOrder.s_zipcode

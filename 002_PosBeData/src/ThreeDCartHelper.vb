@@ -195,7 +195,7 @@ Public Class ThreeDCartHelper
                                     customers(0).Zip_TX = ThreeDCartOrder.ShipmentList(0).ShipmentZipCode
                                 Else
                                     customers.Item(0).Email_TX = ThreeDCartOrder.BillingEmail
-                                    If ThreeDCartOrder.BillingAddress.Trim = String.Empty Then
+                                    If String.IsNullOrWhiteSpace(ThreeDCartOrder.BillingAddress) Then
                                         customers(0).Address_TX = ThreeDCartOrder.BillingAddress2
                                     Else
                                         customers(0).Address_TX = String.Concat(ThreeDCartOrder.BillingAddress, vbCrLf, ThreeDCartOrder.BillingAddress2)
@@ -239,7 +239,7 @@ Public Class ThreeDCartHelper
                                     invoice.Bill_To_Name_TX = String.Concat(ThreeDCartOrder.BillingFirstName, " ", ThreeDCartOrder.BillingLastName)
                                 End If
                                 invoice.Bill_To_Address_TX = ThreeDCartOrder.BillingAddress
-                                If ThreeDCartOrder.BillingAddress2.Trim <> String.Empty Then
+                                If Not String.IsNullOrWhiteSpace(ThreeDCartOrder.BillingAddress2) Then
                                     invoice.Bill_To_Address_TX += vbCrLf + ThreeDCartOrder.BillingAddress2
                                 End If
                                 invoice.Bill_To_City_TX = ThreeDCartOrder.BillingCity
@@ -251,7 +251,7 @@ Public Class ThreeDCartHelper
                                 If ThreeDCartOrder.ShipmentList.Count > 0 AndAlso ThreeDCartOrder.ShipmentList(0).ShipmentAddress IsNot Nothing Then
                                     invoice.Ship_To_Name_TX = String.Concat(ThreeDCartOrder.ShipmentList(0).ShipmentFirstName, " ", ThreeDCartOrder.ShipmentList(0).ShipmentLastName)
                                     invoice.Ship_To_Address_TX = ThreeDCartOrder.ShipmentList(0).ShipmentAddress
-                                    If ThreeDCartOrder.ShipmentList(0).ShipmentAddress2.Trim <> String.Empty Then
+                                    If Not String.IsNullOrWhiteSpace(ThreeDCartOrder.ShipmentList(0).ShipmentAddress2) Then
                                         invoice.Ship_To_Address_TX += vbCrLf + ThreeDCartOrder.ShipmentList(0).ShipmentAddress2
                                     End If
                                     invoice.Ship_To_City_TX = ThreeDCartOrder.ShipmentList(0).ShipmentCity
@@ -262,7 +262,7 @@ Public Class ThreeDCartHelper
                                 Else
                                     invoice.Ship_To_Name_TX = String.Concat(ThreeDCartOrder.BillingFirstName, " ", ThreeDCartOrder.BillingLastName)
                                     invoice.Ship_To_Address_TX = ThreeDCartOrder.BillingAddress
-                                    If ThreeDCartOrder.BillingAddress2.Trim <> String.Empty Then
+                                    If Not String.IsNullOrWhiteSpace(ThreeDCartOrder.BillingAddress2) Then
                                         invoice.Ship_To_Address_TX += vbCrLf + ThreeDCartOrder.BillingAddress2
                                     End If
                                     invoice.Ship_To_City_TX = ThreeDCartOrder.BillingCity
