@@ -83,4 +83,9 @@ Public Class ItemSetupTests
             Assert.Equal(1.5D, count.Cost_NR)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub AnUpperCasePluralWeightUnitIsAWeight()
+        Assert.True(UnitHelper.IsWeight("LBS"))
+    End Sub
 End Class

@@ -36,6 +36,12 @@ Public Class V_ItemCollectionTests
             Dim storedPrice As Price = Assert.Single(stored.StoreSpecificRegPrices)
             Assert.Equal({"SLPRC", "1.99"}, {storedPrice.Ref_Price_CD, storedPrice.Amnt_NR.Value.ToString("0.00")})
             Assert.Equal(2.49D, Assert.Single(stored.RegPrices).Amnt_NR.Value)
+
+            ' A clone of the item's UPC list still reaches the DataManager through the item.
+            Dim upcs As UPCCollection = stored.UPCs.GetClone()
+            upcs.Query.SetWhere_Item_ID_Equals(item.Item_ID.Value.ToString())
+            upcs.LoadDataUsingQuery()
+            Assert.Equal("012345678905", Assert.Single(upcs).UPC_TX)
         End Using
     End Sub
 End Class

@@ -1,0 +1,32 @@
+Imports System.Globalization
+Imports System.Threading
+Imports PosBeData
+
+''' <summary>
+''' Item locator rows and their monthly sales, as the purchasing screens read and tick them.
+''' </summary>
+Public Class ItemLocatorTests
+
+    <Fact>
+    Public Sub TickingARowKeepsTheQuantityAlreadyEntered()
+        Dim row As New V_ItemLocator()
+        row.OrderQty = 4
+        row.Selected = True
+        Assert.Equal(4D, row.OrderQty)
+        row.Selected = False
+        Assert.Equal(0D, row.OrderQty)
+    End Sub
+
+    <Fact>
+    Public Sub AMonthOfSalesIsNamedByItsMonthUnderADayFirstCulture()
+        Dim saved As CultureInfo = Thread.CurrentThread.CurrentCulture
+        Thread.CurrentThread.CurrentCulture = New CultureInfo("en-GB")
+        Try
+            Dim sale As New V_ItemMonthSale()
+            sale.LoadDataFromDto(New PosCommon.dtoV_ItemMonthSale With {.Month = 3, .Year = 2024})
+            Assert.Equal("Mar-2024", sale.MonthYear)
+        Finally
+            Thread.CurrentThread.CurrentCulture = saved
+        End Try
+    End Sub
+End Class
