@@ -113,7 +113,10 @@ Public Class V_PickListItem
             If Order_Multiple_NR > 0 Then
                 Dim d1 As Decimal = 0
                 If Order_Multiple_NR.HasValue Then d1 = CType(Order_Multiple_NR, Decimal)
-                Return CDec(d1 / order_qty_nr)
+                ' A null or zero case size counts as 1, as in Cases_Per_Skid_Qty.
+                Dim dCase As Decimal = order_qty_nr.GetValueOrDefault()
+                If (dCase = 0) Then dCase = 1
+                Return d1 / dCase
             Else
                 Return 0
             End If
@@ -205,6 +208,10 @@ Public Class V_PickListItem
         End Get
         Set(value As Decimal?)
             m_Last_Order_Case_Qty = value
+            ' Stored back in units with the getter's divisor rule, so reading back gives the value.
+            Dim dqty As Decimal = order_qty_nr.GetValueOrDefault()
+            If (dqty = 0) Then dqty = 1
+            m_Last_Order_Qty = value * dqty
         End Set
     End Property
 
