@@ -213,9 +213,9 @@ Public Class V_PosJournalDetailLocator
             ' and go to the query as they are.
             If requestLocationsList.Count = 0 Then Return String.Empty
 
-            ' ParentList must be set, because reading its DataManager on Nothing throws. A record
-            ' made by either constructor and never added to a collection fails here once it has a
-            ' non-empty ID list.
+            ' The DataManager comes from ParentList. A record made by either constructor and never
+            ' added to a collection has no ParentList, so it returns "" here without any load.
+            If Me.ParentList Is Nothing Then Return String.Empty
             Dim names As New WarehouseLocationCollection(Me.ParentList.DataManager)
             names.Query.SetWhere_Warehouse_Location_ID_IN_List(requestLocationsList)
             ' Every read builds a new collection and loads it. Nothing is cached, so each row that
