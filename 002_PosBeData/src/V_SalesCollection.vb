@@ -118,8 +118,11 @@ Public Class V_SalesCollection
       dtoAry = svcDataService.GetV_Saless(Query.DataQuery, Me.DataManager.UserAuth).ToArray
     Else
       Dim poBeService = Me.DataManager.DataService()
-      dtoAry = poBeService.GetV_Saless(Query.DataQuery, Me.DataManager.UserAuth)
-      poBeService.Close
+      Try
+        dtoAry = poBeService.GetV_Saless(Query.DataQuery, Me.DataManager.UserAuth)
+      Finally
+        poBeService.Close
+      End Try
     End If
 
     For Each dto As dtoV_Sales In dtoAry
@@ -189,8 +192,11 @@ Public Class V_SalesCollection
       updatedDtos = svcDataService.UpdateV_Saless(dtoList.ToArray(), Me.DataManager.UserAuth).ToArray
     Else
       Dim poBeService = Me.DataManager.DataService()
-      updatedDtos = poBeService.UpdateV_Saless(dtoList.ToArray(), Me.DataManager.UserAuth)
-      poBeService.Close
+      Try
+        updatedDtos = poBeService.UpdateV_Saless(dtoList.ToArray(), Me.DataManager.UserAuth)
+      Finally
+        poBeService.Close
+      End Try
     End If
     Me.MergeDtos(updatedDtos)
 
