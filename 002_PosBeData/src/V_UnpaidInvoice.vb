@@ -36,12 +36,12 @@ Public Class V_UnpaidInvoice
     ''' </summary>
     Public ReadOnly Property InvoiceBalance() As Decimal
         Get
-            ' Both invoice_total_nr and Payments_NR must hold values when this is read. If either
-            ' is Nothing, the nullable subtraction gives Nothing and .Value throws
-            ' InvalidOperationException. Example: a total of 250.00 with payments of 100.00 gives
+            ' invoice_total_nr must hold a value when this is read. If it is Nothing, the nullable
+            ' subtraction gives Nothing and .Value throws InvalidOperationException. A Payments_NR
+            ' of Nothing counts as zero. Example: a total of 250.00 with payments of 100.00 gives
             ' 150.00. Payments of 300.00 against the same total give -50.00, because nothing
             ' clamps the result at zero. The value is recomputed on every read.
-            Return (Me.invoice_total_nr - Me.Payments_NR).Value
+            Return (Me.invoice_total_nr - Me.Payments_NR.GetValueOrDefault()).Value
         End Get
     End Property
 
@@ -1121,7 +1121,7 @@ Public Class V_UnpaidInvoice
     End Property
 
 	''' <summary>
-	''' This is one input of InvoiceBalance. Reading the balance while this is Nothing throws.
+	''' This is one input of InvoiceBalance. While this is Nothing, the balance treats it as zero.
 	''' </summary>
 	Private m_Payments_NR As Decimal?
     Public Property Payments_NR() As Decimal?
