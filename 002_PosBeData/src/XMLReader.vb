@@ -11,6 +11,7 @@ Public Class XMLReader
         Dim tmpSettings As New System.Collections.Specialized.NameValueCollection
 
         Dim Writer As New System.Xml.XmlTextReader(XMLFileName)
+        Try
         Writer.XmlResolver = Nothing
         Writer.WhitespaceHandling = Xml.WhitespaceHandling.None
 
@@ -35,7 +36,9 @@ Public Class XMLReader
             ' commas.
             tmpSettings.Add(setting, value)
         Loop
+        Finally
         Writer.Close()
+        End Try
 
         Return tmpSettings
 
@@ -45,6 +48,7 @@ Public Class XMLReader
 
         ' An existing file is overwritten.
         Dim Writer As New System.Xml.XmlTextWriter(XMLFileName, System.Text.Encoding.UTF8)
+        Try
         Writer.Formatting = Xml.Formatting.Indented
         Writer.WriteStartDocument()
 
@@ -59,7 +63,9 @@ Public Class XMLReader
             Writer.WriteEndElement()
         Next
         Writer.WriteFullEndElement()
+        Finally
         Writer.Close()
+        End Try
 
     End Sub
 End Class
