@@ -191,6 +191,7 @@ Friend Class daoLocalAddress
         Dim dr As Common.DbDataReader
         dr = Me.getDataReader(cmd, dl)
 
+        Try
         ' Get list of columns returned
 
         Dim dt As DataTable
@@ -213,8 +214,10 @@ Friend Class daoLocalAddress
 
         Loop
 
-        ' Runs only after the last row has been read.
-        Me.DataReaderComplete(dr, cmd)
+        Finally
+            ' Runs after the last row has been read, or when loading a row fails.
+            Me.DataReaderComplete(dr, cmd)
+        End Try
 
     End Sub
 
@@ -410,6 +413,7 @@ Friend Class daoLocalAddress
     ''' </summary>
     Public Sub Update(ByVal c As LocalAddressCollection)
 
+        Try
         If c.HasChanges Then
 
             OpenConn(dl)
@@ -641,7 +645,9 @@ Friend Class daoLocalAddress
 
         End If
 
-        CloseConn(dl)
+        Finally
+            CloseConn(dl)
+        End Try
     End Sub
 
     ''' <summary>
