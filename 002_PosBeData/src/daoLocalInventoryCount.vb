@@ -212,6 +212,13 @@ Friend Class daoLocalInventoryCount
             v.Inventory_Count_ID = Nothing
         End If
 
+
+        If cols.Contains("UPDATED_YN") AndAlso dr("UPDATED_YN") IsNot DBNull.Value Then
+            v.Updated_YN = dr("UPDATED_YN")
+        Else
+            v.Updated_YN = Nothing
+        End If
+
         v.EndDataLoad()
         ' Accepting after the load makes the loaded values the baseline, so a freshly read row is
         ' not seen as changed.
@@ -219,6 +226,7 @@ Friend Class daoLocalInventoryCount
     End Sub
 
     Public Sub Update(ByVal c As LocalInventoryCountCollection)
+        Try
         If c.HasChanges Then
             OpenConn(dl)
             For Each v As LocalInventoryCount In c
@@ -339,7 +347,9 @@ Friend Class daoLocalInventoryCount
             Next
             c.DeletedItems.Clear()
         End If
+        Finally
         CloseConn(dl)
+        End Try
     End Sub
 
     Public Sub ForceUpdateOrInsert(ByVal c As LocalInventoryCountCollection)
