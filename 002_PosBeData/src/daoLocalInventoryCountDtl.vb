@@ -238,8 +238,7 @@ cmdDelete.Parameters.Add(New SQLiteParameter("@P2"))
     
     ''' <summary>
     ''' A column absent from the select, or NULL in the row, sets its property to Nothing, so in
-    ''' ReReadRow it erases whatever v held. UPDATED_YN has no block, so Updated_YN keeps the value
-    ''' it had before the load.
+    ''' ReReadRow it erases whatever v held.
     ''' </summary>
     Private Sub LoadObjectData(dr As DbDataReader, v As LocalInventoryCountDtl, cols As List(Of String))
     
@@ -443,6 +442,14 @@ cmdDelete.Parameters.Add(New SQLiteParameter("@P2"))
          End If
              
          
+         If cols.Contains("UPDATED_YN") AndAlso dr("UPDATED_YN") IsNot DBNull.Value Then
+             
+             v.Updated_YN =  dr("UPDATED_YN")
+         Else
+             v.Updated_YN = Nothing
+         End If
+             
+         
         v.EndDataLoad() ' This marks the end of loading data from a datareader. The PropertyHasChanged event is turned on now so changes and input validation can be performed.
 
         ' AcceptChanges after EndDataLoad makes the loaded values the clean state. The object is
@@ -457,6 +464,7 @@ cmdDelete.Parameters.Add(New SQLiteParameter("@P2"))
     ''' </summary>
     Sub Update(c As LocalInventoryCountDtlCollection)
 
+        Try
         If c.HasChanges Then
 
         
@@ -722,8 +730,10 @@ cmdDelete.Parameters.Add(New SQLiteParameter("@P2"))
             ' the items in the list.
             c.DeletedItems.Clear()
         End If
+        Finally
         ' CloseConn runs even when the collection had no changes and OpenConn was skipped.
         CloseConn(dl)
+        End Try
 
     End Sub
     
@@ -1063,8 +1073,8 @@ cmdDelete.Parameters.Add(New SQLiteParameter("@P2"))
                       cmdInsert.Parameters("@P14").Value = DBNull.Value
                     End If
                     ' Unlike the other saves, the flag is copied from the object, not forced to
-                    ' 'Y'. A Nothing or empty Updated_YN is stored as NULL. LoadObjectData never
-                    ' sets Updated_YN, so loaded objects carry whatever it held before.
+                    ' 'Y'. A Nothing or empty Updated_YN is stored as NULL. LoadObjectData sets
+                    ' Updated_YN from the stored flag.
                     If v.Updated_YN <> String.Empty Then
                       cmdInsert.Parameters("@P15").Value = v.Updated_YN
                     Else
