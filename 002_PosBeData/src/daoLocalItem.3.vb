@@ -26,6 +26,7 @@ Partial Friend Class daoLocalItem
         Dim cmd As DbCommand = g.GetCommand(c.Query.DataQuery)
         cmd.Connection = dl.GetConn()
         Dim dr As DbDataReader = getDataReader(cmd, dl)
+        Try
         ' Column names come from the reader's schema rather than a fixed list. Any select
         ' shape can then be loaded, and columns it omits are simply reported as absent.
         Dim tbl As DataTable = dr.GetSchemaTable()
@@ -42,8 +43,10 @@ Partial Friend Class daoLocalItem
             Dim v As LocalItem = c.NewLocalItem(False)
             LoadObjectData(dr, v, cols)
         Loop
-        ' Runs once after the last row, for the reader and the command that were opened above.
+        Finally
+        ' Runs once after the last row, or when a row fails, for the reader and the command that were opened above.
         DataReaderComplete(dr, cmd)
+        End Try
     End Sub
     ''' <summary>
     ''' Reloads an existing item from the database using its Item_ID. The same object is updated
