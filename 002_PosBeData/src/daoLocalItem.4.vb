@@ -15,6 +15,7 @@ Partial Friend Class daoLocalItem
     Public Sub Update(ByVal c As LocalItemCollection)
         ' When HasChanges is false no statement runs at all, so items waiting in DeletedItems are
         ' neither deleted nor cleared on this call.
+        Try
         If Not c.HasChanges Then
             ' Nothing to update
 
@@ -867,12 +868,14 @@ Partial Friend Class daoLocalItem
                 executeCRUD(cmdDelete, dl)
             Next
             ' DeletedItems is cleared only after every delete has run. If any statement throws,
-            ' control leaves the method before this line, so the list is kept and CloseConn is not
-            ' reached. Statements already executed in this call are not undone here.
+            ' control leaves the method before this line, so the list is kept, and CloseConn still
+            ' runs in the Finally. Statements already executed in this call are not undone here.
             c.DeletedItems.Clear()
         End If
-        ' CloseConn is outside the If, so it runs whether or not there were changes.
+        Finally
+        ' CloseConn is in the Finally, outside the If, so it runs whether or not there were changes.
         CloseConn(dl)
+        End Try
 
     End Sub
 
