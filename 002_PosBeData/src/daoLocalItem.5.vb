@@ -21,6 +21,7 @@ Partial Friend Class daoLocalItem
         ' One connection serves every item in the loop. It is opened once here and closed once
         ' after the last item.
         OpenConn(dl)
+        Try
         For Each Item As LocalItem In c
             ' Only changed items are written. The other items in the collection get no update and
             ' no insert.
@@ -878,9 +879,11 @@ Partial Friend Class daoLocalItem
             End If
         Next
 
+        Finally
         ' Closes the connection that was opened before the loop. It is reached after every item
-        ' has been written or skipped.
+        ' has been written or skipped, and also when an exception leaves the loop.
         CloseConn(dl)
+        End Try
 
     End Sub
 #End Region
