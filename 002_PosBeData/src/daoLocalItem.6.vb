@@ -118,7 +118,7 @@ Partial Friend Class daoLocalItem
     Public Sub DeleteAll()
         ' Built fresh on each call instead of being kept in a field like the insert command. No
         ' state carries over from one call to the next.
-        Dim cmdDelAll As SQLiteCommand = New SQLiteCommand()
+        Using cmdDelAll As SQLiteCommand = New SQLiteCommand()
 
         ' With no WHERE clause this empties the table completely. The square brackets are a form
         ' of identifier quoting that SQLite accepts.
@@ -130,8 +130,12 @@ Partial Friend Class daoLocalItem
         ' Open, execute and close run in this order on each call, as in ForceInsert, so the
         ' connection does not stay open between calls.
         OpenConn(Me.dl)
-        executeCRUD(cmdDelAll, Me.dl)
-        CloseConn(Me.dl)
+        Try
+            executeCRUD(cmdDelAll, Me.dl)
+        Finally
+            CloseConn(Me.dl)
+        End Try
+        End Using
     End Sub
 
 
