@@ -202,6 +202,7 @@ Inherits GalriVik.BaseQuery
 
         ' Inserts and updates run in collection order, and deletes run after all of them. With no
         ' pending changes nothing is sent to the database.
+        Try
         If c.HasChanges Then
             OpenConn(dl)
             For Each v As LocalItemTotal In c
@@ -427,7 +428,9 @@ Inherits GalriVik.BaseQuery
             ' intact.
             c.DeletedItems.Clear()
         End If
-        CloseConn(dl)
+        Finally
+            CloseConn(dl)
+        End Try
 
     End Sub
 
