@@ -250,6 +250,7 @@ Friend Class daoLocalPODtl : Inherits BaseQuery
         If cols.Contains("CASE_NR") AndAlso dr("CASE_NR") IsNot DBNull.Value Then v.Case_NR = CDec(dr("CASE_NR")) Else v.Case_NR = Nothing
         ' The key is read as text. Update, delete and re-read all bind it back unchanged.
         If cols.Contains("LOCAL_PO_DTL_ID") AndAlso dr("LOCAL_PO_DTL_ID") IsNot DBNull.Value Then v.Local_PO_Dtl_ID = CStr(dr("LOCAL_PO_DTL_ID")) Else v.Local_PO_Dtl_ID = Nothing
+        If cols.Contains("UPDATED_YN") AndAlso dr("UPDATED_YN") IsNot DBNull.Value Then v.Updated_YN = CStr(dr("UPDATED_YN")) Else v.Updated_YN = Nothing
         If cols.Contains("DISCONTINUED_YN") AndAlso dr("DISCONTINUED_YN") IsNot DBNull.Value Then v.Discontinued_YN = CStr(dr("DISCONTINUED_YN")) Else v.Discontinued_YN = Nothing
         If cols.Contains("REF_ITEM_CD") AndAlso dr("REF_ITEM_CD") IsNot DBNull.Value Then v.Ref_Item_CD = CStr(dr("REF_ITEM_CD")) Else v.Ref_Item_CD = Nothing
         If cols.Contains("CATEGORY_NAME_TX") AndAlso dr("CATEGORY_NAME_TX") IsNot DBNull.Value Then v.Category_Name_Tx = CStr(dr("CATEGORY_NAME_TX")) Else v.Category_Name_Tx = Nothing
@@ -277,6 +278,7 @@ Friend Class daoLocalPODtl : Inherits BaseQuery
     ''' UpdateSyncColumn is False, the stored PO_DTL_ID is left as it is.
     ''' </summary>
     Public Sub Update(c As LocalPODtlCollection, UpdateSyncColumn As Boolean)
+        Try
         If c.HasChanges Then
             OpenConn(dl)
             For Each v As LocalPODtl In c
@@ -327,7 +329,11 @@ Friend Class daoLocalPODtl : Inherits BaseQuery
                     ' Cuts the PO_DTL_ID assignment out of the statement so the stored value is
                     ' kept. The match includes the leading space and trailing comma, so the
                     ' remaining SET list stays valid SQL.
-                    If Not UpdateSyncColumn Then cmdUpdate.CommandText = cmdUpdate.CommandText.Replace(" PO_DTL_ID = @P1,", "")
+                    If Not UpdateSyncColumn Then
+                        cmdUpdate.CommandText = cmdUpdate.CommandText.Replace(" PO_DTL_ID = @P1,", "")
+                    ElseIf Not cmdUpdate.CommandText.Contains(" PO_DTL_ID = @P1,") Then
+                        cmdUpdate.CommandText = cmdUpdate.CommandText.Replace("set PO_ID = @P2,", "set PO_DTL_ID = @P1, PO_ID = @P2,")
+                    End If
                     If v.PO_ID IsNot Nothing Then cmdUpdate.Parameters("@P2").Value = v.PO_ID Else cmdUpdate.Parameters("@P2").Value = DBNull.Value
                     If v.Item_ID IsNot Nothing Then cmdUpdate.Parameters("@P3").Value = v.Item_ID Else cmdUpdate.Parameters("@P3").Value = DBNull.Value
                     If v.Vendor_PartNo_TX <> String.Empty Then cmdUpdate.Parameters("@P4").Value = v.Vendor_PartNo_TX Else cmdUpdate.Parameters("@P4").Value = DBNull.Value
@@ -375,7 +381,9 @@ Friend Class daoLocalPODtl : Inherits BaseQuery
             ' deletes in the collection.
             c.DeletedItems.Clear()
         End If
-        CloseConn(dl)
+        Finally
+            CloseConn(dl)
+        End Try
     End Sub
     ''' <summary>
     ''' Saves without writing PO_DTL_ID.
@@ -400,7 +408,11 @@ Friend Class daoLocalPODtl : Inherits BaseQuery
                     If v.PO_Dtl_ID IsNot Nothing Then cmdForceUpdate.Parameters("@P1").Value = v.PO_Dtl_ID Else cmdForceUpdate.Parameters("@P1").Value = DBNull.Value
                     ' Same removal of the PO_DTL_ID assignment as in Update, applied to the
                     ' force-update statement.
-                    If Not UpdateSyncColumn Then cmdForceUpdate.CommandText = cmdForceUpdate.CommandText.Replace(" PO_DTL_ID = @P1,", "")
+                    If Not UpdateSyncColumn Then
+                        cmdForceUpdate.CommandText = cmdForceUpdate.CommandText.Replace(" PO_DTL_ID = @P1,", "")
+                    ElseIf Not cmdForceUpdate.CommandText.Contains(" PO_DTL_ID = @P1,") Then
+                        cmdForceUpdate.CommandText = cmdForceUpdate.CommandText.Replace("set PO_ID = @P2,", "set PO_DTL_ID = @P1, PO_ID = @P2,")
+                    End If
                     If v.PO_ID IsNot Nothing Then cmdForceUpdate.Parameters("@P2").Value = v.PO_ID Else cmdForceUpdate.Parameters("@P2").Value = DBNull.Value
                     If v.Item_ID IsNot Nothing Then cmdForceUpdate.Parameters("@P3").Value = v.Item_ID Else cmdForceUpdate.Parameters("@P3").Value = DBNull.Value
                     If v.Vendor_PartNo_TX <> String.Empty Then cmdForceUpdate.Parameters("@P4").Value = v.Vendor_PartNo_TX Else cmdForceUpdate.Parameters("@P4").Value = DBNull.Value
