@@ -394,6 +394,11 @@ Friend Class daoLocalPOHeader
         Else
             v.Vendor_Account_TX = Nothing
         End If
+        If cols.Contains("UPDATED_YN") AndAlso dr("UPDATED_YN") IsNot DBNull.Value Then
+            v.Updated_YN = dr("UPDATED_YN")
+        Else
+            v.Updated_YN = Nothing
+        End If
         If cols.Contains("LOCAL_PO_ID") AndAlso dr("LOCAL_PO_ID") IsNot DBNull.Value Then
             v.Local_PO_ID = dr("LOCAL_PO_ID")
         Else
@@ -492,6 +497,7 @@ Friend Class daoLocalPOHeader
     Public Sub Update(ByVal c As LocalPOHeaderCollection, ByVal UpdateSyncColumn As Boolean)
         ' CloseConn below sits outside this If. It runs even when nothing changed and OpenConn was
         ' not called.
+        Try
         If c.HasChanges Then
         OpenConn(dl)
         For Each v As LocalPOHeader In c
@@ -732,6 +738,8 @@ Friend Class daoLocalPOHeader
                     ' nothing further.
                     If UpdateSyncColumn = False Then
                         cmdUpdate.CommandText = cmdUpdate.CommandText.Replace(" PO_ID = @P1,", "")
+                    Else
+                        cmdUpdate.CommandText = cmdUpdate.CommandText.Replace("set PO_NO_TX = @P2", "set PO_ID = @P1, PO_NO_TX = @P2")
                     End If
                     If v.PO_No_TX <> String.Empty Then
                         cmdUpdate.Parameters("@P2").Value = v.PO_No_TX
@@ -963,7 +971,9 @@ Friend Class daoLocalPOHeader
         ' keeps all its items.
         c.DeletedItems.Clear()
         End If
+        Finally
         CloseConn(dl)
+        End Try
     End Sub
     ''' <summary>
     ''' This form passes False, so forced updates made through it leave PO_ID as stored. Inserts in
@@ -995,6 +1005,8 @@ Friend Class daoLocalPOHeader
                     End If
                     If UpdateSyncColumn = False Then
                         cmdForceUpdate.CommandText = cmdForceUpdate.CommandText.Replace(" PO_ID = @P1,", "")
+                    Else
+                        cmdForceUpdate.CommandText = cmdForceUpdate.CommandText.Replace("set PO_NO_TX = @P2", "set PO_ID = @P1, PO_NO_TX = @P2")
                     End If
                     If v.PO_No_TX <> String.Empty Then
                         cmdForceUpdate.Parameters("@P2").Value = v.PO_No_TX
