@@ -291,6 +291,7 @@ Friend Class daoLocalPrice
   ''' </summary>
   Public Sub Update(ByVal c As LocalPriceCollection)
 
+    Try
     If c.HasChanges = False Then GoTo MyExit
 
     OpenConn(dl)
@@ -476,7 +477,9 @@ Friend Class daoLocalPrice
     c.DeletedItems.Clear()
 
 MyExit:
-    CloseConn(dl)
+    Finally
+      CloseConn(dl)
+    End Try
 
   End Sub
 
