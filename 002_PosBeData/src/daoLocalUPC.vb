@@ -212,6 +212,7 @@ Friend Class daoLocalUPC
     End Sub
 
     Public Sub Update(ByVal c As LocalUPCCollection)
+        Try
         If c.HasChanges Then
             OpenConn(dl)
             For Each V As LocalUPC In c
@@ -326,7 +327,9 @@ Friend Class daoLocalUPC
             ' Clearing the list keeps a second call from sending the same deletes again.
             c.DeletedItems.Clear()
         End If
-        CloseConn(dl)
+        Finally
+            CloseConn(dl)
+        End Try
     End Sub
 
     ''' <summary>
