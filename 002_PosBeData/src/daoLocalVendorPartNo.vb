@@ -361,6 +361,7 @@ Friend Class daoLocalVendorPartNo
     ''' </summary>
     Public Sub Update(ByVal c As LocalVendorPartNoCollection)
         ' With no pending changes nothing is opened or executed. closeConn at the end still runs.
+        Try
         If c.HasChanges Then
             openConn(dl)
             Using v As System.Collections.Generic.IEnumerator(Of LocalVendorPartNo) = c.GetEnumerator
@@ -605,7 +606,9 @@ Friend Class daoLocalVendorPartNo
             ' throws, the list is left as it was.
             c.DeletedItems.Clear()
         End If
+        Finally
         closeConn(dl)
+        End Try
     End Sub
 
     ''' <summary>
@@ -851,6 +854,7 @@ Friend Class daoLocalVendorPartNo
     ''' </summary>
     Public Sub ForceInsert(ByVal c As LocalVendorPartNoCollection)
         openConn(dl)
+        Try
         Using v As System.Collections.Generic.IEnumerator(Of LocalVendorPartNo) = c.GetEnumerator
             Do While v.MoveNext()
                 Dim dm As LocalVendorPartNo = v.Current
@@ -953,7 +957,9 @@ Friend Class daoLocalVendorPartNo
                 executeCRUD(cmdInsert, dl)
             Loop
         End Using
+        Finally
         closeConn(dl)
+        End Try
     End Sub
     ''' <summary>
     ''' Empties the whole table with no Mod_DT check. Objects already loaded in memory are not
