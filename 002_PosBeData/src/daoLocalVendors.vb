@@ -390,6 +390,7 @@ Friend Class daoLocalVendors : Inherits BaseQuery
   ''' then checked deletes.
   ''' </summary>
   Public Sub Update(ByVal c As LocalVendorsCollection)
+    Try
     If c.HasChanges Then
       OpenConn(dl)
       Dim FromVendors As Collection(Of LocalVendors) = c
@@ -731,7 +732,9 @@ Friend Class daoLocalVendors : Inherits BaseQuery
       ' Clear and leaves the whole list, including rows already deleted.
       c.DeletedItems.Clear()
     End If
-    CloseConn(dl)
+    Finally
+      CloseConn(dl)
+    End Try
   End Sub
 	''' <summary>
 	''' Saves changed vendors without the Mod_DT check. Each vendor is updated by Vendor_ID alone,
@@ -740,6 +743,7 @@ Friend Class daoLocalVendors : Inherits BaseQuery
 	Public Sub ForceUpdateOrInsert(ByVal c As LocalVendorsCollection)
 		If c.HasChanges Then
 			OpenConn(dl)
+			Try
 			Dim FromVendors As Collection(Of LocalVendors) = c
 				For Each v As LocalVendors In FromVendors
 					' Only HasChanges is tested, not IsInserted. New vendors also go through the
@@ -1053,7 +1057,9 @@ Friend Class daoLocalVendors : Inherits BaseQuery
 						End Try
 					End If
 				Next
-			CloseConn(dl)
+			Finally
+				CloseConn(dl)
+			End Try
 		End If
 	End Sub
 
