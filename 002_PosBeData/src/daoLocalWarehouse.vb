@@ -369,6 +369,7 @@ Friend Class daoLocalWarehouse
 	''' Nothing is written when c reports no changes.
 	''' </summary>
 	Public Sub Update(ByVal c As LocalWarehouseCollection)
+		Try
 		If c.HasChanges Then
 			OpenConn(dl)
 			For Each v As LocalWarehouse In c
@@ -615,8 +616,10 @@ Friend Class daoLocalWarehouse
 			' intact for another attempt.
 			c.DeletedItems.Clear()
 		End If
+		Finally
 		' This runs outside the If, so it is called even when no OpenConn happened in this call.
 		CloseConn(dl)
+		End Try
 	End Sub
 
 	''' <summary>
