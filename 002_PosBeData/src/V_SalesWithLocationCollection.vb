@@ -142,8 +142,12 @@ Public Class V_SalesWithLocationCollection
                       Select dBo.GetDto()))
 
     Dim poBeService = Me.DataManager.DataService()
-    Dim updatedDtos() As dtoV_SalesWithLocation = poBeService.UpdateV_SalesWithLocations(dtoList.ToArray(), Me.DataManager.UserAuth)
-    poBeService.Close
+    Dim updatedDtos() As dtoV_SalesWithLocation = Nothing
+    Try
+        updatedDtos = poBeService.UpdateV_SalesWithLocations(dtoList.ToArray(), Me.DataManager.UserAuth)
+    Finally
+        poBeService.Close()
+    End Try
     Me.MergeDtos(updatedDtos)
 
   End Sub

@@ -143,8 +143,12 @@ Public Class V_Sales_Summary_With_Margin_DiscCollection
                       Select dBo.GetDto()))
 
     Dim poBeService = Me.DataManager.DataService()
-    Dim updatedDtos() As dtoV_Sales_Summary_With_Margin_Disc = poBeService.UpdateV_Sales_Summary_With_Margin_Discs(dtoList.ToArray(), Me.DataManager.UserAuth)
-    poBeService.Close
+    Dim updatedDtos() As dtoV_Sales_Summary_With_Margin_Disc = Nothing
+    Try
+        updatedDtos = poBeService.UpdateV_Sales_Summary_With_Margin_Discs(dtoList.ToArray(), Me.DataManager.UserAuth)
+    Finally
+        poBeService.Close()
+    End Try
     Me.MergeDtos(updatedDtos)
 
   End Sub
