@@ -236,6 +236,7 @@ Friend Class daoLocalAddress
         ' open.
         dr = Me.getDataReader(cmdReReadRow, dl)
 
+        Try
         Dim dt As DataTable
         dt = dr.GetSchemaTable
 
@@ -252,7 +253,9 @@ Friend Class daoLocalAddress
 
         Loop
 
-        Me.DataReaderComplete(dr, cmdReReadRow)
+        Finally
+            Me.DataReaderComplete(dr, cmdReReadRow)
+        End Try
 
     End Sub
 
@@ -662,6 +665,7 @@ Friend Class daoLocalAddress
 
         OpenConn(dl)
 
+        Try
         For Each v As LocalAddress In c
 
             ' IsInserted is not checked here, so new objects also try the update first. Objects in
@@ -868,7 +872,9 @@ Friend Class daoLocalAddress
 
         Next
 
-        CloseConn(dl)
+        Finally
+            CloseConn(dl)
+        End Try
     End Sub
 
     ''' <summary>
@@ -879,6 +885,7 @@ Friend Class daoLocalAddress
 
         ' Do insert
         OpenConn(dl)
+        Try
         For Each v As LocalAddress In c
 
             If v.Address_ID.HasValue Then
@@ -969,7 +976,9 @@ Friend Class daoLocalAddress
 
         Next
 
-        CloseConn(dl)
+        Finally
+            CloseConn(dl)
+        End Try
     End Sub
 
     ''' <summary>
@@ -986,8 +995,11 @@ Friend Class daoLocalAddress
         End With
 
         OpenConn(dl)
+        Try
         Me.executeCRUD(cmd, dl)
-        CloseConn(dl)
+        Finally
+            CloseConn(dl)
+        End Try
 
     End Sub
 

@@ -103,6 +103,7 @@ Friend Class daoLocalInventoryCount
         Dim cmdSelect As DbCommand = qg.GetCommand(c.Query.DataQuery)
         cmdSelect.Connection = dl.GetConn
         Dim dr As DbDataReader = Me.getDataReader(cmdSelect, dl)
+        Try
         Dim schema As DataTable = dr.GetSchemaTable
         Dim cols As New List(Of String)
         For Each r As DataRow In schema.Rows
@@ -116,7 +117,9 @@ Friend Class daoLocalInventoryCount
             Dim v As LocalInventoryCount = c.NewLocalInventoryCount(False)
             loadObjectData(dr, v, cols)
         Loop
+        Finally
         Me.DataReaderComplete(dr, cmdSelect)
+        End Try
     End Sub
 
     ''' <summary>
@@ -125,6 +128,7 @@ Friend Class daoLocalInventoryCount
     Public Sub ReReadRow(v As LocalInventoryCount)
         cmdReReadRow.Parameters("@P1").Value = v.Local_Inventory_Count_ID
         Dim dr As DbDataReader = Me.getDataReader(cmdReReadRow, dl)
+        Try
         Dim schema As DataTable = dr.GetSchemaTable
         Dim cols As New List(Of String)
         For Each r As DataRow In schema.Rows
@@ -133,7 +137,9 @@ Friend Class daoLocalInventoryCount
         Do While dr.Read
             Me.loadObjectData(dr, v, cols)
         Loop
+        Finally
         Me.DataReaderComplete(dr, cmdReReadRow)
+        End Try
     End Sub
 
     ''' <summary>
@@ -355,6 +361,7 @@ Friend Class daoLocalInventoryCount
     Public Sub ForceUpdateOrInsert(ByVal c As LocalInventoryCountCollection)
         If c.HasChanges Then
             OpenConn(dl)
+            Try
             For Each v As LocalInventoryCount In c
                 If v.HasChanges Then
                     Try
@@ -453,7 +460,9 @@ Friend Class daoLocalInventoryCount
                     End Try
                 End If
             Next
+            Finally
             CloseConn(dl)
+            End Try
         End If
     End Sub
 
@@ -463,6 +472,7 @@ Friend Class daoLocalInventoryCount
     ''' </summary>
     Public Sub ForceInsert(ByVal c As LocalInventoryCountCollection)
         OpenConn(dl)
+        Try
         For Each v As LocalInventoryCount In c
             v.Local_Inventory_Count_ID = GetKey()
             If v.Name_TX <> String.Empty Then
@@ -509,7 +519,9 @@ Friend Class daoLocalInventoryCount
             End If
             executeCRUD(cmdInsert, dl)
         Next
+        Finally
         CloseConn(dl)
+        End Try
     End Sub
 
     ''' <summary>
@@ -520,8 +532,11 @@ Friend Class daoLocalInventoryCount
         cmd.CommandText = "delete from [Inventory_Count]"
         cmd.Connection = dl.GetConn
         OpenConn(dl)
+        Try
         executeCRUD(cmd, dl)
+        Finally
         CloseConn(dl)
+        End Try
     End Sub
 
     ''' <summary>
@@ -536,8 +551,11 @@ Friend Class daoLocalInventoryCount
         cmd.Parameters("@P1").Value = If(id, String.Empty)
         cmd.Connection = dl.GetConn
         OpenConn(dl)
+        Try
         executeCRUD(cmd, dl)
+        Finally
         CloseConn(dl)
+        End Try
     End Sub
 
 End Class

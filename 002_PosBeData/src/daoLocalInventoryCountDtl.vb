@@ -181,6 +181,7 @@ cmdDelete.Parameters.Add(New SQLiteParameter("@P2"))
         dbcmd.Connection = dl.GetConn
         
         Dim dr As DbDataReader = getDataReader(dbcmd, dl)
+        Try
         
         'Get table schema information for datareader -- This will allow programming to deal with varying columns in the select
         Dim schemaTable As DataTable = dr.GetSchemaTable()
@@ -201,7 +202,9 @@ cmdDelete.Parameters.Add(New SQLiteParameter("@P2"))
           
         End While
         
+        Finally
         DataReaderComplete(dr, dbcmd)
+        End Try
         
     End Sub
 
@@ -218,6 +221,7 @@ cmdDelete.Parameters.Add(New SQLiteParameter("@P2"))
 
 
         Dim dr As DbDataReader = getDataReader(cmdReReadRow, dl)
+        Try
         'Get table schema information for datareader -- This will allow programming to deal with varying columns in the select
         Dim schemaTable As DataTable = dr.GetSchemaTable()
         ' Define a collection of column names, the programmer can then test to see if the column exists before trying to retrieve the data
@@ -231,7 +235,9 @@ cmdDelete.Parameters.Add(New SQLiteParameter("@P2"))
           LoadObjectData(dr, v, DrColNames)
 
         End While
+        Finally
         DataReaderComplete(dr, cmdReReadRow)
+        End Try
 
     End Sub
     
@@ -747,6 +753,7 @@ cmdDelete.Parameters.Add(New SQLiteParameter("@P2"))
         If c.HasChanges Then
 
             OpenConn(dl)
+            Try
             
             For Each v As LocalInventoryCountDtl In c
 
@@ -986,7 +993,9 @@ cmdDelete.Parameters.Add(New SQLiteParameter("@P2"))
                     End If
             Next
 
+            Finally
             CloseConn(dl)
+            End Try
         End If
 
     End Sub
@@ -998,6 +1007,7 @@ cmdDelete.Parameters.Add(New SQLiteParameter("@P2"))
 	''' </summary>
 	Sub ForceInsert(c As LocalInventoryCountDtlCollection)
             OpenConn(dl)
+            Try
 
             For Each v As LocalInventoryCountDtl In c
                     v.Local_Inventory_Count_Dtl_ID = GetKey()
@@ -1120,7 +1130,9 @@ cmdDelete.Parameters.Add(New SQLiteParameter("@P2"))
                 executeCRUD(cmdInsert,dl)
             Next
 
+            Finally
             CloseConn(dl)
+            End Try
     End Sub
 	
 	
@@ -1133,8 +1145,11 @@ cmdDelete.Parameters.Add(New SQLiteParameter("@P2"))
         cmd.CommandText = "delete from [Inventory_Count_Dtl]"
         cmd.Connection = dl.GetConn
         OpenConn(dl)
+        Try
         executeCRUD(cmd, dl)
+        Finally
         CloseConn(dl)
+        End Try
 
     End Sub
     Sub CancelHasChanges(id As String)
@@ -1149,8 +1164,11 @@ cmdDelete.Parameters.Add(New SQLiteParameter("@P2"))
         cmd.Parameters.Add(New SQLiteParameter("@P1", If(id, String.Empty)))
         cmd.Connection = dl.GetConn
         OpenConn(dl)
+        Try
         executeCRUD(cmd, dl)
+        Finally
         CloseConn(dl)
+        End Try
 
     End Sub
 End Class

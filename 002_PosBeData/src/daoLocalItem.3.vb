@@ -57,6 +57,7 @@ Partial Friend Class daoLocalItem
         ' each call, so the previous item's id never carries over.
         cmdReReadRow.Parameters("@P1").Value = v.Item_ID
         Dim dr As DbDataReader = getDataReader(cmdReReadRow, dl)
+        Try
         Dim tbl As DataTable = dr.GetSchemaTable()
         Dim cols As New List(Of String)
         For Each row As DataRow In tbl.Rows
@@ -68,7 +69,9 @@ Partial Friend Class daoLocalItem
         Do While dr.Read
             LoadObjectData(dr, v, cols)
         Loop
+        Finally
         DataReaderComplete(dr, cmdReReadRow)
+        End Try
     End Sub
     ''' <summary>
     ''' Copies one reader row into v. The rule for every field is the same: if the column is

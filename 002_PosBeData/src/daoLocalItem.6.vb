@@ -11,6 +11,7 @@ Partial Friend Class daoLocalItem
     ''' </summary>
     Public Sub ForceInsert(c As LocalItemCollection)
         OpenConn(Me.dl)
+        Try
 
         ' Every pass sets all 77 parameters, in the non-empty branch or in the DBNull branch.
         ' Because the command is shared, a parameter left unset would keep the previous item's
@@ -106,9 +107,11 @@ Partial Friend Class daoLocalItem
             executeCRUD(cmdInsert, Me.dl)
         Next
 
-        ' Closed only after the last item, so the whole batch runs on the connection that was
-        ' opened before the loop.
-        CloseConn(Me.dl)
+        Finally
+            ' Closed after the last item, or when an insert fails, so the whole batch runs on the
+            ' connection that was opened before the loop.
+            CloseConn(Me.dl)
+        End Try
     End Sub
 
     ''' <summary>

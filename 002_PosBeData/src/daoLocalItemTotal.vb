@@ -114,6 +114,7 @@ Inherits GalriVik.BaseQuery
         Dim sqlComm As Data.Common.DbCommand = myQueryGenerator.GetCommand(c.Query.DataQuery)
         sqlComm.Connection = dl.GetConn()
         Dim sqlDR As Data.Common.DbDataReader = getDataReader(sqlComm, dl)
+        Try
         Dim schemaTable As Data.DataTable = sqlDR.GetSchemaTable()
         Dim cols As New List(Of String)
         For Each myrow As Data.DataRow In schemaTable.Rows
@@ -127,7 +128,9 @@ Inherits GalriVik.BaseQuery
             LoadObjectData(sqlDR, v, cols)
 
         Loop
-        DataReaderComplete(sqlDR, sqlComm)
+        Finally
+            DataReaderComplete(sqlDR, sqlComm)
+        End Try
     End Sub
     ''' <summary>
     ''' Loads the row with v's Item_ID into the existing object. If no row matches, v is left
@@ -136,6 +139,7 @@ Inherits GalriVik.BaseQuery
     Public Sub ReReadRow(v As LocalItemTotal)
         cmdReReadRow.Parameters("@P1").Value = v.Item_ID
         Dim sqlDR As Data.Common.DbDataReader = getDataReader(cmdReReadRow, dl)
+        Try
         Dim schemaTable As Data.DataTable = sqlDR.GetSchemaTable()
         Dim cols As New List(Of String)
         For Each myrow As Data.DataRow In schemaTable.Rows
@@ -144,7 +148,9 @@ Inherits GalriVik.BaseQuery
         Do While sqlDR.Read()
             LoadObjectData(sqlDR, v, cols)
         Loop
-        DataReaderComplete(sqlDR, cmdReReadRow)
+        Finally
+            DataReaderComplete(sqlDR, cmdReReadRow)
+        End Try
     End Sub
     Private Sub LoadObjectData(dr As Data.Common.DbDataReader, ByVal v As LocalItemTotal, ByVal cols As List(Of String))
         v.StartDataLoad()
@@ -441,6 +447,7 @@ Inherits GalriVik.BaseQuery
     Public Sub ForceUpdateOrInsert(ByVal c As LocalItemTotalCollection)
         If c.HasChanges Then
             OpenConn(dl)
+            Try
             For Each v As LocalItemTotal In c
                 If v.HasChanges Then
                     Try
@@ -522,7 +529,9 @@ Inherits GalriVik.BaseQuery
                     End Try
                 End If
             Next
-            CloseConn(dl)
+            Finally
+                CloseConn(dl)
+            End Try
         End If
     End Sub
 
@@ -532,6 +541,7 @@ Inherits GalriVik.BaseQuery
     ''' </summary>
     Public Sub ForceInsert(ByVal c As LocalItemTotalCollection)
         OpenConn(dl)
+        Try
         For Each v As LocalItemTotal In c
             If v.Item_ID IsNot Nothing Then
                 cmdInsert.Parameters("@P1").Value = v.Item_ID
@@ -572,7 +582,9 @@ Inherits GalriVik.BaseQuery
             executeCRUD(cmdInsert, dl)
         Next
 
-        CloseConn(dl)
+        Finally
+            CloseConn(dl)
+        End Try
     End Sub
     ''' <summary>
     ''' Removes every row in one statement with no per-row check. It uses its own command, so the
@@ -583,8 +595,11 @@ Inherits GalriVik.BaseQuery
         newCmd.CommandText = "delete from [Item_Total]"
         newCmd.Connection = dl.GetConn
         OpenConn(dl)
+        Try
         executeCRUD(newCmd, dl)
-        CloseConn(dl)
+        Finally
+            CloseConn(dl)
+        End Try
     End Sub
 
 End Class

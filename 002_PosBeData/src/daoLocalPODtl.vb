@@ -181,6 +181,7 @@ Friend Class daoLocalPODtl : Inherits BaseQuery
         Dim cmd = sg.GetCommand(c.Query.DataQuery)
         cmd.Connection = dl.GetConn()
         Dim dr = getDataReader(cmd, dl)
+        Try
 
         'Get the list of columns
 
@@ -196,7 +197,9 @@ Friend Class daoLocalPODtl : Inherits BaseQuery
             Dim o As LocalPODtl = c.NewLocalPODtl(False)
             LoadObjectData(dr, o, colList)
         End While
+        Finally
         DataReaderComplete(dr, cmd)
+        End Try
     End Sub
 
     ''' <summary>
@@ -206,6 +209,7 @@ Friend Class daoLocalPODtl : Inherits BaseQuery
     Public Sub ReReadRow(v As LocalPODtl)
         cmdReReadRow.Parameters("@P1").Value = v.Local_PO_Dtl_ID
         Dim dr = getDataReader(cmdReReadRow, dl)
+        Try
 
         'Get the list of columns
 
@@ -220,7 +224,9 @@ Friend Class daoLocalPODtl : Inherits BaseQuery
         While dr.Read
             LoadObjectData(dr, v, colList)
         End While
+        Finally
         DataReaderComplete(dr, cmdReReadRow)
+        End Try
     End Sub
     ''' <summary>
     ''' Copies one reader row into the object. A column that is absent or NULL sets the property to
@@ -400,6 +406,7 @@ Friend Class daoLocalPODtl : Inherits BaseQuery
         ' With no changes the connection is never opened or closed.
         If Not c.HasChanges Then Exit Sub
         OpenConn(dl)
+        Try
         For Each v As LocalPODtl In c
             If v.HasChanges Then
                 ' Only DBConcurrencyException is caught. Any other error from binding or execution
@@ -481,7 +488,9 @@ Friend Class daoLocalPODtl : Inherits BaseQuery
                 End Try
             End If
         Next
+        Finally
         CloseConn(dl)
+        End Try
     End Sub
 
     ''' <summary>
@@ -490,6 +499,7 @@ Friend Class daoLocalPODtl : Inherits BaseQuery
     ''' </summary>
     Public Sub ForceInsert(c As LocalPODtlCollection)
         OpenConn(dl)
+        Try
         For Each v As LocalPODtl In c
             ' Any key the object already held is overwritten, so inserting the same collection
             ' twice creates two sets of rows.
@@ -525,7 +535,9 @@ Friend Class daoLocalPODtl : Inherits BaseQuery
             If v.Local_PO_ID <> String.Empty Then cmdInsert.Parameters("@P27").Value = v.Local_PO_ID Else cmdInsert.Parameters("@P27").Value = DBNull.Value
             executeCRUD(cmdInsert, dl)
         Next
+        Finally
         CloseConn(dl)
+        End Try
     End Sub
 
     ''' <summary>
@@ -537,8 +549,11 @@ Friend Class daoLocalPODtl : Inherits BaseQuery
         cmd.CommandText = "delete from [PO_Dtl]"
         cmd.Connection = dl.GetConn()
         OpenConn(dl)
+        Try
         executeCRUD(cmd, dl)
+        Finally
         CloseConn(dl)
+        End Try
     End Sub
     ''' <summary>
     ''' Clears the pending-upload mark on one row by key.
@@ -552,7 +567,10 @@ Friend Class daoLocalPODtl : Inherits BaseQuery
         cmd.Parameters.Add(New SQLite.SQLiteParameter("@P1", If(id, String.Empty)))
         cmd.Connection = dl.GetConn
         OpenConn(dl)
+        Try
         executeCRUD(cmd, dl)
+        Finally
         CloseConn(dl)
+        End Try
     End Sub
 End Class

@@ -214,6 +214,7 @@ Friend Class daoLocalPOHeader
         Dim cmd As System.Data.Common.DbCommand = sg.GetCommand(c.Query.DataQuery)
         cmd.Connection = dl.GetConn
         Dim ds As System.Data.Common.DbDataReader = getDataReader(cmd, dl)
+        Try
         Dim schema As DataTable = ds.GetSchemaTable
         Dim cols As New List(Of String)
         ' Names are upper-cased because List.Contains is case-sensitive and LoadObjectData tests
@@ -226,7 +227,9 @@ Friend Class daoLocalPOHeader
             Dim v As LocalPOHeader = c.NewLocalPOHeader(False)
             LoadObjectData(ds, v, cols)
         Loop
+        Finally
         DataReaderComplete(ds, cmd)
+        End Try
     End Sub
     ''' <summary>
     ''' Reloads v from the table by its Local_PO_ID. If no row has that key, the loop does not run
@@ -239,6 +242,7 @@ Friend Class daoLocalPOHeader
         ' assigned it.
         cmdReReadRow.Parameters("@P1").Value = v.Local_PO_ID
         Dim ds As System.Data.Common.DbDataReader = getDataReader(cmdReReadRow, dl)
+        Try
         Dim schema As DataTable = ds.GetSchemaTable
         Dim cols As New List(Of String)
         For Each drow As DataRow In schema.Rows
@@ -249,7 +253,9 @@ Friend Class daoLocalPOHeader
         Do While ds.Read
             LoadObjectData(ds, v, cols)
         Loop
+        Finally
         DataReaderComplete(ds, cmdReReadRow)
+        End Try
     End Sub
     ''' <summary>
     ''' Copies one reader row into v. A column the select left out and a column that is NULL both
@@ -993,6 +999,7 @@ Friend Class daoLocalPOHeader
             Exit Sub
         End If
         OpenConn(dl)
+        Try
         For Each v As LocalPOHeader In c
             If v.HasChanges Then
                 Try
@@ -1424,7 +1431,9 @@ Friend Class daoLocalPOHeader
                 End Try
             End If
         Next
+        Finally
         CloseConn(dl)
+        End Try
     End Sub
     ''' <summary>
     ''' Inserts every object in c whatever its change state, each under a fresh key from GetKey.
@@ -1434,6 +1443,7 @@ Friend Class daoLocalPOHeader
     ''' </summary>
     Public Sub ForceInsert(ByVal c As LocalPOHeaderCollection)
         OpenConn(dl)
+        Try
         For Each v As LocalPOHeader In c
             ' Each object gets a new key on every call, even if it already had one.
             v.Local_PO_ID = GetKey()
@@ -1642,7 +1652,9 @@ Friend Class daoLocalPOHeader
             End If
             executeCRUD(cmdInsert, dl)
         Next
+        Finally
         CloseConn(dl)
+        End Try
     End Sub
     ''' <summary>
     ''' Removes every header with no MOD_DT check and regardless of UPDATED_YN, so rows still marked
@@ -1654,8 +1666,11 @@ Friend Class daoLocalPOHeader
         cmd.CommandText = "delete from [PO_Header]"
         cmd.Connection = dl.GetConn
         OpenConn(dl)
+        Try
         executeCRUD(cmd, dl)
+        Finally
         CloseConn(dl)
+        End Try
     End Sub
     ''' <summary>
     ''' Changes only UPDATED_YN and leaves MOD_DT alone. An object loaded before this call therefore
@@ -1669,7 +1684,10 @@ Friend Class daoLocalPOHeader
         cmd.Parameters.Add(New SQLiteParameter("@P1", If(id, String.Empty)))
         cmd.Connection = dl.GetConn
         OpenConn(dl)
+        Try
         executeCRUD(cmd, dl)
+        Finally
         CloseConn(dl)
+        End Try
     End Sub
 End Class

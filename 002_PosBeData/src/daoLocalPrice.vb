@@ -132,6 +132,7 @@ Friend Class daoLocalPrice
     Dim cmd As DbCommand = gen.GetCommand(c.Query.DataQuery)
     cmd.Connection = dl.GetConn
     Dim dr As DbDataReader = getDataReader(cmd, dl)
+    Try
     Dim dt As DataTable = dr.GetSchemaTable
     Dim cols As New List(Of String)
     For Each r As DataRow In dt.Rows
@@ -145,7 +146,9 @@ Friend Class daoLocalPrice
       ' absent columns are set to Nothing instead of raising an error on a missing column.
       LoadObjectData(dr, v, cols)
     End While
+    Finally
     DataReaderComplete(dr, cmd)
+    End Try
 
   End Sub
 
@@ -153,6 +156,7 @@ Friend Class daoLocalPrice
 
     cmdReReadRow.Parameters("@P1").Value = v.Price_ID
     Dim dr As DbDataReader = getDataReader(cmdReReadRow, dl)
+    Try
 
     Dim dt As DataTable = dr.GetSchemaTable
     Dim cols As New List(Of String)
@@ -164,7 +168,9 @@ Friend Class daoLocalPrice
       ' state. If several rows match, the last one read wins.
       LoadObjectData(dr, v, cols)
     End While
+    Finally
     DataReaderComplete(dr, cmdReReadRow)
+    End Try
 
   End Sub
 
@@ -494,6 +500,7 @@ MyExit:
     If c.HasChanges = False Then GoTo MyExit
 
     OpenConn(dl)
+    Try
     For Each v As LocalPrice In c
       If v.HasChanges Then
         Try
@@ -655,7 +662,9 @@ MyExit:
         End Try
       End If
     Next
+    Finally
     CloseConn(dl)
+    End Try
 
 MyExit:
 
@@ -668,6 +677,7 @@ MyExit:
   Public Sub ForceInsert(ByVal c As LocalPriceCollection)
 
     OpenConn(dl)
+    Try
     For Each v As LocalPrice In c
       If v.Price_ID IsNot Nothing Then
         cmdInsert.Parameters("@P1").Value = v.Price_ID
@@ -741,7 +751,9 @@ MyExit:
       End If
       executeCRUD(cmdInsert, dl)
     Next
+    Finally
     CloseConn(dl)
+    End Try
 
   End Sub
 
@@ -753,8 +765,11 @@ MyExit:
     cmd.CommandText = "delete from [Price]"
     cmd.Connection = dl.GetConn
     OpenConn(dl)
+    Try
     executeCRUD(cmd, dl)
+    Finally
     CloseConn(dl)
+    End Try
   End Sub
 
 End Class

@@ -27,16 +27,19 @@ Friend Class daoLocalSyncSettings
         Catch ex As Exception
             OpenSuccess = False
         End Try
+        Try
         ' Zero rows updated means no row exists for this table yet. The insert reuses the same
         ' parameter values, which keeps one row per table name.
         If upCmd.ExecuteNonQuery < 1 Then 'record did not exist
             upCmd.CommandText = "insert into syncsettings (LastUpdate_Dt, tblName) values (@P1, @P2)"
             upCmd.ExecuteNonQuery()
         End If
+        Finally
         ' Closes the connection only if this method opened it.
         If OpenSuccess Then
             dbConn.Close()
         End If
+        End Try
     End Sub
     Public Function GetSyncTime(ByVal st As SyncTables) As Date
         Dim dbConn As SQLiteConnection
@@ -56,7 +59,6 @@ Friend Class daoLocalSyncSettings
                 rv = "01/01/2000 01:00:00"
             End If
         Catch ex As Exception
-            OpenSuccess = False
             Logging.WriteException("Get Sync Time Failed", ex, m_DataManager)
         Finally
             If OpenSuccess Then

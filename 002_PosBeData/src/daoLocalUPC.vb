@@ -100,6 +100,7 @@ Friend Class daoLocalUPC
         Dim cmd As DbCommand = qg.GetCommand(c.Query.DataQuery)
         cmd.Connection = dl.GetConn
         Dim dr As DbDataReader = getDataReader(cmd, dl)
+        Try
         Dim st As DataTable = dr.GetSchemaTable
         ' The names are upper-cased so LoadObjectData can test for its upper-case column names
         ' regardless of how the schema spells them.
@@ -112,7 +113,9 @@ Friend Class daoLocalUPC
             Dim v As LocalUPC = c.NewLocalUPC(False)
             LoadObjectData(dr, v, drColNames)
         End While
+        Finally
         DataReaderComplete(dr, cmd)
+        End Try
     End Sub
 
     ''' <summary>
@@ -123,6 +126,7 @@ Friend Class daoLocalUPC
         cmdReReadRow.Parameters("@P1").Value = v.UPC_ID
 
         Dim dr As DbDataReader = getDataReader(cmdReReadRow, dl)
+        Try
         Dim st As DataTable = dr.GetSchemaTable
         Dim drColNames As New List(Of String)
         For Each r As DataRow In st.Rows
@@ -132,7 +136,9 @@ Friend Class daoLocalUPC
         While dr.Read
             LoadObjectData(dr, v, drColNames)
         End While
+        Finally
         DataReaderComplete(dr, cmdReReadRow)
+        End Try
     End Sub
 
     ''' <summary>
@@ -339,6 +345,7 @@ Friend Class daoLocalUPC
     Public Sub ForceUpdateOrInsert(ByVal c As LocalUPCCollection)
         If c.HasChanges Then
             OpenConn(dl)
+            Try
             For Each V As LocalUPC In c
                 If V.HasChanges Then
                     Try
@@ -438,7 +445,9 @@ Friend Class daoLocalUPC
                     End Try
                 End If
             Next
+            Finally
             CloseConn(dl)
+            End Try
         End If
     End Sub
 
@@ -448,6 +457,7 @@ Friend Class daoLocalUPC
     ''' </summary>
     Public Sub ForceInsert(ByVal c As LocalUPCCollection)
         OpenConn(dl)
+        Try
         For Each V As LocalUPC In c
                 If V.UPC_ID.HasValue Then
                     cmdInsert.Parameters("@P1").Value = V.UPC_ID
@@ -486,7 +496,9 @@ Friend Class daoLocalUPC
                 End If
                 executeCRUD(cmdInsert, dl)
         Next
+        Finally
         CloseConn(dl)
+        End Try
     End Sub
 
     ''' <summary>
@@ -497,7 +509,10 @@ Friend Class daoLocalUPC
         dc.CommandText = "delete from [UPC]"
         dc.Connection = dl.GetConn
         OpenConn(dl)
+        Try
         MyBase.executeCRUD(dc, dl)
+        Finally
         CloseConn(dl)
+        End Try
     End Sub
 End Class

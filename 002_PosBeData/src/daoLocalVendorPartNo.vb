@@ -139,6 +139,7 @@ Friend Class daoLocalVendorPartNo
         Dim cmd As System.Data.Common.DbCommand = sqg.GetCommand(c.Query.DataQuery)
         cmd.Connection = dl.GetConn()
         Dim dr = getDataReader(cmd, dl)
+        Try
 
         ' Column names are collected upper-cased once per reader. LoadObjectData matches against
         ' these upper-case names, so aliases in a custom select are found regardless of their
@@ -153,9 +154,11 @@ Friend Class daoLocalVendorPartNo
             Dim v As LocalVendorPartNo = c.NewLocalVendorPartNo(False)
             LoadObjectData(dr, v, cols)
         End While
+        Finally
         ' The reader and command are handed back through DataReaderComplete even when no row was
         ' read.
         DataReaderComplete(dr, cmd)
+        End Try
     End Sub
 
 
@@ -168,6 +171,7 @@ Friend Class daoLocalVendorPartNo
         ' values. If several rows share the key, the last one read wins.
         cmdReReadRow.Parameters("@P1").Value = v.Part_ID
         Dim dr = getDataReader(cmdReReadRow, dl)
+        Try
         Dim schema As DataTable = dr.GetSchemaTable()
         Dim cols As New List(Of String)
         For Each row As DataRow In schema.Rows
@@ -176,7 +180,9 @@ Friend Class daoLocalVendorPartNo
         Do While dr.Read()
             LoadObjectData(dr, v, cols)
         Loop
+        Finally
         DataReaderComplete(dr, cmdReReadRow)
+        End Try
     End Sub
 
     ''' <summary>
@@ -618,6 +624,7 @@ Friend Class daoLocalVendorPartNo
     Public Sub ForceUpdateOrInsert(ByVal c As LocalVendorPartNoCollection)
         If c.HasChanges Then
             openConn(dl)
+            Try
             Using v As System.Collections.Generic.IEnumerator(Of LocalVendorPartNo) = c.GetEnumerator
                 Do While v.MoveNext()
                     Dim dm As LocalVendorPartNo = v.Current
@@ -842,8 +849,10 @@ Friend Class daoLocalVendorPartNo
                     End If
                 Loop
             End Using
+            Finally
             ' The connection is opened and closed only when the collection had changes.
             closeConn(dl)
+            End Try
         End If
     End Sub
 
@@ -972,8 +981,11 @@ Friend Class daoLocalVendorPartNo
         cmd.CommandText = "delete from [VendorPartNo]"
         cmd.Connection = dl.GetConn()
         openConn(dl)
+        Try
         executeCRUD(cmd, dl)
+        Finally
         closeConn(dl)
+        End Try
     End Sub
 
 

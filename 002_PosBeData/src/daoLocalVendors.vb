@@ -175,6 +175,7 @@ Friend Class daoLocalVendors : Inherits BaseQuery
     ' The connection is set here, replacing whatever connection the generated command carried.
     cmd.Connection = dl.GetConn
     Dim dr As DbDataReader = getDataReader(cmd, dl)
+    Try
     Dim drSchema As DataTable = dr.GetSchemaTable
     Dim cols As New List(Of String)
     For Each drow As DataRow In drSchema.Rows
@@ -186,7 +187,9 @@ Friend Class daoLocalVendors : Inherits BaseQuery
       Dim obj As LocalVendors = c.NewLocalVendors(False)
       LoadObjectData(dr, obj, cols)
     Loop
+    Finally
     DataReaderComplete(dr, cmd)
+    End Try
   End Sub
 
   ''' <summary>
@@ -196,6 +199,7 @@ Friend Class daoLocalVendors : Inherits BaseQuery
   Public Sub ReReadRow(v as LocalVendors)
     cmdReReadRow.Parameters("@P1").Value = v.Vendor_ID
     dim dr as DbDataReader = getDataReader(cmdReReadRow, dl)
+    Try
     Dim drSchema As DataTable = dr.GetSchemaTable
     Dim cols As New List(Of String)
     For Each drow As DataRow In drSchema.Rows
@@ -206,7 +210,9 @@ Friend Class daoLocalVendors : Inherits BaseQuery
     do while dr.Read
       LoadObjectData(dr, v, cols)
     Loop
+    Finally
     DataReaderComplete(dr, cmdReReadRow)
+    End Try
   End Sub
 
   Private Sub LoadObjectData(ByVal dr As DbDataReader, ByVal v As LocalVendors, ByVal cols As List(Of String))
@@ -1071,6 +1077,7 @@ Friend Class daoLocalVendors : Inherits BaseQuery
 	''' </summary>
 	Public Sub ForceInsert(ByVal c As LocalVendorsCollection)
 		OpenConn(dl)
+		Try
 		Dim FromVendors As Collection(Of LocalVendors) = c
 			For Each v As LocalVendors In FromVendors
 				If v.Vendor_ID IsNot Nothing Then
@@ -1220,7 +1227,9 @@ Friend Class daoLocalVendors : Inherits BaseQuery
 				End If
 				executeCrud(cmdInsert, dl)
 			Next
+		Finally
 		CloseConn(dl)
+		End Try
 	End Sub
 
 	''' <summary>
@@ -1232,8 +1241,11 @@ Friend Class daoLocalVendors : Inherits BaseQuery
   		cmd.CommandText = "delete from [Vendors]"
   		cmd.Connection = dl.GetConn
   		OpenConn(dl)
+  		Try
   		executeCrud(cmd, dl)
+  		Finally
   		CloseConn(dl)
+  		End Try
 	End Sub
 
 End Class

@@ -149,6 +149,7 @@ Friend Class daoLocalWarehouse
 		Dim cmd As DbCommand = qg.GetCommand(c.Query.DataQuery)
 		cmd.Connection = dl.GetConn()
 		Dim dr As DbDataReader = getDataReader(cmd, dl)
+		Try
 		Dim st As DataTable = dr.GetSchemaTable()
 
 		' Column names are upper-cased so the cols.Contains tests in LoadObjectData match
@@ -162,7 +163,9 @@ Friend Class daoLocalWarehouse
 			Dim v As LocalWarehouse = c.NewLocalWarehouse(False)
 			LoadObjectData(dr, v, columns)
 		End While
+		Finally
 		DataReaderComplete(dr, cmd)
+		End Try
 	End Sub
 
 	''' <summary>
@@ -173,6 +176,7 @@ Friend Class daoLocalWarehouse
 		cmdReReadRow.Parameters("@P1").Value = v.Warehouse_ID
 
 		Dim dr As DbDataReader = getDataReader(cmdReReadRow, dl)
+		Try
 		Dim st As DataTable = dr.GetSchemaTable()
 
 		Dim columns As New List(Of String)
@@ -183,7 +187,9 @@ Friend Class daoLocalWarehouse
 		While dr.Read
 			LoadObjectData(dr, v, columns)
 		End While
+		Finally
 		DataReaderComplete(dr, cmdReReadRow)
+		End Try
 	End Sub
 
 	''' <summary>
@@ -630,6 +636,7 @@ Friend Class daoLocalWarehouse
 	Public Sub ForceUpdateOrInsert(ByVal c As LocalWarehouseCollection)
 		If c.HasChanges Then
 			OpenConn(dl)
+			Try
 			For Each v As LocalWarehouse In c
 				' Unchanged items are skipped, so their rows are neither updated nor inserted.
 				If v.HasChanges Then
@@ -854,9 +861,11 @@ Friend Class daoLocalWarehouse
 					End Try
 				End If
 			Next
+			Finally
 			' Here CloseConn is inside the If, unlike Update, so it is skipped when c has no
 			' changes.
 			CloseConn(dl)
+			End Try
 		End If
 	End Sub
 
@@ -866,6 +875,7 @@ Friend Class daoLocalWarehouse
 	''' </summary>
 	Public Sub ForceInsert(ByVal c As LocalWarehouseCollection)
 		OpenConn(dl)
+		Try
 		For Each v As LocalWarehouse In c
 			If v.Warehouse_ID IsNot Nothing Then
 				cmdInsert.Parameters("@P1").Value = v.Warehouse_ID
@@ -968,11 +978,13 @@ Friend Class daoLocalWarehouse
 				cmdInsert.Parameters("@P20").Value = DBNull.Value
 			End If
 
-			' Items are inserted one by one. An exception stops the loop, keeps the rows already
-			' inserted, and skips CloseConn.
+			' Items are inserted one by one. An exception stops the loop and keeps the rows already
+			' inserted. CloseConn still runs in the Finally.
 			executeCRUD(cmdInsert, dl)
 		Next
+		Finally
 		CloseConn(dl)
+		End Try
 	End Sub
 
 	''' <summary>
@@ -984,7 +996,10 @@ Friend Class daoLocalWarehouse
 		cmdDeleteAll.CommandText = "delete from [Warehouse]"
 		cmdDeleteAll.Connection = dl.GetConn()
 		OpenConn(dl)
+		Try
 		executeCRUD(cmdDeleteAll, dl)
+		Finally
 		CloseConn(dl)
+		End Try
 	End Sub
 End Class
