@@ -19,11 +19,11 @@ Public Class V_HousePymtSaleDtl : Inherits BaseBizDataObject
             ' Example: 25.00 paid and 10.00 applied gives 15.00. If 30.00 is applied the
             ' result is -5.00, because nothing clamps it at zero.
             Dim Paid As Decimal? = Unit_Price_NR
-            Dim Applied As Decimal? = Payment_Dtls_NR
+            Dim Applied As Decimal? = Payment_Dtls_NR.GetValueOrDefault()
             Dim Unapplied As Decimal? = Paid - Applied
-            ' Both values must be set before this property is read. Nullable subtraction gives
-            ' Nothing when either side is Nothing, and .Value on Nothing throws
-            ' InvalidOperationException. No zero default is used.
+            ' The paid amount must be set before this property is read. Nullable subtraction
+            ' gives Nothing when it is Nothing, and .Value on Nothing throws
+            ' InvalidOperationException. No applied amount counts as zero.
             Return Unapplied.Value
         End Get
     End Property
@@ -1333,8 +1333,7 @@ Public Class V_HousePymtSaleDtl : Inherits BaseBizDataObject
     End Property
 
     ''' <summary>
-    ''' UnappliedAmount subtracts this from Unit_Price_NR. Nothing here makes that property
-    ''' throw.
+    ''' UnappliedAmount subtracts this from Unit_Price_NR. Nothing here counts as zero there.
     ''' </summary>
     Public Property Payment_Dtls_NR() As Decimal?
         Get

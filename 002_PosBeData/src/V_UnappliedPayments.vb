@@ -989,11 +989,11 @@ Partial Public Class V_UnappliedPayments
 
     Public ReadOnly Property UnappliedAmount As Decimal
         Get
-            ' Lifted Nullable subtraction: if either Unit_Price_NR or Payment_Dtls_NR is
-            ' Nothing, the difference is Nothing and .Value throws InvalidOperationException.
-            ' Both must be set before this is read. Example: 25.00 - 10.00 gives 15.00. The
-            ' result is not clamped, so 10.00 - 25.00 gives -15.00.
-            Return (Unit_Price_NR - Payment_Dtls_NR).Value
+            ' Lifted Nullable subtraction: if Unit_Price_NR is Nothing, the difference is
+            ' Nothing and .Value throws InvalidOperationException. A Payment_Dtls_NR of Nothing
+            ' counts as zero. Example: 25.00 - 10.00 gives 15.00. The result is not clamped, so
+            ' 10.00 - 25.00 gives -15.00.
+            Return (Unit_Price_NR - Payment_Dtls_NR.GetValueOrDefault()).Value
         End Get
     End Property
 #End Region
