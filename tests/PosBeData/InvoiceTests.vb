@@ -51,4 +51,14 @@ Public Class InvoiceTests
             AssertTotals(stored)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub AnInvoiceOrPaymentWithNothingAppliedOwesOrHoldsItsWholeAmount()
+        Dim inv As New V_UnpaidInvoice()
+        inv.LoadDataFromDto(New PosCommon.dtoV_UnpaidInvoice With {.invoice_total_nr = 250D})
+        Assert.Equal(250D, inv.InvoiceBalance)
+        Dim pymt As New V_UnappliedPayments()
+        pymt.LoadDataFromDto(New PosCommon.dtoV_UnappliedPayments With {.Unit_Price_NR = 25D})
+        Assert.Equal(25D, pymt.UnappliedAmount)
+    End Sub
 End Class

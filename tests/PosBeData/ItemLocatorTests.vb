@@ -29,4 +29,15 @@ Public Class ItemLocatorTests
             Thread.CurrentThread.CurrentCulture = saved
         End Try
     End Sub
+
+    <Fact>
+    Public Sub APickListLineWithoutACaseSizeCountsInUnits()
+        Dim line As New V_PickListItem()
+        line.LoadDataFromDto(New PosCommon.dtoV_PickListItem With {.Order_Multiple_NR = 24D})
+        Assert.Equal(24D, line.Order_Multiple_Cases)
+        line.order_qty_nr = 12D
+        line.Last_Order_Case_Qty = 4D
+        Assert.Equal(48D, line.Last_Order_Qty)
+        Assert.Equal(4D, line.Last_Order_Case_Qty)
+    End Sub
 End Class

@@ -217,6 +217,13 @@ Public Class LocalStoreTests
             Dim poLine As PosBeData.LocalPODtl = po.LocalPODtls.NewLocalPODtl()
             poLine.Item_ID = 1 : poLine.Qty_NR = 12
             pos.Update()
+            ' Both wait to be sent, as the store holds them and lists loaded from it read them.
+            Dim waitingCounts As New PosBeData.LocalInventoryCountCollection(device.Conn())
+            waitingCounts.LoadData()
+            Assert.Equal("Y", Assert.Single(waitingCounts).Updated_YN)
+            Dim waitingPOs As New PosBeData.LocalPOHeaderCollection(device.Conn())
+            waitingPOs.LoadData()
+            Assert.Equal("Y", Assert.Single(waitingPOs).Updated_YN)
 
             Dim du As New PosBeData.DataUpdater(device.Dm)
             du.UpdateInventoryCount() : du.UpdateInventoryCountDtl()
