@@ -301,8 +301,8 @@ Partial Public Class CostChangeQueryHelper
       End If
       Dim defaultDvOp As GalriVik.DataqueryOps = GalriVik.DataqueryOps.Contains
       Dim delimitedStringArray As List(Of String) = New List(Of String)()
-      If value.Trim().StartsWith("""") AndAlso value.Trim().EndsWith("""") Then
-         delimitedStringArray.Add(value.Substring(1, value.Length - 2))
+      If value.Trim().Length > 1 AndAlso value.Trim().StartsWith("""") AndAlso value.Trim().EndsWith("""") Then
+         delimitedStringArray.Add(value.Trim().Substring(1, value.Trim().Length - 2))
          defaultDvOp = GalriVik.DataqueryOps._Equals
       ElseIf value.Trim().StartsWith("%") Then
          delimitedStringArray.Add(value.Substring(1, value.Length - 1))
@@ -324,8 +324,8 @@ Partial Public Class CostChangeQueryHelper
       End If
       Dim defaultDvOp As GalriVik.DataqueryOps = GalriVik.DataqueryOps.Contains
       Dim delimitedStringArray As List(Of String) = New List(Of String)()
-      If value.Trim().StartsWith("""") AndAlso value.Trim().EndsWith("""") Then
-         delimitedStringArray.Add(value.Substring(1, value.Length - 2))
+      If value.Trim().Length > 1 AndAlso value.Trim().StartsWith("""") AndAlso value.Trim().EndsWith("""") Then
+         delimitedStringArray.Add(value.Trim().Substring(1, value.Trim().Length - 2))
          defaultDvOp = GalriVik.DataqueryOps._Equals
       ElseIf value.Trim().StartsWith("%") Then
          delimitedStringArray.Add(value.Substring(1, value.Length - 1))
@@ -378,8 +378,8 @@ Partial Public Class CostChangeQueryHelper
       End If
       Dim defaultDvOp As GalriVik.DataqueryOps = GalriVik.DataqueryOps.Contains
       Dim delimitedStringArray As List(Of String) = New List(Of String)()
-      If value.Trim().StartsWith("""") AndAlso value.Trim().EndsWith("""") Then
-         delimitedStringArray.Add(value.Substring(1, value.Length - 2))
+      If value.Trim().Length > 1 AndAlso value.Trim().StartsWith("""") AndAlso value.Trim().EndsWith("""") Then
+         delimitedStringArray.Add(value.Trim().Substring(1, value.Trim().Length - 2))
          defaultDvOp = GalriVik.DataqueryOps._Equals
       ElseIf value.Trim().StartsWith("%") Then
          delimitedStringArray.Add(value.Substring(1, value.Length - 1))
