@@ -9,6 +9,7 @@ Public Class DateTimeUtil
     Public Shared Function SetTime(w As Date) As Boolean
         Dim st As SYSTEMTIME
         st = New SYSTEMTIME
+        w = w.ToUniversalTime()
         st.wDay = w.Day
         st.wYear = w.Year
         st.wMonth = w.Month
