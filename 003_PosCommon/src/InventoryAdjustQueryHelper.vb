@@ -11,8 +11,10 @@ Public Class InventoryAdjustQueryHelper
     ''查询SKU（Inventory_Adjust_Dtl 对应的 Item_ID）或UPC 的Inventory_Adjust_ID
     Public Sub SetWhere_Inventory_Adjust_ID_IN_SKUorUPC(ByVal UPC As String)
 
-        ' Unlike the other setters, this one never checks UPC, so the IN condition is added even
-        ' when UPC is Nothing or empty.
+        ' Like the other setters, a Nothing or whitespace-only UPC adds no condition.
+        If UPC Is Nothing OrElse String.IsNullOrEmpty(UPC.Trim) Then
+            Exit Sub
+        End If
         Dim objQuery As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
         ' The outer condition is Inventory_Adjust_ID IN (sub-query), so an adjustment matches when
