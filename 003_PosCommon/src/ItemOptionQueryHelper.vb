@@ -47,7 +47,7 @@ Public Class ItemOptionQueryHelper
     End Sub
 
     ''' <summary>
-    ''' The itemids text is used as the subquery text of an IN on Item_ID, not as a list of ids. A
+    ''' The itemids text is a comma-separated list of ids, each one an IN value for Item_ID. A
     ''' Nothing argument compares equal to String.Empty in Visual Basic, so Nothing adds no
     ''' condition just as an empty string does.
     ''' </summary>
@@ -56,7 +56,7 @@ Public Class ItemOptionQueryHelper
             Dim sq As DataQueryCriteria = DataQuery.NewQueryCriteria
             sq.colname = "Item_ID"
             sq.op = DataqueryOps.InQuery
-            sq.NamedSubQuery = itemids
+            sq.StaticInValues = New System.Collections.Generic.List(Of String)(Array.ConvertAll(itemids.Split(","c), Function(s As String) s.Trim()))
             sq.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
 
         End If
