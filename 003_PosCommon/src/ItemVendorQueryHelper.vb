@@ -14,9 +14,9 @@ Public Class ItemVendorQueryHelper
 ''' criterion per code.
 ''' </summary>
 Public Sub SetWhere_UPC_TX_In(upcs As IEnumerable(Of String))
-    ' Nothing or an empty sequence adds no criterion. Count walks the sequence as passed, before
-    ' blank entries are dropped.
-    If upcs IsNot Nothing AndAlso upcs.Count > 0 Then
+    ' Nothing or an empty sequence adds no criterion, and neither does a sequence whose entries
+    ' are all blank or whitespace-only.
+    If upcs IsNot Nothing AndAlso upcs.Any(Function(upc) Not String.IsNullOrWhiteSpace(upc)) Then
         ' Blank and whitespace-only entries are dropped here. Where is deferred, so the caller's
         ' sequence is walked again when String.Join runs below. The source must yield the same
         ' items on each pass.
