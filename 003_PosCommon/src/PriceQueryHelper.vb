@@ -21,8 +21,8 @@ Public Class PriceQueryHelper
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 ' This compares a String with an Integer, so the string is converted to a number.
                 ' "0", "00" and "0.0" all count as zero and are skipped, and text that cannot be
-                ' converted raises an InvalidCastException here.
-                If value <> 0 Then
+                ' converted adds no criteria, since IsNumeric is checked first.
+                If IsNumeric(value) AndAlso value <> 0 Then
                     'Store ID
                     With Me.DataQuery.NewQueryCriteria
                         .colname = "Store_ID"
