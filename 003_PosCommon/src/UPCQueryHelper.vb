@@ -1,4 +1,5 @@
 Imports GalriVik
+Imports System.Globalization
 
 ''' <summary>
 ''' Adds filter criteria for the barcode table to the inherited m_DataQuery. Each SetWhere_ call
@@ -77,8 +78,8 @@ Public Class UPCQueryHelper
 
     ''' <summary>
     ''' values must not be Nothing, because Count is read first. An empty list adds no filter. The
-    ''' values are joined into one text and set as NamedSubQuery rather than StaticInValues: "5",
-    ''' "9", "12" gives "5, 9, 12".
+    ''' numeric values are joined into one text and set as NamedSubQuery rather than StaticInValues:
+    ''' "5", "9", "12" gives "5, 9, 12". Items that do not parse as numbers are skipped.
     ''' </summary>
     Public Sub SetWhere_Item_ID_IN_List2(ByVal values As List(Of String))
         If values.Count > 0 Then
@@ -89,8 +90,10 @@ Public Class UPCQueryHelper
             For Each value As String In values
                 ' The separator is added only once the text is non-empty, so leading empty strings
                 ' leave no comma: "", "7", "8" gives "7, 8".
+                Dim parsed As Decimal
+                If Not Decimal.TryParse(value, parsed) Then Continue For
                 If sin <> String.Empty Then sin &= ", "
-                sin &= value
+                sin &= parsed.ToString(CultureInfo.InvariantCulture)
             Next
             criteri.NamedSubQuery = sin
         End If
