@@ -142,7 +142,7 @@ Public Class V_AccountingBatchInvoiceQueryHelper
         ' The branches are tested in order, and the codes must match exactly.
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, GalriVik.DataqueryOps.Contains, True)
-        ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
+        ElseIf QueryOption = "E" Or Trim(QueryOption) = String.Empty Then
             Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, GalriVik.DataqueryOps.StartsWith, True)
