@@ -17,7 +17,8 @@ Public Class V_AccountingTransferQueryHelper
     Public Sub SetWhereAccounting_Batch_Id_IN_Transfers(ByVal transferIDs As List(Of Integer))
         ' The IDs are joined with commas and placed straight into the IN (...) text below. For
         ' example, {12, 40, 7} becomes "12,40,7".
-        Dim transferIDsStr = String.Join(",", transferIDs)
+        ' An empty list becomes "NULL", so the sub-select stays valid and matches no row.
+        Dim transferIDsStr = If(transferIDs.Count > 0, String.Join(",", transferIDs), "NULL")
         With DataQuery.NewQueryCriteria()
             .colname = "Accounting_Batch_ID"
             .op = GalriVik.DataqueryOps.InQuery
