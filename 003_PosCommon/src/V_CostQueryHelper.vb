@@ -23,9 +23,9 @@ Public Class V_CostQueryHelper
         ' store 0.
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        ' There is no IsNumeric check before CDbl, so the caller must pass numeric text. Anything
-        ' else raises a conversion error instead of being ignored, as it would be in the other
+        ' IsNumeric runs before CDbl, so non-numeric text is ignored, as it is in the other
         ' numeric setters.
+        If Not IsNumeric(value) Then Exit Sub
         If CDbl(value) = 0 Then Exit Sub
 
 
