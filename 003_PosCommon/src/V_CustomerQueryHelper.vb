@@ -186,10 +186,9 @@ Partial Public Class V_CustomerQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                ' Only ( ) - and space are stripped from the input, while the SQL expressions also
-                ' strip '.'. "(555) 010-2030" becomes "5550102030", but a '.' typed in the value
-                ' is kept.
-                value = value.Replace("(", "").Replace(")", "").Replace("-", "").Replace(" ", "")
+                ' ( ) - space and '.' are stripped from the input, as the SQL expressions strip
+                ' them. "(555) 010-2030" becomes "5550102030", and so does "555.010.2030".
+                value = value.Replace("(", "").Replace(")", "").Replace("-", "").Replace(" ", "").Replace(".", "")
                 Dim Phone1Cri As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
                 With Phone1Cri
                     ' The stored number is normalised before the Contains test, so a stored
