@@ -22,10 +22,10 @@ Public Class V_Customer_ContactQueryHelper
         ' The Trim is only for the emptiness test. Whitespace inside the value is removed by the
         ' Replace chain on the next line, not by this check.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            ' Strips the same four separators the column expression removes: open and close
-            ' parenthesis, hyphen and space. Example: "(555) 123-4567" becomes "5551234567". A
+            ' Strips the same five separators the column expression removes: open and close
+            ' parenthesis, hyphen, space and period. Example: "(555) 123-4567" becomes "5551234567". A
             ' value made only of these characters passes the check above and ends up empty here.
-            value = value.Replace("(", "").Replace(")", "").Replace("-", "").Replace(" ", "")
+            value = value.Replace("(", "").Replace(")", "").Replace("-", "").Replace(" ", "").Replace(".", "")
             Dim criteria1 As DataQueryCriteria
             criteria1 = DataQuery.NewQueryCriteria
             ' The column side is normalised in SQL with nested REPLACE calls, removing
