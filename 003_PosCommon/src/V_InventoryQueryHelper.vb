@@ -313,8 +313,8 @@ Public Class V_InventoryQueryHelper
 		
 	Public Sub SetWhere_Inventory_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			' Zero converts to False, so asking for Inventory equal to 0 adds no criterion.
-			If (IsNumeric(value)) AndAlso (CDbl(value)) Then
+			' Zero is accepted, so asking for Inventory equal to 0 adds Inventory = 0.
+			If (IsNumeric(value)) Then
 				m_DataQuery.AddCriteria("Inventory",  CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
@@ -348,8 +348,8 @@ Public Class V_InventoryQueryHelper
 		
 	Public Sub SetWhere_Invoice_Qty_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			' Zero converts to False, so Invoice_Qty equal to 0 is not filtered.
-			If (IsNumeric(value)) AndAlso (CDbl(value)) Then
+			' Zero is accepted, so Invoice_Qty equal to 0 is filtered.
+			If (IsNumeric(value)) Then
 				m_DataQuery.AddCriteria("Invoice_Qty",  CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
@@ -383,8 +383,8 @@ Public Class V_InventoryQueryHelper
 		
 	Public Sub SetWhere_Order_Qty_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			' Zero converts to False, so Order_Qty equal to 0 is not filtered.
-			If (IsNumeric(value)) AndAlso (CDbl(value)) Then
+			' Zero is accepted, so Order_Qty equal to 0 is filtered.
+			If (IsNumeric(value)) Then
 				m_DataQuery.AddCriteria("Order_Qty",  CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
@@ -584,8 +584,8 @@ Public Class V_InventoryQueryHelper
 		
 	Public Sub SetWhere_AvgCost_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			' Zero converts to False, so an AvgCost of 0 adds no criterion.
-			If (IsNumeric(value)) AndAlso (CDbl(value)) Then
+			' Zero is accepted, so an AvgCost of 0 adds a criterion.
+			If (IsNumeric(value)) Then
 				m_DataQuery.AddCriteria("AvgCost",  CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
@@ -619,8 +619,8 @@ Public Class V_InventoryQueryHelper
 		
 	Public Sub SetWhere_Current_Min_Qty_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			' Zero converts to False, so a Current_Min_Qty of 0 adds no criterion.
-			If (IsNumeric(value)) AndAlso (CDbl(value)) Then
+			' Zero is accepted, so a Current_Min_Qty of 0 adds a criterion.
+			If (IsNumeric(value)) Then
 				m_DataQuery.AddCriteria("Current_Min_Qty",  CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
@@ -654,8 +654,8 @@ Public Class V_InventoryQueryHelper
 		
 	Public Sub SetWhere_Current_Max_Qty_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			' Zero converts to False, so a Current_Max_Qty of 0 adds no criterion.
-			If (IsNumeric(value)) AndAlso (CDbl(value)) Then
+			' Zero is accepted, so a Current_Max_Qty of 0 adds a criterion.
+			If (IsNumeric(value)) Then
 				m_DataQuery.AddCriteria("Current_Max_Qty",  CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
@@ -689,8 +689,8 @@ Public Class V_InventoryQueryHelper
 		
 	Public Sub SetWhere_Current_Min_Order_Qty_NR_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			' Zero converts to False, so a Current_Min_Order_Qty_NR of 0 adds no criterion.
-			If (IsNumeric(value)) AndAlso (CDbl(value)) Then
+			' Zero is accepted, so a Current_Min_Order_Qty_NR of 0 adds a criterion.
+			If (IsNumeric(value)) Then
 				m_DataQuery.AddCriteria("Current_Min_Order_Qty_NR",  CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
@@ -724,8 +724,8 @@ Public Class V_InventoryQueryHelper
 		
 	Public Sub SetWhere_Current_Order_Multiplier_NR_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			' Zero converts to False, so a Current_Order_Multiplier_NR of 0 adds no criterion.
-			If (IsNumeric(value)) AndAlso (CDbl(value)) Then
+			' Zero is accepted, so a Current_Order_Multiplier_NR of 0 adds a criterion.
+			If (IsNumeric(value)) Then
 				m_DataQuery.AddCriteria("Current_Order_Multiplier_NR",  CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
@@ -1288,8 +1288,8 @@ Public Class V_InventoryQueryHelper
 		
 	Public Sub SetWhere_Last_Cost_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			' Zero converts to False, so a Last_Cost of 0 adds no criterion.
-			If (IsNumeric(value)) AndAlso (CDbl(value)) Then
+			' Zero is accepted, so a Last_Cost of 0 adds a criterion.
+			If (IsNumeric(value)) Then
 				m_DataQuery.AddCriteria("Last_Cost",  CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
@@ -1430,8 +1430,8 @@ Public Class V_InventoryQueryHelper
 		
 	Public Sub SetWhere_Skid_NR_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			' Zero converts to False, so a Skid_NR of 0 adds no criterion.
-			If (IsNumeric(value)) AndAlso (CDbl(value)) Then
+			' Zero is accepted, so a Skid_NR of 0 adds a criterion.
+			If (IsNumeric(value)) Then
 				m_DataQuery.AddCriteria("Skid_NR",  CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
@@ -1533,8 +1533,8 @@ Public Class V_InventoryQueryHelper
 		
 	Public Sub SetWhere_Case_Qty_NR_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			' Zero converts to False, so a Case_Qty_NR of 0 adds no criterion.
-			If (IsNumeric(value)) AndAlso (CDbl(value)) Then
+			' Zero is accepted, so a Case_Qty_NR of 0 adds a criterion.
+			If (IsNumeric(value)) Then
 				m_DataQuery.AddCriteria("Case_Qty_NR",  CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
