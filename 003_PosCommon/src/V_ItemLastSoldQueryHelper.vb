@@ -39,9 +39,9 @@ Public Class V_ItemLastSoldQueryHelper
                 ' "30" gives "12, 30".
                 If Not firstval Then
                     subqStr.Append(", ")
-                    subqStr.Append(colvalue)
+                    subqStr.Append(CDec(colvalue).ToString(Globalization.CultureInfo.InvariantCulture))
                 Else
-                    subqStr.Append(colvalue)
+                    subqStr.Append(CDec(colvalue).ToString(Globalization.CultureInfo.InvariantCulture))
                     firstval = False
                 End If
             Next
