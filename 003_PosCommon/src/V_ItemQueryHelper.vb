@@ -338,7 +338,8 @@ Partial Public Class V_ItemQueryHelper
             ' The quote test runs first, so "%x" typed inside quotes is an exact match on %x.
             ' Otherwise a leading % means ends-with, a trailing % means starts-with, and plain
             ' text is split on spaces into one Contains criterion per word.
-            If value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") Then
+            value = value.Trim
+            If value.Length > 1 AndAlso value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") Then
                 vals.Add(value.Substring(1, value.Length - 2))
                 _Op = DataqueryOps._Equals
             ElseIf value.Trim.StartsWith("%") Then
@@ -369,7 +370,8 @@ Partial Public Class V_ItemQueryHelper
             ' The input uses the same syntax as SetWhere_Style_Search. "abc" in quotes gives
             ' Equals, "%abc" gives EndsWith, "abc%" gives StartsWith, and "ab cd" gives Contains
             ' for each word.
-            If value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") Then
+            value = value.Trim
+            If value.Length > 1 AndAlso value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") Then
                 vals.Add(value.Substring(1, value.Length - 2))
                 _Op = DataqueryOps._Equals
             ElseIf value.Trim.StartsWith("%") Then
@@ -440,7 +442,8 @@ Partial Public Class V_ItemQueryHelper
         Else
             Dim _Op As DataqueryOps = DataqueryOps.Contains
             Dim vals As New List(Of String)
-            If value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") Then
+            value = value.Trim
+            If value.Length > 1 AndAlso value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") Then
                 vals.Add(value.Substring(1, value.Length - 2))
                 _Op = DataqueryOps._Equals
             ElseIf value.Trim.StartsWith("%") Then
