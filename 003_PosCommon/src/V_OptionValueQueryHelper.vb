@@ -20,7 +20,8 @@ Public Class V_OptionValueQueryHelper
     ''' <summary>
     ''' ids is a comma-separated list of option value IDs. Each token is trimmed and parsed as a
     ''' Decimal, and any token that fails to parse is silently dropped. The parsed number is written
-    ''' back out, so only numeric text is concatenated into the SQL string below. For example, " 12,
+    ''' back out, so only numeric text, or NULL when no token parses, is concatenated into the SQL
+    ''' string below, and NULL matches no row. For example, " 12,
     ''' x ,7.5" becomes "12,7.5".
     ''' </summary>
     Public Sub SetWhere_Item_ID_IN_Tags(ids As String)
@@ -36,6 +37,7 @@ Public Class V_OptionValueQueryHelper
                 If Decimal.TryParse(id.Trim, System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture, idValue) Then safeIds.Add(idValue.ToString(System.Globalization.CultureInfo.InvariantCulture))
             Next
         End If
+        If safeIds.Count = 0 Then safeIds.Add("NULL")
         ' The criterion is set up on the object NewQueryCriteria returns, and no separate add call
         ' follows, so every setting must be made on crit itself.
         Dim crit = DataQuery.NewQueryCriteria
