@@ -50,9 +50,9 @@ Partial Public Class V_UserQueryHelper
             InSQLCriteria.colname = "UserId"
             InSQLCriteria.op = GalriVik.DataqueryOps.InQuery
             ' This subquery is one literal string with no NameSubQueryCriteria. The date is
-            ' embedded via ToShortDateString, which drops the time and follows the current
-            ' culture's short date pattern. The store id is embedded as its integer text.
-            InSQLCriteria.NamedSubQuery = "select distinct user_id from reg_bal where reg_bal.Reg_Bal_Summary_ID in (select reg_bal_summary_id from reg_bal_summary where trans_dt =  '" & Sale_Dt.ToShortDateString & "' and store_id = " & Store_ID & ") "
+            ' embedded as yyyy-MM-dd with the invariant culture, which drops the time and does
+            ' not depend on the current culture. The store id is embedded as its integer text.
+            InSQLCriteria.NamedSubQuery = "select distinct user_id from reg_bal where reg_bal.Reg_Bal_Summary_ID in (select reg_bal_summary_id from reg_bal_summary where trans_dt =  '" & Sale_Dt.ToString("yyyy-MM-dd", System.Globalization.CultureInfo.InvariantCulture) & "' and store_id = " & Store_ID & ") "
             InSQLCriteria.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
 
         End If
