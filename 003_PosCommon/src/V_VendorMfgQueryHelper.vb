@@ -17,8 +17,8 @@ Public Class V_VendorMfgQueryHelper
         ' inner and outer spaces.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Removes the formatting a user may type, so "(555) 123-4567" is searched as
-            ' "5551234567". Only parentheses, hyphens and spaces are stripped from the input.
-            value = value.Replace("(", "").Replace(")", "").Replace("-", "").Replace(" ", "")
+            ' "5551234567". Parentheses, hyphens, spaces and dots are stripped from the input.
+            value = value.Replace("(", "").Replace(")", "").Replace("-", "").Replace(" ", "").Replace(".", "")
             ' The three criteria are created in this order on purpose: the first opens the bracket
             ' and the last closes it. Reordering them, or adding a criterion between them, changes
             ' where the bracket falls.
