@@ -20,13 +20,15 @@ Inherits GalriVik.BaseQueryHelper
             qc = MyBase.DataQuery.NewQueryCriteria
             qc.colname = "VendorPartNo"
             qc.op = GalriVik.DataqueryOps.InQuery
-            ' While the text is still just this opening quote, no separator is added. Example:
+            ' Before the first item, no separator is added. Example:
             ' {"A12", "O'Neil"} gives 'A12','O''Neil'.
             tmpStr = "'"
+            Dim isFirst As Boolean = True
             For Each val As String In values
-				If tmpStr.Length > 1 Then
+				If Not isFirst Then
                     tmpStr = tmpStr & "','"
                 End If
+                isFirst = False
                 ' Doubling each single quote keeps a value such as O'Neil inside its own quoted
                 ' item instead of ending it early.
                 tmpStr = tmpStr & Replace(val, "'", "''")
