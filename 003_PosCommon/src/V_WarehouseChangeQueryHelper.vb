@@ -109,9 +109,10 @@ Public Class V_WarehouseChangeQueryHelper
 
             Dim DefaultOP As DataqueryOps = DataqueryOps.Contains
             Dim valuelist As List(Of String) = New List(Of String)
+            value = value.Trim
             ' Quotes are tested before %, so a quoted value that contains % is still one exact
             ' term, and the percent sign stays in the text.
-            If value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") Then
+            If value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") AndAlso value.Length > 1 Then
                 valuelist.Add(value.Substring(1, value.Length - 2))
                 DefaultOP = DataqueryOps._Equals
             ElseIf value.Trim.StartsWith("%") Then
@@ -151,7 +152,8 @@ Public Class V_WarehouseChangeQueryHelper
 
             Dim DefaultOP As DataqueryOps = DataqueryOps.Contains
             Dim valuelist As List(Of String) = New List(Of String)
-            If value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") Then
+            value = value.Trim
+            If value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") AndAlso value.Length > 1 Then
                 valuelist.Add(value.Substring(1, value.Length - 2))
                 DefaultOP = DataqueryOps._Equals
             ElseIf value.Trim.StartsWith("%") Then
@@ -236,7 +238,8 @@ Public Class V_WarehouseChangeQueryHelper
 
             Dim DefaultOP As DataqueryOps = DataqueryOps.Contains
             Dim valuelist As List(Of String) = New List(Of String)
-            If value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") Then
+            value = value.Trim
+            If value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") AndAlso value.Length > 1 Then
                 valuelist.Add(value.Substring(1, value.Length - 2))
                 DefaultOP = DataqueryOps._Equals
             ElseIf value.Trim.StartsWith("%") Then
