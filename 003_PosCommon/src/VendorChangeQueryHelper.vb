@@ -83,9 +83,9 @@ Public Class VendorChangeQueryHelper
 			Dim values As List(Of String) = New List(Of String)
 			' Quoted input is one phrase. It is not split on spaces and is matched with EqualTo
 			' instead of Contains.
-			If value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") Then
+			If value.Trim.Length > 1 AndAlso value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") Then
 				' starts AndAlso ends with quotes, dont split include quotes
-				values.Add(value.Substring(1, value.Length - 2))
+				values.Add(value.Trim.Substring(1, value.Trim.Length - 2))
 				qop = DataqueryOps._Equals
 			ElseIf value.Trim.StartsWith("%") Then
 				' A leading % means the column must end with the rest of the value. The % itself
@@ -124,9 +124,9 @@ Public Class VendorChangeQueryHelper
 			Dim values As List(Of String) = New List(Of String)
 			' The same branch order as SetWhere_Style_Search applies: quotes first, then a leading
 			' %, then a trailing %, then the split on spaces.
-			If value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") Then
+			If value.Trim.Length > 1 AndAlso value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") Then
 				' starts AndAlso ends with quotes, dont split include quotes
-				values.Add(value.Substring(1, value.Length - 2))
+				values.Add(value.Trim.Substring(1, value.Trim.Length - 2))
 				qop = DataqueryOps._Equals
 			ElseIf value.Trim.StartsWith("%") Then
 				values.Add(value.Substring(1, value.Length - 1))
@@ -199,9 +199,9 @@ Public Class VendorChangeQueryHelper
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 			Dim qop As DataqueryOps = DataqueryOps.Contains
 			Dim values As List(Of String) = New List(Of String)
-			If value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") Then
+			If value.Trim.Length > 1 AndAlso value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") Then
 				' starts AndAlso ends with quotes, dont split include quotes
-				values.Add(value.Substring(1, value.Length - 2))
+				values.Add(value.Trim.Substring(1, value.Trim.Length - 2))
 				qop = DataqueryOps._Equals
 			ElseIf value.Trim.StartsWith("%") Then
 				values.Add(value.Substring(1, value.Length - 1))
