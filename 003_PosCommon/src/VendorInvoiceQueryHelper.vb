@@ -63,9 +63,9 @@ Public Class VendorInvoiceQueryHelper
         Dim InClause As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
         InClause.colname = "Vendor_Invoice_ID"
         InClause.op = DataqueryOps.InQuery
-        ' This subquery also joins UPC. A receive line counts only when its item has at least one
-        ' UPC row, and a receipt whose items have no UPC rows finds no invoices.
-        InClause.NamedSubQuery = "Select Vendor_Invoice_ID from Vendor_Invoice_Dtl INNER JOIN Inventory_Receive_Dtl ON Inventory_Receive_Dtl.Inventory_Receive_Dtl_ID =  Vendor_Invoice_Dtl.Inventory_Receive_Dtl_ID INNER JOIN UPC ON UPC.Item_ID = Inventory_Receive_Dtl.Item_ID"
+        ' Only two tables are joined here, so a receive line counts whether or not its item has
+        ' any UPC row.
+        InClause.NamedSubQuery = "Select Vendor_Invoice_ID from Vendor_Invoice_Dtl INNER JOIN Inventory_Receive_Dtl ON Inventory_Receive_Dtl.Inventory_Receive_Dtl_ID =  Vendor_Invoice_Dtl.Inventory_Receive_Dtl_ID "
 
         Dim c As New DataQueryCriteria
         ' This filters on the receipt header ID carried by each receipt line, so every invoice
