@@ -28,9 +28,9 @@ Public Class VendorPartNoQueryHelper
                     If sqlstr <> String.Empty Then
                         sqlstr = sqlstr & ", "
                     End If
-                    ' Numbers are written unquoted, exactly as given, with no CDec step. "007"
-                    ' stays "007".
-                    sqlstr = sqlstr & s
+                    ' Numbers are written unquoted, after a CDec step that gives them invariant
+                    ' form. "007" becomes "7".
+                    sqlstr = sqlstr & CDec(s).ToString(System.Globalization.CultureInfo.InvariantCulture)
                 End If
             Next
 
