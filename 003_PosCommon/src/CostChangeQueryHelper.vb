@@ -299,6 +299,7 @@ Partial Public Class CostChangeQueryHelper
       If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
          Return
       End If
+      value = value.Trim()
       Dim defaultDvOp As GalriVik.DataqueryOps = GalriVik.DataqueryOps.Contains
       Dim delimitedStringArray As List(Of String) = New List(Of String)()
       If value.Trim().Length > 1 AndAlso value.Trim().StartsWith("""") AndAlso value.Trim().EndsWith("""") Then
@@ -322,6 +323,7 @@ Partial Public Class CostChangeQueryHelper
       If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
          Exit Sub
       End If
+      value = value.Trim()
       Dim defaultDvOp As GalriVik.DataqueryOps = GalriVik.DataqueryOps.Contains
       Dim delimitedStringArray As List(Of String) = New List(Of String)()
       If value.Trim().Length > 1 AndAlso value.Trim().StartsWith("""") AndAlso value.Trim().EndsWith("""") Then
@@ -376,6 +378,7 @@ Partial Public Class CostChangeQueryHelper
       If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
          Exit Sub
       End If
+      value = value.Trim()
       Dim defaultDvOp As GalriVik.DataqueryOps = GalriVik.DataqueryOps.Contains
       Dim delimitedStringArray As List(Of String) = New List(Of String)()
       If value.Trim().Length > 1 AndAlso value.Trim().StartsWith("""") AndAlso value.Trim().EndsWith("""") Then

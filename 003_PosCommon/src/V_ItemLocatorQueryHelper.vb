@@ -66,7 +66,8 @@ Partial Public Class V_ItemLocatorQueryHelper
             ' character and must match exactly. A leading % matches the end of the code, and a
             ' trailing % matches its start. Anything else is split on single spaces. For example,
             ' "ABC" gives Equals ABC, %123 gives EndsWith 123 and 123% gives StartsWith 123.
-            If value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") Then
+            value = value.Trim
+            If value.Length > 1 AndAlso value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") Then
                 ListOfValue.Add(value.Substring(1, value.Length - 2))
                 dataQueryOps = GalriVik.DataqueryOps._Equals
             ElseIf value.Trim.StartsWith("%") Then
@@ -283,7 +284,8 @@ Partial Public Class V_ItemLocatorQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             Dim dataQueryOps As GalriVik.DataqueryOps = GalriVik.DataqueryOps.Contains
             Dim ListOfValue As New List(Of String)
-            If value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") Then
+            value = value.Trim
+            If value.Length > 1 AndAlso value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") Then
                 ListOfValue.Add(value.Substring(1, value.Length - 2))
                 dataQueryOps = GalriVik.DataqueryOps._Equals
             ElseIf value.Trim.StartsWith("%") Then
@@ -416,7 +418,8 @@ Partial Public Class V_ItemLocatorQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             Dim dataQueryOps As GalriVik.DataqueryOps = GalriVik.DataqueryOps.Contains
             Dim ListOfValue As New List(Of String)
-            If value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") Then
+            value = value.Trim
+            If value.Length > 1 AndAlso value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") Then
                 ListOfValue.Add(value.Substring(1, value.Length - 2))
                 dataQueryOps = GalriVik.DataqueryOps._Equals
             ElseIf value.Trim.StartsWith("%") Then

@@ -78,6 +78,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Style_Search(ByVal value As String)
 		' Whitespace-only input adds nothing.
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
+			value = value.Trim
 			' Contains is the default. Only the quote and percent branches below replace it.
 			Dim qop As DataqueryOps = DataqueryOps.Contains
 			Dim values As List(Of String) = New List(Of String)
@@ -120,6 +121,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_SKUorUPCorVendorPartNum_Contains(ByVal value As String)
 		' Whitespace-only input adds nothing.
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
+			value = value.Trim
 			Dim qop As DataqueryOps = DataqueryOps.Contains
 			Dim values As List(Of String) = New List(Of String)
 			' The same branch order as SetWhere_Style_Search applies: quotes first, then a leading
@@ -197,6 +199,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_NameStyleDescription_Contains(value As String)
 		' Whitespace-only input adds nothing.
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
+			value = value.Trim
 			Dim qop As DataqueryOps = DataqueryOps.Contains
 			Dim values As List(Of String) = New List(Of String)
 			If value.Trim.Length > 1 AndAlso value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") Then
