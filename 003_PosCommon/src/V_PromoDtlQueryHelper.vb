@@ -927,12 +927,11 @@ Public Class V_PromoDtlQueryHelper
     End Sub
 
     ''' <summary>
-    ''' Price equality. "0" and "0.00" both fail the CDbl test, so a zero RegPrice cannot be matched
-    ''' here. Use IN_List or a range instead.
+    ''' Price equality. A RegPrice of zero is matched too.
     ''' </summary>
     Public Sub SetWhere_RegPrice_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("RegPrice", CDec(value), "Decimal", DataqueryOps._Equals)
+        If IsNumeric(value) Then m_DataQuery.AddCriteria("RegPrice", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -992,11 +991,11 @@ Public Class V_PromoDtlQueryHelper
     End Sub
 
     ''' <summary>
-    ''' Price equality. A GroupPrice of zero cannot be matched through this method.
+    ''' Price equality. A GroupPrice of zero is matched too.
     ''' </summary>
     Public Sub SetWhere_GroupPrice_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("GroupPrice", CDec(value), "Decimal", DataqueryOps._Equals)
+        If IsNumeric(value) Then m_DataQuery.AddCriteria("GroupPrice", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1053,11 +1052,11 @@ Public Class V_PromoDtlQueryHelper
     End Sub
 
     ''' <summary>
-    ''' Numeric equality. A Promo_Split_Price_NR of zero adds no filter.
+    ''' Numeric equality. A Promo_Split_Price_NR of zero is matched too.
     ''' </summary>
     Public Sub SetWhere_Promo_Split_Price_NR_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("Promo_Split_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
+        If IsNumeric(value) Then m_DataQuery.AddCriteria("Promo_Split_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Promo_Split_Price_NR_GreaterThan(value As String)
@@ -1177,11 +1176,11 @@ Public Class V_PromoDtlQueryHelper
     End Sub
 
     ''' <summary>
-    ''' Price equality. A PromoPrice_NR of zero adds no filter.
+    ''' Price equality. A PromoPrice_NR of zero is matched too.
     ''' </summary>
     Public Sub SetWhere_PromoPrice_NR_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("PromoPrice_NR", CDec(value), "Decimal", DataqueryOps._Equals)
+        If IsNumeric(value) Then m_DataQuery.AddCriteria("PromoPrice_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1238,11 +1237,11 @@ Public Class V_PromoDtlQueryHelper
     End Sub
 
     ''' <summary>
-    ''' Price equality. A MixMatchPrice_NR of zero adds no filter.
+    ''' Price equality. A MixMatchPrice_NR of zero is matched too.
     ''' </summary>
     Public Sub SetWhere_MixMatchPrice_NR_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("MixMatchPrice_NR", CDec(value), "Decimal", DataqueryOps._Equals)
+        If IsNumeric(value) Then m_DataQuery.AddCriteria("MixMatchPrice_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_MixMatchPrice_NR_GreaterThan(value As String)
@@ -1361,11 +1360,11 @@ Public Class V_PromoDtlQueryHelper
     End Sub
 
     ''' <summary>
-    ''' Quantity equality. A Mix_Match_Qty of zero adds no filter, while GreaterThan accepts "0".
+    ''' Quantity equality. A Mix_Match_Qty of zero is matched too.
     ''' </summary>
     Public Sub SetWhere_Mix_Match_Qty_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("Mix_Match_Qty", CDec(value), "Decimal", DataqueryOps._Equals)
+        If IsNumeric(value) Then m_DataQuery.AddCriteria("Mix_Match_Qty", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Mix_Match_Qty_GreaterThan(value As String)
