@@ -18,11 +18,13 @@ Partial Public Class HQItemQueryHelper
             Dim crit = DataQuery.NewQueryCriteria
             crit.colname = "UPC_TX"
             crit.op = DataqueryOps.InQuery
-            ' s starts as a lone opening quote, so a length above 1 means a value has already been
-            ' written and a separator is due before the next one.
+            ' s starts as a lone opening quote. After the first value, even an empty one, a
+            ' separator is due before the next one.
             Dim s As String = "'"
+            Dim isFirst As Boolean = True
             For Each item In values
-                If s.Length > 1 Then s &= "','"
+                If Not isFirst Then s &= "','"
+                isFirst = False
                 ' Doubling each quote keeps a value such as O'B from ending the literal early.
                 s &= If(item, String.Empty).Replace("'", "''")
             Next
@@ -42,8 +44,10 @@ Partial Public Class HQItemQueryHelper
             crit.colname = "Item_ID"
             crit.op = DataqueryOps.InQuery
             Dim s As String = "'"
+            Dim isFirst As Boolean = True
             For Each item In values
-                If s.Length > 1 Then s &= "','"
+                If Not isFirst Then s &= "','"
+                isFirst = False
                 s &= If(item, String.Empty).Replace("'", "''")
             Next
             s &= "'"
@@ -62,8 +66,10 @@ Partial Public Class HQItemQueryHelper
             crit.colname = "PLU_TX"
             crit.op = DataqueryOps.InQuery
             Dim s As String = "'"
+            Dim isFirst As Boolean = True
             For Each item In values
-                If s.Length > 1 Then s &= "','"
+                If Not isFirst Then s &= "','"
+                isFirst = False
                 s &= If(item, String.Empty).Replace("'", "''")
             Next
             s &= "'"

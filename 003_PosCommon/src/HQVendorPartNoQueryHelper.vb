@@ -21,13 +21,15 @@ Public Class HQVendorPartNoQueryHelper
             Dim QueryCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             QueryCriteria.colname = "VendorPartNo"
             QueryCriteria.op = GalriVik.DataqueryOps.InQuery
-            ' Seeded with only the opening quote, so Length stays 1 until the first value is
-            ' appended. The Length > 1 test keeps a separator off the front.
+            ' Seeded with only the opening quote. The isFirst test keeps a separator off the
+            ' front, even when the first value is empty.
             Dim SubQuery As String = "'"
+            Dim isFirst As Boolean = True
             For Each v As String In values
-                If SubQuery.Length > 1 Then
+                If Not isFirst Then
                     SubQuery += "','"
                 End If
+                isFirst = False
                 ' Doubling the single quote keeps a quote inside a part number from closing the
                 ' literal early.
                 SubQuery += Replace(v, "'", "''")

@@ -198,10 +198,12 @@ Partial Public Class V_Price_ChangeQueryHelper
                 .colname = PosCommon.Fields.UPC_TX
                 .op = DataqueryOps.InQuery
                 Dim tmp = "'"
+                Dim isFirst As Boolean = True
                 For Each v As String In values
-                    If tmp.Length > 1 Then
+                    If Not isFirst Then
                         tmp += "','"
                     End If
+                    isFirst = False
                     If v IsNot Nothing Then
                         tmp += v.Replace("'", "''")
                     End If
@@ -219,10 +221,12 @@ Partial Public Class V_Price_ChangeQueryHelper
                 .colname = PosCommon.Fields.PLU_TX
                 .op = DataqueryOps.InQuery
                 Dim tmp = "'"
+                Dim isFirst As Boolean = True
                 For Each v As String In values
-                    If tmp.Length > 1 Then
+                    If Not isFirst Then
                         tmp += "','"
                     End If
+                    isFirst = False
                     If v IsNot Nothing Then
                         tmp += v.Replace("'", "''")
                     End If
