@@ -201,9 +201,11 @@ Partial Public Class CostChange2QueryHelper
             ro.op = DataqueryOps.InQuery
             Dim str As String = String.Empty
             For Each id As String In itemIds
+                If Not IsNumeric(id) Then Continue For
                 If str <> String.Empty Then str &= ", "
-                str &= id
+                str &= CDec(id).ToString(System.Globalization.CultureInfo.InvariantCulture)
             Next
+            If str = String.Empty Then str = "NULL"
             ro.NamedSubQuery = str
             ro.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
         End If

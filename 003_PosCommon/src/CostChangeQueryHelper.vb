@@ -421,11 +421,13 @@ Partial Public Class CostChangeQueryHelper
          qiCriteria.op = GalriVik.DataqueryOps.InQuery
          Dim itemIdString As String = String.Empty
          For Each itemId As String In itemIds
+            If Not IsNumeric(itemId) Then Continue For
             If itemIdString <> String.Empty Then
                itemIdString += ", "
             End If
-            itemIdString += itemId
+            itemIdString += CDec(itemId).ToString(System.Globalization.CultureInfo.InvariantCulture)
          Next
+         If itemIdString = String.Empty Then itemIdString = "NULL"
          qiCriteria.NamedSubQuery = itemIdString
          qiCriteria.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
       End If

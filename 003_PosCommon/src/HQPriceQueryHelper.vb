@@ -36,7 +36,8 @@ Public Class HQPriceQueryHelper
     Public Sub SetWhere_Item_ID_IN_List2(ByVal values As List(Of String))
         ' The items are joined into one text and passed as NamedSubQuery, not as StaticInValues
         ' like the other IN_List methods. For example, {"12", "40", "7"} gives "12, 40, 7". Items
-        ' go in unchanged and without an IsNumeric check. An empty list adds no criterion, and a
+        ' that are not numeric are skipped, and the rest are written in invariant culture. If none
+        ' is left the list is "NULL", which matches no row. An empty list adds no criterion, and a
         ' Nothing list throws NullReferenceException at Count.
         If values.Count > 0 Then
             Dim Criter As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
@@ -46,14 +47,15 @@ Public Class HQPriceQueryHelper
 
             Dim strTemp As String = String.Empty
             For Each item As String In values
-                ' The separator is added before every item except the first, so there is no
-                ' leading or trailing comma. An empty first item leaves strTemp empty: {"", "5"}
-                ' gives "5", while {"3", "", "5"} gives "3, , 5".
+                If Not IsNumeric(item) Then Continue For
+                ' The separator is added before every kept item except the first, so there is no
+                ' leading or trailing comma.
                 If strTemp <> String.Empty Then
                     strTemp = strTemp & ", "
                 End If
-                strTemp = strTemp & item
+                strTemp = strTemp & CDec(item).ToString(Globalization.CultureInfo.InvariantCulture)
             Next
+            If strTemp = String.Empty Then strTemp = "NULL"
             Criter.NamedSubQuery = strTemp
 
         End If

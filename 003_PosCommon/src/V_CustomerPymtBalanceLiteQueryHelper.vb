@@ -18,8 +18,8 @@ Public Class V_CustomerPymtBalanceLiteQueryHelper
 
     ''' <summary>
     ''' Joins the values into one comma-separated string, for example "12", "7", "30" gives "12,
-    ''' 7, 30". Entries are neither quoted nor checked as numbers. A leading empty entry adds no
-    ''' separator, so "", "5" gives "5".
+    ''' 7, 30". Entries are not quoted; non-numeric ones are skipped, the rest are written in
+    ''' invariant culture, and "NULL" stands in when none is left.
     ''' </summary>
     Public Sub SetWhere_Cust_ID_IN_LargeList(ByVal values As System.Collections.Generic.List(Of String))
         If (values.Count > 0) Then
@@ -28,11 +28,13 @@ Public Class V_CustomerPymtBalanceLiteQueryHelper
             dQC.op = DataqueryOps.InQuery
             Dim strValues As String = String.Empty
             For Each dValue As String In values
+                If Not IsNumeric(dValue) Then Continue For
                 If strValues <> String.Empty Then
                     strValues = strValues + ", "
                 End If
-                strValues = strValues + dValue
+                strValues = strValues + CDec(dValue).ToString(Globalization.CultureInfo.InvariantCulture)
             Next
+            If strValues = String.Empty Then strValues = "NULL"
             dQC.NamedSubQuery = strValues
         End If
     End Sub

@@ -9,9 +9,9 @@ Public Class V_ItemOptionsLiteQueryHelper
 
 
 	''' <summary>
-	''' Joins the values into one comma-separated text, e.g. {"3", "7"} gives "3, 7". Each value is
-	''' used exactly as given, with nothing quoted or checked. values must not be Nothing, and an
-	''' empty list adds no condition.
+	''' Joins the values into one comma-separated text, e.g. {"3", "7"} gives "3, 7". Values that are
+	''' not numeric are skipped, the rest are written in invariant culture, and "NULL" stands in when
+	''' none is left. values must not be Nothing, and an empty list adds no condition.
 	''' </summary>
 	Public Sub SetWhere_Item_ID_IN_List2(ByVal values As List(Of String))
 		If values.Count > 0 Then
@@ -20,11 +20,13 @@ Public Class V_ItemOptionsLiteQueryHelper
 			dqc.op = GalriVik.DataqueryOps.InQuery
 			Dim sQuery As String = String.Empty
 			For Each value As String In values
+				If Not IsNumeric(value) Then Continue For
 				If sQuery <> String.Empty Then
 					sQuery = sQuery & ", "
 				End If
-				sQuery = sQuery & value
+				sQuery = sQuery & CDec(value).ToString(Globalization.CultureInfo.InvariantCulture)
 			Next
+			If sQuery = String.Empty Then sQuery = "NULL"
 			dqc.NamedSubQuery = sQuery
 		End If
 	End Sub

@@ -57,19 +57,20 @@ Public Class V_LotQueryHelper
 		dqc.op = GalriVik.DataqueryOps.InQuery
 		
 		Dim SubQueryValue As String = string.Empty
-		' Joins the IDs exactly as given, with no quoting or trimming: {"12", "15"} becomes
-		' "12, 15".
+		' Skips IDs that are not numeric and writes the rest in invariant culture: {"12", "15"}
+		' becomes "12, 15".
 		For each tmpval as String in Items_IDs
-			' The test looks at the text built so far, so leading empty entries add no
-			' separator: {"", "7"} gives "7".
+			If Not IsNumeric(tmpval) Then Continue For
+			' The test looks at the text built so far, so skipped entries add no separator.
 			If Not SubQueryValue = string.Empty Then
 				SubQueryValue &= ", "
 			End If
-			SubQueryValue &= tmpval
+			SubQueryValue &= CDec(tmpval).ToString(Globalization.CultureInfo.InvariantCulture)
 		next
 		
 		' The joined list goes into NamedSubQuery together with the SubQuery operator, not
 		' into value.
+		If SubQueryValue = string.Empty Then SubQueryValue = "NULL"
 		dqc.NamedSubQuery = SubQueryValue
 		dqc.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
 		

@@ -326,9 +326,10 @@ Partial Public Class V_Price_ChangeQueryHelper
                         If tmp <> String.Empty Then
                             tmp += ", "
                         End If
-                        tmp += r
+                        tmp += CDec(r).ToString(Globalization.CultureInfo.InvariantCulture)
                     End If
                 Next
+                If tmp = String.Empty Then tmp = "NULL"
                 .NamedSubQuery = tmp
                 .DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
             End With

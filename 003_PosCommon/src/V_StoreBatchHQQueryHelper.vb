@@ -115,21 +115,23 @@ Public Class V_StoreBatchHQQueryHelper
 
             'Build the SubQuery
             Dim SubQuery As String = String.Empty
-            ' Values are joined as they stand, with ", " between them and no quotes added. For
-            ' example, {"101", "205", "317"} becomes "101, 205, 317". A value that itself holds a
-            ' comma reads as two entries in the result.
+            ' Non-numeric values are skipped and the rest are written in invariant culture, with
+            ' ", " between them and no quotes added. For example, {"101", "205", "317"} becomes
+            ' "101, 205, 317".
             For Each value As String In values
+                If Not IsNumeric(value) Then Continue For
 
-                ' The separator test looks at the built string, not a loop index. So an empty
-                ' first value puts no separator before the next one: {"", "7"} gives "7".
+                ' The separator test looks at the built string, not a loop index, so skipped
+                ' values put no separator in.
                 If SubQuery <> String.Empty Then
                     SubQuery &= ", "
                 End If
 
-                SubQuery &= value
+                SubQuery &= CDec(value).ToString(Globalization.CultureInfo.InvariantCulture)
             Next
 
             'Set newQueryCriteria.NamedSubQuery to the Built subquery.
+            If SubQuery = String.Empty Then SubQuery = "NULL"
             newQueryCriteria.NamedSubQuery = SubQuery
 
         End If
