@@ -163,7 +163,7 @@ Partial Public Class InvoiceQueryHelper
     ''' Each value is parsed as a decimal with the invariant culture, and only values that parse are
     ''' joined into the list text. For example, {"12", "x", "1,000"} gives "12, 1000", because
     ''' NumberStyles.Number accepts the thousands separator and "x" is dropped. If no value parses,
-    ''' NamedSubQuery is set to an empty string.
+    ''' NamedSubQuery is set to NULL, which matches no row.
     ''' </summary>
     Public Sub SetWhere_Sale_ID_IN_List2(ByVal values As List(Of String))
         ' values must not be Nothing, because Count is read directly.
@@ -182,6 +182,7 @@ Partial Public Class InvoiceQueryHelper
                     str &= number.ToString(CultureInfo.InvariantCulture)
                 End If
             Next
+            If str = String.Empty Then str = "NULL"
             criteria.NamedSubQuery = str
         End If
     End Sub

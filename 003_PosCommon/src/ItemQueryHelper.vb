@@ -266,13 +266,14 @@ Partial Public Class ItemQueryHelper
     End Sub
     ''' <summary>
     ''' Builds a comma-separated Category_ID list. Entries that are not numeric are skipped without
-    ''' error. values must not be Nothing, because Count is read directly.
+    ''' error; if none is left, the list is NULL, which matches no row. values must not be Nothing,
+    ''' because Count is read directly.
     ''' </summary>
     Public Sub SetWhere_Category_ID_IN_List2(ByVal values As List(Of String))
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria
             ' The criteria is created before the entries are checked, so it still exists when no
-            ' entry passes, with an empty list.
+            ' entry passes, with the list NULL.
             qc = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Category_ID"
             qc.op = DataqueryOps.InQuery
@@ -288,6 +289,7 @@ Partial Public Class ItemQueryHelper
                 ' becomes "1.5".
                 sbuilder = sbuilder & CDbl(svalue).ToString(System.Globalization.CultureInfo.InvariantCulture)
             Next
+            If sbuilder = String.Empty Then sbuilder = "NULL"
             qc.NamedSubQuery = sbuilder
         End If
     End Sub

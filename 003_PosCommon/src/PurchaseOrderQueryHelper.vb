@@ -17,7 +17,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    ''' each entry is parsed as a Long and written back out as digits. Entries that fail to parse
    ''' are dropped. Nothing or an empty list adds no filter. Example: {"12", " 7", "x"} gives
    ''' "... WHERE Category.Dept_ID IN (12,7)"; " 7" parses because Long.TryParse allows
-   ''' surrounding white space.
+   ''' surrounding white space. If no entry is left, the list is NULL, which matches no row.
    ''' </summary>
    Public Sub SetWhere_POID_IN_Dept_IN_List(ByVal values As List(Of String))
       If Not values Is Nothing AndAlso values.Count > 0 Then
@@ -42,6 +42,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
                temp += deptId.ToString(Globalization.CultureInfo.InvariantCulture)
             End If
          Next
+         If temp = "" Then temp = "NULL"
          ' The closing parenthesis matches the one left open in the subquery text above.
          DataQueryCriteria.NamedSubQuery += temp & ")"
       End If

@@ -160,6 +160,7 @@ Public Class SaleDtlQueryHelper
                     str &= CDbl(v).ToString(Globalization.CultureInfo.InvariantCulture)
                 End If
             Next
+            If str = String.Empty Then str = "NULL"
             crit.NamedSubQuery = str
         End If
     End Sub

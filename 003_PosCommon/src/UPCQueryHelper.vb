@@ -79,7 +79,8 @@ Public Class UPCQueryHelper
     ''' <summary>
     ''' values must not be Nothing, because Count is read first. An empty list adds no filter. The
     ''' numeric values are joined into one text and set as NamedSubQuery rather than StaticInValues:
-    ''' "5", "9", "12" gives "5, 9, 12". Items that do not parse as numbers are skipped.
+    ''' "5", "9", "12" gives "5, 9, 12". Items that do not parse as numbers are skipped; if none
+    ''' is left, the text is NULL, which matches no row.
     ''' </summary>
     Public Sub SetWhere_Item_ID_IN_List2(ByVal values As List(Of String))
         If values.Count > 0 Then
@@ -95,6 +96,7 @@ Public Class UPCQueryHelper
                 If sin <> String.Empty Then sin &= ", "
                 sin &= parsed.ToString(CultureInfo.InvariantCulture)
             Next
+            If sin = String.Empty Then sin = "NULL"
             criteri.NamedSubQuery = sin
         End If
     End Sub

@@ -14,7 +14,7 @@ Public Class V_CatalogItemQueryHelper
 	''' values must not be Nothing, because Count is read before anything else, and an empty list
 	''' adds nothing. Entries that fail IsNumeric are dropped without notice, and the rest are
 	''' joined with ", ". For example, {"5", "x", "12"} gives "5, 12". If every entry is dropped,
-	''' NamedSubQuery receives an empty string.
+	''' NamedSubQuery receives NULL, which matches no row.
 	''' </summary>
 	Public Sub SetWhere_Item_ID_IN_List2(ByVal values As List(Of String))
 		If values.Count > 0 Then
@@ -35,6 +35,7 @@ Public Class V_CatalogItemQueryHelper
 				' CDec itself still reads the input with the current culture.
 				InList += CDec(value).ToString(Globalization.CultureInfo.InvariantCulture)
 			Next
+			If InList = String.Empty Then InList = "NULL"
 			Criteria.NamedSubQuery = InList
 		End If
 	End Sub

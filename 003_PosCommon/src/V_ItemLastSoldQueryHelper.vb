@@ -33,7 +33,7 @@ Public Class V_ItemLastSoldQueryHelper
 
             For Each colvalue In values  ' list of id_list
                 ' Values that are not numeric are dropped without notice. If none is numeric, the
-                ' criteria is still created but its list has nothing in it.
+                ' list is NULL, which matches no row.
                 If Not IsNumeric(colvalue) Then Continue For
                 ' Builds a comma-separated list with no leading separator. For example, "12", "x",
                 ' "30" gives "12, 30".
@@ -46,6 +46,7 @@ Public Class V_ItemLastSoldQueryHelper
                 End If
             Next
 
+            If subqStr.Length = 0 Then subqStr.Append("NULL")
             dqueryCriteria1.NamedSubQuery = subqStr.ToString
 
         End If

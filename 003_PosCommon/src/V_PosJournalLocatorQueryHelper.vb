@@ -436,6 +436,7 @@ Public Class V_PosJournalLocatorQueryHelper
                     list &= deptId.ToString(System.Globalization.CultureInfo.InvariantCulture)
                 End If
             Next
+            If list = "" Then list = "NULL"
             master.NamedSubQuery &= list & ")"
         End If
     End Sub

@@ -50,7 +50,7 @@ Public Class V_VendorPartNoQueryHelper
     ''' <summary>
     ''' Builds the IN list as text for NamedSubQuery instead of passing the raw strings to
     ''' StaticInValues as SetWhere_Item_ID_IN_List does. Each entry is parsed and written back, so
-    ''' only numeric literals reach the list.
+    ''' only numeric literals reach the list. If none is left, the list is NULL, which matches no row.
     ''' </summary>
     Public Sub SetWhere_Item_ID_IN_List2(values As List(Of String))
 
@@ -78,6 +78,7 @@ Public Class V_VendorPartNoQueryHelper
             ' {"12", "x", "1,000.5"} the result is "12, 1000.5".
             strIDlist += idValue.ToString(System.Globalization.CultureInfo.InvariantCulture)
         Next
+        If strIDlist = String.Empty Then strIDlist = "NULL"
         ' Here NamedSubQuery holds the joined list of numbers. SetWhere_Item_ID_IN_Warehouse_ID
         ' puts a SELECT statement in the same property.
         mCriteria.NamedSubQuery = strIDlist

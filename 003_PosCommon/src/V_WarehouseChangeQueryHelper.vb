@@ -315,6 +315,7 @@ Public Class V_WarehouseChangeQueryHelper
                 ' culture.
                 namedSubQuery += idValue.ToString(Globalization.CultureInfo.InvariantCulture)
             Next
+            If namedSubQuery = String.Empty Then namedSubQuery = "NULL"
             CritItem_ID.NamedSubQuery = namedSubQuery
 
 

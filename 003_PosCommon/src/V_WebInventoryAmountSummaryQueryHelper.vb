@@ -14,7 +14,7 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
     ''' into NamedSubQuery. StaticInValues is not used here. For example, {"12", "abc", "1,000",
     ''' "3.50"} gives "12, 1000, 3.50", because NumberStyles.Number accepts thousands separators and
     ''' Decimal keeps the scale it was given. values must not be Nothing, since Count is read before
-    ''' anything else.
+    ''' anything else. If no value is left, the text is NULL, which matches no row.
     ''' </summary>
     Public Sub SetWhere_Item_ID_IN_List2(ByVal values As List(Of String))
         If values.Count > 0 Then
@@ -30,6 +30,7 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
                 If sv <> String.Empty Then sv &= ", "
                 sv &= num.ToString(Globalization.CultureInfo.InvariantCulture)
             Next
+            If sv = String.Empty Then sv = "NULL"
             qc.NamedSubQuery = sv
         End If
     End Sub

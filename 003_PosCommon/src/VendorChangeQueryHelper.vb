@@ -268,7 +268,8 @@ Public Class VendorChangeQueryHelper
 				End If
 			Next
 			' The id text goes into NamedSubQuery under the NamedSubQueryIN operator. If every
-			' entry was rejected, idbuf is still empty at this point.
+			' entry was rejected, idbuf becomes NULL, so Item_ID In (NULL) matches no row.
+			If idbuf = String.Empty Then idbuf = "NULL"
 			Crit1.NamedSubQuery = idbuf
 			Crit1.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
 		End If

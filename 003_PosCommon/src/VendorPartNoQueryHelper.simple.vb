@@ -19,8 +19,8 @@ Public Class VendorPartNoQueryHelper
             qc.op = DataqueryOps.InQuery
             Dim sqlstr As String = String.Empty
             ' Entries that IsNumeric rejects are skipped without notice. For example, {"12",
-            ' "abc", "7"} gives "12, 7". If no entry is numeric, the text stays empty but the
-            ' criterion is still created.
+            ' "abc", "7"} gives "12, 7". If no entry is numeric, the text is NULL, which matches
+            ' no row.
             For Each s As String In values
                 If IsNumeric(s) Then
                     ' The separator goes before every entry except the first, so the list never
@@ -34,6 +34,7 @@ Public Class VendorPartNoQueryHelper
                 End If
             Next
 
+            If sqlstr = String.Empty Then sqlstr = "NULL"
             ' The list text goes into NamedSubQuery, not value, and no AddCriteria call follows.
             ' NewQueryCriteria supplies the criterion object that is filled in here.
             qc.NamedSubQuery = sqlstr
