@@ -6,7 +6,7 @@ Imports PosCommon
 
 ''' <summary>
 ''' DeptQueryHelper's SetWhere families turned into SQL by GalriVik's SqliteQueryGenerator, and
-''' the same helper run against a real SQLite table.
+''' that helper and the search helpers run against real SQLite tables.
 ''' </summary>
 Public Class QueryHelperTests
     Private Shared Function Command(ByVal h As BaseQueryHelper, ByVal selectStr As String) As DbCommand
@@ -70,4 +70,76 @@ Public Class QueryHelperTests
             Assert.Equal(New Long() {1}, ids.ToArray())
         End Using
     End Sub
+
+    <Fact>
+    Public Sub SearchTextIsCutAfterTrimmingAndBadInputAddsNoFilter()
+        Dim quoted As New V_ItemQueryHelper
+        quoted.SetWhere_NameStyleDescription_Contains(" ""Red Apple"" ")
+        Assert.Equal("Red Apple", quoted.DataQuery.Criteria(0).value)
+        Assert.Equal(DataqueryOps._Equals, quoted.DataQuery.Criteria(0).op)
+        Dim lone As New V_ItemQueryHelper
+        lone.SetWhere_NameStyleDescription_Contains("""")
+        Assert.Equal("""", lone.DataQuery.Criteria(0).value)
+        Dim ending As New CostChangeQueryHelper
+        ending.SetWhere_Style_Search(" %12")
+        Assert.Equal("12", ending.DataQuery.Criteria(0).value)
+        Assert.Equal(DataqueryOps.EndsWith, ending.DataQuery.Criteria(0).op)
+
+        Dim cost As New V_CostQueryHelper
+        cost.SetWhere_Store_ID_OR_ALL_STORES_Equals("abc")
+        Dim adjust As New InventoryAdjustQueryHelper
+        adjust.SetWhere_Inventory_Adjust_ID_IN_SKUorUPC(" ")
+        Assert.Empty(cost.DataQuery.Criteria)
+        Assert.Empty(adjust.DataQuery.Criteria)
+
+        Dim transfers As New V_AccountingTransferQueryHelper
+        transfers.SetWhereAccounting_Batch_Id_IN_Transfers(New List(Of Integer))
+        Assert.EndsWith("IN (NULL)", transfers.DataQuery.Criteria(0).NamedSubQuery)
+    End Sub
+
+    <Fact>
+    Public Sub SearchHelpersSelectTheRowsAskedForOnSqlite()
+        Using conn As New SQLiteConnection("Data Source=:memory:")
+            conn.Open()
+            Using setup As New SQLiteCommand("create table V_Inventory (Item_ID integer, Inventory numeric);" &
+                "insert into V_Inventory values (1, 0), (2, 5);" &
+                "create table V_Customer (Cust_ID integer, Home_Phone text, Cell_Phone text, Fax_Phone text);" &
+                "insert into V_Customer values (1, '555.010.2030', null, null), (2, '(555) 999-0000', null, null);" &
+                "create table V_ItemLastSold (Item_ID integer); insert into V_ItemLastSold values (1), (0), (1000);" &
+                "create table V_AccountingBatchInvoice (Accounting_Link_ID text); insert into V_AccountingBatchInvoice values ('A1'), ('B2');" &
+                "create table Vendor_Invoice (Vendor_Invoice_ID integer); insert into Vendor_Invoice values (7);" &
+                "create table Vendor_Invoice_Dtl (Vendor_Invoice_ID integer, Inventory_Receive_Dtl_ID integer); insert into Vendor_Invoice_Dtl values (7, 70);" &
+                "create table Inventory_Receive_Dtl (Inventory_Receive_Dtl_ID integer, Inventory_Receive_ID integer, Item_ID integer);" &
+                "insert into Inventory_Receive_Dtl values (70, 3, 1); create table UPC (Item_ID integer, UPC_TX text)", conn)
+                setup.ExecuteNonQuery()
+            End Using
+            Dim outOfStock As New V_InventoryQueryHelper
+            outOfStock.SetWhere_Inventory_Equals("0")
+            Assert.Equal(New Long() {1}, Ids(conn, outOfStock, "Select Item_ID from V_Inventory"))
+            Dim phone As New V_CustomerQueryHelper
+            phone.SetWhere_Phone_TX_Contains("555.010.2030")
+            Assert.Equal(New Long() {1}, Ids(conn, phone, "Select Cust_ID from V_Customer"))
+            Dim sold As New V_ItemLastSoldQueryHelper
+            sold.SetWhere_Item_ID_IN_List2(New List(Of String) From {"1,000"})
+            Assert.Equal(New Long() {1000}, Ids(conn, sold, "Select Item_ID from V_ItemLastSold"))
+            Dim link As New V_AccountingBatchInvoiceQueryHelper
+            link.SetWhere_Accounting_Link_ID("B2")
+            Assert.Equal(New Long() {2}, Ids(conn, link, "Select rowid from V_AccountingBatchInvoice"))
+            Dim received As New VendorInvoiceQueryHelper
+            received.SetWhere_Vendor_Invoice_ID_IN_Recieve_ID(3)
+            Assert.Equal(New Long() {7}, Ids(conn, received, "Select Vendor_Invoice_ID from Vendor_Invoice"))
+        End Using
+    End Sub
+
+    Private Shared Function Ids(ByVal conn As SQLiteConnection, ByVal h As BaseQueryHelper, ByVal selectStr As String) As Long()
+        Dim cmd As DbCommand = Command(h, selectStr)
+        cmd.Connection = conn
+        Dim found As New List(Of Long)
+        Using dr As DbDataReader = cmd.ExecuteReader()
+            While dr.Read()
+                found.Add(dr.GetInt64(0))
+            End While
+        End Using
+        Return found.ToArray()
+    End Function
 End Class
