@@ -1031,7 +1031,7 @@ Public Class PurchaseToolItemDtlQueryHelper
                 q.Endvalue = CDate(EndValue)
                 ' Op 6 is the range code. value holds the start and Endvalue the end, stored in
                 ' the order given; this method does not compare or swap them.
-                q.op = 6
+                q.op = DataqueryOps.Between
                 ' TruncDate is taken from the caller. The two-argument overload always passes
                 ' True.
                 q.TruncDate = TruncDateField
@@ -1042,7 +1042,7 @@ Public Class PurchaseToolItemDtlQueryHelper
                 q = m_DataQuery.NewQueryCriteria
                 q.colname = "Creat_DT"
                 q.value = CDate(StartValue)
-                q.op = 0
+                q.op = DataqueryOps._Equals
                 q.TruncDate = TruncDateField
                 q.DataType = "DateTime"
             End If
@@ -1062,7 +1062,7 @@ Public Class PurchaseToolItemDtlQueryHelper
             q = m_DataQuery.NewQueryCriteria
             q.colname = "Creat_DT"
             q.value = CDate(value)
-            q.op = 0
+            q.op = DataqueryOps._Equals
             q.TruncDate = True
             q.DataType = "DateTime"
         End If
@@ -1178,7 +1178,7 @@ Public Class PurchaseToolItemDtlQueryHelper
                 q.colname = "Mod_DT"
                 q.value = CDate(StartValue)
                 q.Endvalue = CDate(EndValue)
-                q.op = 6
+                q.op = DataqueryOps.Between
                 q.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 ' Start-only case: op 0 on Mod_DT, keeping the caller's TruncDateField.
@@ -1186,7 +1186,7 @@ Public Class PurchaseToolItemDtlQueryHelper
                 q = m_DataQuery.NewQueryCriteria
                 q.colname = "Mod_DT"
                 q.value = CDate(StartValue)
-                q.op = 0
+                q.op = DataqueryOps._Equals
                 q.TruncDate = TruncDateField
                 q.DataType = "DateTime"
             End If
@@ -1205,7 +1205,7 @@ Public Class PurchaseToolItemDtlQueryHelper
             q = m_DataQuery.NewQueryCriteria
             q.colname = "Mod_DT"
             q.value = CDate(value)
-            q.op = 0
+            q.op = DataqueryOps._Equals
             q.TruncDate = True
             q.DataType = "DateTime"
         End If

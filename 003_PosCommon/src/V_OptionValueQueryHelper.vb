@@ -223,13 +223,13 @@ Public Class V_OptionValueQueryHelper
                 crit.Endvalue = CDate(EndValue)
                 ' DataType is left unset in the range branch, while the single-date branch sets it
                 ' to "DateTime".
-                crit.op = 6
+                crit.op = DataqueryOps.Between
                 crit.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim crit = m_DataQuery.NewQueryCriteria
                 crit.colname = "Creat_DT"
                 crit.value = CDate(StartValue)
-                crit.op = 0
+                crit.op = DataqueryOps._Equals
                 crit.TruncDate = TruncDateField
                 crit.DataType = "DateTime"
             End If
@@ -246,7 +246,7 @@ Public Class V_OptionValueQueryHelper
                 Dim crit = m_DataQuery.NewQueryCriteria
                 crit.colname = "Creat_DT"
                 crit.value = CDate(value)
-                crit.op = 0
+                crit.op = DataqueryOps._Equals
                 crit.TruncDate = True
                 crit.DataType = "DateTime"
             End If
@@ -353,13 +353,13 @@ Public Class V_OptionValueQueryHelper
                 crit.colname = "Mod_DT"
                 crit.value = CDate(StartValue)
                 crit.Endvalue = CDate(EndValue)
-                crit.op = 6
+                crit.op = DataqueryOps.Between
                 crit.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim crit = m_DataQuery.NewQueryCriteria
                 crit.colname = "Mod_DT"
                 crit.value = CDate(StartValue)
-                crit.op = 0
+                crit.op = DataqueryOps._Equals
                 crit.TruncDate = TruncDateField
                 crit.DataType = "DateTime"
             End If
@@ -372,7 +372,7 @@ Public Class V_OptionValueQueryHelper
                 Dim crit = m_DataQuery.NewQueryCriteria
                 crit.colname = "Mod_DT"
                 crit.value = CDate(value)
-                crit.op = 0
+                crit.op = DataqueryOps._Equals
                 crit.TruncDate = True
                 crit.DataType = "DateTime"
             End If
