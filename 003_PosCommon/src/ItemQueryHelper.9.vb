@@ -45,14 +45,14 @@ Partial Public Class ItemQueryHelper
     End Sub	'SetWhere_SEO_Desc_TX
 
     ''' <summary>
-    ''' Prepares an IN-list criterion (op 12) on SEO_Desc_TX from the given strings. An empty list
+    ''' Prepares an IN-list criterion (op InQuery) on SEO_Desc_TX from the given strings. An empty list
     ''' does nothing, and a Nothing list throws on values.Count.
     ''' </summary>
     Public Sub SetWhere_SEO_Desc_TX_IN_List(values As List(Of String))
         If (values.Count > 0) Then
             Dim query_criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             query_criteria.colname = "SEO_Desc_TX"
-            query_criteria.op = 12
+            query_criteria.op = DataqueryOps.InQuery
             query_criteria.StaticInValues = values
         End If
     End Sub
@@ -151,7 +151,7 @@ Partial Public Class ItemQueryHelper
         If (values.Count > 0) Then
             Dim query_criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             query_criteria.colname = "Web_Desc_TX"
-            query_criteria.op = 12
+            query_criteria.op = DataqueryOps.InQuery
             query_criteria.StaticInValues = values
         End If
     End Sub
@@ -238,7 +238,7 @@ Partial Public Class ItemQueryHelper
         If (values.Count > 0) Then
             Dim query_criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             query_criteria.colname = "Depreciation_Item_YN"
-            query_criteria.op = 12
+            query_criteria.op = DataqueryOps.InQuery
             query_criteria.StaticInValues = values
         End If
     End Sub
@@ -295,7 +295,7 @@ Partial Public Class ItemQueryHelper
         If (values.Count > 0) Then
             Dim query_criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             query_criteria.colname = "Desc_Font_Size_NR"
-            query_criteria.op = 12
+            query_criteria.op = DataqueryOps.InQuery
             query_criteria.StaticInValues = values
         End If
     End Sub
@@ -344,7 +344,7 @@ Partial Public Class ItemQueryHelper
         If (values.Count > 0) Then
             Dim query_criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             query_criteria.colname = "Ingredient_Font_Size_NR"
-            query_criteria.op = 12
+            query_criteria.op = DataqueryOps.InQuery
             query_criteria.StaticInValues = values
         End If
     End Sub
@@ -391,7 +391,7 @@ Partial Public Class ItemQueryHelper
         If (values.Count > 0) Then
             Dim query_criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             query_criteria.colname = "Web_Variant_Item_ID"
-            query_criteria.op = 12
+            query_criteria.op = DataqueryOps.InQuery
             query_criteria.StaticInValues = values
         End If
     End Sub
@@ -480,7 +480,7 @@ Partial Public Class ItemQueryHelper
         If (values.Count > 0) Then
             Dim query_criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             query_criteria.colname = "Force_Shelf_Life_YN"
-            query_criteria.op = 12
+            query_criteria.op = DataqueryOps.InQuery
             query_criteria.StaticInValues = values
         End If
     End Sub
@@ -565,7 +565,7 @@ Partial Public Class ItemQueryHelper
         If (values.Count > 0) Then
             Dim query_criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             query_criteria.colname = "Force_Product_Life_YN"
-            query_criteria.op = 12
+            query_criteria.op = DataqueryOps.InQuery
             query_criteria.StaticInValues = values
         End If
     End Sub
@@ -612,7 +612,7 @@ Partial Public Class ItemQueryHelper
         If (values.Count > 0) Then
             Dim query_criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             query_criteria.colname = "Tax_Category_Code_ID"
-            query_criteria.op = 12
+            query_criteria.op = DataqueryOps.InQuery
             query_criteria.StaticInValues = values
         End If
     End Sub
@@ -698,7 +698,7 @@ Partial Public Class ItemQueryHelper
         If (values.Count > 0) Then
             Dim query_criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             query_criteria.colname = "DeleteFromScale_YN"
-            query_criteria.op = 12
+            query_criteria.op = DataqueryOps.InQuery
             query_criteria.StaticInValues = values
         End If
     End Sub

@@ -21,7 +21,7 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 	End Sub
 	Public Sub SetWhere_Cust_ID_GreaterThan(value As String)
 		' Zero is accepted here, unlike in Equals. The string goes to the engine untrimmed and
-		' unconverted, with "Decimal" as its type and op code 7.
+		' unconverted, with "Decimal" as its type and op GreaterThan.
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) Then
 			m_DataQuery.AddCriteria("Cust_ID", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
@@ -30,22 +30,22 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 		' values must not be Nothing, because Count is read without a check. An empty list adds
 		' nothing.
 		If values.Count > 0 Then
-			' The criterion comes from DataQuery.NewQueryCriteria and only its column, op code 12
+			' The criterion comes from DataQuery.NewQueryCriteria and only its column, op InQuery
 			' and values are set here. No data type is given, so the list entries stay strings.
 			Dim newcriteria = DataQuery.NewQueryCriteria()
 			newcriteria.colname = "Cust_ID"
-			newcriteria.op = 12
+			newcriteria.op = DataqueryOps.InQuery
 			newcriteria.StaticInValues = values
 		End If
 	End Sub
 
 	Public Sub SetWhere_Cust_ID_IsNull()
 		' This takes no input, so every call adds a null test. String.Empty only fills the value
-		' argument, and the column, type and op code 4 carry the filter.
+		' argument, and the column, type and op IsNull carry the filter.
 		m_DataQuery.AddCriteria("Cust_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Cust_ID_IsNotNull()
-		' This is the counterpart of IsNull with op code 5. Calling both on the same column adds
+		' This is the counterpart of IsNull with op IsNotNull. Calling both on the same column adds
 		' two opposing criteria.
 		m_DataQuery.AddCriteria("Cust_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
@@ -58,7 +58,7 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 	End Sub
 	Public Sub SetWhere_CustName_Contains(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			' Op code 2 with the trailing True is shared by every Contains method and by the C
+			' Op Contains with the trailing True is shared by every Contains method and by the C
 			' option of the dispatching method below.
 			m_DataQuery.AddCriteria("CustName", value, "String", DataqueryOps.Contains, True)
 		End If
@@ -75,7 +75,7 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 	End Sub
 	Public Sub SetWhere_CustName_EqualsNoCase(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			' This differs from the plain Equals only by the explicit op code 0 and the trailing
+			' This differs from the plain Equals only by the trailing
 			' True argument.
 			m_DataQuery.AddCriteria("CustName", value, "String", DataqueryOps._Equals, True)
 		End If
@@ -107,7 +107,7 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 		If values.Count > 0 Then
 			Dim newcriteria = DataQuery.NewQueryCriteria()
 			newcriteria.colname = "CustName"
-			newcriteria.op = 12
+			newcriteria.op = DataqueryOps.InQuery
 			newcriteria.StaticInValues = values
 		End If
 	End Sub
@@ -134,7 +134,7 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 		If values.Count > 0 Then
 			Dim newcriteria = DataQuery.NewQueryCriteria()
 			newcriteria.colname = "Sale_Dtl_ID"
-			newcriteria.op = 12
+			newcriteria.op = DataqueryOps.InQuery
 			newcriteria.StaticInValues = values
 		End If
 	End Sub
@@ -192,7 +192,7 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 		If values.Count > 0 Then
 			Dim newcriteria = DataQuery.NewQueryCriteria()
 			newcriteria.colname = "Sku_TX"
-			newcriteria.op = 12
+			newcriteria.op = DataqueryOps.InQuery
 			newcriteria.StaticInValues = values
 		End If
 	End Sub
@@ -247,7 +247,7 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 		If values.Count > 0 Then
 			Dim newcriteria = DataQuery.NewQueryCriteria()
 			newcriteria.colname = "Name_TX"
-			newcriteria.op = 12
+			newcriteria.op = DataqueryOps.InQuery
 			newcriteria.StaticInValues = values
 		End If
 	End Sub
@@ -274,7 +274,7 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 		If values.Count > 0 Then
 			Dim newcriteria = DataQuery.NewQueryCriteria()
 			newcriteria.colname = "ExtPrice"
-			newcriteria.op = 12
+			newcriteria.op = DataqueryOps.InQuery
 			newcriteria.StaticInValues = values
 		End If
 	End Sub
@@ -301,7 +301,7 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 		If values.Count > 0 Then
 			Dim newcriteria = DataQuery.NewQueryCriteria()
 			newcriteria.colname = "Qty"
-			newcriteria.op = 12
+			newcriteria.op = DataqueryOps.InQuery
 			newcriteria.StaticInValues = values
 		End If
 	End Sub
@@ -327,7 +327,7 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 		If values.Count > 0 Then
 			Dim newcriteria = DataQuery.NewQueryCriteria()
 			newcriteria.colname = "Cost_Nr"
-			newcriteria.op = 12
+			newcriteria.op = DataqueryOps.InQuery
 			newcriteria.StaticInValues = values
 		End If
 	End Sub
@@ -382,7 +382,7 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 		If values.Count > 0 Then
 			Dim newcriteria = DataQuery.NewQueryCriteria()
 			newcriteria.colname = "InvoiceNo_TX"
-			newcriteria.op = 12
+			newcriteria.op = DataqueryOps.InQuery
 			newcriteria.StaticInValues = values
 		End If
 	End Sub
@@ -416,20 +416,20 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
     Public Sub SetWhere_Invoice_DT_Range(StartValue As String, EndValue As String, TruncDateField As Boolean)
 		If (StartValue <> vbNullString AndAlso Not String.IsNullOrEmpty(StartValue.Trim())) Then
 			If IsDate(StartValue) AndAlso IsDate(EndValue) Then
-				' Both dates parsed, so a single criterion with op code 6 carries the start in
+				' Both dates parsed, so a single criterion with op Between carries the start in
 				' value and the end in Endvalue. The start and end are not swapped or checked for
 				' order.
 				Dim newcriteria = m_DataQuery.NewQueryCriteria()
 				newcriteria.colname = "Invoice_DT"
 				newcriteria.value = CDate(StartValue)
 				newcriteria.Endvalue = CDate(EndValue)
-				newcriteria.op = 6
+				newcriteria.op = DataqueryOps.Between
 				newcriteria.TruncDate = TruncDateField
 			ElseIf IsDate(StartValue) Then
                 Dim newcriteria = m_DataQuery.NewQueryCriteria()
                 newcriteria.colname = "Invoice_DT"
                 newcriteria.value = CDate(StartValue)
-                newcriteria.op = 0
+                newcriteria.op = DataqueryOps._Equals
                 newcriteria.TruncDate = TruncDateField
                 newcriteria.DataType = "DateTime"
             End If
@@ -444,7 +444,7 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 			Dim newcriteria = m_DataQuery.NewQueryCriteria()
 			newcriteria.colname = "Invoice_DT"
 			newcriteria.value = CDate(value)
-			newcriteria.op = 0
+			newcriteria.op = DataqueryOps._Equals
 			newcriteria.TruncDate = True
 			newcriteria.DataType = "DateTime"
 		End If
@@ -457,8 +457,8 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 		m_DataQuery.AddCriteria("Invoice_DT", value, "DateTime", DataqueryOps.GreaterThan)
 	End Sub
 	''' <summary>
-	''' This is the op code 8 counterpart of GreaterThan. Combining the two gives an open range
-	''' without the op code 6 criterion.
+	''' This is the LessThan counterpart of GreaterThan. Combining the two gives an open range
+	''' without the Between criterion.
 	''' </summary>
 	Public Sub SetWhere_Invoice_DT_LessThan(value As DateTime)
 		m_DataQuery.AddCriteria("Invoice_DT", value, "DateTime", DataqueryOps.LessThan)
@@ -484,7 +484,7 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 		If values.Count > 0 Then
 			Dim newcriteria = DataQuery.NewQueryCriteria()
 			newcriteria.colname = "Invoice_ID"
-			newcriteria.op = 12
+			newcriteria.op = DataqueryOps.InQuery
 			newcriteria.StaticInValues = values
 		End If
 	End Sub
@@ -510,7 +510,7 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 		If values.Count > 0 Then
 			Dim newcriteria = DataQuery.NewQueryCriteria()
 			newcriteria.colname = "EnteredBy_User_ID"
-			newcriteria.op = 12
+			newcriteria.op = DataqueryOps.InQuery
 			newcriteria.StaticInValues = values
 		End If
 	End Sub
@@ -568,7 +568,7 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 		If values.Count > 0 Then
 			Dim newcriteria = DataQuery.NewQueryCriteria()
 			newcriteria.colname = "Name"
-			newcriteria.op = 12
+			newcriteria.op = DataqueryOps.InQuery
 			newcriteria.StaticInValues = values
 		End If
 	End Sub
@@ -602,13 +602,13 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 				newcriteria.colname = "Sale_DT"
 				newcriteria.value = CDate(StartValue)
 				newcriteria.Endvalue = CDate(EndValue)
-				newcriteria.op = 6
+				newcriteria.op = DataqueryOps.Between
 				newcriteria.TruncDate = TruncDateField
 			ElseIf IsDate(StartValue) Then
                 Dim newcriteria = m_DataQuery.NewQueryCriteria()
                 newcriteria.colname = "Sale_DT"
                 newcriteria.value = CDate(StartValue)
-                newcriteria.op = 0
+                newcriteria.op = DataqueryOps._Equals
                 newcriteria.TruncDate = TruncDateField
                 newcriteria.DataType = "DateTime"
             End If
@@ -622,7 +622,7 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 			Dim newcriteria = m_DataQuery.NewQueryCriteria()
 			newcriteria.colname = "Sale_DT"
 			newcriteria.value = CDate(value)
-			newcriteria.op = 0
+			newcriteria.op = DataqueryOps._Equals
 			newcriteria.TruncDate = True
 			newcriteria.DataType = "DateTime"
 		End If
@@ -690,7 +690,7 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 		If values.Count > 0 Then
 			Dim newcriteria = DataQuery.NewQueryCriteria()
 			newcriteria.colname = "Exclude_From_Report_YN"
-			newcriteria.op = 12
+			newcriteria.op = DataqueryOps.InQuery
 			newcriteria.StaticInValues = values
 		End If
 	End Sub
@@ -716,7 +716,7 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 		If values.Count > 0 Then
 			Dim newcriteria = DataQuery.NewQueryCriteria()
 			newcriteria.colname = "Dept_ID"
-			newcriteria.op = 12
+			newcriteria.op = DataqueryOps.InQuery
 			newcriteria.StaticInValues = values
 		End If
 	End Sub
@@ -742,7 +742,7 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 		If values.Count > 0 Then
 			Dim newcriteria = DataQuery.NewQueryCriteria()
 			newcriteria.colname = "Category_ID"
-			newcriteria.op = 12
+			newcriteria.op = DataqueryOps.InQuery
 			newcriteria.StaticInValues = values
 		End If
 	End Sub
@@ -803,7 +803,7 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 		If values.Count > 0 Then
 			Dim newcriteria = DataQuery.NewQueryCriteria()
 			newcriteria.colname = "Modifiers_TX"
-			newcriteria.op = 12
+			newcriteria.op = DataqueryOps.InQuery
 			newcriteria.StaticInValues = values
 		End If
 	End Sub

@@ -42,7 +42,7 @@ Partial Public Class V_ItemQueryHelper
             ' use m_DataQuery.NewQueryCriteria.
             Dim DC As DataQueryCriteria = DataQuery.NewQueryCriteria
             DC.colname = "Creat_BY"
-            DC.op = 12
+            DC.op = DataqueryOps.InQuery
             ' The caller's list is assigned by reference, not copied here. Later changes the
             ' caller makes to the list are therefore seen by this criterion.
             DC.StaticInValues = values
@@ -59,7 +59,7 @@ Partial Public Class V_ItemQueryHelper
     End Sub
 
     ''' <summary>
-    ''' Equals adds an exact match without the trailing flag. EqualsNoCase below adds the same op 0
+    ''' Equals adds an exact match without the trailing flag. EqualsNoCase below adds the same _Equals op
     ''' with True.
     ''' </summary>
     Public Sub SetWhere_CreateName_Equals(ByVal value As String)
@@ -125,7 +125,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim DC As DataQueryCriteria = DataQuery.NewQueryCriteria
             DC.colname = "CreateName"
-            DC.op = 12
+            DC.op = DataqueryOps.InQuery
             DC.StaticInValues = values
         End If
     End Sub
@@ -200,7 +200,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim DC As DataQueryCriteria = DataQuery.NewQueryCriteria
             DC.colname = "ModName"
-            DC.op = 12
+            DC.op = DataqueryOps.InQuery
             DC.StaticInValues = values
         End If
     End Sub
@@ -242,20 +242,20 @@ Partial Public Class V_ItemQueryHelper
         If StartValue Is Nothing OrElse String.IsNullOrEmpty(StartValue.Trim) Then
             Return
         End If
-        ' Both ends must parse to get a range (op 6). For example, "2020-01-01" and "2020-01-31"
+        ' Both ends must parse to get a range (Between). For example, "2020-01-01" and "2020-01-31"
         ' give a range with TruncDate as passed.
         If IsDate(StartValue) AndAlso IsDate(EndValue) Then
             Dim DC As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             DC.colname = "Creat_DT"
             DC.value = CDate(StartValue)
             DC.Endvalue = CDate(EndValue)
-            DC.op = 6
+            DC.op = DataqueryOps.Between
             DC.TruncDate = TruncDateField
         ElseIf IsDate(StartValue) Then
             Dim DC As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             DC.colname = "Creat_DT"
             DC.value = CDate(StartValue)
-            DC.op = 0
+            DC.op = DataqueryOps._Equals
             DC.TruncDate = TruncDateField
             ' DataType is set on this branch but not on the range branch above.
             DC.DataType = "DateTime"
@@ -275,14 +275,14 @@ Partial Public Class V_ItemQueryHelper
         Dim DC As DataQueryCriteria = m_DataQuery.NewQueryCriteria
         DC.colname = "Creat_DT"
         DC.value = CDate(value)
-        DC.op = 0
+        DC.op = DataqueryOps._Equals
         DC.TruncDate = True
         DC.DataType = "DateTime"
     End Sub
 
     ''' <summary>
     ''' This takes a Date, not a String, so it does no parsing and no blank check, and it never
-    ''' skips. Whether the bound is inclusive is decided by op 7 in the query layer.
+    ''' skips. Whether the bound is inclusive is decided by how the query layer treats GreaterThan.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As Date)
         m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
@@ -365,7 +365,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim DC As DataQueryCriteria = DataQuery.NewQueryCriteria
             DC.colname = "Mod_BY"
-            DC.op = 12
+            DC.op = DataqueryOps.InQuery
             DC.StaticInValues = values
         End If
     End Sub
@@ -408,13 +408,13 @@ Partial Public Class V_ItemQueryHelper
             DC.colname = "Mod_DT"
             DC.value = CDate(StartValue)
             DC.Endvalue = CDate(EndValue)
-            DC.op = 6
+            DC.op = DataqueryOps.Between
             DC.TruncDate = TruncDateField
         ElseIf IsDate(StartValue) Then
             Dim DC As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             DC.colname = "Mod_DT"
             DC.value = CDate(StartValue)
-            DC.op = 0
+            DC.op = DataqueryOps._Equals
             DC.TruncDate = TruncDateField
             DC.DataType = "DateTime"
         End If
@@ -433,7 +433,7 @@ Partial Public Class V_ItemQueryHelper
         Dim DC As DataQueryCriteria = m_DataQuery.NewQueryCriteria
         DC.colname = "Mod_DT"
         DC.value = CDate(value)
-        DC.op = 0
+        DC.op = DataqueryOps._Equals
         DC.TruncDate = True
         DC.DataType = "DateTime"
     End Sub
@@ -523,7 +523,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim DC As DataQueryCriteria = DataQuery.NewQueryCriteria
             DC.colname = "Activ_YN"
-            DC.op = 12
+            DC.op = DataqueryOps.InQuery
             DC.StaticInValues = values
         End If
     End Sub
@@ -601,7 +601,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim DC As DataQueryCriteria = DataQuery.NewQueryCriteria
             DC.colname = "UPC_TX"
-            DC.op = 12
+            DC.op = DataqueryOps.InQuery
             DC.StaticInValues = values
         End If
     End Sub
@@ -676,7 +676,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim DC As DataQueryCriteria = DataQuery.NewQueryCriteria
             DC.colname = "Color"
-            DC.op = 12
+            DC.op = DataqueryOps.InQuery
             DC.StaticInValues = values
         End If
     End Sub

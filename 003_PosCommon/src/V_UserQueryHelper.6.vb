@@ -57,8 +57,7 @@ Partial Public Class V_UserQueryHelper
 
   ''' <summary>
   ''' values must not be Nothing, since Count is read without a check. An empty list sets up no
-  ''' criteria at all. The op is given as the number 12 rather than by a DataqueryOps name, so a
-  ''' search for DataqueryOps members will not find this use.
+  ''' criteria at all.
   ''' </summary>
   Public Sub SetWhere_lblCustomDropdown8_IN_List(values As List(Of String))
 
@@ -67,7 +66,7 @@ Partial Public Class V_UserQueryHelper
       q = DataQuery.NewQueryCriteria
 
       q.colname = "lblCustomDropdown8"
-      q.op = 12
+      q.op = DataqueryOps.InQuery
       q.StaticInValues = values
     End If
 
@@ -165,7 +164,7 @@ Partial Public Class V_UserQueryHelper
       q = DataQuery.NewQueryCriteria
 
       q.colname = "lblCustomText9"
-      q.op = 12
+      q.op = DataqueryOps.InQuery
       q.StaticInValues = values
     End If
 
@@ -255,7 +254,7 @@ Partial Public Class V_UserQueryHelper
       q = DataQuery.NewQueryCriteria
 
       q.colname = "lblCustomText10"
-      q.op = 12
+      q.op = DataqueryOps.InQuery
       q.StaticInValues = values
     End If
 
@@ -444,7 +443,7 @@ Partial Public Class V_UserQueryHelper
       q = DataQuery.NewQueryCriteria
 
       q.colname = "lblCustomText12"
-      q.op = 12
+      q.op = DataqueryOps.InQuery
       q.StaticInValues = values
     End If
 
@@ -538,7 +537,7 @@ Partial Public Class V_UserQueryHelper
       q = DataQuery.NewQueryCriteria
 
       q.colname = "Card_No_TX"
-      q.op = 12
+      q.op = DataqueryOps.InQuery
       q.StaticInValues = values
     End If
 
@@ -632,7 +631,7 @@ Partial Public Class V_UserQueryHelper
       q = DataQuery.NewQueryCriteria
 
       q.colname = "Accounting_Link_ID"
-      q.op = 12
+      q.op = DataqueryOps.InQuery
       q.StaticInValues = values
     End If
 
@@ -725,7 +724,7 @@ Partial Public Class V_UserQueryHelper
       q = DataQuery.NewQueryCriteria
 
       q.colname = "Warehouse_Name_TX"
-      q.op = 12
+      q.op = DataqueryOps.InQuery
       q.StaticInValues = values
     End If
 
