@@ -443,7 +443,7 @@ Partial Public Class BoLov
 
             Dim WarehouseLocationsX As V_WarehouseLocationCollection = m_WarehouseLocations.GetClone
             Dim SelectedWarehouseLocationsX As New V_WarehouseLocationCollection
-            ' #3091 Selected Warehouse Locations
+            ' Selected Warehouse Locations
             For Each WarehouseLocation As V_WarehouseLocation In WarehouseLocationsX
                 ' The inner test also requires Warehouse_ID IsNot Nothing, so rows with no
                 ' warehouse pass the outer Or but are never added. The result holds only this
@@ -504,7 +504,7 @@ Partial Public Class BoLov
 
             Dim WarehouseLocationsX As V_WarehouseLocationCollection = m_WarehouseLocations.GetClone
             Dim SelectedWarehouseLocationsX As New V_WarehouseLocationCollection
-            ' #3091 Selected Warehouse Locations
+            ' Selected Warehouse Locations
             For Each WarehouseLocation As V_WarehouseLocation In WarehouseLocationsX
                 ' As in GetWarehouseLocationsByWarehouseID, rows with no Warehouse_ID never reach
                 ' the list. Only this warehouse's locations that are not SHELF are kept, and no

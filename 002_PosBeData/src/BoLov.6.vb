@@ -229,7 +229,7 @@ Partial Public Class BoLov
         n2.ValidateAll()
         col.Insert(0, n2) 'add the EBT debit payment type with its display name
 
-        ' 11887 sort ALL pymt methods alphabetically
+        ' sort ALL pymt methods alphabetically
         Dim sortedList = (From x As RefPymt In col Order By x.Name_TX).ToList
         col.Clear()
         For Each pymt As RefPymt In sortedList

@@ -27,7 +27,7 @@ Partial Public Class V_Item
                 Dim pa As Price
                 For Each pa In Me.Prices
 
-                    'Sprint-21 - 2169 - To validate the time duration of mix/mactch price to make sure the active mix/match prices gets deleted
+                    ' Checks the time window of each mix/match price, so that only active mix/match prices get deleted.
                     Dim mixMatchActive As Boolean? = If(
                     pa.Ref_Price_CD = PosCommon.DB_Ref_Price_CD.MIX.ToString(),
                     pa.Start_Time_DT <= Now,
