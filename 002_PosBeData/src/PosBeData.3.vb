@@ -145,7 +145,7 @@ Partial Public Class V_InventoryAdjustDtlReportCollection
         Dim item As V_InventoryAdjustDtlReport = Nothing
         Dim matchQuery = (From s In Me Where s.DtoGUID = g Select s)
         If matchQuery IsNot Nothing AndAlso matchQuery.Count > 0 Then
-            item = CType(matchQuery(0), V_InventoryAdjustDtlReport)
+            item = matchQuery(0)
         Else
             item = NewV_InventoryAdjustDtlReport(False)
         End If
@@ -315,7 +315,7 @@ Partial Public Class V_InventoryAdjustmentReportCollection
         Dim item As V_InventoryAdjustmentReport = Nothing
         Dim matchQuery = (From s In Me Where s.DtoGUID = g Select s)
         If matchQuery IsNot Nothing AndAlso matchQuery.Count > 0 Then
-            item = CType(matchQuery(0), V_InventoryAdjustmentReport)
+            item = matchQuery(0)
         Else
             item = NewV_InventoryAdjustmentReport(False)
         End If

@@ -176,7 +176,7 @@ Public Class RefSecurityType
     'Special handling of DtoGUID
     Public Property DtoGUID As System.Guid
         Get
-            Return CType(m_DtoGUID, Guid)
+            Return m_DtoGUID
         End Get
         Set(ByVal value As System.Guid)
             m_DtoGUID = value
@@ -612,7 +612,7 @@ Public Class RefSettingsType
     'Special handling of DtoGUID
     Public Property DtoGUID As System.Guid
         Get
-            Return CType(m_DtoGUID, Guid)
+            Return m_DtoGUID
         End Get
         Set(ByVal value As System.Guid)
             m_DtoGUID = value

@@ -31,8 +31,7 @@ Partial Public Class Settings
       Try
         ' A missing setting is returned as Nothing. String.Empty comes back only when the lookup
         ' throws.
-        Dim prefix As String = GetSetting("INVOICEPREFIX", Nothing, -1D).Value_TX
-        Return prefix
+        Return GetSetting("INVOICEPREFIX", Nothing, -1D).Value_TX
       Catch ex As Exception
         Logging.WriteException("Invoice Prefix setting not found", ex, m_DataManager)
       End Try

@@ -394,7 +394,7 @@ Partial Public Class V_Item
                     End If
                 Next
                 If primaryUPC IsNot Nothing AndAlso primaryUPC.UPC_TX IsNot Nothing Then
-                    Return primaryUPC.UPC_TX.ToString
+                    Return primaryUPC.UPC_TX
                 Else
                     Return String.Empty
                 End If

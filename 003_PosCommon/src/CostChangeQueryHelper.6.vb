@@ -86,7 +86,7 @@ Partial Public Class CostChangeQueryHelper
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("Order_YN",
-                CStr(value), "String", DataqueryOps._Equals)
+                value, "String", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Contains, StartsWith and EndsWith all pass the trailing True, like EqualsNoCase.
@@ -95,19 +95,19 @@ Partial Public Class CostChangeQueryHelper
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("Order_YN",
-                CStr(value), "String", DataqueryOps.InQuery, True)
+                value, "String", DataqueryOps.InQuery, True)
     End Sub
     Public Sub SetWhere_Order_YN_StartsWith(value As String)
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("Order_YN",
-                CStr(value), "String", DataqueryOps.STARTSWITH, True)
+                value, "String", DataqueryOps.STARTSWITH, True)
     End Sub
     Public Sub SetWhere_Order_YN_EndsWith(value As String)
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("Order_YN",
-                CStr(value), "String", DataqueryOps.ENDSWITH, True)
+                value, "String", DataqueryOps.ENDSWITH, True)
     End Sub
     ''' <summary>
     ''' This differs from SetWhere_Order_YN_Equals only by the trailing True argument.
@@ -116,7 +116,7 @@ Partial Public Class CostChangeQueryHelper
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("Order_YN",
-                CStr(value), "String", DataqueryOps._Equals, True)
+                value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Chooses the match kind from a short code: "C" contains, "E" exact, "SW" starts-with, "EW"
@@ -131,19 +131,19 @@ Partial Public Class CostChangeQueryHelper
 
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Order_YN",
-                    CStr(value), "String", DataqueryOps.InQuery, True)
+                    value, "String", DataqueryOps.InQuery, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
             m_DataQuery.AddCriteria("Order_YN",
-                    CStr(value), "String", DataqueryOps._Equals)
+                    value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Order_YN",
-                    CStr(value), "String", DataqueryOps.STARTSWITH, True)
+                    value, "String", DataqueryOps.STARTSWITH, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Order_YN",
-                    CStr(value), "String", DataqueryOps.ENDSWITH, True)
+                    value, "String", DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             m_DataQuery.AddCriteria("Order_YN",
-                    CStr(value), "String", DataqueryOps._Equals, True)
+                    value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -353,31 +353,31 @@ Partial Public Class CostChangeQueryHelper
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("Discontinued_YN",
-                CStr(value), "String", DataqueryOps._Equals)
+                value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Discontinued_YN_Contains(value As String)
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("Discontinued_YN",
-                CStr(value), "String", DataqueryOps.InQuery, True)
+                value, "String", DataqueryOps.InQuery, True)
     End Sub
     Public Sub SetWhere_Discontinued_YN_StartsWith(value As String)
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("Discontinued_YN",
-                CStr(value), "String", DataqueryOps.STARTSWITH, True)
+                value, "String", DataqueryOps.STARTSWITH, True)
     End Sub
     Public Sub SetWhere_Discontinued_YN_EndsWith(value As String)
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("Discontinued_YN",
-                CStr(value), "String", DataqueryOps.ENDSWITH, True)
+                value, "String", DataqueryOps.ENDSWITH, True)
     End Sub
     Public Sub SetWhere_Discontinued_YN_EqualsNoCase(value As String)
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("Discontinued_YN",
-                CStr(value), "String", DataqueryOps._Equals, True)
+                value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same codes and fallbacks as SetWhere_Order_YN. An unrecognized code adds nothing.
@@ -388,19 +388,19 @@ Partial Public Class CostChangeQueryHelper
 
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Discontinued_YN",
-                    CStr(value), "String", DataqueryOps.InQuery, True)
+                    value, "String", DataqueryOps.InQuery, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
             m_DataQuery.AddCriteria("Discontinued_YN",
-                    CStr(value), "String", DataqueryOps._Equals)
+                    value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Discontinued_YN",
-                    CStr(value), "String", DataqueryOps.STARTSWITH, True)
+                    value, "String", DataqueryOps.STARTSWITH, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Discontinued_YN",
-                    CStr(value), "String", DataqueryOps.ENDSWITH, True)
+                    value, "String", DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             m_DataQuery.AddCriteria("Discontinued_YN",
-                    CStr(value), "String", DataqueryOps._Equals, True)
+                    value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -427,31 +427,31 @@ Partial Public Class CostChangeQueryHelper
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("TransmitToScale_YN",
-                CStr(value), "String", DataqueryOps._Equals)
+                value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_TransmitToScale_YN_Contains(value As String)
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("TransmitToScale_YN",
-                CStr(value), "String", DataqueryOps.InQuery, True)
+                value, "String", DataqueryOps.InQuery, True)
     End Sub
     Public Sub SetWhere_TransmitToScale_YN_StartsWith(value As String)
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("TransmitToScale_YN",
-                CStr(value), "String", DataqueryOps.STARTSWITH, True)
+                value, "String", DataqueryOps.STARTSWITH, True)
     End Sub
     Public Sub SetWhere_TransmitToScale_YN_EndsWith(value As String)
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("TransmitToScale_YN",
-                CStr(value), "String", DataqueryOps.ENDSWITH, True)
+                value, "String", DataqueryOps.ENDSWITH, True)
     End Sub
     Public Sub SetWhere_TransmitToScale_YN_EqualsNoCase(value As String)
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("TransmitToScale_YN",
-                CStr(value), "String", DataqueryOps._Equals, True)
+                value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same codes and fallbacks as SetWhere_Order_YN. An empty code or Nothing gives an exact
@@ -463,19 +463,19 @@ Partial Public Class CostChangeQueryHelper
 
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("TransmitToScale_YN",
-                    CStr(value), "String", DataqueryOps.InQuery, True)
+                    value, "String", DataqueryOps.InQuery, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
             m_DataQuery.AddCriteria("TransmitToScale_YN",
-                    CStr(value), "String", DataqueryOps._Equals)
+                    value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("TransmitToScale_YN",
-                    CStr(value), "String", DataqueryOps.STARTSWITH, True)
+                    value, "String", DataqueryOps.STARTSWITH, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("TransmitToScale_YN",
-                    CStr(value), "String", DataqueryOps.ENDSWITH, True)
+                    value, "String", DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             m_DataQuery.AddCriteria("TransmitToScale_YN",
-                    CStr(value), "String", DataqueryOps._Equals, True)
+                    value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_TransmitToScale_YN_IN_List(values As List(Of String))
@@ -499,31 +499,31 @@ Partial Public Class CostChangeQueryHelper
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN",
-                CStr(value), "String", DataqueryOps._Equals)
+                value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_CalculateQtyFromPrice_YN_Contains(value As String)
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN",
-                CStr(value), "String", DataqueryOps.InQuery, True)
+                value, "String", DataqueryOps.InQuery, True)
     End Sub
     Public Sub SetWhere_CalculateQtyFromPrice_YN_StartsWith(value As String)
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN",
-                CStr(value), "String", DataqueryOps.STARTSWITH, True)
+                value, "String", DataqueryOps.STARTSWITH, True)
     End Sub
     Public Sub SetWhere_CalculateQtyFromPrice_YN_EndsWith(value As String)
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN",
-                CStr(value), "String", DataqueryOps.ENDSWITH, True)
+                value, "String", DataqueryOps.ENDSWITH, True)
     End Sub
     Public Sub SetWhere_CalculateQtyFromPrice_YN_EqualsNoCase(value As String)
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN",
-                CStr(value), "String", DataqueryOps._Equals, True)
+                value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same codes and fallbacks as SetWhere_Order_YN. An unrecognized code adds nothing.
@@ -534,19 +534,19 @@ Partial Public Class CostChangeQueryHelper
 
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN",
-                    CStr(value), "String", DataqueryOps.InQuery, True)
+                    value, "String", DataqueryOps.InQuery, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
             m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN",
-                    CStr(value), "String", DataqueryOps._Equals)
+                    value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN",
-                    CStr(value), "String", DataqueryOps.STARTSWITH, True)
+                    value, "String", DataqueryOps.STARTSWITH, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN",
-                    CStr(value), "String", DataqueryOps.ENDSWITH, True)
+                    value, "String", DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN",
-                    CStr(value), "String", DataqueryOps._Equals, True)
+                    value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_CalculateQtyFromPrice_YN_IN_List(values As List(Of String))
@@ -570,31 +570,31 @@ Partial Public Class CostChangeQueryHelper
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("SendSpecialPrices_YN",
-                CStr(value), "String", DataqueryOps._Equals)
+                value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_SendSpecialPrices_YN_Contains(value As String)
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("SendSpecialPrices_YN",
-                CStr(value), "String", DataqueryOps.InQuery, True)
+                value, "String", DataqueryOps.InQuery, True)
     End Sub
     Public Sub SetWhere_SendSpecialPrices_YN_StartsWith(value As String)
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("SendSpecialPrices_YN",
-                CStr(value), "String", DataqueryOps.STARTSWITH, True)
+                value, "String", DataqueryOps.STARTSWITH, True)
     End Sub
     Public Sub SetWhere_SendSpecialPrices_YN_EndsWith(value As String)
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("SendSpecialPrices_YN",
-                CStr(value), "String", DataqueryOps.ENDSWITH, True)
+                value, "String", DataqueryOps.ENDSWITH, True)
     End Sub
     Public Sub SetWhere_SendSpecialPrices_YN_EqualsNoCase(value As String)
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("SendSpecialPrices_YN",
-                CStr(value), "String", DataqueryOps._Equals, True)
+                value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same codes and fallbacks as SetWhere_Order_YN. An empty code or Nothing gives an exact
@@ -606,19 +606,19 @@ Partial Public Class CostChangeQueryHelper
 
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("SendSpecialPrices_YN",
-                    CStr(value), "String", DataqueryOps.InQuery, True)
+                    value, "String", DataqueryOps.InQuery, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
             m_DataQuery.AddCriteria("SendSpecialPrices_YN",
-                    CStr(value), "String", DataqueryOps._Equals)
+                    value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("SendSpecialPrices_YN",
-                    CStr(value), "String", DataqueryOps.STARTSWITH, True)
+                    value, "String", DataqueryOps.STARTSWITH, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("SendSpecialPrices_YN",
-                    CStr(value), "String", DataqueryOps.ENDSWITH, True)
+                    value, "String", DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             m_DataQuery.AddCriteria("SendSpecialPrices_YN",
-                    CStr(value), "String", DataqueryOps._Equals, True)
+                    value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_SendSpecialPrices_YN_IN_List(values As List(Of String))
@@ -643,6 +643,6 @@ Partial Public Class CostChangeQueryHelper
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("PLU_TX",
-                CStr(value), "String", DataqueryOps._Equals)
+                value, "String", DataqueryOps._Equals)
     End Sub
 End Class

@@ -49,7 +49,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Tax3_ID", CStr(value), "Decimal", DataqueryOps.GreaterThan)
+        m_DataQuery.AddCriteria("Tax3_ID", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' values must not be Nothing, because Count is read without a check. An empty list returns
@@ -83,7 +83,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Deposit_Item_Name_TX", CStr(value), "String", DataqueryOps._Equals)
+        m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Contains, StartsWith, EndsWith and EqualsNoCase pass a trailing True to AddCriteria. Plain
@@ -95,7 +95,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Deposit_Item_Name_TX", CStr(value), "String", DataqueryOps.Contains, True)
+        m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Deposit_Item_Name_TX_StartsWith(ByVal value As String)
         If value Is Nothing OrElse
@@ -103,7 +103,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Deposit_Item_Name_TX", CStr(value), "String", DataqueryOps.StartsWith, True)
+        m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.StartsWith, True)
     End Sub
     Public Sub SetWhere_Deposit_Item_Name_TX_EndsWith(ByVal value As String)
         If value Is Nothing OrElse
@@ -111,7 +111,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Deposit_Item_Name_TX", CStr(value), "String", DataqueryOps.EndsWith, True)
+        m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     ''' <summary>
     ''' Differs from the Equals setter only in the trailing True argument.
@@ -122,7 +122,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Deposit_Item_Name_TX", CStr(value), "String", DataqueryOps._Equals, True)
+        m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Dispatches on QueryOption: "C" is contains, "E" is equals, "SW" is starts with, "EW" is ends
@@ -139,15 +139,15 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         ' "E" branch, and so does Nothing, because VB string comparison treats Nothing as an empty
         ' string. The empty test on the "ENC" line is therefore never the one that matches.
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("Deposit_Item_Name_TX", CStr(value), "String", DataqueryOps.Contains, True)
+            m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Deposit_Item_Name_TX", CStr(value), "String", DataqueryOps._Equals)
+            m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("Deposit_Item_Name_TX", CStr(value), "String", DataqueryOps.StartsWith, True)
+            m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("Deposit_Item_Name_TX", CStr(value), "String", DataqueryOps.EndsWith, True)
+            m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Deposit_Item_Name_TX", CStr(value), "String", DataqueryOps._Equals, True)
+            m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -198,7 +198,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Inventory_Qty_NR", CStr(value), "Decimal", DataqueryOps.GreaterThan)
+        m_DataQuery.AddCriteria("Inventory_Qty_NR", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' values must not be Nothing, because Count is read unguarded.
@@ -247,7 +247,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Average_Margin_Cost_NR", CStr(value), "Decimal", DataqueryOps.GreaterThan)
+        m_DataQuery.AddCriteria("Average_Margin_Cost_NR", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' values must not be Nothing, because Count is read unguarded.
@@ -295,7 +295,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Catalog_Margin_Cost_NR", CStr(value), "Decimal", DataqueryOps.GreaterThan)
+        m_DataQuery.AddCriteria("Catalog_Margin_Cost_NR", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' values must not be Nothing, because Count is read unguarded.
@@ -325,7 +325,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Discontinued_YN", CStr(value), "String", DataqueryOps._Equals)
+        m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Substring matching on a flag column still goes through the same blank check. A single space
@@ -337,7 +337,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Discontinued_YN", CStr(value), "String", DataqueryOps.Contains, True)
+        m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Discontinued_YN_StartsWith(ByVal value As String)
         If value Is Nothing OrElse
@@ -345,7 +345,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Discontinued_YN", CStr(value), "String", DataqueryOps.StartsWith, True)
+        m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.StartsWith, True)
     End Sub
     Public Sub SetWhere_Discontinued_YN_EndsWith(ByVal value As String)
         If value Is Nothing OrElse
@@ -353,7 +353,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Discontinued_YN", CStr(value), "String", DataqueryOps.EndsWith, True)
+        m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Discontinued_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse
@@ -361,7 +361,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Discontinued_YN", CStr(value), "String", DataqueryOps._Equals, True)
+        m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same dispatch and branch order as the deposit item name setter.
@@ -374,15 +374,15 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 
         ' An empty or Nothing QueryOption matches the "E" branch first.
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("Discontinued_YN", CStr(value), "String", DataqueryOps.Contains, True)
+            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Discontinued_YN", CStr(value), "String", DataqueryOps._Equals)
+            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("Discontinued_YN", CStr(value), "String", DataqueryOps.StartsWith, True)
+            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("Discontinued_YN", CStr(value), "String", DataqueryOps.EndsWith, True)
+            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Discontinued_YN", CStr(value), "String", DataqueryOps._Equals, True)
+            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -412,7 +412,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("TransmitToScale_YN", CStr(value), "String", DataqueryOps._Equals)
+        m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_TransmitToScale_YN_Contains(ByVal value As String)
         If value Is Nothing OrElse
@@ -420,7 +420,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("TransmitToScale_YN", CStr(value), "String", DataqueryOps.Contains, True)
+        m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_TransmitToScale_YN_StartsWith(ByVal value As String)
         If value Is Nothing OrElse
@@ -428,7 +428,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("TransmitToScale_YN", CStr(value), "String", DataqueryOps.StartsWith, True)
+        m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.StartsWith, True)
     End Sub
     Public Sub SetWhere_TransmitToScale_YN_EndsWith(ByVal value As String)
         If value Is Nothing OrElse
@@ -436,7 +436,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("TransmitToScale_YN", CStr(value), "String", DataqueryOps.EndsWith, True)
+        m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_TransmitToScale_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse
@@ -444,7 +444,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("TransmitToScale_YN", CStr(value), "String", DataqueryOps._Equals, True)
+        m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same dispatch as the other text columns. Unknown option codes add nothing.
@@ -457,15 +457,15 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 
         ' An empty or Nothing QueryOption matches the "E" branch first.
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("TransmitToScale_YN", CStr(value), "String", DataqueryOps.Contains, True)
+            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("TransmitToScale_YN", CStr(value), "String", DataqueryOps._Equals)
+            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("TransmitToScale_YN", CStr(value), "String", DataqueryOps.StartsWith, True)
+            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("TransmitToScale_YN", CStr(value), "String", DataqueryOps.EndsWith, True)
+            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("TransmitToScale_YN", CStr(value), "String", DataqueryOps._Equals, True)
+            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -495,7 +495,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", CStr(value), "String", DataqueryOps._Equals)
+        m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_CalculateQtyFromPrice_YN_Contains(ByVal value As String)
         If value Is Nothing OrElse
@@ -503,7 +503,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", CStr(value), "String", DataqueryOps.Contains, True)
+        m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_CalculateQtyFromPrice_YN_StartsWith(ByVal value As String)
         If value Is Nothing OrElse
@@ -511,7 +511,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", CStr(value), "String", DataqueryOps.StartsWith, True)
+        m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.StartsWith, True)
     End Sub
     Public Sub SetWhere_CalculateQtyFromPrice_YN_EndsWith(ByVal value As String)
         If value Is Nothing OrElse
@@ -519,7 +519,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", CStr(value), "String", DataqueryOps.EndsWith, True)
+        m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_CalculateQtyFromPrice_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse
@@ -527,7 +527,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", CStr(value), "String", DataqueryOps._Equals, True)
+        m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same dispatch as the other text columns. Unknown option codes add nothing.
@@ -540,15 +540,15 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 
         ' An empty or Nothing QueryOption matches the "E" branch first.
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", CStr(value), "String", DataqueryOps.Contains, True)
+            m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", CStr(value), "String", DataqueryOps._Equals)
+            m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", CStr(value), "String", DataqueryOps.StartsWith, True)
+            m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", CStr(value), "String", DataqueryOps.EndsWith, True)
+            m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", CStr(value), "String", DataqueryOps._Equals, True)
+            m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -578,7 +578,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("SendSpecialPrices_YN", CStr(value), "String", DataqueryOps._Equals)
+        m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_SendSpecialPrices_YN_Contains(ByVal value As String)
         If value Is Nothing OrElse
@@ -586,7 +586,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("SendSpecialPrices_YN", CStr(value), "String", DataqueryOps.Contains, True)
+        m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_SendSpecialPrices_YN_StartsWith(ByVal value As String)
         If value Is Nothing OrElse
@@ -594,7 +594,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("SendSpecialPrices_YN", CStr(value), "String", DataqueryOps.StartsWith, True)
+        m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.StartsWith, True)
     End Sub
     Public Sub SetWhere_SendSpecialPrices_YN_EndsWith(ByVal value As String)
         If value Is Nothing OrElse
@@ -602,7 +602,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("SendSpecialPrices_YN", CStr(value), "String", DataqueryOps.EndsWith, True)
+        m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_SendSpecialPrices_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse
@@ -610,7 +610,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("SendSpecialPrices_YN", CStr(value), "String", DataqueryOps._Equals, True)
+        m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same dispatch as the other text columns. Unknown option codes add nothing.
@@ -623,15 +623,15 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 
         ' An empty or Nothing QueryOption matches the "E" branch first.
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("SendSpecialPrices_YN", CStr(value), "String", DataqueryOps.Contains, True)
+            m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("SendSpecialPrices_YN", CStr(value), "String", DataqueryOps._Equals)
+            m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("SendSpecialPrices_YN", CStr(value), "String", DataqueryOps.StartsWith, True)
+            m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("SendSpecialPrices_YN", CStr(value), "String", DataqueryOps.EndsWith, True)
+            m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("SendSpecialPrices_YN", CStr(value), "String", DataqueryOps._Equals, True)
+            m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -662,7 +662,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("PLU_TX", CStr(value), "String", DataqueryOps._Equals)
+        m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_PLU_TX_Contains(ByVal value As String)
         If value Is Nothing OrElse
@@ -670,7 +670,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("PLU_TX", CStr(value), "String", DataqueryOps.Contains, True)
+        m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Contains, True)
     End Sub
     ''' <summary>
     ''' StartsWith lets a partial code typed so far match. "41" covers "412" and "4199".
@@ -681,7 +681,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("PLU_TX", CStr(value), "String", DataqueryOps.StartsWith, True)
+        m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.StartsWith, True)
     End Sub
     ''' <summary>
     ''' EndsWith lets the trailing digits of a code match, so "12" covers "412" and "0012".
@@ -692,7 +692,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("PLU_TX", CStr(value), "String", DataqueryOps.EndsWith, True)
+        m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_PLU_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse
@@ -700,7 +700,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("PLU_TX", CStr(value), "String", DataqueryOps._Equals, True)
+        m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same dispatch as the other text columns. An unknown code such as "X" adds no PLU criterion
@@ -715,15 +715,15 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         ' Branches are tested in order. An empty or Nothing QueryOption matches the "E" branch
         ' before the "ENC" line.
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("PLU_TX", CStr(value), "String", DataqueryOps.Contains, True)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("PLU_TX", CStr(value), "String", DataqueryOps._Equals)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("PLU_TX", CStr(value), "String", DataqueryOps.StartsWith, True)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("PLU_TX", CStr(value), "String", DataqueryOps.EndsWith, True)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("PLU_TX", CStr(value), "String", DataqueryOps._Equals, True)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 End Class

@@ -13,15 +13,15 @@ Inherits BaseQueryHelper
       ' its space.
       If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
          If QueryOption = "C" Then
-            Me.m_DataQuery.AddCriteria("UPC", CObj(value), "String", DataqueryOps.Contains, True)
+            Me.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.Contains, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("UPC", CObj(value), "String", DataqueryOps._Equals)
+            Me.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
-            Me.m_DataQuery.AddCriteria("UPC", CObj(value), "String", DataqueryOps.Startswith, True)
+            Me.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.Startswith, True)
          ElseIf QueryOption = "EW" Then
-            Me.m_DataQuery.AddCriteria("UPC", CObj(value), "String", DataqueryOps.EndsWith, True)
+            Me.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.EndsWith, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("UPC", CObj(value), "String", DataqueryOps._Equals, True)
+            Me.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps._Equals, True)
          End If
       End If
     End Sub
@@ -39,10 +39,10 @@ Inherits BaseQueryHelper
     Public Sub SetWhere_UPC_IsNull()
         ' String.Empty only fills the value argument. No caller input is taken, so every call adds
         ' the criterion.
-        Me.m_DataQuery.AddCriteria("UPC", CObj(String.Empty), "String", DataqueryOps.IsNull)
+        Me.m_DataQuery.AddCriteria("UPC", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_UPC_IsNotNull()
-        Me.m_DataQuery.AddCriteria("UPC", CObj(String.Empty), "String", DataqueryOps.IsNotNull)
+        Me.m_DataQuery.AddCriteria("UPC", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Exact match without the trailing True argument that the Contains, StartsWith, EndsWith and
@@ -52,22 +52,22 @@ Inherits BaseQueryHelper
         ' The value is checked trimmed but passed untrimmed, so surrounding spaces stay part of
         ' the match.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("PLU", CObj(value), "String", DataqueryOps._Equals)
+            Me.m_DataQuery.AddCriteria("PLU", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_PLU_Contains(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("PLU", CObj(value), "String", DataqueryOps.Contains, True)
+            Me.m_DataQuery.AddCriteria("PLU", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_PLU_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("PLU", CObj(value), "String", DataqueryOps.Startswith, True)
+            Me.m_DataQuery.AddCriteria("PLU", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_PLU_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("PLU", CObj(value), "String", DataqueryOps.EndsWith, True)
+            Me.m_DataQuery.AddCriteria("PLU", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     ''' <summary>
@@ -75,7 +75,7 @@ Inherits BaseQueryHelper
     ''' </summary>
     Public Sub SetWhere_PLU_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("PLU", CObj(value), "String", DataqueryOps._Equals, True)
+            Me.m_DataQuery.AddCriteria("PLU", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -84,15 +84,15 @@ Inherits BaseQueryHelper
     Public Sub SetWhere_PLU(ByVal value As String, ByVal QueryOption As String)
       If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
          If QueryOption = "C" Then
-            Me.m_DataQuery.AddCriteria("PLU", CObj(value), "String", DataqueryOps.Contains, True)
+            Me.m_DataQuery.AddCriteria("PLU", value, "String", DataqueryOps.Contains, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("PLU", CObj(value), "String", DataqueryOps._Equals)
+            Me.m_DataQuery.AddCriteria("PLU", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
-            Me.m_DataQuery.AddCriteria("PLU", CObj(value), "String", DataqueryOps.Startswith, True)
+            Me.m_DataQuery.AddCriteria("PLU", value, "String", DataqueryOps.Startswith, True)
          ElseIf QueryOption = "EW" Then
-            Me.m_DataQuery.AddCriteria("PLU", CObj(value), "String", DataqueryOps.EndsWith, True)
+            Me.m_DataQuery.AddCriteria("PLU", value, "String", DataqueryOps.EndsWith, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("PLU", CObj(value), "String", DataqueryOps._Equals, True)
+            Me.m_DataQuery.AddCriteria("PLU", value, "String", DataqueryOps._Equals, True)
          End If
       End If
     End Sub
@@ -107,34 +107,34 @@ Inherits BaseQueryHelper
         End If
     End Sub
     Public Sub SetWhere_PLU_IsNull()
-        Me.m_DataQuery.AddCriteria("PLU", CObj(String.Empty), "String", DataqueryOps.IsNull)
+        Me.m_DataQuery.AddCriteria("PLU", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_PLU_IsNotNull()
-        Me.m_DataQuery.AddCriteria("PLU", CObj(String.Empty), "String", DataqueryOps.IsNotNull)
+        Me.m_DataQuery.AddCriteria("PLU", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_AutoSku_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("AutoSku", CObj(value), "String", DataqueryOps._Equals)
+            Me.m_DataQuery.AddCriteria("AutoSku", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_AutoSku_Contains(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("AutoSku", CObj(value), "String", DataqueryOps.Contains, True)
+            Me.m_DataQuery.AddCriteria("AutoSku", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_AutoSku_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("AutoSku", CObj(value), "String", DataqueryOps.Startswith, True)
+            Me.m_DataQuery.AddCriteria("AutoSku", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_AutoSku_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("AutoSku", CObj(value), "String", DataqueryOps.EndsWith, True)
+            Me.m_DataQuery.AddCriteria("AutoSku", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_AutoSku_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("AutoSku", CObj(value), "String", DataqueryOps._Equals, True)
+            Me.m_DataQuery.AddCriteria("AutoSku", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -143,15 +143,15 @@ Inherits BaseQueryHelper
     Public Sub SetWhere_AutoSku(ByVal value As String, ByVal QueryOption As String)
       If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
          If QueryOption = "C" Then
-            Me.m_DataQuery.AddCriteria("AutoSku", CObj(value), "String", DataqueryOps.Contains, True)
+            Me.m_DataQuery.AddCriteria("AutoSku", value, "String", DataqueryOps.Contains, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("AutoSku", CObj(value), "String", DataqueryOps._Equals)
+            Me.m_DataQuery.AddCriteria("AutoSku", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
-            Me.m_DataQuery.AddCriteria("AutoSku", CObj(value), "String", DataqueryOps.Startswith, True)
+            Me.m_DataQuery.AddCriteria("AutoSku", value, "String", DataqueryOps.Startswith, True)
          ElseIf QueryOption = "EW" Then
-            Me.m_DataQuery.AddCriteria("AutoSku", CObj(value), "String", DataqueryOps.EndsWith, True)
+            Me.m_DataQuery.AddCriteria("AutoSku", value, "String", DataqueryOps.EndsWith, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("AutoSku", CObj(value), "String", DataqueryOps._Equals, True)
+            Me.m_DataQuery.AddCriteria("AutoSku", value, "String", DataqueryOps._Equals, True)
          End If
       End If
     End Sub
@@ -166,10 +166,10 @@ Inherits BaseQueryHelper
         End If
     End Sub
     Public Sub SetWhere_AutoSku_IsNull()
-        Me.m_DataQuery.AddCriteria("AutoSku", CObj(String.Empty), "String", DataqueryOps.IsNull)
+        Me.m_DataQuery.AddCriteria("AutoSku", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_AutoSku_IsNotNull()
-        Me.m_DataQuery.AddCriteria("AutoSku", CObj(String.Empty), "String", DataqueryOps.IsNotNull)
+        Me.m_DataQuery.AddCriteria("AutoSku", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Ref_Custom_ID_Equals(ByVal value As String)
       ' IsNumeric must pass before CDbl runs, or text like "abc" would make CDbl throw
@@ -178,14 +178,14 @@ Inherits BaseQueryHelper
       ' then throws OverflowException, because Decimal tops out near 7.9E28.
       If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
          ' CDbl serves only the zero test; the value handed on is the CDec result.
-         Me.m_DataQuery.AddCriteria("Ref_Custom_ID", CObj(CDec(value)), "Decimal", DataqueryOps._Equals)
+         Me.m_DataQuery.AddCriteria("Ref_Custom_ID", CDec(value), "Decimal", DataqueryOps._Equals)
       End If
     End Sub
     Public Sub SetWhere_Ref_Custom_ID_GreaterThan(ByVal value As String)
       ' Unlike the Equals form, this has no zero check, so "0" gives a greater-than-zero
       ' criterion. The raw string is passed, not a CDec result, under the "Decimal" type name.
       If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-         Me.m_DataQuery.AddCriteria("Ref_Custom_ID", CObj(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
+         Me.m_DataQuery.AddCriteria("Ref_Custom_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
       End If
     End Sub
     ''' <summary>
@@ -203,34 +203,34 @@ Inherits BaseQueryHelper
     End Sub
     Public Sub SetWhere_Ref_Custom_ID_IsNull()
         ' The same String.Empty filler is used even though the column type here is "Decimal".
-        Me.m_DataQuery.AddCriteria("Ref_Custom_ID", CObj(String.Empty), "Decimal", GalriVik.DataqueryOps.IsNull)
+        Me.m_DataQuery.AddCriteria("Ref_Custom_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Ref_Custom_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Ref_Custom_ID", CObj(String.Empty), "Decimal", GalriVik.DataqueryOps.IsNotNull)
+        Me.m_DataQuery.AddCriteria("Ref_Custom_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Custom_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Custom", CObj(value), "String", DataqueryOps._Equals)
+            Me.m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Custom_Contains(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Custom", CObj(value), "String", DataqueryOps.Contains, True)
+            Me.m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Custom_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Custom", CObj(value), "String", DataqueryOps.Startswith, True)
+            Me.m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Custom_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Custom", CObj(value), "String", DataqueryOps.EndsWith, True)
+            Me.m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Custom_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Custom", CObj(value), "String", DataqueryOps._Equals, True)
+            Me.m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -239,15 +239,15 @@ Inherits BaseQueryHelper
     Public Sub SetWhere_Custom(ByVal value As String, ByVal QueryOption As String)
       If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
          If QueryOption = "C" Then
-            Me.m_DataQuery.AddCriteria("Custom", CObj(value), "String", DataqueryOps.Contains, True)
+            Me.m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.Contains, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Custom", CObj(value), "String", DataqueryOps._Equals)
+            Me.m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
-            Me.m_DataQuery.AddCriteria("Custom", CObj(value), "String", DataqueryOps.Startswith, True)
+            Me.m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.Startswith, True)
          ElseIf QueryOption = "EW" Then
-            Me.m_DataQuery.AddCriteria("Custom", CObj(value), "String", DataqueryOps.EndsWith, True)
+            Me.m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.EndsWith, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Custom", CObj(value), "String", DataqueryOps._Equals, True)
+            Me.m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals, True)
          End If
       End If
     End Sub
@@ -262,34 +262,34 @@ Inherits BaseQueryHelper
         End If
     End Sub
     Public Sub SetWhere_Custom_IsNull()
-        Me.m_DataQuery.AddCriteria("Custom", CObj(String.Empty), "String", DataqueryOps.IsNull)
+        Me.m_DataQuery.AddCriteria("Custom", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Custom_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Custom", CObj(String.Empty), "String", DataqueryOps.IsNotNull)
+        Me.m_DataQuery.AddCriteria("Custom", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Unit_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Unit_Name_TX", CObj(value), "String", DataqueryOps._Equals)
+            Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Unit_Name_TX_Contains(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Unit_Name_TX", CObj(value), "String", DataqueryOps.Contains, True)
+            Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Unit_Name_TX_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Unit_Name_TX", CObj(value), "String", DataqueryOps.Startswith, True)
+            Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Unit_Name_TX_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Unit_Name_TX", CObj(value), "String", DataqueryOps.EndsWith, True)
+            Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Unit_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Unit_Name_TX", CObj(value), "String", DataqueryOps._Equals, True)
+            Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -298,15 +298,15 @@ Inherits BaseQueryHelper
     Public Sub SetWhere_Unit_Name_TX(ByVal value As String, ByVal QueryOption As String)
       If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
          If QueryOption = "C" Then
-            Me.m_DataQuery.AddCriteria("Unit_Name_TX", CObj(value), "String", DataqueryOps.Contains, True)
+            Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Contains, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Unit_Name_TX", CObj(value), "String", DataqueryOps._Equals)
+            Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
-            Me.m_DataQuery.AddCriteria("Unit_Name_TX", CObj(value), "String", DataqueryOps.Startswith, True)
+            Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Startswith, True)
          ElseIf QueryOption = "EW" Then
-            Me.m_DataQuery.AddCriteria("Unit_Name_TX", CObj(value), "String", DataqueryOps.EndsWith, True)
+            Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EndsWith, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Unit_Name_TX", CObj(value), "String", DataqueryOps._Equals, True)
+            Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
          End If
       End If
     End Sub
@@ -321,34 +321,34 @@ Inherits BaseQueryHelper
         End If
     End Sub
     Public Sub SetWhere_Unit_Name_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Unit_Name_TX", CObj(String.Empty), "String", DataqueryOps.IsNull)
+        Me.m_DataQuery.AddCriteria("Unit_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Unit_Name_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Unit_Name_TX", CObj(String.Empty), "String", DataqueryOps.IsNotNull)
+        Me.m_DataQuery.AddCriteria("Unit_Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Zenviria_Code_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", CObj(value), "String", DataqueryOps._Equals)
+            Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Zenviria_Code_TX_Contains(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", CObj(value), "String", DataqueryOps.Contains, True)
+            Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Zenviria_Code_TX_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", CObj(value), "String", DataqueryOps.Startswith, True)
+            Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Zenviria_Code_TX_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", CObj(value), "String", DataqueryOps.EndsWith, True)
+            Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Zenviria_Code_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", CObj(value), "String", DataqueryOps._Equals, True)
+            Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -357,15 +357,15 @@ Inherits BaseQueryHelper
     Public Sub SetWhere_Zenviria_Code_TX(ByVal value As String, ByVal QueryOption As String)
       If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
          If QueryOption = "C" Then
-            Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", CObj(value), "String", DataqueryOps.Contains, True)
+            Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", value, "String", DataqueryOps.Contains, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", CObj(value), "String", DataqueryOps._Equals)
+            Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
-            Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", CObj(value), "String", DataqueryOps.Startswith, True)
+            Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", value, "String", DataqueryOps.Startswith, True)
          ElseIf QueryOption = "EW" Then
-            Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", CObj(value), "String", DataqueryOps.EndsWith, True)
+            Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", value, "String", DataqueryOps.EndsWith, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", CObj(value), "String", DataqueryOps._Equals, True)
+            Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", value, "String", DataqueryOps._Equals, True)
          End If
       End If
     End Sub
@@ -380,34 +380,34 @@ Inherits BaseQueryHelper
         End If
     End Sub
     Public Sub SetWhere_Zenviria_Code_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", CObj(String.Empty), "String", DataqueryOps.IsNull)
+        Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Zenviria_Code_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", CObj(String.Empty), "String", DataqueryOps.IsNotNull)
+        Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Mfg_Type_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", CObj(value), "String", DataqueryOps._Equals)
+            Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mfg_Type_Name_TX_Contains(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", CObj(value), "String", DataqueryOps.Contains, True)
+            Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Mfg_Type_Name_TX_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", CObj(value), "String", DataqueryOps.Startswith, True)
+            Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Mfg_Type_Name_TX_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", CObj(value), "String", DataqueryOps.EndsWith, True)
+            Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Mfg_Type_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", CObj(value), "String", DataqueryOps._Equals, True)
+            Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -416,15 +416,15 @@ Inherits BaseQueryHelper
     Public Sub SetWhere_Mfg_Type_Name_TX(ByVal value As String, ByVal QueryOption As String)
       If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
          If QueryOption = "C" Then
-            Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", CObj(value), "String", DataqueryOps.Contains, True)
+            Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps.Contains, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", CObj(value), "String", DataqueryOps._Equals)
+            Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
-            Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", CObj(value), "String", DataqueryOps.Startswith, True)
+            Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps.Startswith, True)
          ElseIf QueryOption = "EW" Then
-            Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", CObj(value), "String", DataqueryOps.EndsWith, True)
+            Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps.EndsWith, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", CObj(value), "String", DataqueryOps._Equals, True)
+            Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps._Equals, True)
          End If
       End If
     End Sub
@@ -439,23 +439,23 @@ Inherits BaseQueryHelper
         End If
     End Sub
     Public Sub SetWhere_Mfg_Type_Name_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", CObj(String.Empty), "String", DataqueryOps.IsNull)
+        Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Mfg_Type_Name_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", CObj(String.Empty), "String", DataqueryOps.IsNotNull)
+        Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Mfg_Type_CD_Equals(ByVal value As String)
       ' Same rules as SetWhere_Ref_Custom_ID_Equals. Zero is skipped, and more than about 29
       ' digits makes CDec throw OverflowException.
       If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-         Me.m_DataQuery.AddCriteria("Mfg_Type_CD", CObj(CDec(value)), "Decimal", DataqueryOps._Equals)
+         Me.m_DataQuery.AddCriteria("Mfg_Type_CD", CDec(value), "Decimal", DataqueryOps._Equals)
       End If
     End Sub
     Public Sub SetWhere_Mfg_Type_CD_GreaterThan(ByVal value As String)
       ' No zero check, so "0" gives a greater-than-zero criterion. The string is passed
       ' unconverted.
       If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-         Me.m_DataQuery.AddCriteria("Mfg_Type_CD", CObj(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
+         Me.m_DataQuery.AddCriteria("Mfg_Type_CD", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
       End If
     End Sub
     ''' <summary>
@@ -472,23 +472,23 @@ Inherits BaseQueryHelper
     End Sub
     Public Sub SetWhere_Mfg_Type_CD_IsNull()
         ' The String.Empty filler is used even though the column type is "Decimal".
-        Me.m_DataQuery.AddCriteria("Mfg_Type_CD", CObj(String.Empty), "Decimal", GalriVik.DataqueryOps.IsNull)
+        Me.m_DataQuery.AddCriteria("Mfg_Type_CD", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Mfg_Type_CD_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Mfg_Type_CD", CObj(String.Empty), "Decimal", GalriVik.DataqueryOps.IsNotNull)
+        Me.m_DataQuery.AddCriteria("Mfg_Type_CD", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Deposit_Item_ID_Equals(ByVal value As String)
       ' Same rules as SetWhere_Ref_Custom_ID_Equals. Zero is skipped, and more than about 29
       ' digits makes CDec throw OverflowException.
       If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-         Me.m_DataQuery.AddCriteria("Deposit_Item_ID", CObj(CDec(value)), "Decimal", DataqueryOps._Equals)
+         Me.m_DataQuery.AddCriteria("Deposit_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
       End If
     End Sub
     Public Sub SetWhere_Deposit_Item_ID_GreaterThan(ByVal value As String)
       ' No zero check, so "0" gives a greater-than-zero criterion. The string is passed
       ' unconverted.
       If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-         Me.m_DataQuery.AddCriteria("Deposit_Item_ID", CObj(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
+         Me.m_DataQuery.AddCriteria("Deposit_Item_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
       End If
     End Sub
     ''' <summary>
@@ -505,9 +505,9 @@ Inherits BaseQueryHelper
     End Sub
     Public Sub SetWhere_Deposit_Item_ID_IsNull()
         ' The String.Empty filler is used even though the column type is "Decimal".
-        Me.m_DataQuery.AddCriteria("Deposit_Item_ID", CObj(String.Empty), "Decimal", GalriVik.DataqueryOps.IsNull)
+        Me.m_DataQuery.AddCriteria("Deposit_Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Deposit_Item_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Deposit_Item_ID", CObj(String.Empty), "Decimal", GalriVik.DataqueryOps.IsNotNull)
+        Me.m_DataQuery.AddCriteria("Deposit_Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 End Class
