@@ -95,7 +95,7 @@ Partial Public Class CostChangeQueryHelper
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("Order_YN",
-                value, "String", DataqueryOps.InQuery, True)
+                value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Order_YN_StartsWith(value As String)
         If (value Is Nothing) Then Return
@@ -131,7 +131,7 @@ Partial Public Class CostChangeQueryHelper
 
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Order_YN",
-                    value, "String", DataqueryOps.InQuery, True)
+                    value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
             m_DataQuery.AddCriteria("Order_YN",
                     value, "String", DataqueryOps._Equals)
@@ -359,7 +359,7 @@ Partial Public Class CostChangeQueryHelper
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("Discontinued_YN",
-                value, "String", DataqueryOps.InQuery, True)
+                value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Discontinued_YN_StartsWith(value As String)
         If (value Is Nothing) Then Return
@@ -388,7 +388,7 @@ Partial Public Class CostChangeQueryHelper
 
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Discontinued_YN",
-                    value, "String", DataqueryOps.InQuery, True)
+                    value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
             m_DataQuery.AddCriteria("Discontinued_YN",
                     value, "String", DataqueryOps._Equals)
@@ -433,7 +433,7 @@ Partial Public Class CostChangeQueryHelper
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("TransmitToScale_YN",
-                value, "String", DataqueryOps.InQuery, True)
+                value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_TransmitToScale_YN_StartsWith(value As String)
         If (value Is Nothing) Then Return
@@ -463,7 +463,7 @@ Partial Public Class CostChangeQueryHelper
 
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("TransmitToScale_YN",
-                    value, "String", DataqueryOps.InQuery, True)
+                    value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
             m_DataQuery.AddCriteria("TransmitToScale_YN",
                     value, "String", DataqueryOps._Equals)
@@ -505,7 +505,7 @@ Partial Public Class CostChangeQueryHelper
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN",
-                value, "String", DataqueryOps.InQuery, True)
+                value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_CalculateQtyFromPrice_YN_StartsWith(value As String)
         If (value Is Nothing) Then Return
@@ -534,7 +534,7 @@ Partial Public Class CostChangeQueryHelper
 
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN",
-                    value, "String", DataqueryOps.InQuery, True)
+                    value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
             m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN",
                     value, "String", DataqueryOps._Equals)
@@ -576,7 +576,7 @@ Partial Public Class CostChangeQueryHelper
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("SendSpecialPrices_YN",
-                value, "String", DataqueryOps.InQuery, True)
+                value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_SendSpecialPrices_YN_StartsWith(value As String)
         If (value Is Nothing) Then Return
@@ -606,7 +606,7 @@ Partial Public Class CostChangeQueryHelper
 
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("SendSpecialPrices_YN",
-                    value, "String", DataqueryOps.InQuery, True)
+                    value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
             m_DataQuery.AddCriteria("SendSpecialPrices_YN",
                     value, "String", DataqueryOps._Equals)

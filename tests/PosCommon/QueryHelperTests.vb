@@ -43,6 +43,10 @@ Public Class QueryHelperTests
             Assert.Equal("@P" & (i + 1).ToString, cmd.Parameters(i).ParameterName)
             Assert.Equal(values(i), cmd.Parameters(i).Value)
         Next
+        Dim costs As New CostChangeQueryHelper
+        costs.SetWhere_Order_YN("y", "C")
+        Assert.Equal("Select * from CostChange where upper(Order_YN) like '%' || upper(@P1) || '%'",
+                     Regex.Replace(Command(costs, "Select * from CostChange").CommandText, "\s+", " ").Trim())
     End Sub
 
     <Fact>
