@@ -66,10 +66,10 @@ Partial Public Class LocalItemQueryHelper
             ' compares equal to "", so it takes the "E" branch: plain Equals without the trailing
             ' True. Any code not listed here adds no criterion and raises no error.
             If (QueryOption = "C") Then m_DataQuery.AddCriteria("Mfg_Type_CD", value, "String", DataqueryOps.Contains, True) _
-            Else If (QueryOption = "E") Or (QueryOption = "") Then m_DataQuery.AddCriteria("Mfg_Type_CD", value, "String", DataqueryOps.Contains) _
-            Else If (QueryOption = "SW") Then m_DataQuery.AddCriteria("Mfg_Type_CD", value, "String", DataqueryOps.Contains, True) _
-            Else If (QueryOption = "EW") Then m_DataQuery.AddCriteria("Mfg_Type_CD", value, "String", DataqueryOps.Contains, True) _
-            Else If (QueryOption = "ENC") Or (QueryOption = "") Then m_DataQuery.AddCriteria("Mfg_Type_CD", value, "String", DataqueryOps.Contains, True)
+            Else If (QueryOption = "E") Or (QueryOption = "") Then m_DataQuery.AddCriteria("Mfg_Type_CD", value, "String", DataqueryOps._Equals) _
+            Else If (QueryOption = "SW") Then m_DataQuery.AddCriteria("Mfg_Type_CD", value, "String", DataqueryOps.StartsWith, True) _
+            Else If (QueryOption = "EW") Then m_DataQuery.AddCriteria("Mfg_Type_CD", value, "String", DataqueryOps.EndsWith, True) _
+            Else If (QueryOption = "ENC") Or (QueryOption = "") Then m_DataQuery.AddCriteria("Mfg_Type_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -327,10 +327,10 @@ Partial Public Class LocalItemQueryHelper
             ' Only the first matching branch runs. A QueryOption of Nothing equals "" in Visual
             ' Basic and therefore takes the plain Equals branch.
             If (QueryOption = "C") Then m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.Contains, True) _
-            Else If (QueryOption = "E") Or (QueryOption = "") Then m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.Contains) _
-            Else If (QueryOption = "SW") Then m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.Contains, True) _
-            Else If (QueryOption = "EW") Then m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.Contains, True) _
-            Else If (QueryOption = "ENC") Or (QueryOption = "") Then m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.Contains, True)
+            Else If (QueryOption = "E") Or (QueryOption = "") Then m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps._Equals) _
+            Else If (QueryOption = "SW") Then m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.StartsWith, True) _
+            Else If (QueryOption = "EW") Then m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.EndsWith, True) _
+            Else If (QueryOption = "ENC") Or (QueryOption = "") Then m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -540,10 +540,10 @@ Partial Public Class LocalItemQueryHelper
             ' Only the first matching option runs. Nothing and "" both take the "E" branch, and
             ' unlisted codes add nothing.
             If (QueryOption = "C") Then m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Contains, True) _
-            Else If (QueryOption = "E") Or (QueryOption = "") Then m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Contains) _
-            Else If (QueryOption = "SW") Then m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Contains, True) _
-            Else If (QueryOption = "EW") Then m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Contains, True) _
-            Else If (QueryOption = "ENC") Or (QueryOption = "") Then m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Contains, True)
+            Else If (QueryOption = "E") Or (QueryOption = "") Then m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals) _
+            Else If (QueryOption = "SW") Then m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.StartsWith, True) _
+            Else If (QueryOption = "EW") Then m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EndsWith, True) _
+            Else If (QueryOption = "ENC") Or (QueryOption = "") Then m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -634,10 +634,10 @@ Partial Public Class LocalItemQueryHelper
         Else
             ' Only the first matching branch runs. Nothing and "" both take the plain Equals form.
             If (QueryOption = "C") Then m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Contains, True) _
-            Else If (QueryOption = "E") Or (QueryOption = "") Then m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Contains) _
-            Else If (QueryOption = "SW") Then m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Contains, True) _
-            Else If (QueryOption = "EW") Then m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Contains, True) _
-            Else If (QueryOption = "ENC") Or (QueryOption = "") Then m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Contains, True)
+            Else If (QueryOption = "E") Or (QueryOption = "") Then m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals) _
+            Else If (QueryOption = "SW") Then m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.StartsWith, True) _
+            Else If (QueryOption = "EW") Then m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EndsWith, True) _
+            Else If (QueryOption = "ENC") Or (QueryOption = "") Then m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -728,10 +728,10 @@ Partial Public Class LocalItemQueryHelper
             ' Only the first matching branch runs. Nothing and "" both take the plain Equals form,
             ' and unlisted codes add nothing.
             If (QueryOption = "C") Then m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.Contains, True) _
-            Else If (QueryOption = "E") Or (QueryOption = "") Then m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.Contains) _
-            Else If (QueryOption = "SW") Then m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.Contains, True) _
-            Else If (QueryOption = "EW") Then m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.Contains, True) _
-            Else If (QueryOption = "ENC") Or (QueryOption = "") Then m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.Contains, True)
+            Else If (QueryOption = "E") Or (QueryOption = "") Then m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals) _
+            Else If (QueryOption = "SW") Then m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.StartsWith, True) _
+            Else If (QueryOption = "EW") Then m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.EndsWith, True) _
+            Else If (QueryOption = "ENC") Or (QueryOption = "") Then m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -822,10 +822,10 @@ Partial Public Class LocalItemQueryHelper
             ' Only the first matching branch runs. Nothing equals "" in Visual Basic, so both take
             ' the plain Equals form.
             If (QueryOption = "C") Then m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Contains, True) _
-            Else If (QueryOption = "E") Or (QueryOption = "") Then m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Contains) _
-            Else If (QueryOption = "SW") Then m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Contains, True) _
-            Else If (QueryOption = "EW") Then m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Contains, True) _
-            Else If (QueryOption = "ENC") Or (QueryOption = "") Then m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Contains, True)
+            Else If (QueryOption = "E") Or (QueryOption = "") Then m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals) _
+            Else If (QueryOption = "SW") Then m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.StartsWith, True) _
+            Else If (QueryOption = "EW") Then m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.EndsWith, True) _
+            Else If (QueryOption = "ENC") Or (QueryOption = "") Then m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 

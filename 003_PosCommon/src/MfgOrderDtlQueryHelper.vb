@@ -420,7 +420,7 @@ Public Class MfgOrderDtlQueryHelper
 			' VB's = treats Nothing as equal to String.Empty, so a QueryOption of Nothing takes
 			' the "E" branch. Only the first matching branch runs. Empty is caught by the Equals
 			' branch without the flag, so it never reaches the ENC branch.
-			If QueryOption = "C" Then m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
+			If QueryOption = "C" Then m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -558,7 +558,7 @@ Public Class MfgOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Mod_BY(ByVal value As String, ByVal QueryOption As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			If QueryOption = "C" Then m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
+			If QueryOption = "C" Then m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -622,7 +622,7 @@ Public Class MfgOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			If QueryOption = "C" Then m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
+			If QueryOption = "C" Then m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -682,7 +682,7 @@ Public Class MfgOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Style_TX(ByVal value As String, ByVal QueryOption As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			If QueryOption = "C" Then m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
+			If QueryOption = "C" Then m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Startswith, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -741,7 +741,7 @@ Public Class MfgOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Size_TX(ByVal value As String, ByVal QueryOption As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			If QueryOption = "C" Then m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True)
+			If QueryOption = "C" Then m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Startswith, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -870,7 +870,7 @@ Public Class MfgOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Vendor_Name_TX(ByVal value As String, ByVal QueryOption As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			If QueryOption = "C" Then m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True)
+			If QueryOption = "C" Then m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Startswith, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -929,7 +929,7 @@ Public Class MfgOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Color_Name_TX(ByVal value As String, ByVal QueryOption As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			If QueryOption = "C" Then m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Contains) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Contains, True)
+			If QueryOption = "C" Then m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Startswith, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.EndsWith, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -991,7 +991,7 @@ Public Class MfgOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_ItemNum(ByVal value As String, ByVal QueryOption As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			If QueryOption = "C" Then m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Contains) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Contains, True)
+			If QueryOption = "C" Then m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Startswith, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.EndsWith, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1087,7 +1087,7 @@ Public Class MfgOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Name_TX(ByVal value As String, ByVal QueryOption As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			If QueryOption = "C" Then m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
+			If QueryOption = "C" Then m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1147,7 +1147,7 @@ Public Class MfgOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Location(ByVal value As String, ByVal QueryOption As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			If QueryOption = "C" Then m_DataQuery.AddCriteria("Location", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Location", value, "String", DataqueryOps.Contains) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Location", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Location", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Location", value, "String", DataqueryOps.Contains, True)
+			If QueryOption = "C" Then m_DataQuery.AddCriteria("Location", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Location", value, "String", DataqueryOps._Equals) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Location", value, "String", DataqueryOps.Startswith, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Location", value, "String", DataqueryOps.EndsWith, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Location", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1278,7 +1278,7 @@ Public Class MfgOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Ref_Item_CD(ByVal value As String, ByVal QueryOption As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			If QueryOption = "C" Then m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Contains) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Contains, True)
+			If QueryOption = "C" Then m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Startswith, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EndsWith, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 

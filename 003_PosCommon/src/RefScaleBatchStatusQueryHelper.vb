@@ -95,13 +95,13 @@ Public Class RefScaleBatchStatusQueryHelper
 		If QueryOption = "C" Then
 			Me.m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value ,"String", GalriVik.DataqueryOps.contains, True)
 		Else If QueryOption = "E" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value ,"String", GalriVik.DataqueryOps.Contains)
+			Me.m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value ,"String", GalriVik.DataqueryOps._Equals)
 		Else If QueryOption = "SW" Then
-			Me.m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value ,"String", GalriVik.DataqueryOps.Contains, True)
+			Me.m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value ,"String", GalriVik.DataqueryOps.StartsWith, True)
 		Else If QueryOption = "EW" Then
-			Me.m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value ,"String", GalriVik.DataqueryOps.Contains, True)
+			Me.m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value ,"String", GalriVik.DataqueryOps.EndsWith, True)
 		Else If QueryOption = "ENC" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value ,"String", GalriVik.DataqueryOps.Contains, True)
+			Me.m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value ,"String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''Specify Where clauses for test of In List of values for Ref_Batch_Status_CD
@@ -202,13 +202,13 @@ Public Class RefScaleBatchStatusQueryHelper
 		If QueryOption = "C" Then
 			Me.m_DataQuery.AddCriteria("Name_TX", value ,"String", GalriVik.DataqueryOps.contains, True)
 		Else If QueryOption = "E" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Name_TX", value ,"String", GalriVik.DataqueryOps.Contains)
+			Me.m_DataQuery.AddCriteria("Name_TX", value ,"String", GalriVik.DataqueryOps._Equals)
 		Else If QueryOption = "SW" Then
-			Me.m_DataQuery.AddCriteria("Name_TX", value ,"String", GalriVik.DataqueryOps.Contains, True)
+			Me.m_DataQuery.AddCriteria("Name_TX", value ,"String", GalriVik.DataqueryOps.StartsWith, True)
 		Else If QueryOption = "EW" Then
-			Me.m_DataQuery.AddCriteria("Name_TX", value ,"String", GalriVik.DataqueryOps.Contains, True)
+			Me.m_DataQuery.AddCriteria("Name_TX", value ,"String", GalriVik.DataqueryOps.EndsWith, True)
 		Else If QueryOption = "ENC" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Name_TX", value ,"String", GalriVik.DataqueryOps.Contains, True)
+			Me.m_DataQuery.AddCriteria("Name_TX", value ,"String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''Specify Where clauses for test of In List of values for Name_TX
@@ -404,13 +404,13 @@ Public Class RefScaleBatchStatusQueryHelper
 		If QueryOption = "C" Then
 			Me.m_DataQuery.AddCriteria("Creat_BY", value ,"String", GalriVik.DataqueryOps.contains, True)
 		Else If QueryOption = "E" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Creat_BY", value ,"String", GalriVik.DataqueryOps.Contains)
+			Me.m_DataQuery.AddCriteria("Creat_BY", value ,"String", GalriVik.DataqueryOps._Equals)
 		Else If QueryOption = "SW" Then
-			Me.m_DataQuery.AddCriteria("Creat_BY", value ,"String", GalriVik.DataqueryOps.Contains, True)
+			Me.m_DataQuery.AddCriteria("Creat_BY", value ,"String", GalriVik.DataqueryOps.StartsWith, True)
 		Else If QueryOption = "EW" Then
-			Me.m_DataQuery.AddCriteria("Creat_BY", value ,"String", GalriVik.DataqueryOps.Contains, True)
+			Me.m_DataQuery.AddCriteria("Creat_BY", value ,"String", GalriVik.DataqueryOps.EndsWith, True)
 		Else If QueryOption = "ENC" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Creat_BY", value ,"String", GalriVik.DataqueryOps.Contains, True)
+			Me.m_DataQuery.AddCriteria("Creat_BY", value ,"String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''Specify Where clauses for test of In List of values for Creat_BY
@@ -598,13 +598,13 @@ Public Class RefScaleBatchStatusQueryHelper
 		If QueryOption = "C" Then
 			Me.m_DataQuery.AddCriteria("Mod_BY", value ,"String", GalriVik.DataqueryOps.contains, True)
 		Else If QueryOption = "E" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Mod_BY", value ,"String", GalriVik.DataqueryOps.Contains)
+			Me.m_DataQuery.AddCriteria("Mod_BY", value ,"String", GalriVik.DataqueryOps._Equals)
 		Else If QueryOption = "SW" Then
-			Me.m_DataQuery.AddCriteria("Mod_BY", value ,"String", GalriVik.DataqueryOps.Contains, True)
+			Me.m_DataQuery.AddCriteria("Mod_BY", value ,"String", GalriVik.DataqueryOps.StartsWith, True)
 		Else If QueryOption = "EW" Then
-			Me.m_DataQuery.AddCriteria("Mod_BY", value ,"String", GalriVik.DataqueryOps.Contains, True)
+			Me.m_DataQuery.AddCriteria("Mod_BY", value ,"String", GalriVik.DataqueryOps.EndsWith, True)
 		Else If QueryOption = "ENC" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Mod_BY", value ,"String", GalriVik.DataqueryOps.Contains, True)
+			Me.m_DataQuery.AddCriteria("Mod_BY", value ,"String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''Specify Where clauses for test of In List of values for Mod_BY
@@ -701,13 +701,13 @@ Public Class RefScaleBatchStatusQueryHelper
 		If QueryOption = "C" Then
 			Me.m_DataQuery.AddCriteria("Activ_YN", value ,"String", GalriVik.DataqueryOps.contains, True)
 		Else If QueryOption = "E" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Activ_YN", value ,"String", GalriVik.DataqueryOps.Contains)
+			Me.m_DataQuery.AddCriteria("Activ_YN", value ,"String", GalriVik.DataqueryOps._Equals)
 		Else If QueryOption = "SW" Then
-			Me.m_DataQuery.AddCriteria("Activ_YN", value ,"String", GalriVik.DataqueryOps.Contains, True)
+			Me.m_DataQuery.AddCriteria("Activ_YN", value ,"String", GalriVik.DataqueryOps.StartsWith, True)
 		Else If QueryOption = "EW" Then
-			Me.m_DataQuery.AddCriteria("Activ_YN", value ,"String", GalriVik.DataqueryOps.Contains, True)
+			Me.m_DataQuery.AddCriteria("Activ_YN", value ,"String", GalriVik.DataqueryOps.EndsWith, True)
 		Else If QueryOption = "ENC" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Activ_YN", value ,"String", GalriVik.DataqueryOps.Contains, True)
+			Me.m_DataQuery.AddCriteria("Activ_YN", value ,"String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''Specify Where clauses for test of In List of values for Activ_YN

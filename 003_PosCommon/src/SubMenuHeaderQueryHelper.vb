@@ -115,13 +115,13 @@ Public Class SubMenuHeaderQueryHelper
     				If (QueryOption = "C") Then
 						    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
 					    Else If ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 				    Else If (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
               Else If (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
 				    Else If ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-				        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
+				        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 					  End If
 		  End If
   	End Sub
@@ -187,13 +187,13 @@ Public Class SubMenuHeaderQueryHelper
     				If (QueryOption = "C") Then
 						    m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps.Contains, True)
 					    Else If ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps.Contains)
+                m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps._Equals)
 				    Else If (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps.Contains, True)
+                m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps.StartsWith, True)
               Else If (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps.Contains, True)
+                m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps.EndsWith, True)
 				    Else If ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-				        m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps.Contains, True)
+				        m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps._Equals, True)
 					  End If
 		  End If
   	End Sub
@@ -255,13 +255,13 @@ Public Class SubMenuHeaderQueryHelper
     				If (QueryOption = "C") Then
 						    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
 					    Else If ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 				    Else If (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
               Else If (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
 				    Else If ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-				        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
+				        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 					  End If
 		  End If
   	End Sub
@@ -404,13 +404,13 @@ Public Class SubMenuHeaderQueryHelper
     				If (QueryOption = "C") Then
 						    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
 					    Else If ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 				    Else If (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
               Else If (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
 				    Else If ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-				        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
+				        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 					  End If
 		  End If
   	End Sub
@@ -551,13 +551,13 @@ Public Class SubMenuHeaderQueryHelper
     				If (QueryOption = "C") Then
 						    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
 					    Else If ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 				    Else If (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
               Else If (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
 				    Else If ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-				        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
+				        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 					  End If
 		  End If
   	End Sub
@@ -622,13 +622,13 @@ Public Class SubMenuHeaderQueryHelper
     				If (QueryOption = "C") Then
 						    m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps.Contains, True)
 					    Else If ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps.Contains)
+                m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps._Equals)
 				    Else If (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps.Contains, True)
+                m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps.StartsWith, True)
               Else If (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps.Contains, True)
+                m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps.EndsWith, True)
 				    Else If ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-				        m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps.Contains, True)
+				        m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps._Equals, True)
 					  End If
 		  End If
   	End Sub
@@ -694,13 +694,13 @@ Public Class SubMenuHeaderQueryHelper
     				If (QueryOption = "C") Then
 						    m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps.Contains, True)
 					    Else If ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps.Contains)
+                m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps._Equals)
 				    Else If (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps.Contains, True)
+                m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps.StartsWith, True)
               Else If (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps.Contains, True)
+                m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps.EndsWith, True)
 				    Else If ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-				        m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps.Contains, True)
+				        m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps._Equals, True)
 					  End If
 		  End If
   	End Sub
@@ -766,13 +766,13 @@ Public Class SubMenuHeaderQueryHelper
     				If (QueryOption = "C") Then
 						    m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps.Contains, True)
 					    Else If ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps.Contains)
+                m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps._Equals)
 				    Else If (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps.Contains, True)
+                m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps.StartsWith, True)
               Else If (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps.Contains, True)
+                m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps.EndsWith, True)
 				    Else If ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-				        m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps.Contains, True)
+				        m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps._Equals, True)
 					  End If
 		  End If
   	End Sub
@@ -883,13 +883,13 @@ Public Class SubMenuHeaderQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps.Contains, True)
             Else If ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps.Contains)
+                m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps._Equals)
             Else If (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps.Contains, True)
+                m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps.StartsWith, True)
             Else If (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps.Contains, True)
+                m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps.EndsWith, True)
             Else If ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps.Contains, True)
+                m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub

@@ -16,13 +16,13 @@ Partial Public Class V_Price_ChangeQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Contains, True)
 		Else If QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Contains)
+			m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals)
 		Else If QueryOption = "SW" Then
-			m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Contains, True)
+			m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.StartsWith, True)
 		Else If QueryOption = "EW" Then
-			m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Contains, True)
+			m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.EndsWith, True)
 		Else If QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Contains, True)
+			m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -83,13 +83,13 @@ Partial Public Class V_Price_ChangeQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Contains, True)
 		Else If QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Contains)
+			m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals)
 		Else If QueryOption = "SW" Then
-			m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Contains, True)
+			m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.StartsWith, True)
 		Else If QueryOption = "EW" Then
-			m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Contains, True)
+			m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.EndsWith, True)
 		Else If QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Contains, True)
+			m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -139,13 +139,13 @@ Partial Public Class V_Price_ChangeQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Contains, True)
 		Else If QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Contains)
+			m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals)
 		Else If QueryOption = "SW" Then
-			m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Contains, True)
+			m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.StartsWith, True)
 		Else If QueryOption = "EW" Then
-			m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Contains, True)
+			m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.EndsWith, True)
 		Else If QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Contains, True)
+			m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -195,13 +195,13 @@ Partial Public Class V_Price_ChangeQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Contains, True)
 		Else If QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Contains)
+			m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals)
 		Else If QueryOption = "SW" Then
-			m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Contains, True)
+			m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.StartsWith, True)
 		Else If QueryOption = "EW" Then
-			m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Contains, True)
+			m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.EndsWith, True)
 		Else If QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Contains, True)
+			m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -251,13 +251,13 @@ Partial Public Class V_Price_ChangeQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
 		Else If QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 		Else If QueryOption = "SW" Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
 		Else If QueryOption = "EW" Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
 		Else If QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -381,13 +381,13 @@ Partial Public Class V_Price_ChangeQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
 		Else If QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 		Else If QueryOption = "SW" Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
 		Else If QueryOption = "EW" Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
 		Else If QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>

@@ -47,6 +47,12 @@ Public Class QueryHelperTests
         costs.SetWhere_Order_YN("y", "C")
         Assert.Equal("Select * from CostChange where upper(Order_YN) like '%' || upper(@P1) || '%'",
                      Regex.Replace(Command(costs, "Select * from CostChange").CommandText, "\s+", " ").Trim())
+        Dim menus As New SubMenuHeaderQueryHelper
+        menus.SetWhere_Mod_BY("ann", "E")
+        Dim orders As New MfgOrderDtlQueryHelper
+        orders.SetWhere_Style_TX("V", "SW")
+        Assert.Equal("Select * from M where Mod_BY = @P1", Regex.Replace(Command(menus, "Select * from M").CommandText, "\s+", " ").Trim())
+        Assert.Equal("Select * from M where upper(Style_TX) like upper(@P1) ||'%'", Regex.Replace(Command(orders, "Select * from M").CommandText, "\s+", " ").Trim())
     End Sub
 
     <Fact>
