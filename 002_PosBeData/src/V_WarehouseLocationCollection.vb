@@ -1,3 +1,178 @@
+Option Infer On
+
+Imports System.ComponentModel
+Imports GalriVik
+
 Partial Public Class V_WarehouseLocationCollection
+    Inherits BindingListView(Of V_WarehouseLocation)
+
+
+    Private m_QueryHelper As New PosCommon.V_WarehouseLocationQueryHelper
+    Private m_OrderByField As String = ""
+
+    Public ReadOnly Property DataManager As DataManager
+        Get
+            Return m_DataManager
+        End Get
+    End Property
+
+
+    Private m_DataManager As DataManager
+
+    Sub New(ByVal dm As DataManager)
+        m_DataManager = dm
+    End Sub
+
+    Public Sub New()
+
+    End Sub
+
+    Protected Overrides Function AddNewCore() As Object
+        Return NewV_WarehouseLocation()
+    End Function
+
+    Public Function NewV_WarehouseLocation() As V_WarehouseLocation
+
+        Return NewV_WarehouseLocation(True)
+    End Function
+
+    Public Function NewV_WarehouseLocation(ByVal LoadDefaults As Boolean) As V_WarehouseLocation
+        Dim vNew = New V_WarehouseLocation
+        vNew.ParentList = Me
+
+        If LoadDefaults Then
+            vNew.DtoGUID = Guid.NewGuid
+            vNew.LoadDefaults()
+        End If
+
+        Me.Add(vNew)
+
+        Return vNew
+    End Function
+
+    Public ReadOnly Property Query As PosCommon.V_WarehouseLocationQueryHelper
+        Get
+            Return m_QueryHelper
+        End Get
+    End Property
+
+    Public Property OrderbyField As String
+        Get
+            Return m_OrderByField
+        End Get
+        Set(value As String)
+            m_OrderByField = value
+        End Set
+    End Property
+
+    Public Sub LoadDataUsingQuery()
+        ClearItems()
+        Dim vEDS As EmitterDataService = m_DataManager.EmitterDataService
+        If vEDS IsNot Nothing Then
+            For Each d As PosCommon.dtoV_WarehouseLocation In vEDS.GetV_WarehouseLocations(Query.DataQuery, m_DataManager.UserAuth)
+                Call NewV_WarehouseLocation(False).LoadDataFromDto(d)
+            Next
+        Else
+            With m_DataManager.DataService
+                Try
+                    For Each d As PosCommon.dtoV_WarehouseLocation In .GetV_WarehouseLocations(Query.DataQuery, m_DataManager.UserAuth)
+                        Call NewV_WarehouseLocation(False).LoadDataFromDto(d)
+                    Next
+                Finally
+                    .Close()
+                End Try
+            End With
+        End If
+    End Sub
+
+
+    Public Overrides Sub LoadDataWithDetails(ByVal Id As Decimal)
+        ClearItems()
+        Dim vEDS As EmitterDataService = m_DataManager.EmitterDataService
+        If vEDS IsNot Nothing Then
+            For Each d As PosCommon.dtoV_WarehouseLocation In vEDS.GetV_WarehouseLocationWithDetails(Id, m_DataManager.UserAuth)
+                Call NewV_WarehouseLocation(False).LoadDataFromDto(d)
+            Next
+        Else
+            With m_DataManager.DataService
+                Try
+                    For Each d As PosCommon.dtoV_WarehouseLocation In .GetV_WarehouseLocationWithDetails(Id, m_DataManager.UserAuth)
+                        Call NewV_WarehouseLocation(False).LoadDataFromDto(d)
+                    Next
+                Finally
+                    .Close()
+                End Try
+            End With
+        End If
+
+    End Sub
+
+    Public Overrides Sub Update()
+        Dim vDtoList As New List(Of PosCommon.dtoV_WarehouseLocation)
+        vDtoList.AddRange((From s In Me Where s.HasChanges = True Or s.IsInserted Select s.GetDto()).ToArray)
+        vDtoList.AddRange(Me.DeletedItems.Select(Function(dBo) dBo.GetDto()).ToArray)
+
+
+        Dim vEDS As EmitterDataService = m_DataManager.EmitterDataService
+        Dim vSavedDtos As PosCommon.dtoV_WarehouseLocation()
+        If vEDS IsNot Nothing Then
+            vSavedDtos = vEDS.UpdateV_WarehouseLocations(vDtoList.ToArray, m_DataManager.UserAuth).ToArray
+        Else
+            With m_DataManager.DataService
+                Try
+                    vSavedDtos = .UpdateV_WarehouseLocations(vDtoList.ToArray, m_DataManager.UserAuth)
+                Finally
+                    .Close()
+                End Try
+            End With
+        End If
+        MergeDtos(vSavedDtos)
+    End Sub
+
+    Public Sub MergeDtos(ByVal dtoList As PosCommon.dtoV_WarehouseLocation())
+        For Each d In dtoList
+            Dim vd = d
+            If vd.IsDeleted Then
+                RemoveDeletedItemFromCollectionByGUID(vd.DtoGUID)
+            Else
+                Me.GetMatchingOrNewMemberByGUID(vd.DtoGUID).LoadDataFromDto(d)
+            End If
+        Next
+    End Sub
+
+    Public Function GetMatchingOrNewMemberByGUID(ByVal g As Guid) As V_WarehouseLocation
+        Dim vDBO As V_WarehouseLocation = Nothing
+        Dim vList = From s In Me Where s.DtoGUID = g Select s
+        If vList IsNot Nothing AndAlso vList.Count > 0 Then
+            vDBO = vList(0)
+        Else
+            vDBO = Me.NewV_WarehouseLocation(False)
+        End If
+        Return vDBO
+    End Function
+
+    Private Sub RemoveDeletedItemFromCollectionByGUID(ByVal g As Guid)
+        For i = Me.DeletedItems.Count - 1 To 0 Step -1
+            If Me.DeletedItems.Item(i).DtoGUID = g Then
+                Me.DeletedItems.RemoveAt(i)
+                Exit Sub
+            End If
+        Next
+    End Sub
+
+
+    Public Function GetClone() As V_WarehouseLocationCollection
+        Dim vClone As New V_WarehouseLocationCollection(m_DataManager)
+
+
+        For Each s As V_WarehouseLocation In Me
+            vClone.Add(s.GetClone)
+        Next
+
+
+        Return vClone
+
+    End Function
+
 
 End Class
