@@ -287,7 +287,7 @@ Public Class DataUpdater
                 ' VB compares Nothing as equal to String.Empty here, so a Nothing id takes the
                 ' 50000 branch.
                 If Local_PO_ID <> String.Empty Then
-                    TabletPurchaseOrders.Query.DataQuery.MaxRecords = 1000 'SCR#11407
+                    TabletPurchaseOrders.Query.DataQuery.MaxRecords = 1000
                 Else
                     TabletPurchaseOrders.Query.DataQuery.MaxRecords = 50000
                 End If
@@ -325,7 +325,6 @@ Public Class DataUpdater
                             ' The Local_PO_ID stamped by the upload is preferred. Rows without it
                             ' are matched by PO number.
                             If Not Header.Local_PO_ID Is Nothing Then
-                                'SCR#11407
                                 LocalPOHeaders1.Query.SetWhere_Local_PO_ID_Equals(Header.Local_PO_ID)
                             Else
                                 LocalPOHeaders1.Query.SetWhere_PO_No_TX_Equals(Header.PO_No_TX)
@@ -441,7 +440,7 @@ Public Class DataUpdater
         Dest.Qty_NR = CheckVar(Source.Qty_NR)
         Dest.Cost_NR = CheckVar(Source.Cost_NR)
 
-        'SCR #10598 POs don't accept comments over 5000 characters
+        ' POs don't accept comments over 5000 characters
         If (Source IsNot Nothing) AndAlso (Source.Comments_TX IsNot Nothing) AndAlso (Source.Comments_TX.Length >= 5000) Then
             Dest.Comments_TX = CheckVarStr(Source.Comments_TX.Substring(0, 4999))
         Else
@@ -478,7 +477,7 @@ Public Class DataUpdater
         Dest.Qty_NR = CheckVar(Source.Qty_NR)
         Dest.Cost_NR = CheckVar(Source.Cost_NR)
 
-        'SCR #10598 POs don't accept comments over 5000 characters
+        ' POs don't accept comments over 5000 characters
         If (Source IsNot Nothing) AndAlso (Source.Comments_TX IsNot Nothing) AndAlso (Source.Comments_TX.Length >= 5000) Then
             Dest.Comments_TX = CheckVarStr(Source.Comments_TX.Substring(0, 4999))
         Else
@@ -537,7 +536,6 @@ Public Class DataUpdater
                         End If
 
                         'Find the parent header.
-                        'SCR 7562
                         If LocalPODtl.PO_ID Is Nothing AndAlso LocalPODtl.Local_PO_ID <> String.Empty Then
                             Dim LocalPOHeaders As New LocalPOHeaderCollection(m_DataManager.GetNewSqliteConn())
                             LocalPOHeaders.Query.SetWhere_Local_PO_ID_Equals(LocalPODtl.Local_PO_ID)
@@ -572,14 +570,14 @@ Public Class DataUpdater
                                 ' PO_ID comes from the local line so the server line is attached
                                 ' to the header resolved above.
                                 TabletPODtl1(0).PO_ID = LocalPODtl.PO_ID
-                                ObjectUpdatePODtl(LocalPODtl, TabletPODtl1(0)) 'SCR5940
+                                ObjectUpdatePODtl(LocalPODtl, TabletPODtl1(0))
 
                             Else
                                 'Add
                                 Dim HeaderNew As TabletPurchaseOrderDtl = TabletPODtl1.NewTabletPurchaseOrderDtl
                                 HeaderNew.Local_PO_Dtl_ID = LocalPODtl.Local_PO_Dtl_ID
                                 HeaderNew.PO_ID = LocalPODtl.PO_ID
-                                ObjectUpdatePODtl(LocalPODtl, HeaderNew) 'SCR5940
+                                ObjectUpdatePODtl(LocalPODtl, HeaderNew)
                             End If
                             TabletPODtl1.Update()
                             ' Only a line that had no server id takes the PO_Detail_ID read after
@@ -589,7 +587,7 @@ Public Class DataUpdater
                             End If
                             ' The collection is written, then only this line's flag is cleared.
                             LocalPODtls.ForceUpdate(True)
-                            LocalPODtlDao.CancelHasChanges(LocalPODtl.Local_PO_Dtl_ID) 'SCR#6396
+                            LocalPODtlDao.CancelHasChanges(LocalPODtl.Local_PO_Dtl_ID)
                         End If
                     Next
                 End If
@@ -647,7 +645,7 @@ Public Class DataUpdater
                 End If
                 ' As for headers, Nothing counts as String.Empty, so it takes the 50000 branch.
                 If Local_PO_ID <> String.Empty Then
-                    TabletPODtls.Query.DataQuery.MaxRecords = 1000 'SCR#11407
+                    TabletPODtls.Query.DataQuery.MaxRecords = 1000
                 Else
                     TabletPODtls.Query.DataQuery.MaxRecords = 50000
                 End If
@@ -679,9 +677,9 @@ Public Class DataUpdater
                             End If
                         End If
                         'See if we have a header on this machine.
-                        Dim LocalPOId As String = String.Empty 'SCR6396
+                        Dim LocalPOId As String = String.Empty
 
-                        For Each k As KeyValuePair(Of Integer, String) In LocalPOHeaderDict 'SCR6396
+                        For Each k As KeyValuePair(Of Integer, String) In LocalPOHeaderDict
                             Dim PoKey As Decimal = k.Key
                             If PoKey = TabletDtl.PO_ID Then
                                 LocalPOId = k.Value

@@ -130,12 +130,10 @@ Public Class V_PromptForDescSaleDtlReportCollection
             End Try
         End If
 
-        'account for ticket [#M00014630]
         Me.MergeDtos(dtoList)
     End Sub
 
     Public Sub MergeDtos(dtoList As dtoV_PromptForDescSaleDtlReport())
-        'account for ticket [#M00014630]
         For Each dto In dtoList
             With dto
                 ' A row confirmed as deleted only leaves DeletedItems, because it is no longer in
@@ -311,12 +309,10 @@ Public Class V_PunchAuditReportCollection
             End Try
         End If
 
-        'account for ticket [#M00014630]
         Me.MergeDtos(dtoList)
     End Sub
 
     Public Sub MergeDtos(dtoList As dtoV_PunchAuditReport())
-        'account for ticket [#M00014630]
         For Each dto In dtoList
             With dto
                 ' A row confirmed as deleted only leaves DeletedItems.
@@ -486,12 +482,10 @@ Public Class V_PunchDatesCollection
             End Try
         End If
 
-        'account for ticket [#M00014630]
         Me.MergeDtos(dtoList)
     End Sub
 
     Public Sub MergeDtos(dtoList As dtoV_PunchDates())
-        'account for ticket [#M00014630]
         For Each dto In dtoList
             With dto
                 ' A row confirmed as deleted only leaves DeletedItems.

@@ -1,4 +1,3 @@
-' START 1.1.12.11 TTS #5942
 <Serializable()> _
 Public Class dtoRegBal
     ''' <summary>
@@ -90,7 +89,6 @@ Public Class dtoRegBal
         End Set
     End Property
 
-    ' START 1.1.13.6 #6344
     Public Property RegBalChecks() As dtoRegBalCheck()
         Get
             Return m_RegBalChecks
@@ -99,7 +97,6 @@ Public Class dtoRegBal
             m_RegBalChecks = value
         End Set
     End Property
-    ' END 1.1.13.6 #6344
 
     ' Client Specific 
     Public Property DtoGUID As Guid
@@ -112,7 +109,6 @@ Public Class dtoRegBal
     End Property
 
 
-    ' #4754
     ' These 3 are for when you are adding a dto to a dto array
     Public Property IsInserted As Boolean
         Get
@@ -448,4 +444,3 @@ Public Class dtoRegBal
 
 End Class
 
-' END 1.1.12.11 TTS #5942

@@ -110,7 +110,6 @@
     End Property
 
 
-    ' #4754
     ' These 3 are for when you are adding a dto to a dto array
     Public Property IsInserted As Boolean
         Get
@@ -474,7 +473,6 @@
         End Set
     End Property
 
-    ' Start 1.1.7.0 #4754
     Public Property Sale_Sts_CD() As String
         Get
             Return m_Sale_Sts_CD
@@ -494,9 +492,7 @@
             m_SuspendSale_ID = value
         End Set
     End Property
-    ' End 1.1.7.0 #4754
 
-    ' Start 1.1.9.3 #5161
     Public Property Cust_Info_TX() As String
         Get
             Return m_Cust_Info_TX
@@ -505,7 +501,6 @@
             m_Cust_Info_TX = value
         End Set
     End Property
-    ' End 1.1.9.3 #5161
 
     ' Client Specific Field 
     Public Property OriginalMod_DT() As System.Nullable(Of Date)

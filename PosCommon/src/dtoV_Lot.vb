@@ -68,7 +68,6 @@
     End Property
 
 
-    ' #4754
     ' These 3 are for when you are adding a dto to a dto array
     Public Property IsInserted As Boolean
         Get
