@@ -41,7 +41,7 @@ Partial Public Class CostChange2QueryHelper
 
     ''' <summary>
     ''' Differs from SetWhere_Ref_Item_CD_Equals only by the trailing True argument; the operator is
-    ''' still DataqueryOps.Equals.
+    ''' still DataqueryOps._Equals.
     ''' </summary>
     Public Sub SetWhere_Ref_Item_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then

@@ -76,7 +76,7 @@ Public Class ImportQueryHelper
     Public Sub SetWhere_Ref_Import_Type_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This passes the numeric code 0 with True. The "ENC" branch of the option-driven
-            ' overload gets the same flag through DataqueryOps.Equals.
+            ' overload gets the same flag through DataqueryOps._Equals.
             m_DataQuery.AddCriteria("Ref_Import_Type_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub

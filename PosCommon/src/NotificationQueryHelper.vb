@@ -86,7 +86,7 @@ Public Class NotificationQueryHelper
         ' compared text.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then  ' is it valid data?
             ' This uses the two-argument AddCriteria. EqualsNoCase on the same column passes
-            ' "String", DataqueryOps.Equal and True instead.
+            ' "String", DataqueryOps._Equals and True instead.
             m_DataQuery.AddCriteria("Message_TX", value, DataqueryOps._Equals)
         End If
     End Sub

@@ -21,7 +21,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 
 	''' <summary>
 	''' The only difference from a plain exact match is the trailing True argument. Both use
-	''' DataqueryOps.Equals.
+	''' DataqueryOps._Equals.
 	''' </summary>
 	Public Sub SetWhere_Desc_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then

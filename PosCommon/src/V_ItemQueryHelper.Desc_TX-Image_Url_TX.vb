@@ -228,7 +228,7 @@ Partial Public Class V_ItemQueryHelper
         End If
     End Sub
     ''' <summary>
-    ''' The operator is DataqueryOps.Equals, the same as Style_TX_Equals, with True added as the
+    ''' The operator is DataqueryOps._Equals, the same as Style_TX_Equals, with True added as the
     ''' fifth argument.
     ''' </summary>
     Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)

@@ -180,7 +180,7 @@ Public Class V_PromoItemsQueryHelper
     End Sub
 
     ''' <summary>
-    ''' Differs from _Equals only by passing DataqueryOps.EQUALS and the trailing True; the
+    ''' Differs from _Equals only by passing DataqueryOps._Equals and the trailing True; the
     ''' untrimmed value is the same.
     ''' </summary>
     Public Sub SetWhere_Name_TX_EqualsNoCase(value As String)

@@ -26,7 +26,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
   ''' <param name="value"></param>
   ''' <remarks></remarks>
   Public Sub SetWhere_Label_Format_TX_EqualsNoCase(ByVal value As String)
-    ' EqualsNoCase passes DataqueryOps.Equals with the trailing True flag. That flag is the only
+    ' EqualsNoCase passes DataqueryOps._Equals with the trailing True flag. That flag is the only
     ' difference from a plain Equals call.
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
       m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps._Equals, True)
@@ -393,7 +393,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
   ''' <remarks></remarks>
   Public Sub SetWhere_Serving_Size_Name_TX_EqualsNoCase(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-      ' EqualsNoCase maps to DataqueryOps.Equals plus the True flag. DataqueryOps has no separate
+      ' EqualsNoCase maps to DataqueryOps._Equals plus the True flag. DataqueryOps has no separate
       ' no-case member in use here.
       m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps._Equals, True)
     End If

@@ -231,7 +231,7 @@ Inherits BaseQueryHelper
 #Region "NOCASE"
      ''' <summary>
      ''' Differs from SetWhere_Ref_Variant_Type_CD_Equals only by the trailing True argument. Both
-     ''' use DataqueryOps.EQUALS.
+     ''' use DataqueryOps._Equals.
      ''' </summary>
      Sub SetWhere_Ref_Variant_Type_CD_EqualsNoCase(ByVal value As String)
         If (value Is Nothing) Then
