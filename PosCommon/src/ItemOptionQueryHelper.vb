@@ -98,7 +98,7 @@ Public Class ItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_Options_ID_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Item_Options_ID", CStr(value), "Decimal", DataqueryOps.Greaterthan)
+            Me.m_DataQuery.AddCriteria("Item_Options_ID", value, "Decimal", DataqueryOps.Greaterthan)
         End If
     End Sub
     ''' <summary>
@@ -142,7 +142,7 @@ Public Class ItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Options_Category_ID_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Options_Category_ID", CStr(value), "Decimal", DataqueryOps.Greaterthan)
+            Me.m_DataQuery.AddCriteria("Options_Category_ID", value, "Decimal", DataqueryOps.Greaterthan)
         End If
     End Sub
     ''' <summary>
@@ -258,7 +258,7 @@ Public Class ItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_ID_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Item_ID", CStr(value), "Decimal", DataqueryOps.Greaterthan)
+            Me.m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.Greaterthan)
         End If
     End Sub
     ''' <summary>
@@ -367,7 +367,7 @@ Public Class ItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Options_Value_ID_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Options_Value_ID", CStr(value), "Decimal", DataqueryOps.Greaterthan)
+            Me.m_DataQuery.AddCriteria("Options_Value_ID", value, "Decimal", DataqueryOps.Greaterthan)
         End If
     End Sub
     ''' <summary>
@@ -545,7 +545,7 @@ Public Class ItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Order_BY_NR_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Order_BY_NR", CStr(value), "Decimal", DataqueryOps.Greaterthan)
+            Me.m_DataQuery.AddCriteria("Order_BY_NR", value, "Decimal", DataqueryOps.Greaterthan)
         End If
     End Sub
     ''' <summary>
@@ -946,7 +946,7 @@ Public Class ItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_ID_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Store_ID", CStr(value), "Decimal", DataqueryOps.Greaterthan)
+            Me.m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.Greaterthan)
         End If
     End Sub
     ''' <summary>
@@ -1195,7 +1195,7 @@ Public Class ItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Default_Qty_NR_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Default_Qty_NR", CStr(value), "Decimal", DataqueryOps.Greaterthan)
+            Me.m_DataQuery.AddCriteria("Default_Qty_NR", value, "Decimal", DataqueryOps.Greaterthan)
         End If
     End Sub
     ''' <summary>
@@ -1233,7 +1233,7 @@ Public Class ItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Adjust_Price_NR_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Adjust_Price_NR", CStr(value), "Decimal", DataqueryOps.Greaterthan)
+            Me.m_DataQuery.AddCriteria("Adjust_Price_NR", value, "Decimal", DataqueryOps.Greaterthan)
         End If
     End Sub
     ''' <summary>
@@ -1271,7 +1271,7 @@ Public Class ItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Options_Item_ID_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Options_Item_ID", CStr(value), "Decimal", DataqueryOps.Greaterthan)
+            Me.m_DataQuery.AddCriteria("Options_Item_ID", value, "Decimal", DataqueryOps.Greaterthan)
         End If
     End Sub
     ''' <summary>

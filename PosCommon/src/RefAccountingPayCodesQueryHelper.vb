@@ -45,7 +45,7 @@ Public Class RefAccountingPayCodesQueryHelper
                 ' Unlike Equals, there is no zero check, so "0" still adds ID > 0. The raw string
                 ' is handed over with type "Decimal", untrimmed, rather than a converted number.
                 If IsNumeric(value) Then
-                    Me.m_DataQuery.AddCriteria("Ref_Accounting_PayCodes_ID", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
+                    Me.m_DataQuery.AddCriteria("Ref_Accounting_PayCodes_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
                 End If
             End If
         End If
@@ -236,7 +236,7 @@ Public Class RefAccountingPayCodesQueryHelper
             If value.Trim <> String.Empty Then
                 If IsNumeric(value) Then
                     ' No zero check, and the raw string is passed.
-                    Me.m_DataQuery.AddCriteria("Store_ID", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
+                    Me.m_DataQuery.AddCriteria("Store_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
                 End If
             End If
         End If
@@ -269,7 +269,7 @@ Public Class RefAccountingPayCodesQueryHelper
             If value.Trim <> String.Empty Then
                 If IsNumeric(value) Then
                     ' No zero check, and the raw string is passed.
-                    Me.m_DataQuery.AddCriteria("Accounting_Item_ID", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
+                    Me.m_DataQuery.AddCriteria("Accounting_Item_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
                 End If
             End If
         End If
@@ -297,7 +297,7 @@ Public Class RefAccountingPayCodesQueryHelper
             If value.Trim <> String.Empty Then
                 If IsNumeric(value) Then
                     ' No zero check, and the raw string is passed.
-                    Me.m_DataQuery.AddCriteria("Accounting_Dept_ID", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
+                    Me.m_DataQuery.AddCriteria("Accounting_Dept_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
                 End If
             End If
         End If
@@ -847,7 +847,7 @@ Public Class RefAccountingPayCodesQueryHelper
             If value.Trim <> String.Empty Then
                 If IsNumeric(value) Then
                     ' No zero check, and the raw string is passed.
-                    Me.m_DataQuery.AddCriteria("Accounting_Account_ID", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
+                    Me.m_DataQuery.AddCriteria("Accounting_Account_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
                 End If
             End If
         End If
@@ -875,7 +875,7 @@ Public Class RefAccountingPayCodesQueryHelper
             If value.Trim <> String.Empty Then
                 If IsNumeric(value) Then
                     ' No zero check, and the raw string is passed.
-                    Me.m_DataQuery.AddCriteria("Cust_ID", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
+                    Me.m_DataQuery.AddCriteria("Cust_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
                 End If
             End If
         End If
@@ -903,7 +903,7 @@ Public Class RefAccountingPayCodesQueryHelper
             If value.Trim <> String.Empty Then
                 If IsNumeric(value) Then
                     ' No zero check, and the raw string is passed.
-                    Me.m_DataQuery.AddCriteria("Vendor_ID", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
+                    Me.m_DataQuery.AddCriteria("Vendor_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
                 End If
             End If
         End If

@@ -24,7 +24,7 @@ Public Class RefTaxCodeQueryHelper
 		' Unlike the Equals variant, zero is not skipped here. "0" adds Tax_Code_ID > 0.
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 		ElseIf IsNumeric(value) Then
-			m_DataQuery.AddCriteria("Tax_Code_ID", CStr(value), "Decimal", GalriVik.DataqueryOps.GREATERTHAN)
+			m_DataQuery.AddCriteria("Tax_Code_ID", value, "Decimal", GalriVik.DataqueryOps.GREATERTHAN)
 		End If
 	End Sub
 

@@ -53,7 +53,7 @@ Public Class SecurityObjectQueryHelper
         End If
 
         ' add the criterion to the query object
-        m_DataQuery.AddCriteria("User_Perms_ID", CStr(value), "Decimal", DataqueryOps.GreaterThan)
+        m_DataQuery.AddCriteria("User_Perms_ID", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -129,7 +129,7 @@ Public Class SecurityObjectQueryHelper
         End If
 
         ' add the criterion to the query object
-        m_DataQuery.AddCriteria("User_ID", CStr(value), "Decimal", DataqueryOps.GreaterThan)
+        m_DataQuery.AddCriteria("User_ID", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -325,7 +325,7 @@ Public Class SecurityObjectQueryHelper
         End If
 
         ' add the criterion to the query object
-        m_DataQuery.AddCriteria("User_Object_ID", CStr(value), "Decimal", DataqueryOps.GreaterThan)
+        m_DataQuery.AddCriteria("User_Object_ID", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -1071,7 +1071,7 @@ Public Class SecurityObjectQueryHelper
         End If
 
         ' add the criterion to the query object
-        m_DataQuery.AddCriteria("Dept_ID", CStr(value), "Decimal", DataqueryOps.GreaterThan)
+        m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
 

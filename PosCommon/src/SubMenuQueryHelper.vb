@@ -48,7 +48,7 @@ Public Class SubMenuQueryHelper
                 If IsNumeric(value) Then
                     ' The caller's string is passed on as given, untrimmed and unconverted,
                     ' with "Decimal" as the type name.
-                    m_DataQuery.AddCriteria("SubMenu_ID", CStr(value), "Decimal", DataqueryOps.GreaterThan)
+                    m_DataQuery.AddCriteria("SubMenu_ID", value, "Decimal", DataqueryOps.GreaterThan)
                 End If
             End If
         End If
@@ -120,7 +120,7 @@ Public Class SubMenuQueryHelper
                 ' No zero test here, so "0" gives Greater Than 0. The string is passed on
                 ' unconverted.
                 If IsNumeric(value) Then
-                    m_DataQuery.AddCriteria("Store_ID", CStr(value), "Decimal", DataqueryOps.GreaterThan)
+                    m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.GreaterThan)
                 End If
             End If
         End If
@@ -185,7 +185,7 @@ Public Class SubMenuQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) Then
                 ' Zero is accepted here, unlike Equals, and the raw string is passed on.
                 If IsNumeric(value) Then
-                    m_DataQuery.AddCriteria("Menu_ID", CStr(value), "Decimal", DataqueryOps.GreaterThan)
+                    m_DataQuery.AddCriteria("Menu_ID", value, "Decimal", DataqueryOps.GreaterThan)
                 End If
             End If
         End If
@@ -248,7 +248,7 @@ Public Class SubMenuQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) Then
                 ' Zero is accepted here and the string goes through untrimmed.
                 If IsNumeric(value) Then
-                    m_DataQuery.AddCriteria("MenuItem_ID", CStr(value), "Decimal", DataqueryOps.GreaterThan)
+                    m_DataQuery.AddCriteria("MenuItem_ID", value, "Decimal", DataqueryOps.GreaterThan)
                 End If
             End If
         End If
@@ -312,7 +312,7 @@ Public Class SubMenuQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) Then
                 ' Zero is accepted here and the raw string is passed on.
                 If IsNumeric(value) Then
-                    m_DataQuery.AddCriteria("Item_ID", CStr(value), "Decimal", DataqueryOps.GreaterThan)
+                    m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
                 End If
             End If
         End If
@@ -1463,7 +1463,7 @@ Public Class SubMenuQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) Then
                 ' Zero is accepted here, unlike Equals, and the raw string is passed on.
                 If IsNumeric(value) Then
-                    m_DataQuery.AddCriteria("Sub_Menu_Header_ID", CStr(value), "Decimal", DataqueryOps.GreaterThan)
+                    m_DataQuery.AddCriteria("Sub_Menu_Header_ID", value, "Decimal", DataqueryOps.GreaterThan)
                 End If
             End If
         End If

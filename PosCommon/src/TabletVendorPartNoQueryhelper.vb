@@ -28,7 +28,7 @@ Public Class TabletVendorPartNoQueryHelper
     Public Sub SetWhere_Part_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Part_ID", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
+        m_DataQuery.AddCriteria("Part_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
 
@@ -119,7 +119,7 @@ Public Class TabletVendorPartNoQueryHelper
     Public Sub SetWhere_Item_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Item_ID", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
+        m_DataQuery.AddCriteria("Item_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
 
@@ -140,7 +140,7 @@ Public Class TabletVendorPartNoQueryHelper
     Public Sub SetWhere_Vendor_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Vendor_ID", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
+        m_DataQuery.AddCriteria("Vendor_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
 
@@ -162,7 +162,7 @@ Public Class TabletVendorPartNoQueryHelper
     Public Sub SetWhere_Min_Qty_NR_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Min_Qty_NR", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
+        m_DataQuery.AddCriteria("Min_Qty_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
 
@@ -183,7 +183,7 @@ Public Class TabletVendorPartNoQueryHelper
     Public Sub SetWhere_Order_Qty_NR_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Order_Qty_NR", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
+        m_DataQuery.AddCriteria("Order_Qty_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
 
@@ -637,7 +637,7 @@ Public Class TabletVendorPartNoQueryHelper
     Public Sub SetWhere_Cost_NR_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Cost_NR", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
+        m_DataQuery.AddCriteria("Cost_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
 
@@ -658,7 +658,7 @@ Public Class TabletVendorPartNoQueryHelper
     Public Sub SetWhere_Order_Item_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Order_Item_ID", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
+        m_DataQuery.AddCriteria("Order_Item_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
 
@@ -679,7 +679,7 @@ Public Class TabletVendorPartNoQueryHelper
     Public Sub SetWhere_Extra_Cost_NR_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Extra_Cost_NR", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
+        m_DataQuery.AddCriteria("Extra_Cost_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
 
@@ -700,7 +700,7 @@ Public Class TabletVendorPartNoQueryHelper
     Public Sub SetWhere_Freight_Cost_NR_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Freight_Cost_NR", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
+        m_DataQuery.AddCriteria("Freight_Cost_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
 
@@ -722,7 +722,7 @@ Public Class TabletVendorPartNoQueryHelper
     Public Sub SetWhere_Cost_Discount_NR_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Cost_Discount_NR", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
+        m_DataQuery.AddCriteria("Cost_Discount_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
 
@@ -743,7 +743,7 @@ Public Class TabletVendorPartNoQueryHelper
     Public Sub SetWhere_Sugg_Price_NR_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Sugg_Price_NR", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
+        m_DataQuery.AddCriteria("Sugg_Price_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
 
@@ -764,7 +764,7 @@ Public Class TabletVendorPartNoQueryHelper
     Public Sub SetWhere_Sugg_Margin_NR_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Sugg_Margin_NR", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
+        m_DataQuery.AddCriteria("Sugg_Margin_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
 
@@ -839,7 +839,7 @@ Public Class TabletVendorPartNoQueryHelper
     Public Sub SetWhere_Case_Cost_NR_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Case_Cost_NR", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
+        m_DataQuery.AddCriteria("Case_Cost_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
 

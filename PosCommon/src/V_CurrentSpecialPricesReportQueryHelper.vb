@@ -126,7 +126,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
             If String.IsNullOrEmpty(value.Trim()) = False Then
                 ' This is passed without the trailing True argument. That argument is the only
                 ' difference from the EqualsNoCase form.
-                Me.m_DataQuery.AddCriteria("DeptnameTx", CStr(value), "String", GalriVik.DataqueryOps._Equals)
+                Me.m_DataQuery.AddCriteria("DeptnameTx", value, "String", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -136,7 +136,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
             If String.IsNullOrEmpty(value.Trim()) = False Then
                 ' Contains, StartsWith, EndsWith and EqualsNoCase all pass True as the last
                 ' argument. Plain Equals does not.
-                Me.m_DataQuery.AddCriteria("DeptnameTx", CStr(value), "String", GalriVik.DataqueryOps.Contains, True)
+                Me.m_DataQuery.AddCriteria("DeptnameTx", value, "String", GalriVik.DataqueryOps.Contains, True)
             End If
         End If
     End Sub
@@ -144,7 +144,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_DeptnameTx_StartsWith(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("DeptnameTx", CStr(value), "String", GalriVik.DataqueryOps.StartsWith, True)
+                Me.m_DataQuery.AddCriteria("DeptnameTx", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             End If
         End If
     End Sub
@@ -152,7 +152,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_DeptnameTx_EndsWith(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("DeptnameTx", CStr(value), "String", GalriVik.DataqueryOps.EndsWith, True)
+                Me.m_DataQuery.AddCriteria("DeptnameTx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             End If
         End If
     End Sub
@@ -160,7 +160,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_DeptnameTx_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("DeptnameTx", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
+                Me.m_DataQuery.AddCriteria("DeptnameTx", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -173,15 +173,15 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
                 ' "SW" is starts with, "EW" is ends with, and "ENC" is equals with the trailing
                 ' True. Any other code adds no condition.
                 If QueryOption = "C" Then
-                    Me.m_DataQuery.AddCriteria("DeptnameTx", CStr(value), "String", GalriVik.DataqueryOps.Contains, True)
+                    Me.m_DataQuery.AddCriteria("DeptnameTx", value, "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("DeptnameTx", CStr(value), "String", GalriVik.DataqueryOps._Equals)
+                    Me.m_DataQuery.AddCriteria("DeptnameTx", value, "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
-                    Me.m_DataQuery.AddCriteria("DeptnameTx", CStr(value), "String", GalriVik.DataqueryOps.StartsWith, True)
+                    Me.m_DataQuery.AddCriteria("DeptnameTx", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
-                    Me.m_DataQuery.AddCriteria("DeptnameTx", CStr(value), "String", GalriVik.DataqueryOps.EndsWith, True)
+                    Me.m_DataQuery.AddCriteria("DeptnameTx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("DeptnameTx", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
+                    Me.m_DataQuery.AddCriteria("DeptnameTx", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -259,7 +259,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
         ' The value is passed untrimmed, and only the blank test trims.
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("CatNameTx", CStr(value), "String", GalriVik.DataqueryOps._Equals)
+                Me.m_DataQuery.AddCriteria("CatNameTx", value, "String", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -267,7 +267,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_CatNameTx_Contains(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("CatNameTx", CStr(value), "String", GalriVik.DataqueryOps.Contains, True)
+                Me.m_DataQuery.AddCriteria("CatNameTx", value, "String", GalriVik.DataqueryOps.Contains, True)
             End If
         End If
     End Sub
@@ -275,7 +275,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_CatNameTx_StartsWith(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("CatNameTx", CStr(value), "String", GalriVik.DataqueryOps.StartsWith, True)
+                Me.m_DataQuery.AddCriteria("CatNameTx", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             End If
         End If
     End Sub
@@ -283,7 +283,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_CatNameTx_EndsWith(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("CatNameTx", CStr(value), "String", GalriVik.DataqueryOps.EndsWith, True)
+                Me.m_DataQuery.AddCriteria("CatNameTx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             End If
         End If
     End Sub
@@ -291,7 +291,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_CatNameTx_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("CatNameTx", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
+                Me.m_DataQuery.AddCriteria("CatNameTx", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -302,15 +302,15 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
                 ' Same codes as SetWhere_DeptnameTx. A Nothing or empty option means plain equals,
                 ' and an unknown code adds nothing.
                 If QueryOption = "C" Then
-                    Me.m_DataQuery.AddCriteria("CatNameTx", CStr(value), "String", GalriVik.DataqueryOps.Contains, True)
+                    Me.m_DataQuery.AddCriteria("CatNameTx", value, "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("CatNameTx", CStr(value), "String", GalriVik.DataqueryOps._Equals)
+                    Me.m_DataQuery.AddCriteria("CatNameTx", value, "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
-                    Me.m_DataQuery.AddCriteria("CatNameTx", CStr(value), "String", GalriVik.DataqueryOps.StartsWith, True)
+                    Me.m_DataQuery.AddCriteria("CatNameTx", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
-                    Me.m_DataQuery.AddCriteria("CatNameTx", CStr(value), "String", GalriVik.DataqueryOps.EndsWith, True)
+                    Me.m_DataQuery.AddCriteria("CatNameTx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("CatNameTx", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
+                    Me.m_DataQuery.AddCriteria("CatNameTx", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -341,7 +341,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
         ' untrimmed.
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("UPC_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals)
+                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -349,7 +349,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_UPC_TX_Contains(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("UPC_TX", CStr(value), "String", GalriVik.DataqueryOps.Contains, True)
+                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             End If
         End If
     End Sub
@@ -357,7 +357,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_UPC_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("UPC_TX", CStr(value), "String", GalriVik.DataqueryOps.StartsWith, True)
+                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             End If
         End If
     End Sub
@@ -365,7 +365,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_UPC_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("UPC_TX", CStr(value), "String", GalriVik.DataqueryOps.EndsWith, True)
+                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             End If
         End If
     End Sub
@@ -373,7 +373,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_UPC_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("UPC_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
+                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -384,15 +384,15 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
                 ' Same codes as SetWhere_DeptnameTx. A Nothing or empty option means plain equals,
                 ' and an unknown code adds nothing.
                 If QueryOption = "C" Then
-                    Me.m_DataQuery.AddCriteria("UPC_TX", CStr(value), "String", GalriVik.DataqueryOps.Contains, True)
+                    Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("UPC_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals)
+                    Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
-                    Me.m_DataQuery.AddCriteria("UPC_TX", CStr(value), "String", GalriVik.DataqueryOps.StartsWith, True)
+                    Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
-                    Me.m_DataQuery.AddCriteria("UPC_TX", CStr(value), "String", GalriVik.DataqueryOps.EndsWith, True)
+                    Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("UPC_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
+                    Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -422,7 +422,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
         ' The value is passed untrimmed, and only the blank test trims.
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("ItemNameTx", CStr(value), "String", GalriVik.DataqueryOps._Equals)
+                Me.m_DataQuery.AddCriteria("ItemNameTx", value, "String", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -430,7 +430,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_ItemNameTx_Contains(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("ItemNameTx", CStr(value), "String", GalriVik.DataqueryOps.Contains, True)
+                Me.m_DataQuery.AddCriteria("ItemNameTx", value, "String", GalriVik.DataqueryOps.Contains, True)
             End If
         End If
     End Sub
@@ -438,7 +438,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_ItemNameTx_StartsWith(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("ItemNameTx", CStr(value), "String", GalriVik.DataqueryOps.StartsWith, True)
+                Me.m_DataQuery.AddCriteria("ItemNameTx", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             End If
         End If
     End Sub
@@ -446,7 +446,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_ItemNameTx_EndsWith(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("ItemNameTx", CStr(value), "String", GalriVik.DataqueryOps.EndsWith, True)
+                Me.m_DataQuery.AddCriteria("ItemNameTx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             End If
         End If
     End Sub
@@ -454,7 +454,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_ItemNameTx_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("ItemNameTx", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
+                Me.m_DataQuery.AddCriteria("ItemNameTx", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -465,15 +465,15 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
                 ' Same codes as SetWhere_DeptnameTx. A Nothing or empty option means plain equals,
                 ' and an unknown code adds nothing.
                 If QueryOption = "C" Then
-                    Me.m_DataQuery.AddCriteria("ItemNameTx", CStr(value), "String", GalriVik.DataqueryOps.Contains, True)
+                    Me.m_DataQuery.AddCriteria("ItemNameTx", value, "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("ItemNameTx", CStr(value), "String", GalriVik.DataqueryOps._Equals)
+                    Me.m_DataQuery.AddCriteria("ItemNameTx", value, "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
-                    Me.m_DataQuery.AddCriteria("ItemNameTx", CStr(value), "String", GalriVik.DataqueryOps.StartsWith, True)
+                    Me.m_DataQuery.AddCriteria("ItemNameTx", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
-                    Me.m_DataQuery.AddCriteria("ItemNameTx", CStr(value), "String", GalriVik.DataqueryOps.EndsWith, True)
+                    Me.m_DataQuery.AddCriteria("ItemNameTx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("ItemNameTx", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
+                    Me.m_DataQuery.AddCriteria("ItemNameTx", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -503,7 +503,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
         ' Size is filtered as text, not as a number, so "10" and "10.0" are different values.
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("Size_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals)
+                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -511,7 +511,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_Size_TX_Contains(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("Size_TX", CStr(value), "String", GalriVik.DataqueryOps.Contains, True)
+                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             End If
         End If
     End Sub
@@ -519,7 +519,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_Size_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("Size_TX", CStr(value), "String", GalriVik.DataqueryOps.StartsWith, True)
+                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             End If
         End If
     End Sub
@@ -527,7 +527,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_Size_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("Size_TX", CStr(value), "String", GalriVik.DataqueryOps.EndsWith, True)
+                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             End If
         End If
     End Sub
@@ -535,7 +535,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("Size_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
+                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -546,15 +546,15 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
                 ' Same codes as SetWhere_DeptnameTx. A Nothing or empty option means plain equals,
                 ' and an unknown code adds nothing.
                 If QueryOption = "C" Then
-                    Me.m_DataQuery.AddCriteria("Size_TX", CStr(value), "String", GalriVik.DataqueryOps.Contains, True)
+                    Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Size_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals)
+                    Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
-                    Me.m_DataQuery.AddCriteria("Size_TX", CStr(value), "String", GalriVik.DataqueryOps.StartsWith, True)
+                    Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
-                    Me.m_DataQuery.AddCriteria("Size_TX", CStr(value), "String", GalriVik.DataqueryOps.EndsWith, True)
+                    Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Size_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
+                    Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -584,7 +584,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
         ' The value is passed untrimmed, and only the blank test trims.
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("Unit_Name_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals)
+                Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -592,7 +592,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_Unit_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("Unit_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.Contains, True)
+                Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             End If
         End If
     End Sub
@@ -600,7 +600,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_Unit_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("Unit_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.StartsWith, True)
+                Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             End If
         End If
     End Sub
@@ -608,7 +608,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_Unit_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("Unit_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.EndsWith, True)
+                Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             End If
         End If
     End Sub
@@ -616,7 +616,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_Unit_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("Unit_Name_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
+                Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -627,15 +627,15 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
                 ' Same codes as SetWhere_DeptnameTx. A Nothing or empty option means plain equals,
                 ' and an unknown code adds nothing.
                 If QueryOption = "C" Then
-                    Me.m_DataQuery.AddCriteria("Unit_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.Contains, True)
+                    Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Unit_Name_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals)
+                    Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
-                    Me.m_DataQuery.AddCriteria("Unit_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.StartsWith, True)
+                    Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
-                    Me.m_DataQuery.AddCriteria("Unit_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.EndsWith, True)
+                    Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Unit_Name_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
+                    Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -925,7 +925,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
         ' The value is passed untrimmed, and only the blank test trims.
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("promoname", CStr(value), "String", GalriVik.DataqueryOps._Equals)
+                Me.m_DataQuery.AddCriteria("promoname", value, "String", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -933,7 +933,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_promoname_Contains(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("promoname", CStr(value), "String", GalriVik.DataqueryOps.Contains, True)
+                Me.m_DataQuery.AddCriteria("promoname", value, "String", GalriVik.DataqueryOps.Contains, True)
             End If
         End If
     End Sub
@@ -941,7 +941,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_promoname_StartsWith(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("promoname", CStr(value), "String", GalriVik.DataqueryOps.StartsWith, True)
+                Me.m_DataQuery.AddCriteria("promoname", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             End If
         End If
     End Sub
@@ -949,7 +949,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_promoname_EndsWith(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("promoname", CStr(value), "String", GalriVik.DataqueryOps.EndsWith, True)
+                Me.m_DataQuery.AddCriteria("promoname", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             End If
         End If
     End Sub
@@ -957,7 +957,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_promoname_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("promoname", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
+                Me.m_DataQuery.AddCriteria("promoname", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -968,15 +968,15 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
                 ' Same codes as SetWhere_DeptnameTx. A Nothing or empty option means plain equals,
                 ' and an unknown code adds nothing.
                 If QueryOption = "C" Then
-                    Me.m_DataQuery.AddCriteria("promoname", CStr(value), "String", GalriVik.DataqueryOps.Contains, True)
+                    Me.m_DataQuery.AddCriteria("promoname", value, "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("promoname", CStr(value), "String", GalriVik.DataqueryOps._Equals)
+                    Me.m_DataQuery.AddCriteria("promoname", value, "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
-                    Me.m_DataQuery.AddCriteria("promoname", CStr(value), "String", GalriVik.DataqueryOps.StartsWith, True)
+                    Me.m_DataQuery.AddCriteria("promoname", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
-                    Me.m_DataQuery.AddCriteria("promoname", CStr(value), "String", GalriVik.DataqueryOps.EndsWith, True)
+                    Me.m_DataQuery.AddCriteria("promoname", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("promoname", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
+                    Me.m_DataQuery.AddCriteria("promoname", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -1006,7 +1006,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
         ' The value is passed untrimmed, and only the blank test trims.
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("Name_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1014,7 +1014,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("Name_TX", CStr(value), "String", GalriVik.DataqueryOps.Contains, True)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             End If
         End If
     End Sub
@@ -1022,7 +1022,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("Name_TX", CStr(value), "String", GalriVik.DataqueryOps.StartsWith, True)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             End If
         End If
     End Sub
@@ -1030,7 +1030,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("Name_TX", CStr(value), "String", GalriVik.DataqueryOps.EndsWith, True)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             End If
         End If
     End Sub
@@ -1038,7 +1038,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("Name_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1049,15 +1049,15 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
                 ' Same codes as SetWhere_DeptnameTx. A Nothing or empty option means plain equals,
                 ' and an unknown code adds nothing.
                 If QueryOption = "C" Then
-                    Me.m_DataQuery.AddCriteria("Name_TX", CStr(value), "String", GalriVik.DataqueryOps.Contains, True)
+                    Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Name_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals)
+                    Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
-                    Me.m_DataQuery.AddCriteria("Name_TX", CStr(value), "String", GalriVik.DataqueryOps.StartsWith, True)
+                    Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
-                    Me.m_DataQuery.AddCriteria("Name_TX", CStr(value), "String", GalriVik.DataqueryOps.EndsWith, True)
+                    Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Name_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
+                    Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If

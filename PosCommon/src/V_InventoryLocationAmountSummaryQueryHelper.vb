@@ -25,7 +25,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
             ' Unlike _Equals, zero and negative numbers pass, so "0" keeps IDs above zero. The
             ' original text is passed on, tagged "Decimal", rather than a converted number.
             If Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-                m_DataQuery.AddCriteria("Warehouse_ID", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
+                m_DataQuery.AddCriteria("Warehouse_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
             End If
 
         End If
@@ -59,7 +59,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
             ' Trim is used only for the blank test. The untrimmed text is what gets compared,
             ' so " Main" and "Main" are different filters.
             If Not (String.IsNullOrEmpty(value.Trim)) Then
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             End If
 
         End If
@@ -68,7 +68,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
     Public Sub SetWhere_Warehouse_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing Then
             If Not (String.IsNullOrEmpty(value.Trim)) Then
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.Contains, True)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             End If
 
         End If
@@ -77,7 +77,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
     Public Sub SetWhere_Warehouse_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing Then
             If Not (String.IsNullOrEmpty(value.Trim)) Then
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.StartsWith, True)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             End If
 
         End If
@@ -86,7 +86,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
     Public Sub SetWhere_Warehouse_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing Then
             If Not (String.IsNullOrEmpty(value.Trim)) Then
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.EndsWith, True)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             End If
 
         End If
@@ -97,7 +97,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
             If Not (String.IsNullOrEmpty(value.Trim)) Then
                 ' Identical to _Equals except for the trailing True argument, which the
                 ' Contains, StartsWith and EndsWith setters also pass.
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
 
         End If
@@ -116,15 +116,15 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
                 ' other code, such as "SWNC" or "X", adds no criterion and raises no error.
                 If QueryOption = "C" Then
                     ' The code "C" selects Contains.
-                    m_DataQuery.AddCriteria("Warehouse_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.Contains, True)
+                    m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Warehouse_Name_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals)
+                    m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
-                    m_DataQuery.AddCriteria("Warehouse_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.StartsWith, True)
+                    m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
-                    m_DataQuery.AddCriteria("Warehouse_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.EndsWith, True)
+                    m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Warehouse_Name_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
+                    m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -166,7 +166,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
         If value IsNot Nothing Then
             ' Zero and negatives pass here, so "0" keeps every Item_ID above zero.
             If Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-                m_DataQuery.AddCriteria("Item_ID", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
+                m_DataQuery.AddCriteria("Item_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
             End If
 
         End If
@@ -205,7 +205,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
             ' Zero and negatives pass. For example, "-1" keeps every amount above -1, zero
             ' included, and "0" keeps only amounts above zero.
             If Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-                m_DataQuery.AddCriteria("Inventory", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
+                m_DataQuery.AddCriteria("Inventory", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
             End If
 
         End If
@@ -241,7 +241,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
     Public Sub SetWhere_Warehouse_Location_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing Then
             If Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-                m_DataQuery.AddCriteria("Warehouse_Location_ID", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
+                m_DataQuery.AddCriteria("Warehouse_Location_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
             End If
 
         End If
@@ -267,7 +267,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
     Public Sub SetWhere_Location_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing Then
             If Not (String.IsNullOrEmpty(value.Trim)) Then
-                m_DataQuery.AddCriteria("Location_Name_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals)
+                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             End If
 
         End If
@@ -276,7 +276,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
     Public Sub SetWhere_Location_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing Then
             If Not (String.IsNullOrEmpty(value.Trim)) Then
-                m_DataQuery.AddCriteria("Location_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.Contains, True)
+                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             End If
 
         End If
@@ -285,7 +285,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
     Public Sub SetWhere_Location_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing Then
             If Not (String.IsNullOrEmpty(value.Trim)) Then
-                m_DataQuery.AddCriteria("Location_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.StartsWith, True)
+                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             End If
 
         End If
@@ -294,7 +294,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
     Public Sub SetWhere_Location_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing Then
             If Not (String.IsNullOrEmpty(value.Trim)) Then
-                m_DataQuery.AddCriteria("Location_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.EndsWith, True)
+                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             End If
 
         End If
@@ -303,7 +303,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
     Public Sub SetWhere_Location_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If Not (String.IsNullOrEmpty(value.Trim)) Then
-                m_DataQuery.AddCriteria("Location_Name_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
+                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
 
         End If
@@ -320,15 +320,15 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
                 ' plain Equals, only "C", "E", "SW", "EW" and "ENC" add a criterion, and any
                 ' other code adds none.
                 If QueryOption = "C" Then
-                    m_DataQuery.AddCriteria("Location_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.Contains, True)
+                    m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Location_Name_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals)
+                    m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
-                    m_DataQuery.AddCriteria("Location_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.StartsWith, True)
+                    m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
-                    m_DataQuery.AddCriteria("Location_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.EndsWith, True)
+                    m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Location_Name_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
+                    m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -437,7 +437,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
             ' Trim is used only for the blank test. Serial numbers are compared with any
             ' leading or trailing spaces kept.
             If Not (String.IsNullOrEmpty(value.Trim)) Then
-                m_DataQuery.AddCriteria("Serial_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals)
+                m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps._Equals)
             End If
 
         End If
@@ -446,7 +446,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
     Public Sub SetWhere_Serial_TX_Contains(ByVal value As String)
         If value IsNot Nothing Then
             If Not (String.IsNullOrEmpty(value.Trim)) Then
-                m_DataQuery.AddCriteria("Serial_TX", CStr(value), "String", GalriVik.DataqueryOps.Contains, True)
+                m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             End If
 
         End If
@@ -455,7 +455,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
     Public Sub SetWhere_Serial_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing Then
             If Not (String.IsNullOrEmpty(value.Trim)) Then
-                m_DataQuery.AddCriteria("Serial_TX", CStr(value), "String", GalriVik.DataqueryOps.StartsWith, True)
+                m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             End If
 
         End If
@@ -464,7 +464,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
     Public Sub SetWhere_Serial_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing Then
             If Not (String.IsNullOrEmpty(value.Trim)) Then
-                m_DataQuery.AddCriteria("Serial_TX", CStr(value), "String", GalriVik.DataqueryOps.EndsWith, True)
+                m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             End If
 
         End If
@@ -473,7 +473,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
     Public Sub SetWhere_Serial_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If Not (String.IsNullOrEmpty(value.Trim)) Then
-                m_DataQuery.AddCriteria("Serial_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
+                m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
 
         End If
@@ -490,15 +490,15 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
                 ' plain Equals, only "C", "E", "SW", "EW" and "ENC" add a criterion, and any
                 ' other code adds none.
                 If QueryOption = "C" Then
-                    m_DataQuery.AddCriteria("Serial_TX", CStr(value), "String", GalriVik.DataqueryOps.Contains, True)
+                    m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Serial_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals)
+                    m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
-                    m_DataQuery.AddCriteria("Serial_TX", CStr(value), "String", GalriVik.DataqueryOps.StartsWith, True)
+                    m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
-                    m_DataQuery.AddCriteria("Serial_TX", CStr(value), "String", GalriVik.DataqueryOps.EndsWith, True)
+                    m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Serial_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
+                    m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If

@@ -38,7 +38,7 @@ Public Class V_PickListDetailQueryHelper
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) Then
             ' The value goes in as the caller's original string, untrimmed, rather than as the
             ' Decimal the Equals method sends.
-            m_DataQuery.AddCriteria("Item_ID", CStr(value), "Decimal", DataqueryOps.GreaterThan)
+            m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -94,7 +94,7 @@ Public Class V_PickListDetailQueryHelper
     Public Sub SetWhere_Transfer_Dtl_ID_GreaterThan(ByVal value As String)
         ' Zero is accepted here, and the untrimmed string is passed on.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) Then
-            m_DataQuery.AddCriteria("Transfer_Dtl_ID", CStr(value), "Decimal", DataqueryOps.GreaterThan)
+            m_DataQuery.AddCriteria("Transfer_Dtl_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -149,7 +149,7 @@ Public Class V_PickListDetailQueryHelper
     Public Sub SetWhere_Transfer_ID_GreaterThan(ByVal value As String)
         ' Zero is accepted here, and the untrimmed string is passed on.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) Then
-            m_DataQuery.AddCriteria("Transfer_ID", CStr(value), "Decimal", DataqueryOps.GreaterThan)
+            m_DataQuery.AddCriteria("Transfer_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -205,7 +205,7 @@ Public Class V_PickListDetailQueryHelper
         ' Zero is accepted here, unlike the Equals method above, and the untrimmed string is
         ' passed on.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) Then
-            m_DataQuery.AddCriteria("Last_Transfer_Qty_NR", CStr(value), "Decimal", DataqueryOps.GreaterThan)
+            m_DataQuery.AddCriteria("Last_Transfer_Qty_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 

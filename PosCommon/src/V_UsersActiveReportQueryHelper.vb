@@ -49,7 +49,7 @@ Public Class V_UsersActiveReportQueryHelper
                        Exit Sub
                    End If
                    'Next line is for numeric value
-                   Me.m_DataQuery.AddCriteria("users_userid", CType(value, String), "Decimal", DataqueryOps.GreaterThan)
+                   Me.m_DataQuery.AddCriteria("users_userid", value, "Decimal", DataqueryOps.GreaterThan)
 
                End If
            End If
@@ -222,7 +222,7 @@ Public Class V_UsersActiveReportQueryHelper
                        Exit Sub
                    End If
                    'Next line is for numeric value
-                   Me.m_DataQuery.AddCriteria("Total_NR", CType(value, String), "Decimal", DataqueryOps.GreaterThan)
+                   Me.m_DataQuery.AddCriteria("Total_NR", value, "Decimal", DataqueryOps.GreaterThan)
 
                End If
            End If
@@ -283,7 +283,7 @@ Public Class V_UsersActiveReportQueryHelper
                        Exit Sub
                    End If
                    'Next line is for numeric value
-                   Me.m_DataQuery.AddCriteria("Store_ID", CType(value, String), "Decimal", DataqueryOps.GreaterThan)
+                   Me.m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.GreaterThan)
 
                End If
            End If
@@ -580,7 +580,7 @@ Public Class V_UsersActiveReportQueryHelper
                        Exit Sub
                    End If
                    'Next line is for numeric value
-                   Me.m_DataQuery.AddCriteria("Sale_Count", CType(value, String), "Decimal", DataqueryOps.GreaterThan)
+                   Me.m_DataQuery.AddCriteria("Sale_Count", value, "Decimal", DataqueryOps.GreaterThan)
 
                End If
            End If

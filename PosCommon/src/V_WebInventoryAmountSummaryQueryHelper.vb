@@ -87,7 +87,7 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
         Else
             ' This is the only Warehouse_Name_TX text setter that omits the trailing True
             ' argument. EqualsNoCase passes the same operator with True.
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", CStr(value), "String", DataqueryOps._Equals)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -164,7 +164,7 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Web_Location_ID", CStr(value), "String", DataqueryOps._Equals)
+            m_DataQuery.AddCriteria("Web_Location_ID", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -311,7 +311,7 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Web_Inventory_Item_ID", CStr(value), "String", DataqueryOps._Equals)
+            m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
