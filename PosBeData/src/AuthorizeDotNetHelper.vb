@@ -145,8 +145,7 @@ Public Class AuthorizeDotNetHelper
         Dim request As String = "{ ""getTransactionDetailsRequest"": { " & GetMerchantAuth()
         request &= """transId"": """ & JsonEscape(transactionID) & """ }}"
 
-        Dim resp = Await SendRequest(request)
-        Return resp
+        Return Await SendRequest(request)
     End Function
 
     Public Async Function RemoveStoredCard(ByVal profileID As String, ByVal pymtProfileID As String) As Task(Of Boolean)
@@ -484,8 +483,7 @@ Public Class AuthorizeDotNetHelper
             ' already closed paymentProfile and profile with "}}".
             sb.Append("""authorizationIndicatorType"": { ""authorizationIndicator"": ""final"" }}}}")
 
-            Dim resp As String = Await SendRequest(sb.ToString)
-            Return resp
+            Return Await SendRequest(sb.ToString)
         Else
             Return String.Empty
         End If

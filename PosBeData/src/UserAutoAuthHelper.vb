@@ -253,8 +253,7 @@ Public Class UserAutoAuthHelper
     End Function
 
     Public Function GetAuthFilePath()
-        Dim tempFile = System.IO.Path.Combine(m_dm.GetAppDataPath(), "user_auto_auth.json")
-        Return tempFile
+        Return System.IO.Path.Combine(m_dm.GetAppDataPath(), "user_auto_auth.json")
     End Function
 
     Public Sub WriteSuccessfulLogin()

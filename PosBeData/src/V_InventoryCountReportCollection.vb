@@ -24,8 +24,7 @@ Public Class V_InventoryCountReportCollection
     End Property
 
     Protected Overrides Function AddNewCore() As Object
-        Dim addedItem = NewV_InventoryCountReport()
-        Return addedItem
+        Return NewV_InventoryCountReport()
     End Function
     Public Function NewV_InventoryCountReport() As V_InventoryCountReport
         Return NewV_InventoryCountReport(True)

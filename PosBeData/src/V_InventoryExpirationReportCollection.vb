@@ -24,8 +24,7 @@ Public Class V_InventoryExpirationReportCollection
     End Property
 
     Protected Overrides Function AddNewCore() As Object
-        Dim addedItem = NewV_InventoryExpirationReport()
-        Return addedItem
+        Return NewV_InventoryExpirationReport()
     End Function
     Public Function NewV_InventoryExpirationReport() As V_InventoryExpirationReport
         Return NewV_InventoryExpirationReport(True)

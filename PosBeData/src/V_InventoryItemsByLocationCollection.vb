@@ -23,8 +23,7 @@ Public Class V_InventoryItemsByLocationCollection
     End Property
 
     Protected Overrides Function AddNewCore() As Object
-        Dim addedItem = NewV_InventoryItemsByLocation()
-        Return addedItem
+        Return NewV_InventoryItemsByLocation()
     End Function
     Public Function NewV_InventoryItemsByLocation() As V_InventoryItemsByLocation
         Return NewV_InventoryItemsByLocation(True)

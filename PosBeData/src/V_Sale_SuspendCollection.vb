@@ -50,8 +50,7 @@ Public Class V_Sale_SuspendCollection
     ''' New rows added through binding get a fresh GUID and defaults.
     ''' </summary>
     Protected Overrides Function AddNewCore() As Object
-        Dim l = NewV_Sale_Suspend()
-        Return l
+        Return NewV_Sale_Suspend()
     End Function
 
 

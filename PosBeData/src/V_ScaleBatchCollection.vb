@@ -46,8 +46,7 @@ Public Class V_ScaleBatchCollection
 
 
     Protected Overrides Function AddNewCore() As Object
-        Dim l = NewV_ScaleBatch()
-        Return l
+        Return NewV_ScaleBatch()
     End Function
 
 

@@ -64,8 +64,7 @@ Public Class V_ScaleBatchDtlCollection
 
 
     Protected Overrides Function AddNewCore() As Object
-        Dim l = NewV_ScaleBatchDtl()
-        Return l
+        Return NewV_ScaleBatchDtl()
     End Function
 
 

@@ -618,8 +618,7 @@ Public Class V_WarehouseInventoryExpirationReport
     ''' </summary>
     Public Overrides ReadOnly Property PkId As Object
         Get
-            Dim tmp = Nothing
-            Return tmp
+            Return Nothing
         End Get
     End Property
 
