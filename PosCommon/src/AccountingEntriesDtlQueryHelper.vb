@@ -90,8 +90,8 @@ Public Class AccountingEntriesDtlQueryHelper
     End Sub
 
     ''' <summary>
-    ''' Amount range on Amnt_NR. Nothing is added unless the start value is numeric. The end
-    ''' value only decides which operator is used.
+    ''' Amount range on Amnt_NR. Nothing is added unless the start value is numeric. Without a
+    ''' numeric end value the range has no upper end.
     ''' </summary>
     Public Sub SetWhere_Amnt_NR_Between(ByVal value As String, ByVal endvalue As String)
         If String.IsNullOrEmpty(value) = False Then
@@ -107,12 +107,12 @@ Public Class AccountingEntriesDtlQueryHelper
                     criteria1.value = value
                     criteria1.Endvalue = endvalue
                 Else
-                    ' With no usable end value, the start value becomes an upper bound
-                    ' (Amnt_NR <= value), not a lower one. For example, ("50", "") matches
-                    ' amounts of 50 and below.
+                    ' With no usable end value, the start value is a lower bound
+                    ' (Amnt_NR >= value). For example, ("50", "") matches amounts of 50 and
+                    ' above.
                     Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
                     criteria1.colname = "Amnt_NR"
-                    criteria1.op = GalriVik.DataqueryOps.LessThanOrEqualTo
+                    criteria1.op = GalriVik.DataqueryOps.GreaterThanOrEqualTo
                     criteria1.value = value
                 End If
             End If

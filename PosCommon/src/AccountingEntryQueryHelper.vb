@@ -31,9 +31,10 @@ Public Class AccountingEntryQueryHelper
                                                   "from Accounting_Batch"
         ' StartParen here and EndParen on the IS NULL criterion keep the OR inside one group.
         ' Dropping either paren lets the OR reach past this pair to other criteria on the
-        ' query.
+        ' query. A criterion's condition joins it to the next one, so OR_ here joins this test
+        ' to the IS NULL test inside the parens.
         qc.StartParen = True
-        qc.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
+        qc.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 
         Dim subqCriteria As New DataQueryCriteria
         subqCriteria.colname = "Imported_YN"
@@ -50,9 +51,10 @@ Public Class AccountingEntryQueryHelper
         ' without it entries never placed in any batch would be dropped.
         qc.op = DataqueryOps.IsNull
         qc.EndParen = True
-        ' OR_ joins this test to the NOT IN test inside the parens. With AND_ no row could
-        ' match: a NULL batch makes NOT IN unknown, and a set batch makes IS NULL false.
-        qc.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
+        ' The NOT IN test is joined to this one with OR_. With AND_ no row could match: a NULL
+        ' batch makes NOT IN unknown, and a set batch makes IS NULL false. AND_ here joins the
+        ' group to the criteria added after it.
+        qc.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
 
     End Sub
     ''' <summary>
@@ -74,14 +76,14 @@ Public Class AccountingEntryQueryHelper
             ' The paren pair keeps the OR from binding to neighbouring criteria, the same as
             ' in SetWhere_BatchID_NotIN_ImportedBatch.
             qc.StartParen = True
-            qc.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
+            qc.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Credit_Accounting_Dept_ID"
             qc.op = DataqueryOps._Equals
             qc.value = value
             qc.EndParen = True
-            qc.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
+            qc.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
         End If
     End Sub
 
@@ -128,7 +130,7 @@ Public Class AccountingEntryQueryHelper
             qc.colname = "Accounting_Batch_ID"
             qc.op = DataqueryOps.InQuery
             qc.StaticInValues = l.ToList
-            qc.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
+            qc.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
         Else
             SetWhere_Accounting_Batch_ID_IsNull()
         End If

@@ -64,12 +64,28 @@ Partial Public Class CostChange2QueryHelper
         ro2.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
     End Sub
 
+    ''' <summary>
+    ''' InSearch lists part numbers separated by commas, each bare or in single quotes ('A1','O''Neil').
+    ''' Each part number is bound as a value of its own, in one bracketed OR group.
+    ''' </summary>
     Public Sub SetWhere_Item_ID_IN_VendorPartNoInSearch(ByVal Vendor_ID As Integer, ByVal InSearch As String)
         Dim ro As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         ro.colname = "Item_ID"
         ro.op = DataqueryOps.InQuery
-        ro.NamedSubQuery = "Select Item_ID from VendorPartNo Where VendorPartNo.VendorPartNo IN (" & InSearch & ") and VendorPartNo.Vendor_ID = " & Vendor_ID & " and Activ_YN = 'Y'"
-
+        ro.NamedSubQuery = "Select Item_ID from VendorPartNo Where VendorPartNo.Vendor_ID = " & Vendor_ID & " and Activ_YN = 'Y'"
+        For Each s As String In InSearch.Split(","c)
+            Dim partNo As String = s.Trim
+            If partNo.Length > 1 AndAlso partNo.StartsWith("'") AndAlso partNo.EndsWith("'") Then partNo = partNo.Substring(1, partNo.Length - 2).Replace("''", "'")
+            Dim ro2 As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria
+            ro2.TableName = "VendorPartNo"
+            ro2.colname = "VendorPartNo"
+            ro2.value = partNo
+            ro2.op = DataqueryOps._Equals
+            ro2.StartParen = (ro.NameSubQueryCriteria.Count = 0)
+            ro2.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
+            ro.NameSubQueryCriteria.Add(ro2)
+        Next
+        ro.NameSubQueryCriteria(ro.NameSubQueryCriteria.Count - 1).EndParen = True
     End Sub
 
     Public Sub SetWhere_Style_Search(ByVal value As String)

@@ -274,11 +274,28 @@ Partial Public Class CostChangeQueryHelper
       qiCriteria.NameSubQueryCriteria.Add(qAYNCriteria)
    End Sub
 
+   ''' <summary>
+   ''' InSearch lists part numbers separated by commas, each bare or in single quotes ('A1','O''Neil').
+   ''' Each part number is bound as a value of its own, in one bracketed OR group.
+   ''' </summary>
    Public Sub SetWhere_Item_ID_IN_VendorPartNoInSearch(ByVal Vendor_ID As Integer, ByVal InSearch As String)
       Dim qcCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
       qcCriteria.colname = "Item_ID"
       qcCriteria.op = GalriVik.DataqueryOps.InQuery
-      qcCriteria.NamedSubQuery = "Select Item_ID from VendorPartNo Where VendorPartNo.VendorPartNo IN (" + InSearch + ") and VendorPartNo.Vendor_ID = " + CStr(Vendor_ID) + " and Activ_YN = 'Y'"
+      qcCriteria.NamedSubQuery = "Select Item_ID from VendorPartNo Where VendorPartNo.Vendor_ID = " + CStr(Vendor_ID) + " and Activ_YN = 'Y'"
+      For Each s As String In InSearch.Split(","c)
+         Dim partNo As String = s.Trim()
+         If partNo.Length > 1 AndAlso partNo.StartsWith("'") AndAlso partNo.EndsWith("'") Then partNo = partNo.Substring(1, partNo.Length - 2).Replace("''", "'")
+         Dim qpCriteria As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria()
+         qpCriteria.TableName = "VendorPartNo"
+         qpCriteria.colname = "VendorPartNo"
+         qpCriteria.value = partNo
+         qpCriteria.op = GalriVik.DataqueryOps._Equals
+         qpCriteria.StartParen = (qcCriteria.NameSubQueryCriteria.Count = 0)
+         qpCriteria.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
+         qcCriteria.NameSubQueryCriteria.Add(qpCriteria)
+      Next
+      qcCriteria.NameSubQueryCriteria(qcCriteria.NameSubQueryCriteria.Count - 1).EndParen = True
    End Sub
 
    Public Sub SetWhere_PriceStoreIdEquals(ByVal value As String)

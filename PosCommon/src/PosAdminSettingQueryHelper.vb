@@ -50,7 +50,7 @@ Public Class PosAdminSettingQueryHelper
         DataQueryCriteria4.colname = "Name_TX"
         DataQueryCriteria4.op = GalriVik.DataqueryOps._Equals
         DataQueryCriteria4.value = "SALEDISCOUNTNAME"
-        DataQueryCriteria4.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
+        DataQueryCriteria4.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
         ' This closes the bracket opened on DataQueryCriteria2. Any Name_TX test added to the
         ' group must go between the two.
         DataQueryCriteria4.EndParen = True

@@ -106,10 +106,9 @@ Public Class V_HouseChargesAndPymtsReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Amnt_NR_Equals(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
+            ' An amount of zero is matched too.
             If IsNumeric(value) Then
-                If CDbl(value) Then
-                    m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
-                End If
+                m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub

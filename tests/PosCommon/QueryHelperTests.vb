@@ -53,6 +53,35 @@ Public Class QueryHelperTests
         orders.SetWhere_Style_TX("V", "SW")
         Assert.Equal("Select * from M where Mod_BY = @P1", Regex.Replace(Command(menus, "Select * from M").CommandText, "\s+", " ").Trim())
         Assert.Equal("Select * from M where upper(Style_TX) like upper(@P1) ||'%'", Regex.Replace(Command(orders, "Select * from M").CommandText, "\s+", " ").Trim())
+
+        Dim sql = Function(q As BaseQueryHelper) Regex.Replace(Command(q, "Select * from T").CommandText, "\s+", " ").Trim()
+        Dim parts As New CostChange2QueryHelper
+        parts.SetWhere_Item_ID_IN_VendorPartNoInSearch(5, "'A1', 'O''Neil'")
+        cmd = Command(parts, "Select * from T")
+        Assert.Equal("Select * from T where Item_ID In (Select Item_ID from VendorPartNo Where VendorPartNo.Vendor_ID = 5 and Activ_YN = 'Y' and " &
+                     "( VendorPartNo.VendorPartNo = @P1 or VendorPartNo.VendorPartNo = @P2))", Regex.Replace(cmd.CommandText, "\s+", " ").Trim())
+        Assert.Equal(New Object() {"A1", "O'Neil"}, (From p As DbParameter In cmd.Parameters Select p.Value).ToArray())
+        Dim dtl As New AccountingEntriesDtlQueryHelper
+        dtl.SetWhere_Amnt_NR_Between("50", "")
+        Assert.Equal("Select * from T where Amnt_NR >= @P1", sql(dtl))
+        Dim entries As New AccountingEntryQueryHelper
+        entries.SetWhere_Accounting_Batch_ID_In(New Decimal() {3D})
+        entries.SetWhere_Debit_Or_Credit_Accounting_Dept_ID_Equals("5")
+        entries.SetWhere_Accounting_Entry_ID_Equals("12")
+        Assert.Equal("Select * from T where Accounting_Batch_ID In (@P1) and ( Debit_Accounting_Dept_ID = @P2 or Credit_Accounting_Dept_ID = @P3) and " &
+                     "Accounting_Entry_ID = @P4", sql(entries))
+        Dim unbatched As New AccountingEntryQueryHelper
+        unbatched.SetWhere_BatchID_NotIN_ImportedBatch()
+        unbatched.SetWhere_Accounting_Entry_ID_Equals("12")
+        Assert.Equal("Select * from T where (Accounting_Batch_ID Not In (Select Accounting_Batch_ID from Accounting_Batch where Imported_YN = @P1) or " &
+                     "Accounting_Batch_ID is null ) and Accounting_Entry_ID = @P2", sql(unbatched))
+        Dim admin As New PosAdminSettingQueryHelper
+        admin.SetWhere_SubmenuSettings()
+        admin.SetWhere_Setting_ID_Equals("12")
+        Assert.EndsWith(") and Setting_ID = @P5", sql(admin))
+        Dim house As New V_HouseChargesAndPymtsReportQueryHelper
+        house.SetWhere_Amnt_NR_Equals("0")
+        Assert.Equal("Select * from T where Amnt_NR = @P1", sql(house))
     End Sub
 
     <Fact>
