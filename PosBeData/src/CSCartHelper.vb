@@ -122,7 +122,7 @@ Public Class CSCartHelper
 								End If
 							Next
 						End If
-						If ProductJSON.Substring(0, 1) = "{" Then ProductJSON &= "}"
+						If ProductJSON.StartsWith("{") Then ProductJSON &= "}" Else ProductJSON = "{}"
 						' The serialized shipment loses its closing brace so the products map can
 						' be appended and the brace restored.
 						Dim json As String = JsonConvert.SerializeObject(oShipment)

@@ -55,7 +55,9 @@ Public Class DVXChangeSettings
                 SetDVX.SoftwareUsername = dm.Settings.NetUsername
                 SetDVX.SoftwarePassword = dm.Settings.NetPassword
                 SetDVX.CustomerUsername = vchs.Item(0).Import_Username_TX
-                SetDVX.CustomerPassword = vchs.Item(0).Import_Password_TX
+                Dim Ptr As IntPtr = Runtime.InteropServices.Marshal.SecureStringToBSTR(ds.DecryptData(vchs.Item(0).Import_Password_TX))
+                SetDVX.CustomerPassword = Runtime.InteropServices.Marshal.PtrToStringUni(Ptr)
+                Runtime.InteropServices.Marshal.ZeroFreeBSTR(Ptr)
                 Return SetDVX
             Else
                 Return Nothing

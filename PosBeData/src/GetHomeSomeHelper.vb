@@ -95,9 +95,10 @@ Public Class GetHomeSomeHelper
 
     Private Sub CreateCSVFile(ByVal Store_ID As Integer, ByVal filepath As String, ByVal storeName As String, Optional saveFile As Boolean = False)
         WriteLogMessage($"Retrieving item data for store ""{storeName}"".")
-        Dim itemData = getItemData(Store_ID, m_DataManager.Settings.WebSyncSendSales)
+        Dim getSales As Boolean = m_DataManager.Settings.WebSyncSendSales
+        Dim itemData = getItemData(Store_ID, getSales)
         If (itemData.Count > 0) Then
-            Dim csvContents As String = getFileContents(itemData)
+            Dim csvContents As String = If(getSales, getFileContents(itemData), getFileContentsNoSales(itemData))
             Dim xchange As New GetHomeSome()
             AddHandler xchange.LogMessage, AddressOf WriteLogMessage
             Dim csvFileName As String = getCSVFileName(storeName)

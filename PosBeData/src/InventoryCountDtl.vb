@@ -166,10 +166,10 @@ Partial Public Class InventoryCountDtl
     End Property
 
     Public Sub PropertyChangedHandler(ByVal sender As Object, ByVal e As System.ComponentModel.PropertyChangedEventArgs)
-        ' Every property change on the line recomputes the parent count's totals. ParentList and
-        ' its ParentInventoryCount must therefore be set before any change notification reaches
-        ' this handler.
-        ParentList.ParentInventoryCount.UpdateTotals()
+        ' Every property change on a line in a list recomputes the parent count's totals; a line
+        ' with no list yet, such as a clone, has no totals to recompute. A listed line's
+        ' ParentInventoryCount must be set before any change notification reaches this handler.
+        If ParentList IsNot Nothing Then ParentList.ParentInventoryCount.UpdateTotals()
     End Sub
 
 

@@ -420,7 +420,7 @@ Public Class LocalSettings
                 ' add rights to the directory from Windows > Properties
                 ' cleaner approach than altering AD
                 Dim dInfo As DirectorySecurity = Directory.GetAccessControl(SettingsFullPath)
-                dInfo.AddAccessRule(New FileSystemAccessRule("Everyone", FileSystemRights.FullControl, AccessControlType.Allow))
+                dInfo.AddAccessRule(New FileSystemAccessRule(System.Security.Principal.WindowsIdentity.GetCurrent().User, FileSystemRights.FullControl, AccessControlType.Allow))
                 Directory.SetAccessControl(SettingsFullPath, dInfo)
             Catch
 
@@ -430,7 +430,7 @@ Public Class LocalSettings
         reader.Writexml(Me.m_Settings, SettingsFullPathAndFileName, "updatesettings")
         Try
             Dim fi As FileSecurity = File.GetAccessControl(SettingsFullPathAndFileName)
-            fi.AddAccessRule(New FileSystemAccessRule("Everyone", FileSystemRights.Modify, AccessControlType.Allow))
+            fi.AddAccessRule(New FileSystemAccessRule(System.Security.Principal.WindowsIdentity.GetCurrent().User, FileSystemRights.Modify, AccessControlType.Allow))
             File.SetAccessControl(SettingsFullPathAndFileName, fi)
 
         Catch ex As Exception

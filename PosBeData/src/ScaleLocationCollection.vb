@@ -122,6 +122,10 @@ Public Class ScaleLocationCollection
             Finally
                 ds.Close()
             End Try
+        Else
+            ' The local service has no all-with-details call: each location is read with its details,
+            ' each request on a service of its own.
+            dtos = eds.GetScaleLocations(New DataQuery, Me.m_DataManager.UserAuth).SelectMany(Function(l) Me.m_DataManager.EmitterDataService.GetScaleLocationWithDetails(l.Scale_Location_ID.Value, Me.m_DataManager.UserAuth)).ToArray
         End If
         If dtos IsNot Nothing Then
             For Each dto In dtos

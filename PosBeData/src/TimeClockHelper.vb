@@ -1203,8 +1203,9 @@ Public Class TimeClockHelper
                     ' For week 1, rows whose week number is higher than the previous Sunday's also
                     ' count, because the last days of December fall in the same Sunday-to-Saturday
                     ' week. Example: with sundaysList 51, 52, 1, days numbered 53 are counted with
-                    ' week 1.
-                    If h.PunchType = "REG" And (wkOfYear = sunday Or (sunday = 1 AndAlso wkOfYear > sundaysList(startCheck))) And h.UserId = u.UserId Then
+                    ' week 1. When week 1 is the first listed, there is no previous Sunday and only
+                    ' its own days count.
+                    If h.PunchType = "REG" And (wkOfYear = sunday Or (sunday = 1 AndAlso weekCheck > 0 AndAlso wkOfYear > sundaysList(startCheck))) And h.UserId = u.UserId Then
 
                         hours = hours + h.Hours
                         minutes += h.FullMinutes + (h.FullHours * 60)

@@ -26,8 +26,8 @@ Public Class V_ScaleBatchDtlCollection
 
 
     ''' <summary>
-    ''' Links the list to its batch instead of a data manager. Load and Update read m_DataManager
-    ''' directly, not the DataManager property, so they need the other constructor.
+    ''' Links the list to its batch instead of a data manager, so the DataManager property takes it
+    ''' from the batch's list.
     ''' </summary>
     Public Sub New(parentO As PosBeData.V_ScaleBatch)
         MyBase.New()
@@ -114,14 +114,14 @@ Public Class V_ScaleBatchDtlCollection
     Public Sub LoadDataUsingQuery()
         Me.ClearItems()
 
-        Dim ds = Me.m_DataManager.EmitterDataService
+        Dim ds = Me.DataManager.EmitterDataService
         Dim dtoList As PosCommon.dtoV_ScaleBatchDtl()
         If ds IsNot Nothing Then
-            dtoList = ds.GetV_ScaleBatchDtls(Me.Query.DataQuery, Me.m_DataManager.UserAuth).ToArray
+            dtoList = ds.GetV_ScaleBatchDtls(Me.Query.DataQuery, Me.DataManager.UserAuth).ToArray
         Else
-            Dim c = Me.m_DataManager.DataService
+            Dim c = Me.DataManager.DataService
             Try
-                dtoList = c.GetV_ScaleBatchDtls(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+                dtoList = c.GetV_ScaleBatchDtls(Me.Query.DataQuery, Me.DataManager.UserAuth)
             Finally
                 c.Close()
             End Try
@@ -137,16 +137,16 @@ Public Class V_ScaleBatchDtlCollection
     Public Overrides Sub LoadDataWithDetails(Id As Decimal)
         Me.ClearItems()
 
-        Dim ds = Me.m_DataManager.EmitterDataService
+        Dim ds = Me.DataManager.EmitterDataService
         Dim dtoList As PosCommon.dtoV_ScaleBatchDtl()
         If ds IsNot Nothing Then
-            dtoList = ds.GetV_ScaleBatchDtlWithDetails(Id, Me.m_DataManager.UserAuth).ToArray
+            dtoList = ds.GetV_ScaleBatchDtlWithDetails(Id, Me.DataManager.UserAuth).ToArray
         Else
-            Dim c = Me.m_DataManager.DataService
+            Dim c = Me.DataManager.DataService
             ' CInt rounds a fractional Id half to even (1.5 gives 2) and throws OverflowException
             ' beyond Int32.
             Try
-                dtoList = c.GetV_ScaleBatchDtlWithDetails(CInt(Id), Me.m_DataManager.UserAuth)
+                dtoList = c.GetV_ScaleBatchDtlWithDetails(CInt(Id), Me.DataManager.UserAuth)
             Finally
                 c.Close()
             End Try
@@ -167,15 +167,15 @@ Public Class V_ScaleBatchDtlCollection
         dtoList.AddRange((From s As V_ScaleBatchDtl In Me Where s.HasChanges Or s.IsInserted).Select(Function(s) s.GetDto))
         dtoList.AddRange(Me.DeletedItems.Select(Function(dBo) dBo.GetDto))
 
-        Dim ds = Me.m_DataManager.EmitterDataService
+        Dim ds = Me.DataManager.EmitterDataService
         Dim returnedDtoCollection As PosCommon.dtoV_ScaleBatchDtl()
 
         If ds IsNot Nothing Then
-            returnedDtoCollection = ds.UpdateV_ScaleBatchDtls(dtoList.ToArray, Me.m_DataManager.UserAuth).ToArray()
+            returnedDtoCollection = ds.UpdateV_ScaleBatchDtls(dtoList.ToArray, Me.DataManager.UserAuth).ToArray()
         Else
-            Dim c = Me.m_DataManager.DataService
+            Dim c = Me.DataManager.DataService
             Try
-                returnedDtoCollection = c.UpdateV_ScaleBatchDtls(dtoList.ToArray, Me.m_DataManager.UserAuth)
+                returnedDtoCollection = c.UpdateV_ScaleBatchDtls(dtoList.ToArray, Me.DataManager.UserAuth)
             Finally
                 c.Close()
             End Try

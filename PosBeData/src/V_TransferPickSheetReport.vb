@@ -106,8 +106,11 @@ Public Class V_TransferPickSheetReport
                 If Order_Multiple_NR.HasValue Then
                     nOM = Order_Multiple_NR
                 End If
-                ' Example: Order_Multiple_NR 24 with order_qty_nr 12 gives 2. When order_qty_nr is
-                ' Nothing, the lifted division yields Nothing.
+                ' Example: Order_Multiple_NR 24 with order_qty_nr 12 gives 2. A zero order_qty_nr
+                ' gives 0. When order_qty_nr is Nothing, the lifted division yields Nothing.
+                If order_qty_nr = 0 Then
+                    Return 0D
+                End If
                 Return nOM / order_qty_nr
             End If
             Return 0D

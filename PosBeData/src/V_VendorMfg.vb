@@ -155,7 +155,8 @@ Public Class V_VendorMfg
 				For Each address In Addresses
 					If address.Default_YN = "Y" AndAlso address.Ref_Address_CD = "PAY" Then
 						add = True
-						address = value
+						Addresses(Addresses.IndexOf(address)) = value
+						Exit For
 					End If
 				Next
 				For Each address In Addresses

@@ -212,7 +212,7 @@ Public Class WalnutCreekHelper
 
 
                             newItem.Unit_Cost_NR = item.Unit_Cost
-                            newItem.ActualUnitCost = item.Unit_Cost
+                            newItem.ActualUnitCost = item.Unit_Cost.GetValueOrDefault()
 
                             ' UPC and PLU each fall back on the other, and both are cut to 450
                             ' characters.
@@ -260,25 +260,23 @@ Public Class WalnutCreekHelper
                                                 newItem.Unit_Name_TX = ru.Unit_Name_TX
                                                 If newItem.Size_TX IsNot Nothing Then
                                                     If newItem.Size_TX.ToUpper.Contains("CT") Then
-                                                        ' Cuts the size just before the first "C", e.g. "12
-                                                        ' ct" becomes "12". If "C" is the first character
-                                                        ' the index is -1, and the exception is logged and
-                                                        ' the size is kept.
-                                                        newItem.Size_TX = newItem.Size_TX.Remove(newItem.Size_TX.ToUpper.IndexOf("C") - 1)
+                                                        ' Cuts the size at the first "C" and drops the spaces
+                                                        ' before it, e.g. "12 ct" and "12ct" become "12".
+                                                        newItem.Size_TX = newItem.Size_TX.Remove(newItem.Size_TX.ToUpper.IndexOf("C")).TrimEnd()
                                                     End If
                                                 End If
                                             ElseIf ss.Contains("QUART") AndAlso cs.Contains("QT") Then
                                                 newItem.Unit_Name_TX = ru.Unit_Name_TX
                                                 If newItem.Size_TX IsNot Nothing Then
                                                     If newItem.Size_TX.ToUpper.Contains("QUART") Then
-                                                        newItem.Size_TX = newItem.Size_TX.Remove(newItem.Size_TX.ToUpper.IndexOf("Q") - 1)
+                                                        newItem.Size_TX = newItem.Size_TX.Remove(newItem.Size_TX.ToUpper.IndexOf("Q")).TrimEnd()
                                                     End If
                                                 End If
                                             ElseIf ss.Contains("GAL") AndAlso cs.Contains("GALLON") Then
                                                 newItem.Unit_Name_TX = ru.Unit_Name_TX
                                                 If newItem.Size_TX IsNot Nothing Then
                                                     If newItem.Size_TX.ToUpper.Contains("GAL") Then
-                                                        newItem.Size_TX = newItem.Size_TX.Remove(newItem.Size_TX.ToUpper.IndexOf("G") - 1)
+                                                        newItem.Size_TX = newItem.Size_TX.Remove(newItem.Size_TX.ToUpper.IndexOf("G")).TrimEnd()
                                                     End If
                                                 End If
                                             End If

@@ -36,4 +36,18 @@ Public Class DataManagerStartTests
             Assert.Equal({"ST"}, dm.BoLov.GetTaxCodesNoAll().Select(Function(t) t.Tax_CD))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub DutchValleySettingsOfACatalogHeaderGiveItsDecryptedPassword()
+        Using dm As DataManager = m_StandIn.NewDataManager()
+            Dim headers As New V_VendorCatalogHeaderCollection(dm)
+            Dim header As V_VendorCatalogHeader = headers.NewV_VendorCatalogHeader()
+            header.Vendor_ID = 1 : header.Activ_YN = "Y" : header.Import_Username_TX = "store1"
+            header.Import_Password_TX = New DataSecurity().EncryptData("secret")
+            headers.Update()
+            dm.LoadNewObjects()
+            Dim dvx = DVXChangeSettings.GetDVXChangeSettings(1, dm, CInt(header.Vendor_Catalog_Header_ID.Value))
+            Assert.Equal("secret", dvx.CustomerPassword)
+        End Using
+    End Sub
 End Class

@@ -1,8 +1,8 @@
 Imports PosBeData
 
 ''' <summary>
-''' DeptCollection's requests over the Emitter channel (DataManager.EmitterDataService), answered by
-''' the PosBeService stand-in's responder from the same store as its WCF side.
+''' DeptCollection's and the scale lists' requests over the Emitter channel (DataManager.EmitterDataService),
+''' answered by the PosBeService stand-in's responder from the same store as its WCF side.
 ''' </summary>
 Public Class EmitterChannelTests
     Implements IClassFixture(Of PosBeStandIn)
@@ -56,6 +56,27 @@ Public Class EmitterChannelTests
                 Assert.Equal("Bread", Assert.Single(Assert.Single(loaded).Categories).Name_TX)
                 Assert.True(produce.Dept_ID > 0)
                 Assert.Superset(New HashSet(Of String)({"/depts/GetDepts", "/depts/UpdateDepts", "/depts/GetDeptWithDetails"}), New HashSet(Of String)(responder.Answered))
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ScaleLocationsAndBatchLinesGoOverTheChannel()
+        Using responder As PosBeServiceHost.EmitterResponder = m_StandIn.StartEmitter("127.0.0.1", 8085, "channel-key", "store-1")
+            Using dm As DataManager = m_StandIn.NewDataManager()
+                StoreEmitterSettings(dm)
+                dm.LoadNewObjects()
+                Dim locations As New ScaleLocationCollection(dm)
+                locations.NewScaleLocation().Value_TX = "Deli"
+                locations.Update()
+                locations.LoadAllDataWithDetails()
+                Assert.Contains("Deli", locations.Select(Function(l) l.Value_TX))
+                ' Lines made under a batch reach the DataManager through the batch's list.
+                Dim lines As V_ScaleBatchDtlCollection = New V_ScaleBatchCollection(dm).NewV_ScaleBatch().ScaleBatchDetails
+                lines.NewV_ScaleBatchDtl().PLU_TX = "101"
+                lines.Update()
+                Assert.True(lines(0).Scale_Batch_Dtl_ID > 0)
+                Assert.Contains("/v_scalebatchdtls/UpdateV_ScaleBatchDtls", responder.Answered)
             End Using
         End Using
     End Sub

@@ -132,6 +132,7 @@ Public Class InvoicingTests
             lines.Query.SetWhere_Item_ID_Equals("10")
             lines.LoadDataUsingQuery()
             Assert.Equal(4D, Assert.Single(lines).Qty_NR)
+            Assert.Equal(4D, Assert.Single(lines.GetClone()).Qty_NR)
         End Using
     End Sub
 
@@ -180,6 +181,16 @@ Public Class InvoicingTests
             End Try
             Assert.Equal(41D, Assert.Single(dtl.InvoiceDtlKits).Reg_Kit_Dtl_Price_NR)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub APayToAddressSetOnAVendorIsTheOneReadBack()
+        Dim vendor As New V_VendorMfg()
+        Dim old As VendorAddress = vendor.Addresses.NewVendorAddress()
+        old.Ref_Address_CD = "PAY" : old.Default_YN = "Y"
+        Dim given As New VendorAddress With {.Ref_Address_CD = "PAY", .Default_YN = "Y", .Address_TX = "2 Mill Road"}
+        vendor.PayToAddress = given
+        Assert.Same(given, vendor.PayToAddress)
     End Sub
 
     <Fact>

@@ -39,5 +39,8 @@ Public Class ItemLocatorTests
         line.Last_Order_Case_Qty = 4D
         Assert.Equal(48D, line.Last_Order_Qty)
         Assert.Equal(4D, line.Last_Order_Case_Qty)
+        ' A transfer pick sheet line with a stored case size of zero shows no cases.
+        Dim sheetLine As New V_TransferPickSheetReport With {.Order_Multiple_NR = 24D, .order_qty_nr = 0D}
+        Assert.Equal(0D, sheetLine.Order_Multiple_Cases.Value)
     End Sub
 End Class

@@ -69,6 +69,13 @@ Public Class TimeClockTests
                 Select(Function(h) String.Format("{0} {1} {2:ddd} {3:0.00} {4}h{5}m", h.UserId, h.PunchType, h.StartDate, h.Hours, h.FullHours, h.FullMinutes))
             Assert.Equal({"1 REG Fri 2.00 2h0m", "1 REG Sat 0.00 0h0m", "2 REG Fri 7.25 7h15m", "2 REG Sat 3.75 3h45m",
                           "1 OVER Fri 7.50 7h30m", "1 OVER Sat 9.50 9h30m", "2 OVER Sat 3.50 3h30m"}, rows)
+
+            ' Two such weeks from the year's first day: each week's REG hours past 40 alone are overtime.
+            Dim january As New Date(2024, 1, 1)
+            SaveWeek(dm, january) : SaveWeek(dm, january.AddDays(7))
+            days = helper.getHourTotalsPerDayPerUser(helper.GetPunches(startDate:=january, endDate:=january.AddDays(13), orderBy:="Punch_DT, UserID"))
+            Dim overtime = Function(user As Integer) days.Where(Function(h) h.UserId = user AndAlso h.PunchType = "OVER").Sum(Function(h) h.Hours)
+            Assert.Equal({34D, 7D}, {overtime(1), overtime(2)})
         End Using
     End Sub
 

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Web orders becoming invoices against the PosBeService stand-in: CSVOrderImportHelper's file import
-''' and CSCartHelper's download from a shop answered by a loopback responder, and its upload of web items.
+''' and CSCartHelper's download from a shop answered by a loopback responder, and its upload of web items and tracking.
 ''' </summary>
 Public Class WebOrderImportTests
     Implements IClassFixture(Of PosBeStandIn)
@@ -215,10 +215,12 @@ Public Class WebOrderImportTests
             Next
             items.Update()
             Dim sent As New List(Of String)
+            Dim shipped As String = Nothing
             ' The shop has W1 as its product 55; every product search lists it.
             Using shop As New LoopbackResponder(
                 Function(request, body)
                     If request = "GET /stores/1/products" Then Return "{""products"":[{""product_id"":55,""product_code"":""W1""}],""params"":{}}"
+                    If request = "POST /stores/1/shipments" Then shipped = body : Return "{""shipment_id"":42}"
                     SyncLock sent
                         sent.Add(request & " " & Newtonsoft.Json.Linq.JObject.Parse(body)("product_code").ToString())
                     End SyncLock
@@ -231,8 +233,16 @@ Public Class WebOrderImportTests
                 cart.Web_Store_ID = 2D
                 integrations.Update()
                 Call New PosBeData.CSCartHelper(dm, "Items").UploadWebsiteItems()
+
+                ' A shipment of a web order whose invoice has no lines is posted with no products.
+                Dim shipments As New PosBeData.ShipmentsCollection(dm)
+                Dim shipment = shipments.NewShipments()
+                shipment.Invoice_ID = 77D : shipment.Invoice_Web_Link_ID = 5D : shipment.Web_Ship_CD = "1" : shipment.Track_TX = "Z9" : shipment.Activ_YN = "Y"
+                shipments.Update()
+                Call New PosBeData.CSCartHelper(dm, "Items").UploadTrackingNumbers()
             End Using
             Assert.Equal({"PUT /stores/1/products/55 W1", "POST /stores/1/products W2"}, sent)
+            Assert.EndsWith(",""products"":{}}", shipped)
         End Using
     End Sub
 

@@ -1,6 +1,6 @@
 ''' <summary>
-''' The payment gateway's card update (against a loopback gateway) and the GetHomeSome item file,
-''' on settings and rows kept by the PosBeService stand-in.
+''' The payment gateway's card update (against a loopback gateway), the GetHomeSome item file and
+''' the supplier's item feed (a loopback feed), on settings and rows kept by the PosBeService stand-in.
 ''' </summary>
 Public Class WebServiceHelperTests
     Implements IClassFixture(Of PosBeStandIn)
@@ -76,6 +76,44 @@ Public Class WebServiceHelperTests
             Dim values As String() = lines(1).Split(","c)
             Assert.Equal("""2.5""", values(Array.IndexOf(names, """Unit_Price_NR""")))
             Assert.Equal("""Y""", values(Array.IndexOf(names, """On_Sale_YN""")))
+
+            ' With sales not sent, the file has the no-sales columns of the view it is read from.
+            dm.Settings.WriteSetting("WebSyncSendSales", "N")
+            dm.Settings.LoadSettings()
+            Call New PosBeData.GetHomeSomeHelper(dm, Nothing).CreateCSVFiles(folder, True)
+            Dim header As String = IO.File.ReadAllLines(IO.Directory.GetFiles(folder).Single())(0)
+            IO.Directory.Delete(folder, True)
+            Assert.DoesNotContain("Past_1_Day_Sales_NR", header)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WalnutCreekSizeWrittenAgainstItsUnitKeepsItsNumber()
+        Using feed As New LoopbackResponder(
+            Function(request, body)
+                If request = "POST /token" Then Return "{""access_token"":""t""}"
+                Return "[{""ItemName"":""Nuts"",""ItemNum"":""N1"",""ItemSize"":""12CT"",""UnitOfMeasure"":""CT"",""CategoryCode"":""NUT""}," &
+                    "{""ItemName"":""Milk"",""ItemNum"":""M1"",""ItemSize"":""2QUART"",""UnitOfMeasure"":""QUART"",""CategoryCode"":""DAIRY""}]"
+            End Function)
+            Using dm = m_StandIn.NewDataManager()
+                Dim settings As New PosBeData.SettingCollection(dm)
+                For Each s As String() In {New String() {"WCFLoginURL", feed.Url & "/token"}, New String() {"WCFURLBase", feed.Url}}
+                    Dim setting = settings.NewSetting()
+                    setting.Ref_Setting_CD = s(0) : setting.Value_TX = s(1) : setting.Activ_YN = "Y"
+                Next
+                settings.Update()
+                Dim units As New PosBeData.RefUnitCollection(dm)
+                For Each name As String In {"COUNT", "QT"}
+                    Dim unit = units.NewRefUnit()
+                    unit.Unit_Name_TX = name : unit.Activ_YN = "Y"
+                Next
+                units.Update()
+                dm.LoadNewObjects()
+
+                ' The feed gives no unit cost.
+                Dim added = New PosBeData.WalnutCreekHelper(2).GetItems("A1", "Walnut", 1, dm)
+                Assert.Equal({"12", "2"}, added.Select(Function(i) i.Size_TX))
+            End Using
         End Using
     End Sub
 End Class
