@@ -601,6 +601,7 @@ Public Class OracleBaseQuery
         LessThanParams.Clear()
         DateGreaterThanParams.Clear()
         DateLessThanParams.Clear()
+        IsNullParams.Clear()
         If oc IsNot Nothing Then
             oc.Parameters.Clear()
         End If

@@ -84,14 +84,13 @@ Public Class SqlCeBaseQuery
         End If
     End Sub
     ''' <summary>
-    ''' Closes and disposes only a connection that OpenConn opened. The flag holds just the last
+    ''' Closes only a connection that OpenConn opened. The flag holds just the last
     ''' OpenConn call on this instance.
     ''' </summary>
     Public Overrides Sub CloseConn(ByVal conn As IDBConn)
         If m_ConnOpenedByMe = True Then
             If conn.GetConn().State <> ConnectionState.Closed Then
                 conn.GetConn().Close()
-                conn.GetConn().Dispose()
             End If
             m_ConnOpenedByMe = False
         End If

@@ -460,9 +460,9 @@ Public Class AuthorizeDotNetHelper
             Dim sb As New System.Text.StringBuilder
             sb.Append("{ ""createTransactionRequest"": {" & GetMerchantAuth)
             sb.Append("""transactionRequest"": { ""transactionType"": ""authCaptureTransaction"", ")
-            ' The amount is formatted with the current culture, so 12.50D gives "12.50" only where
-            ' the decimal separator is a period.
-            sb.Append(String.Format("""amount"": ""{0}"", ", amount))
+            ' The amount is formatted with the invariant culture, so 12.50D gives "12.50" whatever
+            ' the machine's decimal separator.
+            sb.Append(String.Format(Globalization.CultureInfo.InvariantCulture, """amount"": ""{0}"", ", amount))
             sb.Append(String.Format("""profile"": {{ ""customerProfileId"": ""{0}"", ", JsonEscape(cust.CustomerProfileID)))
             Dim paymtProfFound As Boolean = False
             For Each pymProf In cust.CustomerPymtProfiles

@@ -376,6 +376,7 @@ Public Class DataManager
         ' The session refresh and the cache refresh would otherwise keep reaching the service.
         If m_SessionRefreshTimer IsNot Nothing Then m_SessionRefreshTimer.Stop()
         If m_BoLov IsNot Nothing Then m_BoLov.StopRefresh()
+        If m_HttpClient IsNot Nothing Then m_HttpClient.Dispose()
         DeleteTempDirectory()
     End Sub
 

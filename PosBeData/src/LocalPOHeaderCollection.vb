@@ -148,8 +148,13 @@ Public Class LocalPOHeaderCollection
         ' The transaction runs on the connection this list shares with the clones, so header and
         ' child writes commit together.
         col.DBConn.BeginTransaction()
-        col.Update()
-        col.DBConn.CommitTransaction()
+        Try
+            col.Update()
+            col.DBConn.CommitTransaction()
+        Catch
+            col.DBConn.RollBackTransaction()
+            Throw
+        End Try
         Return col.Item(0)
     End Function
 End Class

@@ -220,9 +220,9 @@ Public Class PriceHelper
                                   Pcol.LoadDataUsingQuery()
                                   If CustGroupID > 0 Then
                                       ' For a customer group, items without a group-specific price
-                                      ' get the price without a group instead. A count below the
-                                      ' request size is the cheap signal that some are missing.
-                                      If PriceorItems = True OrElse Pcol.Count < ItemIDs.Count Then
+                                      ' get the price without a group instead. Fewer distinct items than
+                                      ' requested is the cheap signal that some are missing.
+                                      If PriceorItems = True OrElse Pcol.Select(Function(p) p.Item_ID).Distinct().Count() < ItemIDs.Count Then
                                           Dim ccol As New List(Of String)
                                           For Each nr In ItemIDs
                                               Dim found As Boolean = False

@@ -148,8 +148,8 @@ Public Class V_VendorMfg
 		End Get
 		Set(ByVal value As VendorAddress)
 
-			' When the collection is empty or holds no address coded "PAY", a new address is
-			' created through NewVendorAddress.
+			' When the collection is empty or holds no address coded "PAY", the given address is
+			' added, coded "PAY".
 			If Addresses IsNot Nothing AndAlso Addresses.Count > 0 Then
 				Dim add As Boolean = False
 				For Each address In Addresses
@@ -165,10 +165,12 @@ Public Class V_VendorMfg
 					End If
 				Next
 				If Not add Then
-					Addresses.NewVendorAddress()
+					value.Ref_Address_CD = "PAY"
+					Addresses.Add(value)
 				End If
 			Else
-				Addresses.NewVendorAddress()
+				value.Ref_Address_CD = "PAY"
+				Addresses.Add(value)
 			End If
 
 		End Set

@@ -92,7 +92,8 @@ Partial Public Class CostChange2QueryHelper
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
             Dim queryOp As DataqueryOps = DataqueryOps.Contains
             Dim searchList As New List(Of String)
-            If value.Trim.StartsWith(Chr(34)) AndAlso value.Trim.EndsWith(Chr(34)) Then
+            value = value.Trim
+            If value.Length > 1 AndAlso value.Trim.StartsWith(Chr(34)) AndAlso value.Trim.EndsWith(Chr(34)) Then
                 searchList.Add(value.Substring(1, value.Length - 2))
                 queryOp = DataqueryOps._Equals
             ElseIf value.Trim.StartsWith("%") Then
@@ -113,7 +114,8 @@ Partial Public Class CostChange2QueryHelper
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
             Dim queryOp As DataqueryOps = DataqueryOps.Contains
             Dim searchList As New List(Of String)
-            If value.Trim.StartsWith(Chr(34)) AndAlso value.Trim.EndsWith(Chr(34)) Then
+            value = value.Trim
+            If value.Length > 1 AndAlso value.Trim.StartsWith(Chr(34)) AndAlso value.Trim.EndsWith(Chr(34)) Then
                 searchList.Add(value.Substring(1, value.Length - 2))
                 queryOp = DataqueryOps._Equals
             ElseIf value.Trim.StartsWith("%") Then
@@ -172,7 +174,8 @@ Partial Public Class CostChange2QueryHelper
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
             Dim queryOp As DataqueryOps = DataqueryOps.Contains
             Dim searchList As New List(Of String)
-            If value.Trim.StartsWith(Chr(34)) AndAlso value.Trim.EndsWith(Chr(34)) Then
+            value = value.Trim
+            If value.Length > 1 AndAlso value.Trim.StartsWith(Chr(34)) AndAlso value.Trim.EndsWith(Chr(34)) Then
                 searchList.Add(value.Substring(1, value.Length - 2))
                 queryOp = DataqueryOps._Equals
             ElseIf value.Trim.StartsWith("%") Then

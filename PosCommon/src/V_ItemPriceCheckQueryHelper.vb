@@ -59,9 +59,9 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         TempPriceCheckCriteria.colname = "Store_ID"
         TempPriceCheckCriteria.op = DataqueryOps._Equals
         TempPriceCheckCriteria.value = value
-        ' The parenthesis opened here is closed on the third criterion, so the three stay grouped
-        ' as one unit. The three NewQueryCriteria calls must keep this order or the parentheses
-        ' move.
+        ' The parenthesis opened here is closed on the second criterion, so the two store criteria
+        ' stay grouped as one unit. The three NewQueryCriteria calls must keep this order or the
+        ' parentheses move.
         TempPriceCheckCriteria.StartParen = True
         TempPriceCheckCriteria.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
         TempPriceCheckCriteria2 = Me.DataQuery.NewQueryCriteria
@@ -69,14 +69,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         TempPriceCheckCriteria2.op = DataqueryOps._Equals
         ' Rows with Store_ID 0 are matched alongside the requested store.
         TempPriceCheckCriteria2.value = 0
+        TempPriceCheckCriteria2.EndParen = True
         TempPriceCheckCriteria2.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
 
         TempPriceCheckCriteria3 = Me.DataQuery.NewQueryCriteria
         TempPriceCheckCriteria3.colname = "Activ_YN"
         TempPriceCheckCriteria3.op = DataqueryOps._Equals
         TempPriceCheckCriteria3.value = "Y"
-        ' Closing here keeps Activ_YN inside the group opened on the first criterion.
-        TempPriceCheckCriteria3.EndParen = True
 
     End Sub
 

@@ -105,7 +105,8 @@ Partial Public Class V_Price_ChangeQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             op = DataqueryOps.contains
             Dim myList As New List(Of String)
-            If value.Trim.StartsWith(Chr(34)) AndAlso value.Trim.EndsWith(Chr(34)) Then
+            value = value.Trim
+            If value.Length > 1 AndAlso value.Trim.StartsWith(Chr(34)) AndAlso value.Trim.EndsWith(Chr(34)) Then
                 myList.Add(value.Substring(1, value.Length - 2))
                 op = DataqueryOps._Equals
             ElseIf value.Trim.StartsWith("%") Then
@@ -128,7 +129,8 @@ Partial Public Class V_Price_ChangeQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             op = DataqueryOps.contains
             Dim myList As New List(Of String)
-            If value.Trim.StartsWith(Chr(34)) AndAlso value.Trim.EndsWith(Chr(34)) Then
+            value = value.Trim
+            If value.Length > 1 AndAlso value.Trim.StartsWith(Chr(34)) AndAlso value.Trim.EndsWith(Chr(34)) Then
                 myList.Add(value.Substring(1, value.Length - 2))
                 op = DataqueryOps._Equals
             ElseIf value.Trim.StartsWith("%") Then
@@ -243,7 +245,8 @@ Partial Public Class V_Price_ChangeQueryHelper
             'Define whether contains, equals, endswith or startswith
             op = DataqueryOps.contains
             Dim myList As New List(Of String)
-            If value.Trim.StartsWith(Chr(34)) AndAlso value.Trim.EndsWith(Chr(34)) Then
+            value = value.Trim
+            If value.Length > 1 AndAlso value.Trim.StartsWith(Chr(34)) AndAlso value.Trim.EndsWith(Chr(34)) Then
                 'We will search for the precise text the user entered without quotes
                 myList.Add(value.Substring(1, value.Length - 2))
                 'Change the query operator accordingly

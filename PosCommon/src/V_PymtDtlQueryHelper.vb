@@ -17,16 +17,16 @@ Public Class V_PymtDtlQueryHelper
       .value = value
       .op = DataqueryOps._Equals
       .StartParen = True
-      .DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
+      .DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
     End With
 
     Dim qcm3 As DataQueryCriteria
     qcm3 = DataQuery.NewQueryCriteria
     With qcm3
       .colname = "HouseChargeSale_ID"
-      .value = value
+      .value = value2
       .op = DataqueryOps._Equals
-      .StartParen = True
+      .EndParen = True
       .DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
     End With
 
@@ -37,7 +37,7 @@ Public Class V_PymtDtlQueryHelper
       .colname = "TransmitToScale_YN"
       .value = "A"
       .op = DataqueryOps._Equals
-      .EndParen = True
+      .EndParen = False
       .DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
     End With
   End Sub

@@ -71,7 +71,7 @@ Public Class V_StoreBatchHQQueryHelper
         ' The group opened on the OPEN test closes here, after the third alternative rather than
         ' after ERROR.
         newQueryCriteria3.EndParen = True
-        newQueryCriteria3.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
+        newQueryCriteria3.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
     End Sub
 
     ''' <summary>

@@ -29,6 +29,9 @@ Public Class OracleSqlCeTests
         q.SetQuery(helper)
         Dim dt As DataTable = New OracleSelect(q, conn.GetConn).getDataTable()
         Assert.Equal({1L}, dt.Rows.Cast(Of DataRow).Select(Function(r) CLng(r("id"))))
+        q.IsNullParams.Add("qty")
+        q.ClearAllCriteria()
+        Assert.DoesNotContain("is null", q.GetSelectCommand().CommandText)
     End Sub
 
     <Fact>
@@ -68,6 +71,11 @@ Public Class OracleSqlCeTests
             conn.CommitTransaction()
         Next
         Assert.Equal({1, 2}, ids)
+        q.OpenConn(conn)
+        q.CloseConn(conn)
+        q.OpenConn(conn)
+        Assert.Equal(2L, CLng(New SqlCeCommand("select count(*) from gk_ce", conn.GetConn).ExecuteScalar()))
+        q.CloseConn(conn)
     End Sub
 
     <Fact>

@@ -191,6 +191,11 @@ Public Class InvoicingTests
         Dim given As New VendorAddress With {.Ref_Address_CD = "PAY", .Default_YN = "Y", .Address_TX = "2 Mill Road"}
         vendor.PayToAddress = given
         Assert.Same(given, vendor.PayToAddress)
+        ' A vendor with no address gets the given one as its pay address.
+        Dim fresh As New V_VendorMfg()
+        Dim pay As New VendorAddress With {.Address_TX = "3 Bay Lane"}
+        fresh.PayToAddress = pay
+        Assert.Same(pay, fresh.PayToAddress)
     End Sub
 
     <Fact>

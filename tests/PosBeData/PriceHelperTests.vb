@@ -28,6 +28,16 @@ Public Class PriceHelperTests
 
             Dim found As PriceCollection = New PriceHelper(dm).GetStorePricesAsync(New List(Of String) From {"100", "101", "102"}, 1, 7).Result
             Assert.Equal({"100 2.50", "101 3.00", "102 4.00"}, found.Select(Function(p) String.Format("{0} {1:0.00}", p.Item_ID, p.Amnt_NR)))
+
+            ' Item 100 also has a group price of store 1; item 103 only a regular price of store 1.
+            For Each row In {Tuple.Create(100D, 2.25D, CType(7D, Decimal?)), Tuple.Create(103D, 6D, CType(Nothing, Decimal?))}
+                Dim p As Price = prices.NewPrice()
+                p.Item_ID = row.Item1 : p.Amnt_NR = row.Item2 : p.Ref_Cust_Group_ID = row.Item3
+                p.Ref_Price_CD = "SLPRC" : p.Store_ID = 1 : p.Start_Time_DT = Today.AddDays(-1)
+            Next
+            prices.Update()
+            found = New PriceHelper(dm).GetStorePricesAsync(New List(Of String) From {"100", "103"}, 1, 7).Result
+            Assert.Contains("103 6.00", found.Select(Function(p) String.Format("{0} {1:0.00}", p.Item_ID, p.Amnt_NR)))
         End Using
     End Sub
 

@@ -25,6 +25,8 @@ Public Class WebServiceHelperTests
                 Catch ex As Newtonsoft.Json.JsonException
                     Return "{""messages"":{""resultCode"":""Error"",""message"":[{""code"":""E00003"",""text"":""Invalid JSON.""}]}}"
                 End Try
+                If json("getCustomerProfileRequest") IsNot Nothing Then Return "{""profile"":{""customerProfileId"":""C1"",""paymentProfiles"":[{""customerPaymentProfileId"":""P1""}]}}"
+                If json("createTransactionRequest") IsNot Nothing Then Return json.SelectToken("createTransactionRequest.transactionRequest.amount").ToString()
                 Dim update = json.SelectToken("updateCustomerPaymentProfileRequest.paymentProfile")
                 If update IsNot Nothing Then
                     stored("expirationDate") = update.SelectToken("payment.creditCard.expirationDate").ToString()
@@ -45,6 +47,15 @@ Public Class WebServiceHelperTests
 
                 Assert.Equal("2030-12", New PosBeData.AuthorizeDotNetHelper(dm).UpdateExpirationDate("C1", "P1", "2030-12").Result)
                 Assert.Equal("true", stored("defaultPaymentProfile"))
+
+                ' A stored card charged where the decimal separator is a comma.
+                Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+                Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+                Try
+                    Assert.Equal("12.5", New PosBeData.AuthorizeDotNetHelper(dm).ChargeStoredCard("P1", "I1", 5, 12.5D).Result)
+                Finally
+                    Threading.Thread.CurrentThread.CurrentCulture = culture
+                End Try
             End Using
         End Using
     End Sub

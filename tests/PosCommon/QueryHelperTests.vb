@@ -82,6 +82,17 @@ Public Class QueryHelperTests
         Dim house As New V_HouseChargesAndPymtsReportQueryHelper
         house.SetWhere_Amnt_NR_Equals("0")
         Assert.Equal("Select * from T where Amnt_NR = @P1", sql(house))
+        Dim price As New V_ItemPriceCheckQueryHelper
+        price.SetWhere_PriceStoreIdEquals("2")
+        Assert.Equal("Select * from T where ( Store_ID = @P1 or Store_ID = @P2) and Activ_YN = @P3", sql(price))
+        Dim pays As New V_PymtDtlQueryHelper
+        pays.SetWherePaymentsIn("1", "2")
+        Assert.Equal("Select * from T where ( HouseChargeSale_ID = @P1 or HouseChargeSale_ID = @P2) and TransmitToScale_YN = @P3", sql(pays))
+        Assert.Equal("2", pays.DataQuery.Criteria(1).value)
+        Dim batches As New V_StoreBatchHQQueryHelper
+        batches.SetWhere_Ref_Batch_Status_CD_ErrorOrOpenOrRecentlySent(New List(Of String) From {"4"})
+        batches.SetWhere_Name_TX_Equals("x")
+        Assert.EndsWith(") and Name_TX = @P4", sql(batches))
     End Sub
 
     <Fact>
@@ -123,6 +134,13 @@ Public Class QueryHelperTests
         ending.SetWhere_Style_Search(" %12")
         Assert.Equal("12", ending.DataQuery.Criteria(0).value)
         Assert.Equal(DataqueryOps.EndsWith, ending.DataQuery.Criteria(0).op)
+        Dim changes As New V_Price_ChangeQueryHelper
+        changes.SetWhere_Style_Search(" ""AB"" ")
+        changes.SetWhere_SKUorUPCorVendorPartNum_Contains("""")
+        Assert.Equal("AB", changes.DataQuery.Criteria(0).value)
+        Dim costs2 As New CostChange2QueryHelper
+        costs2.SetWhere_Style_Search(" 12% ")
+        Assert.Equal("12", costs2.DataQuery.Criteria(0).value)
 
         Dim cost As New V_CostQueryHelper
         cost.SetWhere_Store_ID_OR_ALL_STORES_Equals("abc")
