@@ -408,7 +408,7 @@ Partial Public Class BoLov
 						If g.Activ_YN = "Y" Then
 							SpecLov.Insert(idx, g)
 						End If
-					Else
+					ElseIf g.Activ_YN = "Y" Then
 						SpecLov.Insert(SpecLov.Count, g)
 					End If
 				Next

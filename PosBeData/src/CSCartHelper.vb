@@ -163,8 +163,12 @@ Public Class CSCartHelper
 			Catch ex As Exception
 				If ex.Message.IndexOf("404") >= 0 Then
 					returned = False
+				Else
+					Throw
 				End If
 			End Try
+			' A 404 or an empty list holds no entry to split.
+			If returned.IndexOf("}]") < 0 Then Return
 			' The JSON array is cut apart as text: `[{"a":1},{"a":2}]` splits into `[{"a":1` and
 			' `"a":2}]`, the outer brackets are stripped and each piece is re-wrapped into
 			' `{"a":1}` and `{"a":2}` for separate deserializing.
@@ -210,8 +214,12 @@ Public Class CSCartHelper
 			Catch ex As Exception
 				If ex.Message.IndexOf("404") >= 0 Then
 					returned = False
+				Else
+					Throw
 				End If
 			End Try
+			' A 404 or an empty list holds no entry to split.
+			If returned.IndexOf("}]") < 0 Then Return
 			' Same array-splitting steps as for orders.
 			Dim cList As List(Of String) = Me.SplitonString("},{", returned, True)
 			cList(0) = cList(0).Replace("[{", "")
@@ -258,8 +266,12 @@ Public Class CSCartHelper
 			Catch ex As Exception
 				If ex.Message.IndexOf("404") >= 0 Then
 					returned = False
+				Else
+					Throw
 				End If
 			End Try
+			' A 404 or an empty list holds no entry to split.
+			If returned.IndexOf("}]") < 0 Then Return
 			' Same array-splitting steps as for order statuses.
 			Dim cList As List(Of String) = Me.SplitonString("},{", returned, True)
 			cList(0) = cList(0).Replace("[{", "")

@@ -215,8 +215,10 @@ Public Class PriceHelper
                                   End If
 
 
-                                  Pcol.Query.OrderBy = "Item_ID ASC"
-                                  Pcol.Query.DataQuery.OrderBy = "Item_ID ASC"
+                                  ' Within an item the store's own row comes first: a NULL Store_ID sorts
+                                  ' last in descending order.
+                                  Pcol.Query.OrderBy = "Item_ID ASC, Store_ID DESC"
+                                  Pcol.Query.DataQuery.OrderBy = "Item_ID ASC, Store_ID DESC"
                                   Pcol.LoadDataUsingQuery()
                                   If CustGroupID > 0 Then
                                       ' For a customer group, items without a group-specific price
@@ -248,8 +250,8 @@ Public Class PriceHelper
                                               orginalprice.Query.SetWhere_Activ_YN_Equals("Y")
                                               orginalprice.Query.SetWhere_Ref_Price_CD_Equals(RefPriceCD)
                                               orginalprice.Query.SetWhere_Ref_Cust_Group_ID_IsNull()
-                                              orginalprice.Query.OrderBy = "Item_ID ASC"
-                                              orginalprice.Query.DataQuery.OrderBy = "Item_ID ASC"
+                                              orginalprice.Query.OrderBy = "Item_ID ASC, Store_ID DESC"
+                                              orginalprice.Query.DataQuery.OrderBy = "Item_ID ASC, Store_ID DESC"
                                               orginalprice.LoadDataUsingQuery()
                                               For Each p In orginalprice
                                                   Pcol.Insert(Pcol.Where(Function(q) q.Item_ID <= p.Item_ID).Count, p)

@@ -938,6 +938,7 @@ Public Class TimeClockHelper
 
             hours = 0
             minutes = 0
+            inPunch = False
             ' start is pushed down and endOfPunchType pushed up by each matching punch. A type
             ' with no punches keeps these sentinel values and still gets a row with 0 hours. Month
             ' and day are both 1, so the literals read the same whether the culture puts day or
@@ -1083,6 +1084,7 @@ Public Class TimeClockHelper
 
         For Each u As V_User In allUsersNoAll
             For Each punchType In m_Datamanager.BoLov.GetRefPunchTypesNoAllNoOvertime
+                inPunch = False
 
                 Do Until startDate > endDate
 
@@ -1092,8 +1094,9 @@ Public Class TimeClockHelper
                     'relationship between each punchType and punches
                     For Each punch In punches
                         ' Matching is by calendar date. Pairing follows collection order, and
-                        ' inPunch is not cleared between days. So an IN before midnight followed
-                        ' by an OUT after midnight credits the whole span to the OUT's day.
+                        ' inPunch is cleared for each punch type but not between days. So an IN
+                        ' before midnight followed by an OUT after midnight credits the whole span
+                        ' to the OUT's day.
                         If punch.UserID = u.UserId And punch.Ref_Punch_Type_CD = punchType.Ref_Punch_Type_CD And FormatDateTime(punch.Punch_DT, DateFormat.ShortDate) = startDate Then
 
                             If punch.Ref_Punch_CD = "IN" Then

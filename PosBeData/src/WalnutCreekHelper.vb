@@ -127,16 +127,14 @@ Public Class WalnutCreekHelper
                     End If
                 Next
                 For Each xitem In XChangeItems
-                    ' Only six-digit numeric PLUs are remapped; any other PLU is kept exactly as
-                    ' the feed sent it.
-                    If xitem.PLU IsNot Nothing AndAlso xitem.PLU.Length = 6 AndAlso IsNumeric(xitem.PLU) Then
+                    ' Only six-digit numeric PLUs from 100000 up are remapped; any other PLU is
+                    ' kept exactly as the feed sent it.
+                    If xitem.PLU IsNot Nothing AndAlso xitem.PLU.Length = 6 AndAlso IsNumeric(xitem.PLU) AndAlso CDec(xitem.PLU) >= 100000 Then
                         Try
                             Dim oldPlu As Decimal = Convert.ToDecimal(xitem.PLU)
                             ' A six-digit code from 100000 to 999999 maps into 40000–49000 by
                             ' round(10000 * (1 - 100000 / old) + 40000), e.g. 200000 gives 10000 *
-                            ' 0.5 + 40000 = 45000 and 999999 gives 49000. A code of "000000"
-                            ' throws a division by zero here, which the general catch logs,
-                            ' leaving the PLU unchanged.
+                            ' 0.5 + 40000 = 45000 and 999999 gives 49000.
                             Dim scaledPlu = 1 - (100000 / oldPlu)
                             Dim avoidValue = 10000 * scaledPlu
                             Dim newPlu = Math.Round(avoidValue + 40000, 0, MidpointRounding.AwayFromZero)

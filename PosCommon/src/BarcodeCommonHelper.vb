@@ -233,9 +233,9 @@ Public Class BarcodeCommonHelper
 		End If
 
 		For Each diagram In diagrams
-			' The first two diagram chars are type and a skipped char, so the barcode must be two
-			' shorter. The first matching diagram wins.
-			If barcode IsNot Nothing AndAlso barcode.Length = (diagram.Length - 2) Then
+			' The first two diagram chars are type and a skipped char, and a backslash takes no
+			' position, so the barcode must be that much shorter. The first matching diagram wins.
+			If barcode IsNot Nothing AndAlso barcode.Length = (diagram.Replace("\", "").Length - 2) Then
 				Dim PrefixPartOfDiagram = getDiagramPrefix(diagram)
 				If barcode.Substring(0, PrefixPartOfDiagram.Length) = PrefixPartOfDiagram Then
 					bc.ScannedValue = barcode
@@ -283,8 +283,9 @@ Public Class BarcodeCommonHelper
 	End Function
 
 	''' <summary>
-	''' A run of one field letter forms one part. It is assigned when the letter changes or the run
-	''' reaches the barcode's last position.
+	''' A run of one field letter forms one part. It is assigned when the letter changes, a literal
+	''' character follows, or the run reaches the barcode's last position. A backslash takes no
+	''' position.
 	''' </summary>
 	Private Function fillOutDiagramParts(ByVal diagram As String, ByVal barcode As String, ByVal bc As IPosBarcode) As IPosBarcode
 		Dim charNext As Boolean = False
@@ -315,9 +316,11 @@ Public Class BarcodeCommonHelper
 					End If
 				End If
 			Else
+				If currentDiagramPart.Length > 0 Then bc = assignDiagramPartToBarcode(barcode, currentDiagramPart.Substring(0, 1), currentDiagramPartStartPos, curPos, bc)
+				currentDiagramPart = ""
 				charNext = False
 			End If
-			curPos += 1
+			If Not charNext Then curPos += 1
 		Next
 		Return bc
 	End Function

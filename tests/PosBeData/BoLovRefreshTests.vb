@@ -147,6 +147,25 @@ Public Class BoLovRefreshTests
     End Sub
 
     <Fact>
+    Public Sub ADropdownEntrySavedInactiveStaysOutOfTheListAfterAReload()
+        Using dm As DataManager = m_StandIn.NewDataManager()
+            dm.LoadNewObjects()
+            dm.BoLov.GetrefCustomUserDropdown1sNoAll()
+            Dim entries As New RefCustomUserDropdown1Collection(dm)
+            For Each e In {Tuple.Create("Green", "Y"), Tuple.Create("Old", "N")}
+                Dim entry As RefCustomUserDropdown1 = entries.NewRefCustomUserDropdown1()
+                entry.Ref_Custom_User_Dropdown_1_CD = e.Item1.ToUpper() : entry.Name_TX = e.Item1 : entry.Activ_YN = e.Item2
+            Next
+            entries.Update()
+            dm.BoLov.ReloadrefCustomUserDropdown1s()
+
+            Dim names As String() = dm.BoLov.GetrefCustomUserDropdown1sNoAll().Select(Function(d) d.Name_TX).ToArray()
+            Assert.Contains("Green", names)
+            Assert.DoesNotContain("Old", names)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CategoryAddedByNameLeavesInactiveCategoriesOutOfTheList()
         Using dm As DataManager = m_StandIn.NewDataManager()
             dm.LoadNewObjects()

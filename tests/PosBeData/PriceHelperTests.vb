@@ -37,7 +37,7 @@ Public Class PriceHelperTests
             Next
             prices.Update()
             found = New PriceHelper(dm).GetStorePricesAsync(New List(Of String) From {"100", "103"}, 1, 7).Result
-            Assert.Contains("103 6.00", found.Select(Function(p) String.Format("{0} {1:0.00}", p.Item_ID, p.Amnt_NR)))
+            Assert.Equal({"100 2.25", "103 6.00"}, found.Select(Function(p) String.Format("{0} {1:0.00}", p.Item_ID, p.Amnt_NR)))
         End Using
     End Sub
 

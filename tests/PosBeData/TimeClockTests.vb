@@ -76,6 +76,20 @@ Public Class TimeClockTests
             days = helper.getHourTotalsPerDayPerUser(helper.GetPunches(startDate:=january, endDate:=january.AddDays(13), orderBy:="Punch_DT, UserID"))
             Dim overtime = Function(user As Integer) days.Where(Function(h) h.UserId = user AndAlso h.PunchType = "OVER").Sum(Function(h) h.Hours)
             Assert.Equal({34D, 7D}, {overtime(1), overtime(2)})
+
+            ' An IN of one type left open does not pair with the next type's lone OUT at 06:30, which counts 6.5 hours.
+            Dim june As New Date(2024, 6, 3)
+            Dim open As New PunchCollection(dm)
+            For Each p In {Tuple.Create("IN", "REG", 8.0), Tuple.Create("OUT", "VAC", 30.5)}
+                Dim punch As Punch = open.NewPunch()
+                punch.UserID = 1 : punch.Ref_Punch_CD = p.Item1 : punch.Ref_Punch_Type_CD = p.Item2 : punch.Punch_DT = june.AddHours(p.Item3)
+                punch.Activ_YN = "Y" : punch.Approved_YN = "Y" : punch.Pending_Deactivate_YN = "N"
+            Next
+            open.Update()
+            punches = helper.GetPunches(startDate:=june, endDate:=june.AddDays(6), orderBy:="Punch_DT, UserID")
+            week = helper.getHourTotalsPerUser(punches)
+            days = helper.getHourTotalsPerDayPerUser(punches)
+            Assert.Equal({6.5D, 6.5D}, {week.Single(Function(h) h.PunchType = "VAC").Hours, days.Single(Function(h) h.PunchType = "VAC").Hours})
         End Using
     End Sub
 

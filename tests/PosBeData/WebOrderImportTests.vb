@@ -149,6 +149,9 @@ Public Class WebOrderImportTests
                 Dim helper As New PosBeData.CSCartHelper(dm, "Cart")
                 helper.DownloadWebsiteCustomers()
                 helper.DownloadWebsiteOrders()
+                ' A shop with no order left lists none.
+                orders.Clear()
+                helper.UploadOrderStatuses()
             End Using
 
             Dim lines As String() = Nothing

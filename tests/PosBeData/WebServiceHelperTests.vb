@@ -104,7 +104,8 @@ Public Class WebServiceHelperTests
             Function(request, body)
                 If request = "POST /token" Then Return "{""access_token"":""t""}"
                 Return "[{""ItemName"":""Nuts"",""ItemNum"":""N1"",""ItemSize"":""12CT"",""UnitOfMeasure"":""CT"",""CategoryCode"":""NUT""}," &
-                    "{""ItemName"":""Milk"",""ItemNum"":""M1"",""ItemSize"":""2QUART"",""UnitOfMeasure"":""QUART"",""CategoryCode"":""DAIRY""}]"
+                    "{""ItemName"":""Milk"",""ItemNum"":""M1"",""ItemSize"":""2QUART"",""UnitOfMeasure"":""QUART"",""CategoryCode"":""DAIRY""}," &
+                    "{""ItemName"":""Figs"",""ItemNum"":""F1"",""ItemSize"":""1LB"",""UnitOfMeasure"":""LB"",""CategoryCode"":""FRUIT"",""PLU"":""012345""}]"
             End Function)
             Using dm = m_StandIn.NewDataManager()
                 Dim settings As New PosBeData.SettingCollection(dm)
@@ -121,9 +122,10 @@ Public Class WebServiceHelperTests
                 units.Update()
                 dm.LoadNewObjects()
 
-                ' The feed gives no unit cost.
+                ' The feed gives no unit cost. A six-digit PLU below 100000 is kept as sent.
                 Dim added = New PosBeData.WalnutCreekHelper(2).GetItems("A1", "Walnut", 1, dm)
-                Assert.Equal({"12", "2"}, added.Select(Function(i) i.Size_TX))
+                Assert.Equal({"12", "2"}, added.Take(2).Select(Function(i) i.Size_TX))
+                Assert.Equal("012345", added(2).PLU_TX)
             End Using
         End Using
     End Sub

@@ -47,6 +47,11 @@ Public Class CommonHelperTests
         Assert.Equal(Tuple.Create("12345", 1.99D, 2), Tuple.Create(bc.ItemNo, bc.Price, bc.BarcodeType))
         bc = read("291234501997", New List(Of String) From {"2-29PPPPP$$$$C"})
         Assert.Equal(Tuple.Create("12345", 1.99D, 2), Tuple.Create(bc.ItemNo, bc.Price, bc.BarcodeType))
+        ' A literal after a field ends it, and a backslash takes no position.
+        bc = read("291234501997", New List(Of String) From {"2-29PPPPP$$$$7"})
+        Assert.Equal(Tuple.Create("12345", 1.99D, 2), Tuple.Create(bc.ItemNo, bc.Price, bc.BarcodeType))
+        bc = read("P1123450199", New List(Of String) From {"2-\P1PPPPP$$$$"})
+        Assert.Equal(Tuple.Create("12345", 1.99D, 2), Tuple.Create(bc.ItemNo, bc.Price, bc.BarcodeType))
     End Sub
 
     <Fact>
