@@ -572,7 +572,7 @@ Public Class CSCartHelper
 				Return False
 			End If
 		Else
-			Return "FAILED"
+			Return False
 		End If
 
 	End Function

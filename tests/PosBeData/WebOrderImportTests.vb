@@ -236,6 +236,8 @@ Public Class WebOrderImportTests
                 cart.Web_Store_ID = 2D
                 integrations.Update()
                 Call New PosBeData.CSCartHelper(dm, "Items").UploadWebsiteItems()
+                ' An integration with no shop address finds no product and posts nothing.
+                Call New PosBeData.CSCartHelper(dm, "NoShop").UploadWebsiteItems()
 
                 ' A shipment of a web order whose invoice has no lines is posted with no products.
                 Dim shipments As New PosBeData.ShipmentsCollection(dm)
